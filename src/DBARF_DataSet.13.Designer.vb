@@ -1,0 +1,637 @@
+Option Compare Text
+
+Partial Public Class DBARF_DataSet
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class SquadreValtatroRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _squadreValtatroColumns As SquadreValtatroDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDProvincia() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn3()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249859), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn3()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDComune() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn4()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249778), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn4()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDFrazione() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn5()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249708), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn5()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDVia() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn6()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803250140), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn6()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Telefono() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn7()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803250057), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn7()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Cellulare() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn8()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249979), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn8()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Email() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn9()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249396), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn9()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property NomeRef() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn10()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249313), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn10()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDProvinciaRef() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn11()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249244), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn11()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDComuneRef() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn12()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249152), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn12()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDFrazioneRef() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn13()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249591), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn13()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDViaRef() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn14()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249508), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn14()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property TelRef() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn15()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249430), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn15()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CellRef() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn16()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248834), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn16()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property EmailRef() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn17()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248765), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn17()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Note() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.DescriptionColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248687), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.DescriptionColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ComuniRowByComuniSquadreValtatro() As ComuniRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803254702))),ComuniRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803254702)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ComuniRowByComuniSquadreValtatro1() As ComuniRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803254679))),ComuniRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803254679)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property FrazioniPaesiRowByFrazioniPaesiSquadreValtatro() As FrazioniPaesiRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803245775))),FrazioniPaesiRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803245775)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property FrazioniPaesiRowByFrazioniPaesiSquadreValtatro1() As FrazioniPaesiRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803245737))),FrazioniPaesiRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803245737)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ProvinceRowByProvinceSquadreValtatro() As ProvinceRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803242008))),ProvinceRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803242008)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ProvinceRowByProvinceSquadreValtatro1() As ProvinceRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803241991))),ProvinceRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803241991)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property VieRowByVieSquadreValtatro() As VieRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803249125))),VieRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803249125)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property VieRowByVieSquadreValtatro1() As VieRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations(Global.StringResources.ResolveString(803249097))),VieRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations(Global.StringResources.ResolveString(803249097)))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsNomeNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn2())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetNomeNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDProvinciaNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn3())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDProvinciaNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn3()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDComuneNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn4())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDComuneNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn4()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDFrazioneNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn5())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDFrazioneNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn5()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDViaNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn6())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDViaNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn6()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsTelefonoNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn7())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetTelefonoNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn7()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsCellulareNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn8())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetCellulareNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn8()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsEmailNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn9())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetEmailNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn9()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsNomeRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn10())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetNomeRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn10()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDProvinciaRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn11())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDProvinciaRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn11()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDComuneRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn12())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDComuneRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn12()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDFrazioneRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn13())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDFrazioneRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn13()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsIDViaRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn14())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetIDViaRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn14()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsTelRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn15())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetTelRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn15()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsCellRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn16())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetCellRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn16()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsEmailRefNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn17())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetEmailRefNull()
+            Me(Me._squadreValtatroColumns.SquadraValtatroColumn17()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsNoteNull() As Boolean
+            Return Me.IsNull(Me._squadreValtatroColumns.DescriptionColumn())
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetNoteNull()
+            Me(Me._squadreValtatroColumns.DescriptionColumn()) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetOperatoriVALTATRORows() As OperatoriVALTATRORow()
+            If (Me.Table.ChildRelations(Global.StringResources.ResolveString(803244547)) Is Nothing) Then
+                Return New OperatoriVALTATRORow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations(Global.StringResources.ResolveString(803244547))),OperatoriVALTATRORow())
+            End If
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetSquadreOperazioneRows() As SquadreOperazioneRow()
+            If (Me.Table.ChildRelations(Global.StringResources.ResolveString(803249084)) Is Nothing) Then
+                Return New SquadreOperazioneRow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations(Global.StringResources.ResolveString(803249084))),SquadreOperazioneRow())
+            End If
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class SquadreOperazioneRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _squadreOperazioneTable As SquadreOperazioneDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._squadreOperazioneTable = CType(Me.Table,SquadreOperazioneDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDSquadra() As Integer
+            Get
+                Return CType(Me(Me._squadreOperazioneTable.GetFirstColumn()),Integer)
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetFirstColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CodSquadra() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetSecondColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248914), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetSecondColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property NumRicon() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetThirdColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248315), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetThirdColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property NumAltroPunteggio() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetFourthColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248238), e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetFourthColumn()) = value
+            End Set
+        End Property
+        
+    End Class
+    
+End Class

@@ -1,0 +1,711 @@
+Option Compare Text
+Option Strict Off
+Option Explicit On
+
+Partial Public Class DBARF_DataSet
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class SquadreValtatroDataTable
+        Inherits Global.System.Data.TypedTableBase(Of SquadreValtatroRow)
+        
+        Private _rowChangingHandler As SquadreValtatroRowChangeEventHandler
+        
+        Private _rowChangedHandler As SquadreValtatroRowChangeEventHandler
+        
+        Private _rowDeletingHandler As SquadreValtatroRowChangeEventHandler
+        
+        Private _rowDeletedHandler As SquadreValtatroRowChangeEventHandler
+        
+        Public Function DescriptionColumn() As Global.System.Data.DataColumn
+            Return Me._descriptionColumn
+        End Function
+        
+        Public Function RowCount() As Integer
+            Return Me.Rows.Count
+        End Function
+        
+        Public Function GetRowAt(ByVal index As Integer) As SquadreValtatroRow
+            Return CType(Me.Rows(index),SquadreValtatroRow)
+        End Function
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowChangingHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowChangingHandler = CType(Global.System.Delegate.Combine(Me._rowChangingHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowChangingHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowChangingHandler = CType(Global.System.Delegate.Remove(Me._rowChangingHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowChangedHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowChangedHandler = CType(Global.System.Delegate.Combine(Me._rowChangedHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowChangedHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowChangedHandler = CType(Global.System.Delegate.Remove(Me._rowChangedHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowDeletingHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowDeletingHandler = CType(Global.System.Delegate.Combine(Me._rowDeletingHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowDeletingHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowDeletingHandler = CType(Global.System.Delegate.Remove(Me._rowDeletingHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowDeletedHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowDeletedHandler = CType(Global.System.Delegate.Combine(Me._rowDeletedHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowDeletedHandler(ByVal handler As SquadreValtatroRowChangeEventHandler)
+            Me._rowDeletedHandler = CType(Global.System.Delegate.Remove(Me._rowDeletedHandler, handler),SquadreValtatroRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub AddRow(ByVal row As SquadreValtatroRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function AddSquadreValtatroRowFromValues( _
+                    ByVal idSquadra As Integer,  _
+                    ByVal NomeSquadra As String,  _
+                    ByVal Provincia_Via As ProvinceRow,  _
+                    ByVal Comuni_Via As ComuniRow,  _
+                    ByVal Frazione As FrazioniPaesiRow,  _
+                    ByVal Vie As VieRow,  _
+                    ByVal Civico_Via As String,  _
+                    ByVal IndirizzoSquadra As String,  _
+                    ByVal Data_Fondazione As String,  _
+                    ByVal CognomeProprietario As String,  _
+                    ByVal ProvinciaCampoGioco As ProvinceRow,  _
+                    ByVal ComuniCampoGioco As ComuniRow,  _
+                    ByVal FrazioniPaesiCampoGioco As FrazioniPaesiRow,  _
+                    ByVal ViaCampoGioco As VieRow,  _
+                    ByVal TelefonoProprietario As String,  _
+                    ByVal CellulareProprietario As String,  _
+                    ByVal EmailProprietario As String,  _
+                    ByVal NoteCampoDiGioco As String) As SquadreValtatroRow
+            Dim rowSquadreValtatroRow As SquadreValtatroRow = CType(Me.NewRow,SquadreValtatroRow)
+            Dim columnValuesArray() As Object = New Object() {idSquadra, NomeSquadra, Nothing, Nothing, Nothing, Nothing, Civico_Via, IndirizzoSquadra, Data_Fondazione, CognomeProprietario, Nothing, Nothing, Nothing, Nothing, TelefonoProprietario, CellulareProprietario, EmailProprietario, NoteCampoDiGioco}
+            If (Not (Provincia_Via) Is Nothing) Then
+                columnValuesArray(2) = Provincia_Via(0)
+            End If
+            If (Not (Comuni_Via) Is Nothing) Then
+                columnValuesArray(3) = Comuni_Via(0)
+            End If
+            If (Not (Frazione) Is Nothing) Then
+                columnValuesArray(4) = Frazione(0)
+            End If
+            If (Not (Vie) Is Nothing) Then
+                columnValuesArray(5) = Vie(0)
+            End If
+            If (Not (ProvinciaCampoGioco) Is Nothing) Then
+                columnValuesArray(10) = ProvinciaCampoGioco(0)
+            End If
+            If (Not (ComuniCampoGioco) Is Nothing) Then
+                columnValuesArray(11) = ComuniCampoGioco(0)
+            End If
+            If (Not (FrazioniPaesiCampoGioco) Is Nothing) Then
+                columnValuesArray(12) = FrazioniPaesiCampoGioco(0)
+            End If
+            If (Not (ViaCampoGioco) Is Nothing) Then
+                columnValuesArray(13) = ViaCampoGioco(0)
+            End If
+            rowSquadreValtatroRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowSquadreValtatroRow)
+            Return rowSquadreValtatroRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindById(ByVal idSquadra As Integer) As SquadreValtatroRow
+            Return CType(Me.Rows.Find(New Object() {idSquadra}),SquadreValtatroRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As SquadreValtatroDataTable = CType(MyBase.Clone,SquadreValtatroDataTable)
+            cln.InitializeColumns
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New SquadreValtatroDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitializeColumns()
+            Me._idColumn = MyBase.Columns(StringResources.ResolveString(803257600))
+            Me._nameColumn = MyBase.Columns(StringResources.ResolveString(803256638))
+            Me._shortNameColumn = MyBase.Columns(StringResources.ResolveString(803254452))
+            Me._rankColumn = MyBase.Columns(StringResources.ResolveString(803254503))
+            Me._pointsColumn = MyBase.Columns(StringResources.ResolveString(803257695))
+            Me._squadraValtatroColumn6 = MyBase.Columns(StringResources.ResolveString(803257626))
+            Me._firstCityColumn = MyBase.Columns(StringResources.ResolveString(803242460))
+            Me._secondCityColumn = MyBase.Columns(StringResources.ResolveString(803242445))
+            Me._squadraValtatroColumn9 = MyBase.Columns(StringResources.ResolveString(803242429))
+            Me._fourthCityColumn = MyBase.Columns(StringResources.ResolveString(803242409))
+            Me._fifthCityColumn = MyBase.Columns(StringResources.ResolveString(803242395))
+            Me._drawsColumn = MyBase.Columns(StringResources.ResolveString(803242382))
+            Me._lossesColumn = MyBase.Columns(StringResources.ResolveString(803242364))
+            Me._goalsColumn = MyBase.Columns(StringResources.ResolveString(803242336))
+            Me._coachColumn = MyBase.Columns(StringResources.ResolveString(803242321))
+            Me._squadraValtatroColumn16 = MyBase.Columns(StringResources.ResolveString(803242316))
+            Me._squadraValtatroColumn17 = MyBase.Columns(StringResources.ResolveString(803242302))
+            Me._descriptionColumn = MyBase.Columns(StringResources.ResolveString(803255505))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub BuildSchema()
+            Me._idColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257600), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idColumn)
+            Me._nameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256638), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._nameColumn)
+            Me._shortNameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._shortNameColumn)
+            Me._rankColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._rankColumn)
+            Me._pointsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._pointsColumn)
+            Me._squadraValtatroColumn6 = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._squadraValtatroColumn6)
+            Me._firstCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242460), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._firstCityColumn)
+            Me._secondCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242445), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._secondCityColumn)
+            Me._squadraValtatroColumn9 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242429), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._squadraValtatroColumn9)
+            Me._fourthCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242409), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._fourthCityColumn)
+            Me._fifthCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242395), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._fifthCityColumn)
+            Me._drawsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242382), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._drawsColumn)
+            Me._lossesColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242364), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._lossesColumn)
+            Me._goalsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242336), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._goalsColumn)
+            Me._coachColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242321), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._coachColumn)
+            Me._squadraValtatroColumn16 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242316), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._squadraValtatroColumn16)
+            Me._squadraValtatroColumn17 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242302), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._squadraValtatroColumn17)
+            Me._descriptionColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._descriptionColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
+            Me._idColumn.AllowDBNull = false
+            Me._idColumn.Unique = true
+            Me._nameColumn.MaxLength = 50
+            Me._shortNameColumn.MaxLength = 50
+            Me._firstCityColumn.MaxLength = 50
+            Me._secondCityColumn.MaxLength = 50
+            Me._squadraValtatroColumn9.MaxLength = 50
+            Me._fourthCityColumn.MaxLength = 50
+            Me._fifthCityColumn.MaxLength = 50
+            Me._coachColumn.MaxLength = 50
+            Me._squadraValtatroColumn16.MaxLength = 50
+            Me._squadraValtatroColumn17.MaxLength = 50
+            Me._descriptionColumn.MaxLength = 536870910
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function NewSquadreValtatroRow() As SquadreValtatroRow
+            Return CType(Me.NewRow,SquadreValtatroRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New SquadreValtatroRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(SquadreValtatroRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me._rowChangedHandler) Is Nothing) Then
+                Me._rowChangedHandler.Invoke(Me, New SquadreValtatroRowChangeEvent(CType(e.Row,SquadreValtatroRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me._rowChangingHandler) Is Nothing) Then
+                Me._rowChangingHandler.Invoke(Me, New SquadreValtatroRowChangeEvent(CType(e.Row,SquadreValtatroRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me._rowDeletedHandler) Is Nothing) Then
+                Me._rowDeletedHandler.Invoke(Me, New SquadreValtatroRowChangeEvent(CType(e.Row,SquadreValtatroRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me._rowDeletingHandler) Is Nothing) Then
+                Me._rowDeletingHandler.Invoke(Me, New SquadreValtatroRowChangeEvent(CType(e.Row,SquadreValtatroRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub RemoveRow(ByVal row As SquadreValtatroRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shared Function BuildSchemaComplexType(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+            Dim ds As DBARF_DataSet = New DBARF_DataSet()
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = StringResources.ResolveString(803255484)
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any2.Namespace = StringResources.ResolveString(803255445)
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute1.Name = StringResources.ResolveString(803255397)
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute2.Name = StringResources.ResolveString(803255381)
+            attribute2.FixedValue = StringResources.ResolveString(803242287)
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class ObiettiviRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private _row As ObiettiviRow
+        
+        Private _action As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As ObiettiviRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me._row = row
+            Me._action = action
+        End Sub
+        
+        Public Function GetRow() As ObiettiviRow
+            Return Me._row
+        End Function
+        
+        Public Function GetAction() As Global.System.Data.DataRowAction
+            Return Me._action
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class CampionatiRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private _row As CampionatiRow
+        
+        Private _action As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As CampionatiRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me._row = row
+            Me._action = action
+        End Sub
+        
+        Public Function GetRow() As CampionatiRow
+            Return Me._row
+        End Function
+        
+        Public Function GetAction() As Global.System.Data.DataRowAction
+            Return Me._action
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class OperazioniDataTable
+        Inherits Global.System.Data.TypedTableBase(Of OperazioniRow)
+        
+        Private _idColumn As Global.System.Data.DataColumn
+        
+        Private _startDateColumn As Global.System.Data.DataColumn
+        
+        Private _endDateColumn As Global.System.Data.DataColumn
+        
+        Private _deadlineColumn As Global.System.Data.DataColumn
+        
+        Private _firstTextColumn As Global.System.Data.DataColumn
+        
+        Private _descriptionColumn As Global.System.Data.DataColumn
+        
+        Private _thirdTextColumn As Global.System.Data.DataColumn
+        
+        Private _firstIntColumn As Global.System.Data.DataColumn
+        
+        Private _enabledColumn As Global.System.Data.DataColumn
+        
+        Private _scoreColumn As Global.System.Data.DataColumn
+        
+        Private _firstValueColumn As Global.System.Data.DataColumn
+        
+        Private _fourthIntColumn As Global.System.Data.DataColumn
+        
+        Private _fifthIntColumn As Global.System.Data.DataColumn
+        
+        Private _noteColumn As Global.System.Data.DataColumn
+        
+        Private _codeColumn As Global.System.Data.DataColumn
+        
+        Private _comuniIdColumn As Global.System.Data.DataColumn
+        
+        Private _frazioniPaesiIdColumn As Global.System.Data.DataColumn
+        
+        Private _eighthIntColumn As Global.System.Data.DataColumn
+        
+        Private _campionatiIdColumn As Global.System.Data.DataColumn
+        
+        Private _rowChangingHandler As OperazioniRowChangeEventHandler
+        
+        Private _rowChangedHandler As OperazioniRowChangeEventHandler
+        
+        Private _rowDeletingHandler As OperazioniRowChangeEventHandler
+        
+        Private _rowDeletedHandler As OperazioniRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = StringResources.ResolveString(803244330)
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        Public Function IdColumn() As Global.System.Data.DataColumn
+            Return Me._idColumn
+        End Function
+        
+        Public Function StartDateColumn() As Global.System.Data.DataColumn
+            Return Me._startDateColumn
+        End Function
+        
+        Public Function EndDateColumn() As Global.System.Data.DataColumn
+            Return Me._endDateColumn
+        End Function
+        
+        Public Function DeadlineColumn() As Global.System.Data.DataColumn
+            Return Me._deadlineColumn
+        End Function
+        
+        Public Function TitleColumn() As Global.System.Data.DataColumn
+            Return Me._firstTextColumn
+        End Function
+        
+        Public Function DescriptionColumn() As Global.System.Data.DataColumn
+            Return Me._descriptionColumn
+        End Function
+        
+        Public Function TypeColumn() As Global.System.Data.DataColumn
+            Return Me._thirdTextColumn
+        End Function
+        
+        Public Function NumberColumn() As Global.System.Data.DataColumn
+            Return Me._firstIntColumn
+        End Function
+        
+        Public Function EnabledColumn() As Global.System.Data.DataColumn
+            Return Me._enabledColumn
+        End Function
+        
+        Public Function ScoreColumn() As Global.System.Data.DataColumn
+            Return Me._scoreColumn
+        End Function
+        
+        Public Function FirstValueColumn() As Global.System.Data.DataColumn
+            Return Me._firstValueColumn
+        End Function
+        
+        Public Function SecondValueColumn() As Global.System.Data.DataColumn
+            Return Me._fourthIntColumn
+        End Function
+        
+        Public Function ThirdValueColumn() As Global.System.Data.DataColumn
+            Return Me._fifthIntColumn
+        End Function
+        
+        Public Function NoteColumn() As Global.System.Data.DataColumn
+            Return Me._noteColumn
+        End Function
+        
+        Public Function ProvinceIdColumn() As Global.System.Data.DataColumn
+            Return Me._codeColumn
+        End Function
+        
+        Public Function ComuniIdColumn() As Global.System.Data.DataColumn
+            Return Me._comuniIdColumn
+        End Function
+        
+        Public Function FrazioniPaesiIdColumn() As Global.System.Data.DataColumn
+            Return Me._frazioniPaesiIdColumn
+        End Function
+        
+        Public Function VieIdColumn() As Global.System.Data.DataColumn
+            Return Me._eighthIntColumn
+        End Function
+        
+        Public Function CampionatiIdColumn() As Global.System.Data.DataColumn
+            Return Me._campionatiIdColumn
+        End Function
+        
+        Public Function RowCount() As Integer
+            Return Me.Rows.Count
+        End Function
+        
+        Public Function GetRowAt(ByVal index As Integer) As OperazioniRow
+            Return CType(Me.Rows(index),OperazioniRow)
+        End Function
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowChangingHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowChangingHandler = CType(Global.System.Delegate.Combine(Me._rowChangingHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowChangingHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowChangingHandler = CType(Global.System.Delegate.Remove(Me._rowChangingHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowChangedHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowChangedHandler = CType(Global.System.Delegate.Combine(Me._rowChangedHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowChangedHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowChangedHandler = CType(Global.System.Delegate.Remove(Me._rowChangedHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowDeletingHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowDeletingHandler = CType(Global.System.Delegate.Combine(Me._rowDeletingHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowDeletingHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowDeletingHandler = CType(Global.System.Delegate.Remove(Me._rowDeletingHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub AddRowDeletedHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowDeletedHandler = CType(Global.System.Delegate.Combine(Me._rowDeletedHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub RemoveRowDeletedHandler(ByVal handler As OperazioniRowChangeEventHandler)
+            Me._rowDeletedHandler = CType(Global.System.Delegate.Remove(Me._rowDeletedHandler, handler),OperazioniRowChangeEventHandler)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub AddRow(ByVal row As OperazioniRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function AddOperazioniRowFromValues( _
+                    ByVal idOperazione As Integer,  _
+                    ByVal startDate As Date,  _
+                    ByVal endDate As Date,  _
+                    ByVal deadline As Date,  _
+                    ByVal title As String,  _
+                    ByVal description As String,  _
+                    ByVal operationType As String,  _
+                    ByVal number As Integer,  _
+                    ByVal enabled As Boolean,  _
+                    ByVal score As Integer,  _
+                    ByVal firstValue As Integer,  _
+                    ByVal secondValue As Integer,  _
+                    ByVal thirdValue As Integer,  _
+                    ByVal note As String,  _
+                    ByVal parentProvinceRow As ProvinceRow,  _
+                    ByVal parentComuniRow As ComuniRow,  _
+                    ByVal parentFrazioniPaesiRow As FrazioniPaesiRow,  _
+                    ByVal parentVieRow As VieRow,  _
+                    ByVal parentCampionatiRow As CampionatiRow) As OperazioniRow
+            Dim rowOperazioniRow As OperazioniRow = CType(Me.NewRow,OperazioniRow)
+            Dim columnValuesArray() As Object = New Object() {idOperazione, startDate, endDate, deadline, title, description, operationType, number, enabled, score, firstValue, secondValue, thirdValue, note, Nothing, Nothing, Nothing, Nothing, Nothing}
+            If (Not (parentProvinceRow) Is Nothing) Then
+                columnValuesArray(14) = parentProvinceRow(0)
+            End If
+            If (Not (parentComuniRow) Is Nothing) Then
+                columnValuesArray(15) = parentComuniRow(0)
+            End If
+            If (Not (parentFrazioniPaesiRow) Is Nothing) Then
+                columnValuesArray(16) = parentFrazioniPaesiRow(0)
+            End If
+            If (Not (parentVieRow) Is Nothing) Then
+                columnValuesArray(17) = parentVieRow(0)
+            End If
+            If (Not (parentCampionatiRow) Is Nothing) Then
+                columnValuesArray(18) = parentCampionatiRow(0)
+            End If
+            rowOperazioniRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowOperazioniRow)
+            Return rowOperazioniRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindById(ByVal idOperazione As Integer) As OperazioniRow
+            Return CType(Me.Rows.Find(New Object() {idOperazione}),OperazioniRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As OperazioniDataTable = CType(MyBase.Clone,OperazioniDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New OperazioniDataTable()
+        End Function
+        
+    End Class
+    
+End Class
