@@ -59,7 +59,7 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.ComuniRowChangedEvent) Is Nothing) Then
+            If (Not (Me._comuniRowChangedHandler) Is Nothing) Then
                 RaiseEvent ComuniRowChanged(Me, New ComuniRowChangeEvent(CType(e.Row,ComuniRow), e.Action))
             End If
         End Sub
@@ -68,7 +68,7 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.ComuniRowChangingEvent) Is Nothing) Then
+            If (Not (Me._comuniRowChangingHandler) Is Nothing) Then
                 RaiseEvent ComuniRowChanging(Me, New ComuniRowChangeEvent(CType(e.Row,ComuniRow), e.Action))
             End If
         End Sub
@@ -77,7 +77,7 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.ComuniRowDeletedEvent) Is Nothing) Then
+            If (Not (Me._comuniRowDeletedHandler) Is Nothing) Then
                 RaiseEvent ComuniRowDeleted(Me, New ComuniRowChangeEvent(CType(e.Row,ComuniRow), e.Action))
             End If
         End Sub
@@ -86,7 +86,7 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.ComuniRowDeletingEvent) Is Nothing) Then
+            If (Not (Me._comuniRowDeletingHandler) Is Nothing) Then
                 RaiseEvent ComuniRowDeleting(Me, New ComuniRowChangeEvent(CType(e.Row,ComuniRow), e.Action))
             End If
         End Sub

@@ -1,0 +1,612 @@
+' The pieces of the typed DataSet DBARF_DataSet that its split files lack: the row classes
+' ProvinceRow, VieRow and ToponimiRow, the constructor and first columns of SquadreValtatroRow,
+' the columns of OperazioniRow and SquadreOperazioneRow past the seams of the .12 and .13 pieces,
+' the row-change delegates and the events that ComuniDataTable and CampionatiDataTable raise.
+' Every row property goes through the column accessor of its own table.
+
+Partial Public Class DBARF_DataSet
+    Inherits Global.System.Data.DataSet
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub CampionatiRowChangeEventHandler(ByVal sender As Object, ByVal e As CampionatiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub CodiciCaschettiRowChangeEventHandler(ByVal sender As Object, ByVal e As CodiciCaschettiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ComuniRowChangeEventHandler(ByVal sender As Object, ByVal e As ComuniRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub FrazioniPaesiRowChangeEventHandler(ByVal sender As Object, ByVal e As CountryFractionRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub TeamObjectiveRowChangeEventHandler(ByVal sender As Object, ByVal e As ObietSquadraRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ObiettiviRowChangeEventHandler(ByVal sender As Object, ByVal e As ObiettiviRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub OperatoriVALTATRORowChangeEventHandler(ByVal sender As Object, ByVal e As OperatorValtatroRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub OperatoriOperazioneRowChangeEventHandler(ByVal sender As Object, ByVal e As OperatorOperationRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub OperazioniRowChangeEventHandler(ByVal sender As Object, ByVal e As OperationRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ProvinceRowChangeEventHandler(ByVal sender As Object, ByVal e As ProvinceRowChangeEventArgs)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub SquadreValtatroRowChangeEventHandler(ByVal sender As Object, ByVal e As SquadreValtatroRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub SquadreOperazioneRowChangeEventHandler(ByVal sender As Object, ByVal e As SquadreOperazioneRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ToponimiRowChangeEventHandler(ByVal sender As Object, ByVal e As ToponimiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub VieRowChangeEventHandler(ByVal sender As Object, ByVal e As VieRowChangeEventArgs)
+    
+    Partial Public NotInheritable Class ComuniDataTable
+        
+        Public Custom Event ComuniRowChanging As ComuniRowChangeEventHandler
+            AddHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.AddRowChangingHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.RemoveRowChangingHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As ComuniRowChangeEvent)
+                If (Not (Me._comuniRowChangingHandler) Is Nothing) Then
+                    Me._comuniRowChangingHandler.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+        
+        Public Custom Event ComuniRowChanged As ComuniRowChangeEventHandler
+            AddHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.AddRowChangedHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.RemoveRowChangedHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As ComuniRowChangeEvent)
+                If (Not (Me._comuniRowChangedHandler) Is Nothing) Then
+                    Me._comuniRowChangedHandler.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+        
+        Public Custom Event ComuniRowDeleting As ComuniRowChangeEventHandler
+            AddHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.AddRowDeletingHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.RemoveRowDeletingHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As ComuniRowChangeEvent)
+                If (Not (Me._comuniRowDeletingHandler) Is Nothing) Then
+                    Me._comuniRowDeletingHandler.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+        
+        Public Custom Event ComuniRowDeleted As ComuniRowChangeEventHandler
+            AddHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.AddRowDeletedHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As ComuniRowChangeEventHandler)
+                Me.RemoveRowDeletedHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As ComuniRowChangeEvent)
+                If (Not (Me._comuniRowDeletedHandler) Is Nothing) Then
+                    Me._comuniRowDeletedHandler.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+    End Class
+    
+    Partial Public Class CampionatiDataTable
+        
+        Public Custom Event CampionatiRowChanging As CampionatiRowChangeEventHandler
+            AddHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.AddRowChangingHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.RemoveRowChangingHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As CampionatiRowChangeEvent)
+                If (Not (Me._campionatiRowChanging) Is Nothing) Then
+                    Me._campionatiRowChanging.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+        
+        Public Custom Event CampionatiRowChanged As CampionatiRowChangeEventHandler
+            AddHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.AddRowChangedHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.RemoveRowChangedHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As CampionatiRowChangeEvent)
+                If (Not (Me._campionatiRowChanged) Is Nothing) Then
+                    Me._campionatiRowChanged.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+        
+        Public Custom Event CampionatiRowDeleting As CampionatiRowChangeEventHandler
+            AddHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.AddRowDeletingHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.RemoveRowDeletingHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As CampionatiRowChangeEvent)
+                If (Not (Me._campionatiRowDeleting) Is Nothing) Then
+                    Me._campionatiRowDeleting.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+        
+        Public Custom Event CampionatiRowDeleted As CampionatiRowChangeEventHandler
+            AddHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.AddRowDeletedHandler(value)
+            End AddHandler
+            RemoveHandler(ByVal value As CampionatiRowChangeEventHandler)
+                Me.RemoveRowDeletedHandler(value)
+            End RemoveHandler
+            RaiseEvent(ByVal sender As Object, ByVal e As CampionatiRowChangeEvent)
+                If (Not (Me._campionatiRowDeleted) Is Nothing) Then
+                    Me._campionatiRowDeleted.Invoke(sender, e)
+                End If
+            End RaiseEvent
+        End Event
+    End Class
+    
+    Partial Public Class SquadreValtatroRow
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._squadreValtatroColumns = CType(Me.Table,SquadreValtatroDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CodSquadra() As Integer
+            Get
+                Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn1()),Integer)
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn1()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Nome() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()) = value
+            End Set
+        End Property
+    End Class
+    
+    Partial Public Class OperazioniRow
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DurataTeorica() As String
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.TypeColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.TypeColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DisattAutomatica() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.NumberColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.NumberColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DisattAutomaticaArma() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.EnabledColumn()),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.EnabledColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PuntiOperColpito() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.ScoreColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.ScoreColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PuntiRicon() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.FirstValueColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.FirstValueColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AltroPunteggio() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.SecondValueColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.SecondValueColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PuntiPenalty() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.ThirdValueColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.ThirdValueColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Note() As String
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.NoteColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.NoteColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDProvincia() As String
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.ProvinceIdColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.ProvinceIdColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDComune() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.ComuniIdColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.ComuniIdColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDFrazione() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.FrazioniPaesiIdColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.FrazioniPaesiIdColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDVia() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.VieIdColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.VieIdColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDCampionato() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._operazioniTable.CampionatiIdColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._operazioniTable.CampionatiIdColumn()) = value
+            End Set
+        End Property
+    End Class
+    
+    Partial Public Class SquadreOperazioneRow
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property NumPenalty() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetFifthColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetFifthColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Note() As String
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetSixthColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetSixthColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Ritirata() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetSeventhColumn()),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetSeventhColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDOperazione() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetEighthColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetEighthColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDObiettivo() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._squadreOperazioneTable.GetNinthColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._squadreOperazioneTable.GetNinthColumn()) = value
+            End Set
+        End Property
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class ProvinceRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _provinceTable As ProvinceDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._provinceTable = CType(Me.Table,ProvinceDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Denominazione() As String
+            Get
+                Try 
+                    Return CType(Me(Me._provinceTable.GetCodeColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._provinceTable.GetCodeColumn()) = value
+            End Set
+        End Property
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class ToponimiRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _toponimiTable As TableThirteen
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._toponimiTable = CType(Me.Table,TableThirteen)
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class VieRow
+        Inherits Global.System.Data.DataRow
+        
+        Private _vieTable As TableFourteen
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me._vieTable = CType(Me.Table,TableFourteen)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDVia() As Integer
+            Get
+                Return CType(Me(Me._vieTable.GetIdColumn()),Integer)
+            End Get
+            Set
+                Me(Me._vieTable.GetIdColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Toponimo() As String
+            Get
+                Try 
+                    Return CType(Me(Me._vieTable.GetTypeColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._vieTable.GetTypeColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Descrizione() As String
+            Get
+                Try 
+                    Return CType(Me(Me._vieTable.GetNameColumn()),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._vieTable.GetNameColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDFrazione() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._vieTable.GetRankColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._vieTable.GetRankColumn()) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property IDComune() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me._vieTable.GetCodeColumn()),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException(e.Message, e)
+                End Try
+            End Get
+            Set
+                Me(Me._vieTable.GetCodeColumn()) = value
+            End Set
+        End Property
+    End Class
+End Class
