@@ -100,7 +100,7 @@ Friend Module ApplicationUtilities
             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                 target.Items.Add(StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512))
                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                    target.Items.Add(row(DataAccess.GetComuniTable().GetComuneNameColumn().ColumnName))
+                    target.Items.Add(row(DataAccess.GetComuniTable().CodeColumn().ColumnName))
                 Next
                 target.Enabled = True
                 ' Index 0 is the prompt entry, so no real row is preselected.
@@ -133,7 +133,7 @@ Friend Module ApplicationUtilities
             target.Items.Clear()
             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                    target.Items.Add(row(DataAccess.GetFrazioniPaesiTable().GetFrazioneNameColumn().ColumnName))
+                    target.Items.Add(row(DataAccess.GetFrazioniPaesiTable().GetNameColumn().ColumnName))
                 Next
                 target.Enabled = True
                 ' Selector 1 gets no prompt entry, so index 0 selects the first real row.

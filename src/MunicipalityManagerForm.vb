@@ -69,15 +69,15 @@ Public NotInheritable Class MunicipalityManagerForm
 
         Dim _dr As DataRow()
 
-        _dr = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().ID_ProvinciaColumn.ColumnName & " = " & _idprov, DataAccess.GetComuniTable().DenominazioneColumn.ColumnName & " ASC")
+        _dr = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().ProvinceIdColumn.ColumnName & " = " & _idprov, DataAccess.GetComuniTable().CodeColumn.ColumnName & " ASC")
 
         For Each dr As DataRow In _dr
 
             With MunicipalitiesGrid
 
                 .Rows.Add()
-                .Item(MunicipalityNameColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().DenominazioneColumn.ColumnName)
-                .Item(MunicipalityIdColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().ID_ComuneColumn.ColumnName)
+                .Item(MunicipalityNameColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().CodeColumn.ColumnName)
+                .Item(MunicipalityIdColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().IdColumn.ColumnName)
 
             End With
 
@@ -99,7 +99,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
             Dim _dr As DataRow()
 
-            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().ID_ComuneColumn.ColumnName & " = " & _idcom, DataAccess.GetFrazioniPaesiTable().DenominazioneColumn.ColumnName & " ASC")
+            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetSequenceColumn.ColumnName & " = " & _idcom, DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName & " ASC")
 
             ' Turns the edit handlers off while the grids are filled from code, so loading rows
             ' never writes to the database; it is set back to True at the end.
@@ -110,7 +110,7 @@ Public NotInheritable Class MunicipalityManagerForm
                 ' The street combo column offers only the hamlets of the chosen municipality.
                 HamletColumn.Items.Clear()
                 For Each dr As DataRow In _dr
-                    HamletColumn.Items.Add(dr.Item(DataAccess.GetFrazioniPaesiTable().DenominazioneColumn.ColumnName))
+                    HamletColumn.Items.Add(dr.Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName))
                 Next
 
                 For Each dr As DataRow In _dr
@@ -126,8 +126,8 @@ Public NotInheritable Class MunicipalityManagerForm
                         .Rows.Add()
                         ' Rows.Add inserts above the empty new row the grid keeps at the bottom,
                         ' so the row just added sits at RowCount - 2, not RowCount - 1.
-                        .Item(HamletNameColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().DenominazioneColumn.ColumnName)
-                        .Item(HamletIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().ID_FrazioneColumn.ColumnName)
+                        .Item(HamletNameColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName)
+                        .Item(HamletIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetKeyColumn.ColumnName)
                     End With
                 Next
 
@@ -149,12 +149,12 @@ Public NotInheritable Class MunicipalityManagerForm
                             End If
                         End If
                         .Rows.Add()
-                        .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().ToponimoColumn.ColumnName)
-                        .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().DescrizioneColumn.ColumnName)
+                        .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetTypeColumn.ColumnName)
+                        .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetNameColumn.ColumnName)
                         ' The view row carries the hamlet name under the hamlets table's name
                         ' column.
-                        .Item(HamletColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().DenominazioneColumn.ColumnName)
-                        .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().ID_ViaColumn.ColumnName)
+                        .Item(HamletColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName)
+                        .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetIdColumn.ColumnName)
                     End With
                 Next
             End If
@@ -195,7 +195,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
                 Dim _dr As DataRow()
 
-                _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().ID_FrazioneColumn.ColumnName & " = " & _idfraz, DataAccess.GetVieTable().ToponimoColumn.ColumnName & " ASC")
+                _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetRankColumn.ColumnName & " = " & _idfraz, DataAccess.GetVieTable().GetTypeColumn.ColumnName & " ASC")
 
                 If _dr.Length > 0 Then
                     _initdgvProvider = False
@@ -208,12 +208,12 @@ Public NotInheritable Class MunicipalityManagerForm
                                 End If
                             End If
                             .Rows.Add()
-                            .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().ToponimoColumn.ColumnName)
-                            .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().DescrizioneColumn.ColumnName)
+                            .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetTypeColumn.ColumnName)
+                            .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetNameColumn.ColumnName)
                             ' Every street listed here belongs to the double-clicked hamlet, so
                             ' its name fills the hamlet cell.
                             .Item(HamletColumn.Name, .RowCount - 2).Value = HamletsGrid(HamletNameColumn.Name, e.RowIndex).Value
-                            .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().ID_ViaColumn.ColumnName)
+                            .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetIdColumn.ColumnName)
                         End With
                     Next
                     _initdgvProvider = True
@@ -265,7 +265,7 @@ Public NotInheritable Class MunicipalityManagerForm
                             Dim _dr As DataRow()
                             ' The name is checked against every row of the hamlets table, not only
                             ' those of the selected municipality.
-                            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().DenominazioneColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_frazionevalue))
+                            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_frazionevalue))
 
                             If _dr.Length = 0 Then
                                 _frazione = _frazionevalue
@@ -377,7 +377,7 @@ Public NotInheritable Class MunicipalityManagerForm
                             End If
 
                             Dim _dr As DataRow()
-                            _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().DescrizioneColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_viastr))
+                            _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetNameColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_viastr))
 
                             If _dr.Length = 0 Then
                                 _descrizione = _viastr
@@ -410,7 +410,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
                         Else
                             If MsgBox("Modificare la descrizione della via?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
-                                DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().DescrizioneColumn.ColumnName, _viastr)
+                                DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().GetNameColumn.ColumnName, _viastr)
                             Else
                                 .Item(DescriptionColumn.Name, e.RowIndex).Value = _descrizione
                             End If
@@ -430,7 +430,7 @@ Public NotInheritable Class MunicipalityManagerForm
                     If _provinciastr <> _toponimo Then
                         If Not _updatenew Then
                             If MsgBox("Modificare il toponimo della via?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
-                                DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().ToponimoColumn.ColumnName, _provinciastr)
+                                DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().GetTypeColumn.ColumnName, _provinciastr)
                             Else
                                 .Item(StreetColumn.Name, e.RowIndex).Value = _toponimo
                             End If
@@ -444,7 +444,7 @@ Public NotInheritable Class MunicipalityManagerForm
                                     If HamletsGrid.Item(HamletNameColumn.Name, i).Value.ToString = _comunestr Then
                                         ' The hamlet is matched by name, and its id is passed as
                                         ' text.
-                                        DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().ID_FrazioneColumn.ColumnName, HamletsGrid.Item(HamletIdColumn.Name, i).Value.ToString)
+                                        DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().GetRankColumn.ColumnName, HamletsGrid.Item(HamletIdColumn.Name, i).Value.ToString)
                                         Exit For
                                     End If
                                 Next

@@ -80,7 +80,7 @@ Public Class OccasionalTeamsForm
 
             ' The filter text comes from string resources, and only the first returned row is used
             ' to seed tmpIdMax.
-            RowsOperatori = CType(DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803241263) & DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803256827)), ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow())
+            RowsOperatori = CType(DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803241263) & DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803256827)), ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow())
 
             ' If no row matches, tmpIdMax stays 0 and provisional operator codes start at 1.
             If RowsOperatori.Length > 0 Then
@@ -250,7 +250,7 @@ Public Class OccasionalTeamsForm
             Dim RowsLetti As DataRow()
             ' A team that appears in operation teams cannot be deleted unless the CancSquadre
             ' setting allows it.
-            RowsLetti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().CodSquadraColumn.ColumnName & " = " & CStr(CodSq))
+            RowsLetti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn.ColumnName & " = " & CStr(CodSq))
             If RowsLetti.Length > 0 And Not My.Settings.CancSquadre Then
                 MsgBox(My.Settings.fSquadraValtatroSqInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                 Exit Sub
@@ -273,7 +273,7 @@ Public Class OccasionalTeamsForm
                 ElseIf TypeOf Finestra Is OperationsForm Then
                     With CType(Finestra, OperationsForm)
                         For Iy As Integer = 1 To .GetTabContainer.TabCount - 1 Step 1
-                            If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsLetti(Iy)(DataAccess.GetSquadreOperazioneTable().CodOperazioneColumn.ColumnName)) Then
+                            If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsLetti(Iy)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 OpInOperazione = True
                                 Exit For
@@ -382,7 +382,7 @@ Public Class OccasionalTeamsForm
                     ' The row's occasional-operator code decides the action: ticked with no
                     ' existing operator adds it, unticked with an existing one removes its link.
                     ' For picked rows this code is the provisional value taken from tmpIdMax.
-                    rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
+                    rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
                     If CBool(dgvOperatoriValtatro.Item(Me.ColSelezionaOp.Name, I).Value) = True Then
                         If rowsEsistenti.Length = 0 Then
                             keyAss = DataAccess.AggAssociazioneOperatoreOccasionale(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
@@ -412,7 +412,7 @@ Public Class OccasionalTeamsForm
 
                                     ' Only the first matching result row is renamed, and the same
                                     ' holds for tabs below. Every matching input box is renamed.
-                                    If DataAccess.GetSquadreOperazioneTable().FindById(CInt(.Item(ColonnaCodice, i).Value)).CodSquadra = Me.tmpCodSq Then
+                                    If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(.Item(ColonnaCodice, i).Value)).CodSquadra = Me.tmpCodSq Then
                                         .Item(ColonnaNome, i).Value = Me.tbNomeSq.Text
                                         Exit For
                                     End If
@@ -424,7 +424,7 @@ Public Class OccasionalTeamsForm
                                 ' codes.
                                 For Ix As Integer = 1 To .GetTabContainer.TabCount - 1 'operazione
                                     With .GetTabContainer
-                                        If DataAccess.GetSquadreOperazioneTable().FindById(CInt(.TabPages(Ix).Name)).CodSquadra = Me.tmpCodSq Then
+                                        If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(.TabPages(Ix).Name)).CodSquadra = Me.tmpCodSq Then
                                             .TabPages(Ix).Text = Me.tbNomeSq.Text
                                             Exit For
                                         End If
@@ -436,7 +436,7 @@ Public Class OccasionalTeamsForm
                             ' lo stesso per i caschetti configurati
                             For Iz As Integer = 0 To .GetInputBoxes.Count - 1 'caschetto
                                 With .GetInputBoxes
-                                    If DataAccess.GetSquadreOperazioneTable().FindById(CInt(.Item(Iz).Name)).CodSquadra = Me.tmpCodSq Then
+                                    If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(.Item(Iz).Name)).CodSquadra = Me.tmpCodSq Then
                                         .Item(Iz).Text = Me.tbNomeSq.Text
                                     End If
                                 End With
@@ -545,7 +545,7 @@ Public Class OccasionalTeamsForm
                 key = CInt(e.Cells(ColCodSquadra.Name).Value)
                 key2 = CInt(e.Cells(ColCodOpOccasionale.Name).Value)
 
-                RowsOperatore = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn.ColumnName & " = " & CStr(key2))
+                RowsOperatore = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn.ColumnName & " = " & CStr(key2))
                 If RowsOperatore.Length > 0 And Not My.Settings.CancOperatori Then
                     MsgBox(My.Settings.fSquadraValtatroOperInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                     Return False
@@ -567,7 +567,7 @@ Public Class OccasionalTeamsForm
                         With CType(myFormEsaminato, OperationsForm)
                             For Iy As Integer = 1 To .GetTabContainer.TabCount - 1 Step 1
 
-                                If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsOperatore(Iy)(DataAccess.GetSquadreOperazioneTable().CodOperazioneColumn.ColumnName)) Then
+                                If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsOperatore(Iy)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) Then
                                     MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                     Return False
                                 End If
@@ -648,25 +648,25 @@ Public Class OccasionalTeamsForm
                     ' False until the user ticks them. Stored operators of the team being edited
                     ' load already ticked.
                     If Nuova Then
-                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().NomeColumn.ColumnName).ToString & " con " & NomeSquadra
+                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().FirstColumn.ColumnName).ToString & " con " & NomeSquadra
                         ' Provisional codes continue from tmpIdMax and are never reset while the
                         ' form is open. For example, with tmpIdMax at 120 and three operators
                         ' picked, the rows get 121, 122 and 123, and re-ticking the team gives
                         ' fresh codes.
                         tmpIdMax = tmpIdMax + 1
                         .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = tmpIdMax
-                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName).ToString
+                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName).ToString
                     Else
                         .Item(ColSelezionaOp.Index, .RowCount - 1).Value = True
-                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().NomeColumn.ColumnName).ToString
-                        .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName).ToString
-                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOpValtatroColumn.ColumnName).ToString
+                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().FirstColumn.ColumnName).ToString
+                        .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName).ToString
+                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().ThirdColumn.ColumnName).ToString
                     End If
 
                     ' For picked rows this is the source team's code, which unticking that team
                     ' relies on to remove them. For loaded rows it is the occasional team's code.
                     .Item(ColCodSquadra.Index, .RowCount - 1).Value = CodSquadra
-                    .Item(ColCodCaschetto.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetCodiciCaschettiTable().CodCaschettoColumn.ColumnName).ToString
+                    .Item(ColCodCaschetto.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetCodiciCaschettiTable().GetCodeColumn.ColumnName).ToString
                 End With
             Next
         Catch ex As Exception

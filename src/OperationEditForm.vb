@@ -120,12 +120,12 @@ Public NotInheritable Class OperationEditForm
             ' Load, so the values set below do not trigger them.
             _InLoadForm = False
             'Carica combo province
-            a = DataAccess.GetProvinceTable().Select(String.Empty, DataAccess.GetProvinceTable().GetProvinciaColumn().ColumnName & StringResources.ResolveString(803219531))
+            a = DataAccess.GetProvinceTable().Select(String.Empty, DataAccess.GetProvinceTable().GetCodeColumn().ColumnName & StringResources.ResolveString(803219531))
             cbProvince.Items.Add(String.Format("{0}{1}{2}", "[", SettingsAccessor.GetSettings().fConfigOperazioneSelezionare, "]"))
             ' The loop starts at 1, so a(0) is not added. Index 0 of the combo is the bracketed
             ' prompt, for example "[Select]" for a setting of "Select".
             For C = 1 To a.Length - 1
-                cbProvince.Items.Add(a(C).Item(DataAccess.GetProvinceTable().GetProvinciaColumn().ColumnName))
+                cbProvince.Items.Add(a(C).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName))
             Next
             ' This guard keeps cbProvince_SelectedIndexChanged from loading comuni, frazioni and
             ' streets for the prompt item.
@@ -139,7 +139,7 @@ Public NotInheritable Class OperationEditForm
 
             If _IDOperazione > 0 Then
                 _InLoadDgvSquadre = False
-                LiOp = DataAccess.GetOperazioniTable().FindByIDOperazione(_IDOperazione)
+                LiOp = DataAccess.GetOperazioniTable().FindById(_IDOperazione)
                 Me.cbTipoOperazione.SelectedItem = LiOp.TipoOperazione
                 tbNomeOperazione.Text = LiOp.NomeOperazione
                 ' DurataTeorica holds days, hours and minutes separated by ';', so "1;2;30" loads
@@ -158,32 +158,32 @@ Public NotInheritable Class OperationEditForm
                 End If
                 cbDisAutArma.Checked = LiOp.DisattAutomaticaArma
 
-                RwProv = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetIdProvinciaColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(LiOp.IDProvincia)))
-                RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().GetIdComuneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
-                RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetIdFrazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
-                RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdViaColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
+                RwProv = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(LiOp.IDProvincia)))
+                RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
+                RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetKeyColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
+                RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
 
                 ' Order matters here. Each selection fires its SelectedIndexChanged handler (the
                 ' guard is clear), and that handler fills the next combo. So the province must be
                 ' set before the comune, and the comune before the frazione and the street.
-                Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetProvinciaColumn().ColumnName)
-                Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().GetComuneColumn().ColumnName)
-                Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetFrazioneColumn().ColumnName)
+                Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName)
+                Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().CodeColumn().ColumnName)
+                Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn().ColumnName)
                 ' Street items read "<TipoVia> <NomeVia>" with one space between them, for example
                 ' "Via Roma". The text must match an item exactly to be selected.
-                Me.cbVie.SelectedItem = RwIndirizzo(0).Item(DataAccess.GetVieTable().GetTipoViaColumn().ColumnName).ToString & " " & RwIndirizzo(0).Item(DataAccess.GetVieTable().GetNomeViaColumn().ColumnName).ToString
-                Me.NumericUpDownPuntOp.Value = DataAccess.GetOperazioniTable().FindByIDOperazione(_IDOperazione).PuntiOperColpito
-                Me.NumericUpDownPuntRicon.Value = DataAccess.GetOperazioniTable().FindByIDOperazione(_IDOperazione).PuntiRicon
-                Me.NumericUpDownAltroPunt.Value = DataAccess.GetOperazioniTable().FindByIDOperazione(_IDOperazione).AltroPunteggio
-                Me.NumericUpDownPuntPenalty.Value = DataAccess.GetOperazioniTable().FindByIDOperazione(_IDOperazione).PuntiPenalty
+                Me.cbVie.SelectedItem = RwIndirizzo(0).Item(DataAccess.GetVieTable().GetTypeColumn().ColumnName).ToString & " " & RwIndirizzo(0).Item(DataAccess.GetVieTable().GetNameColumn().ColumnName).ToString
+                Me.NumericUpDownPuntOp.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiOperColpito
+                Me.NumericUpDownPuntRicon.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiRicon
+                Me.NumericUpDownAltroPunt.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).AltroPunteggio
+                Me.NumericUpDownPuntPenalty.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiPenalty
 
                 RwOpe = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504), _
                                     DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803219531))
-                RwSq = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().GetIdSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(RwOpe(0).Item(DataAccess.GetSquadreValtatroTable().GetIdSquadraColumn().ColumnName))))
+                RwSq = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(RwOpe(0).Item(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName))))
                 ' This is set before any squad row is added. Its handler refills the squad list
                 ' with occasional squads and sets the squad count to 0, which clears the grid.
                 ' Doing this after the loop would wipe the loaded rows.
-                If ApplicationUtilities.SquadSource.SquadreOccasionali.ToString = RwSq(0).Item(DataAccess.GetSquadreValtatroTable().GetTipoSquadraColumn().ColumnName).ToString Then
+                If ApplicationUtilities.SquadSource.SquadreOccasionali.ToString = RwSq(0).Item(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn10().ColumnName).ToString Then
                     Me.cbSqOccasionali.Checked = True
                 End If
 
@@ -195,7 +195,7 @@ Public NotInheritable Class OperationEditForm
                         End If
                         .Rows.Add()
                         .Item(ColSquadra.Name, .Rows.Count - 1).Value = .Rows.Count.ToString(ApplicationUtilities.BuildZeroPadding(RwOpe.Length))
-                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().GetIdSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))).Length
+                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))).Length
                         .Item(ColNome.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName)
                         .Item(ColIDSquadra.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)
                     End With
@@ -213,7 +213,7 @@ Public NotInheritable Class OperationEditForm
                     Me.cbSqCecchini.SelectedValue = _IndiceSqLast
                     AggSqCec()
                     _AggSqIDobSq = New GridCheckFilter(dgvObiettivi, ColNumCecchini.Name, True, Nothing, _IDOperazione, _IndiceSqLast)
-                    RwSqFl = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIdOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione), DataAccess.GetObiettiviTable().GetIdObiettivoColumn().ColumnName & StringResources.ResolveString(803219531))
+                    RwSqFl = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
                     'aggiunge obiettivi da tabella obiettivi
                     For Each RwOb In RwSqFl
                         With Me.dgvObiettivi
@@ -223,14 +223,14 @@ Public NotInheritable Class OperationEditForm
                             End If
                             .Rows.Add()
                             .Item(ColObiettivo.Name, .Rows.Count - 1).Value = .Rows.Count.ToString(ApplicationUtilities.BuildZeroPadding(.Rows.Count))
-                            .Item(ColPuntiObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPuntiObiettivoColumn().ColumnName)
+                            .Item(ColPuntiObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetSequenceColumn().ColumnName)
                             ' One query runs per objective, and the first row's column gives the
                             ' sniper count in ColNumCecchini. An empty result throws here and ends
                             ' the load.
-                            DataAccess.RunQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIdObiettivoColumn().ColumnName).ToString)
+                            DataAccess.RunQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString)
                             .Item(ColNumCecchini.Name, .Rows.Count - 1).Value = DataAccess.GetQueryResult().AsEnumerable().ElementAtOrDefault(0)(StringResources.ResolveString(803219826)).ToString
-                            .Item(ColPuntiCecchino.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPuntiCecchinoColumn().ColumnName)
-                            .Item(ColIDObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetIdObiettivoColumn().ColumnName)
+                            .Item(ColPuntiCecchino.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPointsColumn().ColumnName)
+                            .Item(ColIDObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName)
                         End With
                     Next
                     Me.NumericUpDownNumObiet.Value = RwSqFl.Length
@@ -273,11 +273,11 @@ Public NotInheritable Class OperationEditForm
 
             ' This seeds the temporary IDs given to new objective rows in the same way. It is 0
             ' when no objective row matches.
-            _RigheObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIdObiettivoColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetObiettiviTable().GetIdObiettivoColumn().ColumnName & ")")
+            _RigheObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & ")")
             If _RigheObiet.Length = 0 Then
                 _IDObi = 0
             Else
-                _IDObi = CInt(_RigheObiet(0).Item(DataAccess.GetObiettiviTable().GetIdObiettivoColumn().ColumnName))
+                _IDObi = CInt(_RigheObiet(0).Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName))
             End If
             ' This is set last. An exception above skips it, and every handler guarded by it then
             ' stays inactive for the rest of the form's life.
@@ -381,7 +381,7 @@ Public NotInheritable Class OperationEditForm
             If IDsq.Length = 0 Then
                 Righe = DataAccess.GetSquadreValtatroTable().Select()
             Else
-                Righe = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().GetIdSquadraColumn().ColumnName & " NOT IN (" & IDsq.Substring(0, IDsq.Length - 1) & ")")
+                Righe = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & " NOT IN (" & IDsq.Substring(0, IDsq.Length - 1) & ")")
             End If
 
             ' Replacing DataSource raises SelectedValueChanged, and _InLoadcbComuni stops that

@@ -101,7 +101,7 @@ Partial Public NotInheritable Class OperationsForm
 
 
             'creazione colonna datagrid degli obiettivi
-            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().OperazioneIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()), DataAccess.GetObiettiviTable().IdColumn.ColumnName & StringResources.ResolveString(803219531))
+            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()), DataAccess.GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219531))
             ' Each objective adds a check column named by its Id and a read-only sniper column
             ' named with a prefix plus the same Id. The row fill below finds both cells by these
             ' names, so the two naming schemes must stay in step.
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class OperationsForm
                 'verifica se stai lavorando su operazione pattuglia
                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                     'aggiungi colonna obiettivo per operazione pattuglia
-                    _acquireColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().IdColumn.ColumnName).ToString()
+                    _acquireColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
                     _acquireColumn.HeaderText = SettingsAccessor.GetSettings().fOperazioneColObiet & CStr(i + 1)
 
                     ' Inserting at ColumnCount - 2 keeps the last two designer columns at the
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class OperationsForm
                     _checkTextColumn = New DataGridViewTextBoxColumn()
                     With _checkTextColumn
                         .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
-                        .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().IdColumn.ColumnName).ToString()
+                        .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
                         .HeaderText = SettingsAccessor.GetSettings().fOperazioneColCecch & CStr(i + 1)
                         .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                         .ReadOnly = True
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class OperationsForm
 
             For Each listSquadr In DataAccess.GetQueryResult().Rows
 
-                fSqId = CInt(listSquadr(DataAccess.GetSquadreOperazioneTable().SquadraIdColumn.ColumnName))
+                fSqId = CInt(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName))
 
                 With GetResultsGrid()
                     'se è in stato demo verifica che il numero di righe sia uguale a 1
@@ -206,32 +206,32 @@ Partial Public NotInheritable Class OperationsForm
                     'inserimento posizione in classifica
                     .Item(GetColumn26().Name, _currentRowIndex).Value = (_currentRowIndex + 1).ToString(numForm)
                     'inserimento nome squadra
-                    .Item(GetColumn27().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName)
+                    .Item(GetColumn27().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName)
                     'inserimento colpi da squadra
                     .Item(GetColumn28().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
 
                     'selezione righe con obiettivi specifici da operaz
-                    StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().ObiettivoIdColumn.ColumnName & StringResources.ResolveString(803219531))
+                    StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().OperationIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName & StringResources.ResolveString(803219531))
 
                     'scorrimento obiettivi inseriti a bilancio
                     For Each objRow In objRows
                         'inserimento info obiettivi da db nella colonne obiettivi
-                        .Item(objRow(DataAccess.GetObiettiviTable().IdColumn.ColumnName).ToString(), _currentRowIndex).Value = False
+                        .Item(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString(), _currentRowIndex).Value = False
                         'cella cecchino in sola lettura
-                        .Item(StringResources.ResolveString(803216104) & objRow(DataAccess.GetObiettiviTable().IdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = True
+                        .Item(StringResources.ResolveString(803216104) & objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = True
                         ' Each objective is matched against every recorded objective of the team
                         ' by comparing Ids as integers.
                         For Each StartObiettSq In StartObiettSqs
                             'verifica se l'obiettivo di questo giro da database è gia stato registrato
-                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().ObiettivoIdColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().IdColumn.ColumnName)) Then
+                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName)) Then
                                 'verifica se stai lavorando su operazione pattuglia
                                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                                     'inserimento dati obiettivo già registrati
                                     'dati obiettivo
-                                    .Item(StartObiettSq(DataAccess.GetObietSquadraTable().ObiettivoIdColumn.ColumnName).ToString(), _currentRowIndex).Value = True
-                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObiettivoIdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = False
+                                    .Item(StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).Value = True
+                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = False
                                     'dati cecchino
-                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObiettivoIdColumn.ColumnName).ToString(), _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(StartObiettSq(DataAccess.GetObietSquadraTable().CecchinoColumn.ColumnName))
+                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(StartObiettSq(DataAccess.GetObietSquadraTable().TeamIdColumn.ColumnName))
                                 ElseIf (_currentMode = ApplicationUtilities.SquadType.Combat.ToString()) Then
 
                                 End If
@@ -242,19 +242,19 @@ Partial Public NotInheritable Class OperationsForm
 
                     'scrittura punteggi aggiuntivi
                     If _puntiRicon <> Nothing Then
-                        .Item(_columnThreeCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().PuntiRiconColumn.ColumnName))
+                        .Item(_columnThreeCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetThirdColumn.ColumnName))
                     End If
                     If _altroPunteggio <> Nothing Then
-                        .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().AltroPunteggioColumn.ColumnName))
+                        .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFourthColumn.ColumnName))
                     End If
                     If _columnIndex <> Nothing Then
-                        .Item(_columnFourCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().PuntiPenaltyColumn.ColumnName))
+                        .Item(_columnFourCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
                     End If
                     'inserimento identificativo riga
                     .Item(GetColumn30().Name, _currentRowIndex).Value = fSqId
 
                     ' Teams whose flag is set get a red row.
-                    If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().FlagColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
+                    If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
                 End With
 
                 ' Totals are recalculated once all of the row's cells are filled, and before the
@@ -372,11 +372,11 @@ Partial Public NotInheritable Class OperationsForm
                     tabText = SettingsAccessor.GetSettings().fOperazioneTabObiet & StringResources.ResolveString(803253032) & CStr(_currentRowIndex + 1)
                 Else
                     'se è combat la chiave è il nome della squadra
-                    tabText = StartRow(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName).ToString()
+                    tabText = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
                 End If
 
                 'id squadra
-                fkStartObiettStartParte = CInt(StartRow(DataAccess.GetSquadreOperazioneTable().SquadraIdColumn.ColumnName))
+                fkStartObiettStartParte = CInt(StartRow(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName))
 
                 ' The tab key is the team Id as text.
                 GetTabContainer().TabPages.Add(fkStartObiettStartParte.ToString(), tabText)
@@ -400,10 +400,10 @@ Partial Public NotInheritable Class OperationsForm
                 End If
 
                 'inserimento nome squadra
-                GetInputBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName).ToString()
+                GetInputBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
 
-                _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().NoteColumn.ColumnName).ToString()
-                _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().FlagColumn.ColumnName))
+                _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
+                _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
 
 
                 'selezione operatori della squadra

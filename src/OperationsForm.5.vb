@@ -17,10 +17,10 @@ Partial Public NotInheritable Class OperationsForm
             ' The start date is written only while it still equals the default date, so it is set
             ' on the first entry and never overwritten. Only then are the title and main-menu
             ' items updated.
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindByKey(GetSelectedIndex()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
-                DataAccess.UpdateOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().GetDataInizioColumn().ColumnName, dataAtt.ToString)
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
+                DataAccess.UpdateOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
 
-                Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindByKey(GetSelectedIndex()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindByKey(GetSelectedIndex()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
+                Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
 
                 AppHost.GetForms().GetMainForm().GetAcquisizProprieSquadMenuItem().Enabled = False
                 AppHost.GetForms().GetMainForm().GetSchemiFormazMenuItem().Enabled = False
@@ -145,7 +145,7 @@ Partial Public NotInheritable Class OperationsForm
                 ' The new row is last, at index objCount - 1, and its number is the row count,
                 ' padded to the width BuildZeroPadding gives for that count.
                 .Item(StringResources.ResolveString(803209281), objCount - 1).Value = objCount.ToString(flagFormat)
-                .Item(StringResources.ResolveString(803256638), objCount - 1).Value = DataAccess.GetOperatoriValtatroTable().FindByKey(prCodOperatore).Nome
+                .Item(StringResources.ResolveString(803256638), objCount - 1).Value = DataAccess.GetOperatoriValtatroTable().FindById(prCodOperatore).Nome
                 .Item(StringResources.ResolveString(803244974), objCount - 1).Value = objId
             End With
             _isLoaded = True
@@ -210,7 +210,7 @@ Partial Public NotInheritable Class OperationsForm
                 HasChanges = True
                 With GetResultsGrid()
                     .Rows.Add()
-                    .Item(GetColumn27().Name, .RowCount - 1).Value = DataAccess.GetSquadreValtatroTable().FindByKey(prCodSquad).Nome
+                    .Item(GetColumn27().Name, .RowCount - 1).Value = DataAccess.GetSquadreValtatroTable().FindById(prCodSquad).Nome
                     .Item(GetColumn30().Name, .RowCount - 1).Value = objCodSqOp
                     flagFormat = ApplicationUtilities.BuildZeroPadding(.RowCount)
                     For objI = 0 To .RowCount - 1
@@ -227,7 +227,7 @@ Partial Public NotInheritable Class OperationsForm
                 ' after the If relies on that.
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), False)
             Else
-                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioneColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex())).Length
+                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex())).Length
                 GetTabContainer().TabPages.Add(objCodSqOp.ToString(), SettingsAccessor.GetSettings().fOperazioneTabObiet + CStr(objNumObiet))
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), True)
             End If
@@ -341,7 +341,7 @@ Partial Public NotInheritable Class OperationsForm
                 objCodSquad = DataAccess.GetSquadreOperazioneTable().FindByKey(objCodSqOp).CodSquadra
                 objIndex = FindTabIndex(objCodSqOp)
                 nomeSq = GetInputBoxes()(objIndex).Text
-                foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().GetNomeColumn().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
+                foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
 
                 ' Option Compare Text makes this comparison ignore case. _operatorNameText holds
                 ' the last accepted name, which may match its own record. On a clash the box
@@ -371,7 +371,7 @@ Partial Public NotInheritable Class OperationsForm
 
                     ' The master team record is renamed after the tabs are updated. The name then
                     ' becomes the accepted one for the next clash check.
-                    DataAccess.UpdateSquadraValtatro(objCodSquad, DataAccess.GetSquadreValtatroTable().GetNomeColumn().ColumnName, nomeSq)
+                    DataAccess.UpdateSquadraValtatro(objCodSquad, DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName, nomeSq)
 
                     _operatorNameText = nomeSq
                 End If

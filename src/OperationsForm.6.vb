@@ -23,10 +23,10 @@ Partial Public NotInheritable Class OperationsForm
                     Dim code As Integer = CType(.Item(StringResources.ResolveString(803244974), rowIndex).Value, Integer)
                     Dim sName As String = .Columns(colIndex).Name
                     If sName = StringResources.ResolveString(803256638) Then
-                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.CodOperatoreColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
+                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.IdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
                         ' Uses the first matching operator row, so the operator code is expected
                         ' to exist in the table.
-                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.CodSquadraSocietaColumn.ColumnName), Integer)
+                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.OperatoriValtatroIdColumn.ColumnName), Integer)
                         DataAccess.UpdateSquadraSocieta(iCodSquadraSocieta, newValue)
                     ElseIf sName = StringResources.ResolveString(803255505) Then
                         DataAccess.UpdateOperatoreOperazione(code, .Columns(colIndex).Name, newValue)
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class OperationsForm
                     Dim cod As Integer = .Item(GetColumn30().Name, rowIndex).Value
                     Dim cellValue = .Item(colIndex, rowIndex).Value
                     If .Columns(colIndex).Name = GetColumn27().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
-                        DataAccess.UpdateSquadra(DataAccess.GetSquadreOperazioneTable.FindByCodSquadraOperazione(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
+                        DataAccess.UpdateSquadra(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
                         ' Tab pages are named by the team code. Renaming the team also updates
                         ' that tab's input box and caption so they stay in step with the grid.
                         Dim num As Integer = FindTabIndex(cod)
@@ -168,13 +168,13 @@ Partial Public NotInheritable Class OperationsForm
                                 ' grid shows exactly the stored value.
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249018) Then
-                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.Valore1Column.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.GetThirdColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249003) Then
-                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.Valore2Column.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.GetFourthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803248979) Then
-                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.Valore3Column.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.GetFifthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             End If
                         End If
@@ -212,7 +212,7 @@ Partial Public NotInheritable Class OperationsForm
             Try
                 ' The name is written to the database on every text change, but only once the form
                 ' has loaded.
-                DataAccess.UpdateOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable.NomeOperazioneColumn.ColumnName, GetNameTextBox().Text)
+                DataAccess.UpdateOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetNameTextBox().Text)
             Catch eX As Exception
                 MsgBox(eX.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803237534) & eX.Message & StringResources.ResolveString(803253873) & CStr(New StackTrace(eX, True).GetFrame(New StackTrace(eX, True).FrameCount - 1).GetFileLineNumber))

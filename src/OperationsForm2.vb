@@ -221,7 +221,7 @@ Public NotInheritable Class OperationsForm2
                 Dim nc = dgv.Columns(e.ColumnIndex).Name
                 Select Case nc
                     Case Me.ColNomeOperazione.Name
-                        DataAccess.UpdateOperazioneField(np, DataAccess.GetOperazioniTable.NomeOperazioneColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
+                        DataAccess.UpdateOperazioneField(np, DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                     Case Me.ColNote.Name
                         DataAccess.UpdateOperazioneField(np, DataAccess.GetOperazioniTable.NoteColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                 End Select

@@ -129,7 +129,7 @@ Public NotInheritable Class TeamsForm
                 dt = Nothing
             End If
             'popola il comboBox delle province
-            drProvince = ag_Province.Select(String.Empty, ag_Province.cdw().ColumnName & " ASC")
+            drProvince = ag_Province.Select(String.Empty, ag_Province.GetCodeColumn().ColumnName & " ASC")
             ' Index 0 is the prompt item and means no province. SvuotaModificaSq returns to it.
             cbProvinceRef.Items.Add("<" & My.Settings.fConfigOperazioneSelezionare & ">")
             ' Province names are added in the ascending order of the Select sort column. Sorted =
@@ -261,10 +261,10 @@ Public NotInheritable Class TeamsForm
                 tbEmailRef.Text = drSquadra.EmailRef
 
                 'seleziona la riga corrispondente alla provincia della squadra selezionata
-                drProvince = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().cdv().ColumnName & "=" & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(drSquadra.IDProvinciaRef)))
-                drComuni = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().brf().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDComuneRef))) 'seleziona la riga corrispondente al comune della squadra selezionata
-                drFrazioni = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().cky().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDFrazioneRef))) 'seleziona la riga corrispondente alla frazione della squadra selezionata
-                drVie = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().cco().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDViaRef))) 'seleziona la riga corrispondente alla via della squadra selezionata
+                drProvince = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & "=" & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(drSquadra.IDProvinciaRef)))
+                drComuni = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IdColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDComuneRef))) 'seleziona la riga corrispondente al comune della squadra selezionata
+                drFrazioni = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetKeyColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDFrazioneRef))) 'seleziona la riga corrispondente alla frazione della squadra selezionata
+                drVie = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDViaRef))) 'seleziona la riga corrispondente alla via della squadra selezionata
                 ' The order matters. Selecting a province runs its handler, which fills the comuni
                 ' list. Selecting the comune fills frazioni and vie, so each item exists before it
                 ' is selected.
@@ -283,14 +283,14 @@ Public NotInheritable Class TeamsForm
                 ' The query can return several rows for one operator. Only rows next to each other
                 ' with the same name are merged, so rows for one operator must come grouped.
                 For Each row As System.Data.DataRow In DataAccess.GetQueryResult().Rows
-                    If tempNome <> row.Item(DataAccess.GetOperatoriValtatroTable().bzu().ColumnName).ToString Then
+                    If tempNome <> row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString Then
                         'se il nome non è lo stesso di quello precedentemente trovato
                         If SquadraDemo AndAlso dgvOperatori.Rows.Count = 2 Then
                             MsgBox(My.Settings.fSquadreValtatroDemoOperatori, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                             Exit For
                         Else
                             dgvOperatori.Rows.Add()
-                            dgvOperatori.Item(ColNome.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().bzu().ColumnName).ToString
+                            dgvOperatori.Item(ColNome.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
                             If row.Item(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName).ToString <> String.Empty Then
                                 'se c'è il cod caschetto allora c'è la presenza Si
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascSi
@@ -298,9 +298,9 @@ Public NotInheritable Class TeamsForm
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascNo
                             End If
                             dgvOperatori.Item(ColCodCaschetto.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName).ToString
-                            dgvOperatori.Item(ColCodOperatore.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().bzt().ColumnName).ToString
+                            dgvOperatori.Item(ColCodOperatore.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName).ToString
                             'inserisce in tempNome il nome trovato così da evitare ripetizioni nella visualizzazione
-                            tempNome = row.Item(DataAccess.GetOperatoriValtatroTable().bzu().ColumnName).ToString
+                            tempNome = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
                         End If
                     End If
                 Next
@@ -310,7 +310,7 @@ Public NotInheritable Class TeamsForm
                 ValTemp = dgvOperatori.RowCount
 
                 'seleziona il cod operatore max
-                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().bzt().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().bzt().ColumnName & ")")
+                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & ")")
                 CodOperatoreTemp = drOperatori(0).CodOperatore
                 bClickSqAgg = False
                 bClickStatoSq = True
@@ -355,7 +355,7 @@ Public NotInheritable Class TeamsForm
             Me.lbSquadreValtatro.SelectedIndex = -1
             Call Me.SvuotaModificaSq()
 
-            drOperatore = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().bzt().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().bzt().ColumnName & ")")
+            drOperatore = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & ")")
 
             'calcola il codice operatore da inserire nella datagridview
             If drOperatore.Length > 0 Then
@@ -444,7 +444,7 @@ Public NotInheritable Class TeamsForm
             'chiede all'utente se vuole effettivamente cancellare la squadra
             If ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
                 Dim idSq As Integer = CInt(Me.lbSquadreValtatro.SelectedValue)
-                Dim drAbbinamenti() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().cjr().ColumnName & "=" & CStr(idSq))
+                Dim drAbbinamenti() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
 
                 ' A team linked to operations is kept unless the CancSquadre setting allows the
                 ' deletion.
@@ -476,7 +476,7 @@ Public NotInheritable Class TeamsForm
                         ssop = CType(f, OperationsForm)
                         ' Tab page 0 is skipped. The other page names hold numeric ids.
                         For i = 1 To ssop.GetTabContainer().TabCount - 1
-                            If CInt(ssop.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().cjq().ColumnName)) Then
+                            If CInt(ssop.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)) Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 bcancella = True
                                 Exit For
@@ -593,7 +593,7 @@ Public NotInheritable Class TeamsForm
                             DataAccess.agj("IDOperatoreVALTATRO=" & codOper) 'carica gli abbinamenti
                             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                                    DataAccess.ahs(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().bzt().ColumnName)), codCasch, True)
+                                    DataAccess.ahs(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName)), codCasch, True)
                                 Next
                             End If
                         Case 11
@@ -616,7 +616,7 @@ Public NotInheritable Class TeamsForm
 
                         For Index As Integer = 0 To ssConfig.GetResultsGrid().Rows.Count - 1
                             Dim dgv As DataGridView = ssConfig.GetResultsGrid()
-                            Dim codSqCompAtt As Integer = DataAccess.GetSquadreOperazioneTable().ckl(CInt(dgv.Item(nomeColSqComp, Index).Value)).CodSquadra
+                            Dim codSqCompAtt As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(dgv.Item(nomeColSqComp, Index).Value)).CodSquadra
                             If codSqCompAtt = Me.idSelSquadraTemp Then
                                 dgv.Item(nomeColGirIncr, Index).Value = Me.tbNomeSq.Text
                                 ' Only the first results row that belongs to this team is renamed.
@@ -627,7 +627,7 @@ Public NotInheritable Class TeamsForm
                         If ApplicationUtilities.RecordExists(idSelSquadra, ssConfig.GetSelectedIndex()) = False Then
                             For i = 1 To ssConfig.GetTabContainer().TabCount - 1
                                 Dim tab As TabControl = ssConfig.GetTabContainer()
-                                Dim codSqSqComp As Integer = DataAccess.GetSquadreOperazioneTable().ckl(CInt(tab.TabPages(i).Name)).CodSquadra
+                                Dim codSqSqComp As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(tab.TabPages(i).Name)).CodSquadra
                                 If codSqSqComp = Me.idSelSquadraTemp Then
                                     tab.TabPages(i).Text = Me.tbNomeSq.Text
                                     Exit For
@@ -638,7 +638,7 @@ Public NotInheritable Class TeamsForm
                         'aggiorna le textbox con il nome della squadra
                         For i = 0 To ssConfig.GetInputBoxes().Count - 1
                             Dim parOrDa As List(Of TextBox) = ssConfig.GetInputBoxes()
-                            Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().ckl(CInt(parOrDa(i).Name)).CodSquadra
+                            Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(parOrDa(i).Name)).CodSquadra
                             If codSq = Me.idSelSquadraTemp Then
                                 parOrDa.Item(i).Text = Me.tbNomeSq.Text
                             End If
@@ -651,10 +651,10 @@ Public NotInheritable Class TeamsForm
                             If Listasquadre.Item(i).GetIndex() = 8 Then
                                 Dim ListaDgvConfigSing As List(Of DataGridView) = ssConfig.GetGrids()
                                 For m As Integer = 0 To ListaDgvConfigSing.Count - 1
-                                    Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().ckl(CInt(ListaDgvConfigSing.Item(m).Name)).CodSquadra
+                                    Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(ListaDgvConfigSing.Item(m).Name)).CodSquadra
                                     If codSq = Me.idSelSquadraTemp Then
                                         For n As Integer = 0 To ListaDgvConfigSing.Item(m).RowCount - 1
-                                            Dim idOper As Integer = DataAccess.GetOperatoriOperazioneTable().btf(CInt(ListaDgvConfigSing.Item(m).Item(StringResources.ResolveString(803244974), n).Value)).CodOperatore
+                                            Dim idOper As Integer = DataAccess.GetOperatoriOperazioneTable().FindById(CInt(ListaDgvConfigSing.Item(m).Item(StringResources.ResolveString(803244974), n).Value)).CodOperatore
                                             If idOper = CInt(Listasquadre.Item(i).GetRow().Cells(Me.ColCodOperatore.Index).Value) Then
                                                 'se il codice è lo stesso allora modifica il valore della cella
                                                 ListaDgvConfigSing.Item(m).Item("Nome", n).Value = Listasquadre.Item(i).GetRow().Cells(Me.ColNome.Index).Value.ToString
@@ -954,9 +954,9 @@ Public NotInheritable Class TeamsForm
             If Not bClickSqAgg AndAlso ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
                 idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                 codOper = CInt(riga.Cells(Me.ColCodOperatore.Name).Value)
-                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().bzt().ColumnName & "=" & CStr(codOper))
-                drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().cjr().ColumnName & "=" & CStr(idSq))
-                drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().bsn().ColumnName & "=" & CStr(codOper))
+                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & "=" & CStr(codOper))
+                drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
+                drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & "=" & CStr(codOper))
                 ' Stored operators are checked against operations and open windows. A row added in
                 ' this session is queued and removed without those checks.
                 If drOperatori.Length > 0 Then
@@ -979,7 +979,7 @@ Public NotInheritable Class TeamsForm
                         ElseIf TypeOf f Is OperationsForm Then
                             Dim fOper As OperationsForm = CType(f, OperationsForm)
                             For i = 1 To fOper.GetTabContainer().TabCount - 1
-                                If CInt(fOper.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().cjq().ColumnName)) Then
+                                If CInt(fOper.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)) Then
                                     MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                     Return False
                                 End If
@@ -1015,7 +1015,7 @@ Public NotInheritable Class TeamsForm
                         If .Item(Me.ColCodCaschetto.Name, .CurrentRow.Index).Value.ToString <> String.Empty Then
                             idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                             codOper = CInt(.Item(Me.ColCodOperatore.Name, .CurrentRow.Index).Value)
-                            drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().bsn().ColumnName & "=" & CStr(codOper))
+                            drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & "=" & CStr(codOper))
                             If drOperazioni.Length > 0 And Not My.Settings.CancCaschetti Then
                                 MsgBox(My.Settings.fSquadraValtatroCodInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 Exit Sub

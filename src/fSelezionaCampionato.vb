@@ -237,7 +237,7 @@ Public Class fSelezionaCampionato
                         Select Case fsNomeColonna
 
                             Case ColDataInizio.Name
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DataInizioColumn.ColumnName, fsNuovoValore)
+                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().EndDateColumn.ColumnName, fsNuovoValore)
 
                             Case ColDataFine.Name
 
@@ -247,13 +247,13 @@ Public Class fSelezionaCampionato
                                     fsNuovoValore = DateFormatHelper.GetDefaultDate().ToString
                                 End If
 
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DataFineColumn.ColumnName, fsNuovoValore)
+                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().RegistrationDateColumn.ColumnName, fsNuovoValore)
 
                             Case ColNomeCampionato.Name
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NomeColumn.ColumnName, fsNuovoValore)
+                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NameColumn.ColumnName, fsNuovoValore)
 
                             Case ColNote.Name
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NoteColumn.ColumnName, fsNuovoValore)
+                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DescriptionColumn.ColumnName, fsNuovoValore)
 
                         End Select
 
