@@ -93,7 +93,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Controller disconnesso")>  _
         Public ReadOnly Property cComPortsArcDisconnesso() As String
             Get
                 Return CType(Me("cComPortsArcDisconnesso"),String)
@@ -102,7 +102,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Operazione")>  _
         Public ReadOnly Property cCreaPdfNomeOperaz() As String
             Get
                 Return CType(Me("cCreaPdfNomeOperaz"),String)
@@ -111,7 +111,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadra")>  _
         Public ReadOnly Property cCreaPdfNomeSq() As String
             Get
                 Return CType(Me("cCreaPdfNomeSq"),String)
@@ -120,7 +120,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Segnalazione errori")>  _
         Public ReadOnly Property cInviaEmailErrori() As String
             Get
                 Return CType(Me("cInviaEmailErrori"),String)
@@ -129,7 +129,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Email di prova")>  _
         Public ReadOnly Property cInviaEmailProva() As String
             Get
                 Return CType(Me("cInviaEmailProva"),String)
@@ -192,7 +192,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Acquisizione codice caschetto")>  _
         Public ReadOnly Property fAcquisisciCodCaschetto() As String
             Get
                 Return CType(Me("fAcquisisciCodCaschetto"),String)
@@ -201,7 +201,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute(".")>  _
         Public ReadOnly Property fAcquisisciCodCaschettoConnesso() As String
             Get
                 Return CType(Me("fAcquisisciCodCaschettoConnesso"),String)
@@ -210,7 +210,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Lettura completata.")>  _
         Public ReadOnly Property fAcquisisciCodCaschettoLettCompletata() As String
             Get
                 Return CType(Me("fAcquisisciCodCaschettoLettCompletata"),String)
@@ -219,7 +219,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Classifica")>  _
         Public ReadOnly Property fClassifica() As String
             Get
                 Return CType(Me("fClassifica"),String)
@@ -228,7 +228,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Posizione")>  _
         Public ReadOnly Property fClassificaColPosizione() As String
             Get
                 Return CType(Me("fClassificaColPosizione"),String)
@@ -237,7 +237,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Punti")>  _
         Public ReadOnly Property fClassificaColPunteggio() As String
             Get
                 Return CType(Me("fClassificaColPunteggio"),String)
@@ -246,7 +246,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadra")>  _
         Public ReadOnly Property fClassificaColSquadra() As String
             Get
                 Return CType(Me("fClassificaColSquadra"),String)
@@ -255,7 +255,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nuovo campionato")>  _
         Public ReadOnly Property fConfigCampionato() As String
             Get
                 Return CType(Me("fConfigCampionato"),String)
@@ -264,7 +264,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Annulla")>  _
         Public ReadOnly Property fConfigCampionatobAnnulla() As String
             Get
                 Return CType(Me("fConfigCampionatobAnnulla"),String)
@@ -273,7 +273,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("dd/MM/yyyy")>  _
         Public ReadOnly Property fConfigCampionatoDataInizioDateTimePicker() As String
             Get
                 Return CType(Me("fConfigCampionatoDataInizioDateTimePicker"),String)
@@ -282,7 +282,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data inizio")>  _
         Public ReadOnly Property fConfigCampionatoLabelDataInizio() As String
             Get
                 Return CType(Me("fConfigCampionatoLabelDataInizio"),String)
@@ -291,7 +291,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome campionato")>  _
         Public ReadOnly Property fConfigCampionatoLabelNomeCampionato() As String
             Get
                 Return CType(Me("fConfigCampionatoLabelNomeCampionato"),String)
@@ -300,7 +300,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Note")>  _
         Public ReadOnly Property fConfigCampionatoLabelNote() As String
             Get
                 Return CType(Me("fConfigCampionatoLabelNote"),String)
@@ -309,7 +309,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Configurazione operazione")>  _
         Public ReadOnly Property fConfigOperazione() As String
             Get
                 Return CType(Me("fConfigOperazione"),String)
@@ -318,7 +318,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Agg./mod. squadre cecchini")>  _
         Public ReadOnly Property fConfigOperazionebAggMobSqCec() As String
             Get
                 Return CType(Me("fConfigOperazionebAggMobSqCec"),String)
@@ -327,7 +327,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Agg./mod. squadre VALTATRO")>  _
         Public ReadOnly Property fConfigOperazionebAggMobSqValtatro() As String
             Get
                 Return CType(Me("fConfigOperazionebAggMobSqValtatro"),String)
@@ -336,7 +336,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Annulla")>  _
         Public ReadOnly Property fConfigOperazionebAnnulla() As String
             Get
                 Return CType(Me("fConfigOperazionebAnnulla"),String)
@@ -345,7 +345,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Canc. obiettivo")>  _
         Public ReadOnly Property fConfigOperazionebCancRigaObiet() As String
             Get
                 Return CType(Me("fConfigOperazionebCancRigaObiet"),String)
@@ -354,7 +354,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Canc. squadra")>  _
         Public ReadOnly Property fConfigOperazionebCancRigaSquadre() As String
             Get
                 Return CType(Me("fConfigOperazionebCancRigaSquadre"),String)
@@ -363,7 +363,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Disattivazione automatica")>  _
         Public ReadOnly Property fConfigOperazionecbDisAut() As String
             Get
                 Return CType(Me("fConfigOperazionecbDisAut"),String)
@@ -372,7 +372,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Disattivazione automatica arma")>  _
         Public ReadOnly Property fConfigOperazionecbDisAutArma() As String
             Get
                 Return CType(Me("fConfigOperazionecbDisAutArma"),String)
@@ -381,7 +381,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Frazioni")>  _
         Public ReadOnly Property fConfigOperazionecbFrazioni() As String
             Get
                 Return CType(Me("fConfigOperazionecbFrazioni"),String)
@@ -390,7 +390,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre occasionali")>  _
         Public ReadOnly Property fConfigOperazionecbSqOccasionali() As String
             Get
                 Return CType(Me("fConfigOperazionecbSqOccasionali"),String)
@@ -399,7 +399,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Combat")>  _
         Public ReadOnly Property fConfigOperazionecbTipoOperazioneItem() As String
             Get
                 Return CType(Me("fConfigOperazionecbTipoOperazioneItem"),String)
@@ -408,7 +408,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Tutti gli obiettivi")>  _
         Public ReadOnly Property fConfigOperazionecbTuttiObiettivi() As String
             Get
                 Return CType(Me("fConfigOperazionecbTuttiObiettivi"),String)
@@ -417,7 +417,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome")>  _
         Public ReadOnly Property fConfigOperazioneColNomeHeaderText() As String
             Get
                 Return CType(Me("fConfigOperazioneColNomeHeaderText"),String)
@@ -426,7 +426,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("N° operatori")>  _
         Public ReadOnly Property fConfigOperazioneColNumOperatoriHeaderText() As String
             Get
                 Return CType(Me("fConfigOperazioneColNumOperatoriHeaderText"),String)
@@ -435,7 +435,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadra")>  _
         Public ReadOnly Property fConfigOperazioneColSquadraHeaderText() As String
             Get
                 Return CType(Me("fConfigOperazioneColSquadraHeaderText"),String)
@@ -444,7 +444,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nella versione demo il numero di obiettivi è limitato.")>  _
         Public ReadOnly Property fConfigOperazioneDemoObiettivi() As String
             Get
                 Return CType(Me("fConfigOperazioneDemoObiettivi"),String)
@@ -453,7 +453,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nella versione demo il numero di squadre è limitato.")>  _
         Public ReadOnly Property fConfigOperazioneDemoSquadre() As String
             Get
                 Return CType(Me("fConfigOperazioneDemoSquadre"),String)
@@ -462,7 +462,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire la durata dell'operazione.")>  _
         Public ReadOnly Property fConfigOperazioneDurataOperaz() As String
             Get
                 Return CType(Me("fConfigOperazioneDurataOperaz"),String)
@@ -471,7 +471,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Opzioni")>  _
         Public ReadOnly Property fConfigOperazionegbOpzioni() As String
             Get
                 Return CType(Me("fConfigOperazionegbOpzioni"),String)
@@ -480,7 +480,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Punteggi")>  _
         Public ReadOnly Property fConfigOperazionegbPunteggi() As String
             Get
                 Return CType(Me("fConfigOperazionegbPunteggi"),String)
@@ -489,7 +489,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre")>  _
         Public ReadOnly Property fConfigOperazionegbSquadre() As String
             Get
                 Return CType(Me("fConfigOperazionegbSquadre"),String)
@@ -498,7 +498,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Altro punteggio")>  _
         Public ReadOnly Property fConfigOperazioneLabelAltroPunteggio() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelAltroPunteggio"),String)
@@ -507,7 +507,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Comune")>  _
         Public ReadOnly Property fConfigOperazioneLabelComune() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelComune"),String)
@@ -516,7 +516,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Durata")>  _
         Public ReadOnly Property fConfigOperazioneLabelDurata() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelDurata"),String)
@@ -525,7 +525,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Frazione")>  _
         Public ReadOnly Property fConfigOperazioneLabelFrazionePaese() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelFrazionePaese"),String)
@@ -534,7 +534,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Giorni")>  _
         Public ReadOnly Property fConfigOperazioneLabelGiorni() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelGiorni"),String)
@@ -543,7 +543,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Indirizzo")>  _
         Public ReadOnly Property fConfigOperazioneLabelIndirizzo() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelIndirizzo"),String)
@@ -552,7 +552,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Minuti")>  _
         Public ReadOnly Property fConfigOperazioneLabelMinuti() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelMinuti"),String)
@@ -561,7 +561,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome operazione")>  _
         Public ReadOnly Property fConfigOperazioneLabelNomeOperazione() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelNomeOperazione"),String)
@@ -570,7 +570,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("N° squadre")>  _
         Public ReadOnly Property fConfigOperazioneLabelNumSquadre() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelNumSquadre"),String)
@@ -579,7 +579,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Operatore colpito")>  _
         Public ReadOnly Property fConfigOperazioneLabelOperColpito() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelOperColpito"),String)
@@ -588,7 +588,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ore")>  _
         Public ReadOnly Property fConfigOperazioneLabelOre() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelOre"),String)
@@ -597,7 +597,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Penalità")>  _
         Public ReadOnly Property fConfigOperazioneLabelPenalty() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelPenalty"),String)
@@ -606,7 +606,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Provincia")>  _
         Public ReadOnly Property fConfigOperazioneLabelProvincia() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelProvincia"),String)
@@ -615,7 +615,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Riconoscimento mezzo")>  _
         Public ReadOnly Property fConfigOperazioneLabelRiconMezzo() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelRiconMezzo"),String)
@@ -624,7 +624,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Tipo operazione")>  _
         Public ReadOnly Property fConfigOperazioneLabelTipoOperazione() As String
             Get
                 Return CType(Me("fConfigOperazioneLabelTipoOperazione"),String)
@@ -633,7 +633,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Località")>  _
         Public ReadOnly Property fConfigOperazionelLocalita() As String
             Get
                 Return CType(Me("fConfigOperazionelLocalita"),String)
@@ -642,7 +642,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Obiettivi / bandiere")>  _
         Public ReadOnly Property fConfigOperazionelObietBand() As String
             Get
                 Return CType(Me("fConfigOperazionelObietBand"),String)
@@ -651,7 +651,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire il nome.")>  _
         Public ReadOnly Property fConfigOperazioneNomeSq() As String
             Get
                 Return CType(Me("fConfigOperazioneNomeSq"),String)
@@ -660,7 +660,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il numero di cecchini deve essere maggiore di zero.")>  _
         Public ReadOnly Property fConfigOperazioneNumMinCecch() As String
             Get
                 Return CType(Me("fConfigOperazioneNumMinCecch"),String)
@@ -669,7 +669,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il numero di operatori deve essere maggiore di zero.")>  _
         Public ReadOnly Property fConfigOperazioneNumMinOper() As String
             Get
                 Return CType(Me("fConfigOperazioneNumMinOper"),String)
@@ -678,7 +678,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare almeno una squadra.")>  _
         Public ReadOnly Property fConfigOperazioneNumMinSq() As String
             Get
                 Return CType(Me("fConfigOperazioneNumMinSq"),String)
@@ -687,7 +687,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Numero di obiettivi minimo raggiunto per un'operazione Pattuglia.")>  _
         Public ReadOnly Property fConfigOperazioneNumObietPattuglia() As String
             Get
                 Return CType(Me("fConfigOperazioneNumObietPattuglia"),String)
@@ -696,7 +696,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il punteggio dei cecchini deve essere compreso tra")>  _
         Public ReadOnly Property fConfigOperazionePuntCecchini() As String
             Get
                 Return CType(Me("fConfigOperazionePuntCecchini"),String)
@@ -705,7 +705,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il punteggio dell'obiettivo deve essere compreso tra")>  _
         Public ReadOnly Property fConfigOperazionePuntObiet() As String
             Get
                 Return CType(Me("fConfigOperazionePuntObiet"),String)
@@ -714,7 +714,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Seleziona")>  _
         Public ReadOnly Property fConfigOperazioneSelezionare() As String
             Get
                 Return CType(Me("fConfigOperazioneSelezionare"),String)
@@ -723,7 +723,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare una riga.")>  _
         Public ReadOnly Property fConfigOperazioneSelezionareRiga() As String
             Get
                 Return CType(Me("fConfigOperazioneSelezionareRiga"),String)
@@ -732,7 +732,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare la squadra dei cecchini.")>  _
         Public ReadOnly Property fConfigOperazioneSelSqCecchini() As String
             Get
                 Return CType(Me("fConfigOperazioneSelSqCecchini"),String)
@@ -741,7 +741,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare il tipo di operazione.")>  _
         Public ReadOnly Property fConfigOperazioneSelTipoOperaz() As String
             Get
                 Return CType(Me("fConfigOperazioneSelTipoOperaz"),String)
@@ -750,7 +750,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("La squadra è già selezionata.")>  _
         Public ReadOnly Property fConfigOperazioneSqSelezionata() As String
             Get
                 Return CType(Me("fConfigOperazioneSqSelezionata"),String)
@@ -759,7 +759,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("La stessa squadra è inserita più volte.")>  _
         Public ReadOnly Property fConfigOperazioneSqUguali() As String
             Get
                 Return CType(Me("fConfigOperazioneSqUguali"),String)
@@ -768,7 +768,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Config VALTATRO Com")>  _
         Public ReadOnly Property fConfigPorta() As String
             Get
                 Return CType(Me("fConfigPorta"),String)
@@ -777,7 +777,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Test Connessione")>  _
         Public ReadOnly Property fConfigPortabTestConn() As String
             Get
                 Return CType(Me("fConfigPortabTestConn"),String)
@@ -786,7 +786,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("é connesso con VALTATRO Radio Control")>  _
         Public ReadOnly Property fConfigPortacbConnessoValtatroRadioControl() As String
             Get
                 Return CType(Me("fConfigPortacbConnessoValtatroRadioControl"),String)
@@ -795,7 +795,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ricerca Valtatro in corso")>  _
         Public ReadOnly Property fConfigPortacbRicercaValtatro() As String
             Get
                 Return CType(Me("fConfigPortacbRicercaValtatro"),String)
@@ -804,7 +804,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("La connessione è avvenuta.")>  _
         Public ReadOnly Property fConfigPortacbTestOk() As String
             Get
                 Return CType(Me("fConfigPortacbTestOk"),String)
@@ -813,7 +813,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ferma test")>  _
         Public ReadOnly Property fConfigPortaFermaTest() As String
             Get
                 Return CType(Me("fConfigPortaFermaTest"),String)
@@ -822,7 +822,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Test fermato dall'utente.")>  _
         Public ReadOnly Property fConfigPortaFermaTestUtente() As String
             Get
                 Return CType(Me("fConfigPortaFermaTestUtente"),String)
@@ -831,7 +831,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Porta Valtatro")>  _
         Public ReadOnly Property fConfigPortagbPort() As String
             Get
                 Return CType(Me("fConfigPortagbPort"),String)
@@ -840,7 +840,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Stato del Test")>  _
         Public ReadOnly Property fConfigPortagbStatoTest() As String
             Get
                 Return CType(Me("fConfigPortagbStatoTest"),String)
@@ -849,7 +849,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Test di connessione non riuscito.")>  _
         Public ReadOnly Property fConfigPortaTestFallito() As String
             Get
                 Return CType(Me("fConfigPortaTestFallito"),String)
@@ -858,7 +858,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Configurazione software")>  _
         Public ReadOnly Property fConfigSoftware() As String
             Get
                 Return CType(Me("fConfigSoftware"),String)
@@ -867,7 +867,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Verifica campionati quando cancelli una gara")>  _
         Public ReadOnly Property fConfigSoftwarecbCancCampionati() As String
             Get
                 Return CType(Me("fConfigSoftwarecbCancCampionati"),String)
@@ -876,7 +876,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Verifica tipo palla che rotola quando cancelli una gara")>  _
         Public ReadOnly Property fConfigSoftwarecbCancCaschetti() As String
             Get
                 Return CType(Me("fConfigSoftwarecbCancCaschetti"),String)
@@ -885,7 +885,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Verifica tipo di operatore quando cancelli una gara")>  _
         Public ReadOnly Property fConfigSoftwarecbCancOperatore() As String
             Get
                 Return CType(Me("fConfigSoftwarecbCancOperatore"),String)
@@ -894,7 +894,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Verifica tipo di operazione quando cancelli una gara")>  _
         Public ReadOnly Property fConfigSoftwarecbCancOperazione() As String
             Get
                 Return CType(Me("fConfigSoftwarecbCancOperazione"),String)
@@ -903,7 +903,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Verifica elenco squadre quando cancelli una gara")>  _
         Public ReadOnly Property fConfigSoftwarecbCancSquadre() As String
             Get
                 Return CType(Me("fConfigSoftwarecbCancSquadre"),String)
@@ -912,7 +912,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Verifica i prima di effettuare la stampa del PDF")>  _
         Public ReadOnly Property fConfigSoftwarecbCosaVuoiFare() As String
             Get
                 Return CType(Me("fConfigSoftwarecbCosaVuoiFare"),String)
@@ -921,7 +921,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Timeout ricerca caschetti MIPIM")>  _
         Public ReadOnly Property fConfigSoftwarelTimeout() As String
             Get
                 Return CType(Me("fConfigSoftwarelTimeout"),String)
@@ -930,7 +930,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cosa vuoi fare?")>  _
         Public ReadOnly Property fCosaVuoiFare() As String
             Get
                 Return CType(Me("fCosaVuoiFare"),String)
@@ -939,7 +939,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Non chiedermelo più all'avvio del programma")>  _
         Public ReadOnly Property fCosaVuoiFarecbNonVisualizzarmi() As String
             Get
                 Return CType(Me("fCosaVuoiFarecbNonVisualizzarmi"),String)
@@ -948,7 +948,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Apri Operazione")>  _
         Public ReadOnly Property fCosaVuoiFarelApriOperazione() As String
             Get
                 Return CType(Me("fCosaVuoiFarelApriOperazione"),String)
@@ -957,7 +957,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Config Porta Com")>  _
         Public ReadOnly Property fCosaVuoiFarelConfigPorta() As String
             Get
                 Return CType(Me("fCosaVuoiFarelConfigPorta"),String)
@@ -966,7 +966,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Guida")>  _
         Public ReadOnly Property fCosaVuoiFarelGuida() As String
             Get
                 Return CType(Me("fCosaVuoiFarelGuida"),String)
@@ -975,7 +975,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nuova Operazione")>  _
         Public ReadOnly Property fCosaVuoiFarelNuovaOperazione() As String
             Get
                 Return CType(Me("fCosaVuoiFarelNuovaOperazione"),String)
@@ -984,7 +984,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre Valtatro")>  _
         Public ReadOnly Property fCosaVuoiFarelSquadreValtatro() As String
             Get
                 Return CType(Me("fCosaVuoiFarelSquadreValtatro"),String)
@@ -993,7 +993,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Informazioni su...")>  _
         Public ReadOnly Property fMDIARFAboutToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFAboutToolStripMenuItem"),String)
@@ -1002,7 +1002,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Acquisisci dati")>  _
         Public ReadOnly Property fMDIARFAcquisisciDatiToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFAcquisisciDatiToolStripMenuItem"),String)
@@ -1011,7 +1011,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Acquisisci")>  _
         Public ReadOnly Property fMDIARFAcquisisciToolStripButton_ToolTipText() As String
             Get
                 Return CType(Me("fMDIARFAcquisisciToolStripButton_ToolTipText"),String)
@@ -1020,7 +1020,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Aggiungi squadra")>  _
         Public ReadOnly Property fMDIARFAggiungiSquadraToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFAggiungiSquadraToolStripMenuItem"),String)
@@ -1029,7 +1029,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Apri")>  _
         Public ReadOnly Property fMDIARFApriCampionatoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFApriCampionatoToolStripMenuItem"),String)
@@ -1038,7 +1038,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Assistenza")>  _
         Public ReadOnly Property fMDIARFAssistenzaToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFAssistenzaToolStripMenuItem"),String)
@@ -1047,7 +1047,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Avvia operazione")>  _
         Public ReadOnly Property fMDIARFAvviaOperazioneToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFAvviaOperazioneToolStripMenuItem"),String)
@@ -1056,7 +1056,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Avvia")>  _
         Public ReadOnly Property fMDIARFAvviaToolStripButton_ToolTipText() As String
             Get
                 Return CType(Me("fMDIARFAvviaToolStripButton_ToolTipText"),String)
@@ -1065,7 +1065,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Campionato")>  _
         Public ReadOnly Property fMDIARFCampionatoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFCampionatoToolStripMenuItem"),String)
@@ -1074,7 +1074,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cancella squadra")>  _
         Public ReadOnly Property fMDIARFCancellaSquadraToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFCancellaSquadraToolStripMenuItem"),String)
@@ -1083,7 +1083,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Configurazione seriale")>  _
         Public ReadOnly Property fMDIARFConfigSerialeToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFConfigSerialeToolStripMenuItem"),String)
@@ -1092,7 +1092,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Configura software")>  _
         Public ReadOnly Property fMDIARFConfiguraSoftwareToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFConfiguraSoftwareToolStripMenuItem"),String)
@@ -1101,7 +1101,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Configura")>  _
         Public ReadOnly Property fMDIARFConfiguraToolStripButton_ToolTipText() As String
             Get
                 Return CType(Me("fMDIARFConfiguraToolStripButton_ToolTipText"),String)
@@ -1110,7 +1110,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Configura")>  _
         Public ReadOnly Property fMDIARFConfiguraToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFConfiguraToolStripMenuItem"),String)
@@ -1119,7 +1119,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Configurazione")>  _
         Public ReadOnly Property fMDIARFConfigurazioneToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFConfigurazioneToolStripMenuItem"),String)
@@ -1128,7 +1128,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Connessione:")>  _
         Public ReadOnly Property fMDIARFConnessioneToolStripStatusLabel() As String
             Get
                 Return CType(Me("fMDIARFConnessioneToolStripStatusLabel"),String)
@@ -1137,7 +1137,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esporta campionato")>  _
         Public ReadOnly Property fMDIARFEsportaCampionatoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFEsportaCampionatoToolStripMenuItem"),String)
@@ -1146,7 +1146,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esporta database")>  _
         Public ReadOnly Property fMDIARFEsportaDataBaseToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFEsportaDataBaseToolStripMenuItem"),String)
@@ -1155,7 +1155,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esporta log errori")>  _
         Public ReadOnly Property fMDIARFEsportaLogErroriToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFEsportaLogErroriToolStripMenuItem"),String)
@@ -1164,7 +1164,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esporta operazione")>  _
         Public ReadOnly Property fMDIARFEsportaOperazioneToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFEsportaOperazioneToolStripMenuItem"),String)
@@ -1173,7 +1173,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esporta squadre VALTATRO")>  _
         Public ReadOnly Property fMDIARFEsportaSquadreVALTATROToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFEsportaSquadreVALTATROToolStripMenuItem"),String)
@@ -1182,7 +1182,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esporta viario")>  _
         Public ReadOnly Property fMDIARFEsportaViarioToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFEsportaViarioToolStripMenuItem"),String)
@@ -1191,7 +1191,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Esci")>  _
         Public ReadOnly Property fMDIARFExitToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFExitToolStripMenuItem"),String)
@@ -1200,7 +1200,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Fine operazione")>  _
         Public ReadOnly Property fMDIARFFineOperazioneToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFFineOperazioneToolStripMenuItem"),String)
@@ -1209,7 +1209,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Guida")>  _
         Public ReadOnly Property fMDIARFGuidaToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFGuidaToolStripMenuItem"),String)
@@ -1218,7 +1218,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Aiuto")>  _
         Public ReadOnly Property fMDIARFHelpMenu() As String
             Get
                 Return CType(Me("fMDIARFHelpMenu"),String)
@@ -1227,7 +1227,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Importa campionato")>  _
         Public ReadOnly Property fMDIARFImportaCampionatoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFImportaCampionatoToolStripMenuItem"),String)
@@ -1236,7 +1236,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Importa database")>  _
         Public ReadOnly Property fMDIARFImportaDataBaseToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFImportaDataBaseToolStripMenuItem"),String)
@@ -1245,7 +1245,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Importa operazione")>  _
         Public ReadOnly Property fMDIARFImportaOperazioneToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFImportaOperazioneToolStripMenuItem"),String)
@@ -1254,7 +1254,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Importa squadre VALTATRO")>  _
         Public ReadOnly Property fMDIARFImportaSquadreVALTATROToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFImportaSquadreVALTATROToolStripMenuItem"),String)
@@ -1263,7 +1263,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Importa viario")>  _
         Public ReadOnly Property fMDIARFImportaViarioToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFImportaViarioToolStripMenuItem"),String)
@@ -1272,7 +1272,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inglese")>  _
         Public ReadOnly Property fMDIARFIngleseToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFIngleseToolStripMenuItem"),String)
@@ -1281,7 +1281,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Italiano")>  _
         Public ReadOnly Property fMDIARFItalianoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFItalianoToolStripMenuItem"),String)
@@ -1290,7 +1290,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Lingue")>  _
         Public ReadOnly Property fMDIARFLingueToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFLingueToolStripMenuItem"),String)
@@ -1299,7 +1299,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Località")>  _
         Public ReadOnly Property fMDIARFLocalitaToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFLocalitaToolStripMenuItem"),String)
@@ -1308,7 +1308,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Modalità di connessione")>  _
         Public ReadOnly Property fMDIARFModalitaDiConnessioneToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFModalitaDiConnessioneToolStripMenuItem"),String)
@@ -1317,7 +1317,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Modalità di funzionamento")>  _
         Public ReadOnly Property fMDIARFModalitaDiFunzionamentoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFModalitaDiFunzionamentoToolStripMenuItem"),String)
@@ -1326,7 +1326,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Mod. campionato")>  _
         Public ReadOnly Property fMDIARFModCampionatoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFModCampionatoToolStripMenuItem"),String)
@@ -1335,7 +1335,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Personale")>  _
         Public ReadOnly Property fMDIARFModPersonaleToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFModPersonaleToolStripMenuItem"),String)
@@ -1344,7 +1344,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nuova operazione")>  _
         Public ReadOnly Property fMDIARFNewToolStripButton_ToolTipText() As String
             Get
                 Return CType(Me("fMDIARFNewToolStripButton_ToolTipText"),String)
@@ -1353,7 +1353,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Nuovo")>  _
         Public ReadOnly Property fMDIARFNewToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFNewToolStripMenuItem"),String)
@@ -1362,7 +1362,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Nuovo")>  _
         Public ReadOnly Property fMDIARFNuovoCampionatoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFNuovoCampionatoToolStripMenuItem"),String)
@@ -1371,7 +1371,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Apri operazione")>  _
         Public ReadOnly Property fMDIARFOpenToolStripButton_ToolTipText() As String
             Get
                 Return CType(Me("fMDIARFOpenToolStripButton_ToolTipText"),String)
@@ -1380,7 +1380,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Apri")>  _
         Public ReadOnly Property fMDIARFOpenToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFOpenToolStripMenuItem"),String)
@@ -1389,7 +1389,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Operazione")>  _
         Public ReadOnly Property fMDIARFOperazioneToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFOperazioneToolStripMenuItem"),String)
@@ -1398,7 +1398,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadra")>  _
         Public ReadOnly Property fMDIARFPdfNomeSq() As String
             Get
                 Return CType(Me("fMDIARFPdfNomeSq"),String)
@@ -1407,7 +1407,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Risultati")>  _
         Public ReadOnly Property fMDIARFPdfTabRisultati() As String
             Get
                 Return CType(Me("fMDIARFPdfTabRisultati"),String)
@@ -1416,7 +1416,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Radio")>  _
         Public ReadOnly Property fMDIARFRadioToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFRadioToolStripMenuItem"),String)
@@ -1425,7 +1425,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Raggi infrarossi")>  _
         Public ReadOnly Property fMDIARFRaggiInfrarossiToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFRaggiInfrarossiToolStripMenuItem"),String)
@@ -1434,7 +1434,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Registra prodotto")>  _
         Public ReadOnly Property fMDIARFRegistraProdottoToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFRegistraProdottoToolStripMenuItem"),String)
@@ -1443,7 +1443,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Riavviare il programma per rendere effettive le modifiche.")>  _
         Public ReadOnly Property fMDIARFRiavvia() As String
             Get
                 Return CType(Me("fMDIARFRiavvia"),String)
@@ -1452,7 +1452,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ripetere il test di connessione.")>  _
         Public ReadOnly Property fMDIARFRifareTestConn() As String
             Get
                 Return CType(Me("fMDIARFRifareTestConn"),String)
@@ -1461,7 +1461,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Riporta errori")>  _
         Public ReadOnly Property fMDIARFRiportaErroriToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFRiportaErroriToolStripMenuItem"),String)
@@ -1470,7 +1470,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ripristina backup")>  _
         Public ReadOnly Property fMDIARFRipristinaBackupToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFRipristinaBackupToolStripMenuItem"),String)
@@ -1479,7 +1479,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ripristino non riuscito.")>  _
         Public ReadOnly Property fMDIARFRipristinoNonRiuscito() As String
             Get
                 Return CType(Me("fMDIARFRipristinoNonRiuscito"),String)
@@ -1488,7 +1488,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ripristino riuscito.")>  _
         Public ReadOnly Property fMDIARFRipristinoRiuscito() As String
             Get
                 Return CType(Me("fMDIARFRipristinoRiuscito"),String)
@@ -1497,7 +1497,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre occasionali")>  _
         Public ReadOnly Property fMDIARFSquadreOccasionaliToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFSquadreOccasionaliToolStripMenuItem"),String)
@@ -1506,7 +1506,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre VALTATRO")>  _
         Public ReadOnly Property fMDIARFSquadreVALTATROToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFSquadreVALTATROToolStripMenuItem"),String)
@@ -1515,7 +1515,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Stampare i risultati?")>  _
         Public ReadOnly Property fMDIARFStampaRisultati() As String
             Get
                 Return CType(Me("fMDIARFStampaRisultati"),String)
@@ -1524,7 +1524,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("No: stampa solo la squadra selezionata.")>  _
         Public ReadOnly Property fMDIARFStampaSq() As String
             Get
                 Return CType(Me("fMDIARFStampaSq"),String)
@@ -1533,7 +1533,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Stampa")>  _
         Public ReadOnly Property fMDIARFStampaToolStripButton() As String
             Get
                 Return CType(Me("fMDIARFStampaToolStripButton"),String)
@@ -1542,7 +1542,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Stampa")>  _
         Public ReadOnly Property fMDIARFStampaToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFStampaToolStripMenuItem"),String)
@@ -1551,7 +1551,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Sì: stampa tutte le squadre.")>  _
         Public ReadOnly Property fMDIARFStampaTutteSq() As String
             Get
                 Return CType(Me("fMDIARFStampaTutteSq"),String)
@@ -1560,7 +1560,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("&Strumenti")>  _
         Public ReadOnly Property fMDIARFStrumentiToolStripMenuItem() As String
             Get
                 Return CType(Me("fMDIARFStrumentiToolStripMenuItem"),String)
@@ -1569,7 +1569,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Agg. cecchino")>  _
         Public ReadOnly Property fOperazionebAggCecch() As String
             Get
                 Return CType(Me("fOperazionebAggCecch"),String)
@@ -1578,7 +1578,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Agg. operatore")>  _
         Public ReadOnly Property fOperazionebAggOper() As String
             Get
                 Return CType(Me("fOperazionebAggOper"),String)
@@ -1587,7 +1587,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Canc. cecchino")>  _
         Public ReadOnly Property fOperazionebCancCecch() As String
             Get
                 Return CType(Me("fOperazionebCancCecch"),String)
@@ -1596,7 +1596,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Canc. operatore")>  _
         Public ReadOnly Property fOperazionebCancOper() As String
             Get
                 Return CType(Me("fOperazionebCancOper"),String)
@@ -1605,7 +1605,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Non acquisire")>  _
         Public ReadOnly Property fOperazionebNonAcquisire() As String
             Get
                 Return CType(Me("fOperazionebNonAcquisire"),String)
@@ -1614,7 +1614,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("La squadra dei cecchini non può essere cancellata.")>  _
         Public ReadOnly Property fOperazioneCancSqCecch() As String
             Get
                 Return CType(Me("fOperazioneCancSqCecch"),String)
@@ -1623,7 +1623,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadra ritirata")>  _
         Public ReadOnly Property fOperazionecbSqRitirata() As String
             Get
                 Return CType(Me("fOperazionecbSqRitirata"),String)
@@ -1632,7 +1632,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cecchino n.")>  _
         Public ReadOnly Property fOperazioneColCecch() As String
             Get
                 Return CType(Me("fOperazioneColCecch"),String)
@@ -1641,7 +1641,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data fine")>  _
         Public ReadOnly Property fOperazioneColDataFineSq() As String
             Get
                 Return CType(Me("fOperazioneColDataFineSq"),String)
@@ -1650,7 +1650,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data inizio")>  _
         Public ReadOnly Property fOperazioneColDataInizioSq() As String
             Get
                 Return CType(Me("fOperazioneColDataInizioSq"),String)
@@ -1659,7 +1659,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadra")>  _
         Public ReadOnly Property fOperazioneColNomeSquadra() As String
             Get
                 Return CType(Me("fOperazioneColNomeSquadra"),String)
@@ -1668,7 +1668,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Non acquisire")>  _
         Public ReadOnly Property fOperazioneColNonAcquisireSq() As String
             Get
                 Return CType(Me("fOperazioneColNonAcquisireSq"),String)
@@ -1677,7 +1677,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("N° altri punteggi")>  _
         Public ReadOnly Property fOperazioneColNumAltroPunt() As String
             Get
                 Return CType(Me("fOperazioneColNumAltroPunt"),String)
@@ -1686,7 +1686,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("N° colpi")>  _
         Public ReadOnly Property fOperazioneColNumColpiSq() As String
             Get
                 Return CType(Me("fOperazioneColNumColpiSq"),String)
@@ -1695,7 +1695,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Colpi subiti")>  _
         Public ReadOnly Property fOperazioneColNumColpiSubitiSq() As String
             Get
                 Return CType(Me("fOperazioneColNumColpiSubitiSq"),String)
@@ -1704,7 +1704,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("N° penalità")>  _
         Public ReadOnly Property fOperazioneColNumPenalty() As String
             Get
                 Return CType(Me("fOperazioneColNumPenalty"),String)
@@ -1713,7 +1713,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("N° riconoscimenti")>  _
         Public ReadOnly Property fOperazioneColNumRicon() As String
             Get
                 Return CType(Me("fOperazioneColNumRicon"),String)
@@ -1722,7 +1722,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Obiettivo n.")>  _
         Public ReadOnly Property fOperazioneColObiet() As String
             Get
                 Return CType(Me("fOperazioneColObiet"),String)
@@ -1731,7 +1731,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Operatore")>  _
         Public ReadOnly Property fOperazioneColOperatoreSq() As String
             Get
                 Return CType(Me("fOperazioneColOperatoreSq"),String)
@@ -1740,7 +1740,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cod. operatore")>  _
         Public ReadOnly Property fOperazioneColOperatoriSq() As String
             Get
                 Return CType(Me("fOperazioneColOperatoriSq"),String)
@@ -1749,7 +1749,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Punti")>  _
         Public ReadOnly Property fOperazioneColPuntiSq() As String
             Get
                 Return CType(Me("fOperazioneColPuntiSq"),String)
@@ -1758,7 +1758,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Punti totali")>  _
         Public ReadOnly Property fOperazioneColPuntiTotSquadra() As String
             Get
                 Return CType(Me("fOperazioneColPuntiTotSquadra"),String)
@@ -1767,7 +1767,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data fine")>  _
         Public ReadOnly Property fOperazioneDataFine() As String
             Get
                 Return CType(Me("fOperazioneDataFine"),String)
@@ -1776,7 +1776,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data inizio")>  _
         Public ReadOnly Property fOperazioneDataInizio() As String
             Get
                 Return CType(Me("fOperazioneDataInizio"),String)
@@ -1785,7 +1785,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Note operazione")>  _
         Public ReadOnly Property fOperazionegbNoteOperazione() As String
             Get
                 Return CType(Me("fOperazionegbNoteOperazione"),String)
@@ -1794,7 +1794,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Durata")>  _
         Public ReadOnly Property fOperazionelDurataSq() As String
             Get
                 Return CType(Me("fOperazionelDurataSq"),String)
@@ -1803,7 +1803,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadra")>  _
         Public ReadOnly Property fOperazionelNomeSq() As String
             Get
                 Return CType(Me("fOperazionelNomeSq"),String)
@@ -1812,7 +1812,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Note")>  _
         Public ReadOnly Property fOperazionelNoteSq() As String
             Get
                 Return CType(Me("fOperazionelNoteSq"),String)
@@ -1821,7 +1821,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Operazione")>  _
         Public ReadOnly Property fOperazioneNomeOperaz() As String
             Get
                 Return CType(Me("fOperazioneNomeOperaz"),String)
@@ -1830,7 +1830,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esiste già un'operazione con questo nome.")>  _
         Public ReadOnly Property fOperazioneNomeOperEsist() As String
             Get
                 Return CType(Me("fOperazioneNomeOperEsist"),String)
@@ -1839,7 +1839,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esiste già una squadra con questo nome.")>  _
         Public ReadOnly Property fOperazioneNomeSqEsist() As String
             Get
                 Return CType(Me("fOperazioneNomeSqEsist"),String)
@@ -1848,7 +1848,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Numero massimo di cecchini: ")>  _
         Public ReadOnly Property fOperazioneNumMaxCecch() As String
             Get
                 Return CType(Me("fOperazioneNumMaxCecch"),String)
@@ -1857,7 +1857,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire un numero intero non negativo.")>  _
         Public ReadOnly Property fOperazioneNumMinCecch() As String
             Get
                 Return CType(Me("fOperazioneNumMinCecch"),String)
@@ -1866,7 +1866,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("La squadra deve avere almeno un operatore.")>  _
         Public ReadOnly Property fOperazioneNumMinOper() As String
             Get
                 Return CType(Me("fOperazioneNumMinOper"),String)
@@ -1875,7 +1875,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("L'operazione deve avere almeno una squadra.")>  _
         Public ReadOnly Property fOperazioneNumMinSq() As String
             Get
                 Return CType(Me("fOperazioneNumMinSq"),String)
@@ -1884,7 +1884,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Riaprire l'operazione per vederla nella nuova lingua.")>  _
         Public ReadOnly Property fOperazioneRiaprireCambioLingua() As String
             Get
                 Return CType(Me("fOperazioneRiaprireCambioLingua"),String)
@@ -1893,7 +1893,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("La squadra è già configurata. Configurarla di nuovo?")>  _
         Public ReadOnly Property fOperazioneSqConfigurata() As String
             Get
                 Return CType(Me("fOperazioneSqConfigurata"),String)
@@ -1902,7 +1902,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Obiettivo n.")>  _
         Public ReadOnly Property fOperazioneTabObiet() As String
             Get
                 Return CType(Me("fOperazioneTabObiet"),String)
@@ -1911,7 +1911,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Risultati")>  _
         Public ReadOnly Property fOperazionetpRisultati() As String
             Get
                 Return CType(Me("fOperazionetpRisultati"),String)
@@ -1920,7 +1920,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Annulla")>  _
         Public ReadOnly Property fRegistrazionebAnnulla() As String
             Get
                 Return CType(Me("fRegistrazionebAnnulla"),String)
@@ -1929,7 +1929,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ok")>  _
         Public ReadOnly Property fRegistrazionebOk() As String
             Get
                 Return CType(Me("fRegistrazionebOk"),String)
@@ -1938,7 +1938,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Codice di autorizzazione non corretto.")>  _
         Public ReadOnly Property fRegistrazioneChiaveAttivNonCorretta() As String
             Get
                 Return CType(Me("fRegistrazioneChiaveAttivNonCorretta"),String)
@@ -1947,7 +1947,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Codice prodotto non generato")>  _
         Public ReadOnly Property fRegistrazioneCodProdNonGen() As String
             Get
                 Return CType(Me("fRegistrazioneCodProdNonGen"),String)
@@ -1956,7 +1956,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Impossibile salvare la licenza.")>  _
         Public ReadOnly Property fRegistrazioneImpSalLic() As String
             Get
                 Return CType(Me("fRegistrazioneImpSalLic"),String)
@@ -1965,7 +1965,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire codice di autorizzazione")>  _
         Public ReadOnly Property fRegistrazionelCodAttivazione() As String
             Get
                 Return CType(Me("fRegistrazionelCodAttivazione"),String)
@@ -1974,7 +1974,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Codice prodotto")>  _
         Public ReadOnly Property fRegistrazionelCodProdotto() As String
             Get
                 Return CType(Me("fRegistrazionelCodProdotto"),String)
@@ -1983,7 +1983,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Licenza base registrata")>  _
         Public ReadOnly Property fRegistrazioneLicBaseReg() As String
             Get
                 Return CType(Me("fRegistrazioneLicBaseReg"),String)
@@ -1992,7 +1992,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Licenza demo registrata")>  _
         Public ReadOnly Property fRegistrazioneLicDemoReg() As String
             Get
                 Return CType(Me("fRegistrazioneLicDemoReg"),String)
@@ -2001,7 +2001,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Licenza registrata")>  _
         Public ReadOnly Property fRegistrazioneLicReg() As String
             Get
                 Return CType(Me("fRegistrazioneLicReg"),String)
@@ -2010,7 +2010,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Licenza salvata.")>  _
         Public ReadOnly Property fRegistrazioneLicSalvata() As String
             Get
                 Return CType(Me("fRegistrazioneLicSalvata"),String)
@@ -2019,7 +2019,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nota Bene: in caso di problemi con l'autorizzazione contattare l'assistenza durante l'orario di apertura dell'ufficio. La licenza è legata al codice di autorizzazione fornito.")>  _
         Public ReadOnly Property fRegistrazionelNotaBene() As String
             Get
                 Return CType(Me("fRegistrazionelNotaBene"),String)
@@ -2028,7 +2028,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Per registrare il prodotto comunicare il codice prodotto all'assistenza e inserire il codice di autorizzazione ricevuto.")>  _
         Public ReadOnly Property fRegistrazionetbInfoReg() As String
             Get
                 Return CType(Me("fRegistrazionetbInfoReg"),String)
@@ -2037,7 +2037,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Riporta errori")>  _
         Public ReadOnly Property fRiportaErrori() As String
             Get
                 Return CType(Me("fRiportaErrori"),String)
@@ -2046,7 +2046,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Annulla")>  _
         Public ReadOnly Property fRiportaErroribAnnulla() As String
             Get
                 Return CType(Me("fRiportaErroribAnnulla"),String)
@@ -2055,7 +2055,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ok")>  _
         Public ReadOnly Property fRiportaErroribOk() As String
             Get
                 Return CType(Me("fRiportaErroribOk"),String)
@@ -2064,7 +2064,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Test")>  _
         Public ReadOnly Property fRiportaErroribTest() As String
             Get
                 Return CType(Me("fRiportaErroribTest"),String)
@@ -2073,7 +2073,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Verificare che i dati inseriti siano corretti.")>  _
         Public ReadOnly Property fRiportaErroriDatiCorretti() As String
             Get
                 Return CType(Me("fRiportaErroriDatiCorretti"),String)
@@ -2082,7 +2082,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire un indirizzo email del mittente corretto.")>  _
         Public ReadOnly Property fRiportaErroriEmailMittenteCorretta() As String
             Get
                 Return CType(Me("fRiportaErroriEmailMittenteCorretta"),String)
@@ -2091,7 +2091,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire un server SMTP corretto.")>  _
         Public ReadOnly Property fRiportaErroriEmailSmtpCorretta() As String
             Get
                 Return CType(Me("fRiportaErroriEmailSmtpCorretta"),String)
@@ -2100,7 +2100,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Email mittente")>  _
         Public ReadOnly Property fRiportaErrorilMittenteEmail() As String
             Get
                 Return CType(Me("fRiportaErrorilMittenteEmail"),String)
@@ -2109,7 +2109,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Password server SMTP")>  _
         Public ReadOnly Property fRiportaErrorilPasswordSmtp() As String
             Get
                 Return CType(Me("fRiportaErrorilPasswordSmtp"),String)
@@ -2118,7 +2118,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("(di default)")>  _
         Public ReadOnly Property fRiportaErrorilPortaPred() As String
             Get
                 Return CType(Me("fRiportaErrorilPortaPred"),String)
@@ -2127,7 +2127,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Porta SMTP")>  _
         Public ReadOnly Property fRiportaErrorilPortaSmtp() As String
             Get
                 Return CType(Me("fRiportaErrorilPortaSmtp"),String)
@@ -2136,7 +2136,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Parametri Servizio Email")>  _
         Public ReadOnly Property fRiportaErrorilRegServizio() As String
             Get
                 Return CType(Me("fRiportaErrorilRegServizio"),String)
@@ -2145,7 +2145,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Server SMTP")>  _
         Public ReadOnly Property fRiportaErrorilServerSmtp() As String
             Get
                 Return CType(Me("fRiportaErrorilServerSmtp"),String)
@@ -2154,7 +2154,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Utente server SMTP (solo se il server lo richiede)")>  _
         Public ReadOnly Property fRiportaErrorilUtenteSmtp() As String
             Get
                 Return CType(Me("fRiportaErrorilUtenteSmtp"),String)
@@ -2163,7 +2163,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire una porta SMTP corretta.")>  _
         Public ReadOnly Property fRiportaErroriPortaSmtpCorretta() As String
             Get
                 Return CType(Me("fRiportaErroriPortaSmtpCorretta"),String)
@@ -2172,7 +2172,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il servizio email funziona.")>  _
         Public ReadOnly Property fRiportaErroriServizioFunz() As String
             Get
                 Return CType(Me("fRiportaErroriServizioFunz"),String)
@@ -2181,7 +2181,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Campionati")>  _
         Public ReadOnly Property fSelezionaCampionato() As String
             Get
                 Return CType(Me("fSelezionaCampionato"),String)
@@ -2190,7 +2190,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Apri")>  _
         Public ReadOnly Property fSelezionaCampionatobApri() As String
             Get
                 Return CType(Me("fSelezionaCampionatobApri"),String)
@@ -2199,7 +2199,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cancella")>  _
         Public ReadOnly Property fSelezionaCampionatobCancella() As String
             Get
                 Return CType(Me("fSelezionaCampionatobCancella"),String)
@@ -2208,7 +2208,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nuovo")>  _
         Public ReadOnly Property fSelezionaCampionatobNuovo() As String
             Get
                 Return CType(Me("fSelezionaCampionatobNuovo"),String)
@@ -2217,7 +2217,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il campionato è concluso e non può essere cancellato.")>  _
         Public ReadOnly Property fSelezionaCampionatoCancellare() As String
             Get
                 Return CType(Me("fSelezionaCampionatoCancellare"),String)
@@ -2226,7 +2226,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Creazione")>  _
         Public ReadOnly Property fSelezionaCampionatoColDataCreazioneHeaderText() As String
             Get
                 Return CType(Me("fSelezionaCampionatoColDataCreazioneHeaderText"),String)
@@ -2235,7 +2235,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Fine")>  _
         Public ReadOnly Property fSelezionaCampionatoColDataFineHeaderText() As String
             Get
                 Return CType(Me("fSelezionaCampionatoColDataFineHeaderText"),String)
@@ -2256,7 +2256,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Inizio")>  _
         Public ReadOnly Property fSelezionaCampionatoColDataInizioHeaderText() As String
             Get
                 Return CType(Me("fSelezionaCampionatoColDataInizioHeaderText"),String)
@@ -2265,7 +2265,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome")>  _
         Public ReadOnly Property fSelezionaCampionatoColNomeCampionatoHeaderText() As String
             Get
                 Return CType(Me("fSelezionaCampionatoColNomeCampionatoHeaderText"),String)
@@ -2274,7 +2274,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Note")>  _
         Public ReadOnly Property fSelezionaCampionatoColNoteHeaderText() As String
             Get
                 Return CType(Me("fSelezionaCampionatoColNoteHeaderText"),String)
@@ -2283,7 +2283,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ID")>  _
         Public ReadOnly Property fSelezionaCampionatoColNumCampionatoHeaderText() As String
             Get
                 Return CType(Me("fSelezionaCampionatoColNumCampionatoHeaderText"),String)
@@ -2292,7 +2292,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire il nome del campionato.")>  _
         Public ReadOnly Property fSelezionaCampionatoNome() As String
             Get
                 Return CType(Me("fSelezionaCampionatoNome"),String)
@@ -2301,7 +2301,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il campionato è concluso: non si possono aggiungere operazioni.")>  _
         Public ReadOnly Property fSelezionaCampionatoNuovaOperaz() As String
             Get
                 Return CType(Me("fSelezionaCampionatoNuovaOperaz"),String)
@@ -2310,7 +2310,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare un campionato.")>  _
         Public ReadOnly Property fSelezionaCampionatoSelezionare() As String
             Get
                 Return CType(Me("fSelezionaCampionatoSelezionare"),String)
@@ -2319,7 +2319,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Operazioni")>  _
         Public ReadOnly Property fSelezionaOperazione() As String
             Get
                 Return CType(Me("fSelezionaOperazione"),String)
@@ -2328,7 +2328,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Apri")>  _
         Public ReadOnly Property fSelezionaOperazionebApri() As String
             Get
                 Return CType(Me("fSelezionaOperazionebApri"),String)
@@ -2337,7 +2337,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Azzera Dati..")>  _
         Public ReadOnly Property fSelezionaOperazionebAzzera() As String
             Get
                 Return CType(Me("fSelezionaOperazionebAzzera"),String)
@@ -2346,7 +2346,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cancella")>  _
         Public ReadOnly Property fSelezionaOperazionebCancella() As String
             Get
                 Return CType(Me("fSelezionaOperazionebCancella"),String)
@@ -2355,7 +2355,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Dati Ricalcolati")>  _
         Public ReadOnly Property fSelezionaOperazionebClassifica() As String
             Get
                 Return CType(Me("fSelezionaOperazionebClassifica"),String)
@@ -2364,7 +2364,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("L'operazione è conclusa e non può essere cancellata.")>  _
         Public ReadOnly Property fSelezionaOperazioneCancellare() As String
             Get
                 Return CType(Me("fSelezionaOperazioneCancellare"),String)
@@ -2373,7 +2373,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Creazione")>  _
         Public ReadOnly Property fSelezionaOperazioneColDataCreazioneHeaderText() As String
             Get
                 Return CType(Me("fSelezionaOperazioneColDataCreazioneHeaderText"),String)
@@ -2382,7 +2382,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Fine Classifica")>  _
         Public ReadOnly Property fSelezionaOperazioneColDataFineHeaderText() As String
             Get
                 Return CType(Me("fSelezionaOperazioneColDataFineHeaderText"),String)
@@ -2391,7 +2391,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Inizio Classifica")>  _
         Public ReadOnly Property fSelezionaOperazioneColDataInizioHeaderText() As String
             Get
                 Return CType(Me("fSelezionaOperazioneColDataInizioHeaderText"),String)
@@ -2400,7 +2400,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Descrizione")>  _
         Public ReadOnly Property fSelezionaOperazioneColNomeOperazioneHeaderText() As String
             Get
                 Return CType(Me("fSelezionaOperazioneColNomeOperazioneHeaderText"),String)
@@ -2409,7 +2409,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Note")>  _
         Public ReadOnly Property fSelezionaOperazioneColNoteHeaderText() As String
             Get
                 Return CType(Me("fSelezionaOperazioneColNoteHeaderText"),String)
@@ -2418,7 +2418,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Num.")>  _
         Public ReadOnly Property fSelezionaOperazioneColNumOperazioneHeaderText() As String
             Get
                 Return CType(Me("fSelezionaOperazioneColNumOperazioneHeaderText"),String)
@@ -2427,7 +2427,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire il nome dell'operazione.")>  _
         Public ReadOnly Property fSelezionaOperazioneNome() As String
             Get
                 Return CType(Me("fSelezionaOperazioneNome"),String)
@@ -2436,7 +2436,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare un'operazione.")>  _
         Public ReadOnly Property fSelezionaOperazioneSelezionare() As String
             Get
                 Return CType(Me("fSelezionaOperazioneSelezionare"),String)
@@ -2445,7 +2445,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Acquisire il codice per tutti gli operatori? (No: solo per l'operatore selezionato)")>  _
         Public ReadOnly Property fSquadraValtatroAcquisireCod() As String
             Get
                 Return CType(Me("fSquadraValtatroAcquisireCod"),String)
@@ -2454,7 +2454,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Chiudere prima la finestra di configurazione dell'operazione.")>  _
         Public ReadOnly Property fSquadraValtatroChiudereFinestraConfig() As String
             Get
                 Return CType(Me("fSquadraValtatroChiudereFinestraConfig"),String)
@@ -2463,7 +2463,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Chiudere prima la finestra dell'operazione.")>  _
         Public ReadOnly Property fSquadraValtatroChiudereFinestraOperaz() As String
             Get
                 Return CType(Me("fSquadraValtatroChiudereFinestraOperaz"),String)
@@ -2472,7 +2472,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il codice letto corrisponde a quello dell'operatore.")>  _
         Public ReadOnly Property fSquadraValtatroCodCorrispondente() As String
             Get
                 Return CType(Me("fSquadraValtatroCodCorrispondente"),String)
@@ -2481,7 +2481,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il codice del caschetto è usato in un'operazione e non può essere cancellato.")>  _
         Public ReadOnly Property fSquadraValtatroCodInOperazione() As String
             Get
                 Return CType(Me("fSquadraValtatroCodInOperazione"),String)
@@ -2490,7 +2490,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il codice letto non corrisponde a quello dell'operatore.")>  _
         Public ReadOnly Property fSquadraValtatroCodNonCorrispondente() As String
             Get
                 Return CType(Me("fSquadraValtatroCodNonCorrispondente"),String)
@@ -2499,7 +2499,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nessun codice del caschetto presente.")>  _
         Public ReadOnly Property fSquadraValtatroCodNonPresente() As String
             Get
                 Return CType(Me("fSquadraValtatroCodNonPresente"),String)
@@ -2508,7 +2508,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Il codice del caschetto è già presente.")>  _
         Public ReadOnly Property fSquadraValtatroCodPresente() As String
             Get
                 Return CType(Me("fSquadraValtatroCodPresente"),String)
@@ -2517,7 +2517,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("inserire il nome")>  _
         Public ReadOnly Property fSquadraValtatroInserireNome() As String
             Get
                 Return CType(Me("fSquadraValtatroInserireNome"),String)
@@ -2526,7 +2526,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare almeno un operatore.")>  _
         Public ReadOnly Property fSquadraValtatroNumMinOper() As String
             Get
                 Return CType(Me("fSquadraValtatroNumMinOper"),String)
@@ -2535,7 +2535,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("L'operatore partecipa a un'operazione e non può essere cancellato.")>  _
         Public ReadOnly Property fSquadraValtatroOperInOperazione() As String
             Get
                 Return CType(Me("fSquadraValtatroOperInOperazione"),String)
@@ -2544,7 +2544,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Due operatori hanno lo stesso nome.")>  _
         Public ReadOnly Property fSquadraValtatroOperStessoNome() As String
             Get
                 Return CType(Me("fSquadraValtatroOperStessoNome"),String)
@@ -2553,7 +2553,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire il nome di tutti gli operatori.")>  _
         Public ReadOnly Property fSquadraValtatroPresentiNomiOper() As String
             Get
                 Return CType(Me("fSquadraValtatroPresentiNomiOper"),String)
@@ -2562,7 +2562,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Salvare le modifiche?")>  _
         Public ReadOnly Property fSquadraValtatroSalvareMod() As String
             Get
                 Return CType(Me("fSquadraValtatroSalvareMod"),String)
@@ -2571,7 +2571,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Selezionare un operatore.")>  _
         Public ReadOnly Property fSquadraValtatroSelOper() As String
             Get
                 Return CType(Me("fSquadraValtatroSelOper"),String)
@@ -2580,7 +2580,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esiste già una squadra con questo nome.")>  _
         Public ReadOnly Property fSquadraValtatroSqEsistente() As String
             Get
                 Return CType(Me("fSquadraValtatroSqEsistente"),String)
@@ -2589,7 +2589,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("La squadra partecipa a un'operazione e non può essere cancellata.")>  _
         Public ReadOnly Property fSquadraValtatroSqInOperazione() As String
             Get
                 Return CType(Me("fSquadraValtatroSqInOperazione"),String)
@@ -2598,7 +2598,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Test caschetto")>  _
         Public ReadOnly Property fSquadraValtatroTestaCasch() As String
             Get
                 Return CType(Me("fSquadraValtatroTestaCasch"),String)
@@ -2607,7 +2607,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Agg. codice")>  _
         Public ReadOnly Property fSquadreArfbAggCod() As String
             Get
                 Return CType(Me("fSquadreArfbAggCod"),String)
@@ -2616,7 +2616,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Annulla")>  _
         Public ReadOnly Property fSquadreArfbAnnulla() As String
             Get
                 Return CType(Me("fSquadreArfbAnnulla"),String)
@@ -2625,7 +2625,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Canc. codice")>  _
         Public ReadOnly Property fSquadreArfbCancCod() As String
             Get
                 Return CType(Me("fSquadreArfbCancCod"),String)
@@ -2634,7 +2634,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Canc. operatore")>  _
         Public ReadOnly Property fSquadreArfbCancOper() As String
             Get
                 Return CType(Me("fSquadreArfbCancOper"),String)
@@ -2643,7 +2643,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cancella")>  _
         Public ReadOnly Property fSquadreArfbCancSq() As String
             Get
                 Return CType(Me("fSquadreArfbCancSq"),String)
@@ -2652,7 +2652,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nuova")>  _
         Public ReadOnly Property fSquadreArfbNuovaSq() As String
             Get
                 Return CType(Me("fSquadreArfbNuovaSq"),String)
@@ -2661,7 +2661,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Memorizza")>  _
         Public ReadOnly Property fSquadreArfbOk() As String
             Get
                 Return CType(Me("fSquadreArfbOk"),String)
@@ -2670,7 +2670,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Test caschetto")>  _
         Public ReadOnly Property fSquadreArfbTestaCaschetto() As String
             Get
                 Return CType(Me("fSquadreArfbTestaCaschetto"),String)
@@ -2679,7 +2679,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Frazioni")>  _
         Public ReadOnly Property fSquadreArfcbFrazioniRefItem() As String
             Get
                 Return CType(Me("fSquadreArfcbFrazioniRefItem"),String)
@@ -2688,7 +2688,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Dati del referente")>  _
         Public ReadOnly Property fSquadreArfgbDatiRef() As String
             Get
                 Return CType(Me("fSquadreArfgbDatiRef"),String)
@@ -2697,7 +2697,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Dati della squadra")>  _
         Public ReadOnly Property fSquadreArfgbDatiSq() As String
             Get
                 Return CType(Me("fSquadreArfgbDatiSq"),String)
@@ -2706,7 +2706,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cellulare")>  _
         Public ReadOnly Property fSquadreArflCellRef() As String
             Get
                 Return CType(Me("fSquadreArflCellRef"),String)
@@ -2715,7 +2715,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Comune")>  _
         Public ReadOnly Property fSquadreArflComuneSq() As String
             Get
                 Return CType(Me("fSquadreArflComuneSq"),String)
@@ -2724,7 +2724,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Email")>  _
         Public ReadOnly Property fSquadreArflEmailRef() As String
             Get
                 Return CType(Me("fSquadreArflEmailRef"),String)
@@ -2733,7 +2733,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Frazione")>  _
         Public ReadOnly Property fSquadreArflFrazioneSq() As String
             Get
                 Return CType(Me("fSquadreArflFrazioneSq"),String)
@@ -2742,7 +2742,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Indirizzo")>  _
         Public ReadOnly Property fSquadreArflIndirizzoSq() As String
             Get
                 Return CType(Me("fSquadreArflIndirizzoSq"),String)
@@ -2751,7 +2751,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome e cognome")>  _
         Public ReadOnly Property fSquadreArflNomeRefSq() As String
             Get
                 Return CType(Me("fSquadreArflNomeRefSq"),String)
@@ -2760,7 +2760,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome")>  _
         Public ReadOnly Property fSquadreArflNomeSq() As String
             Get
                 Return CType(Me("fSquadreArflNomeSq"),String)
@@ -2769,7 +2769,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Note")>  _
         Public ReadOnly Property fSquadreArflNoteSq() As String
             Get
                 Return CType(Me("fSquadreArflNoteSq"),String)
@@ -2778,7 +2778,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("N° operatori")>  _
         Public ReadOnly Property fSquadreArflNumOperatoriSq() As String
             Get
                 Return CType(Me("fSquadreArflNumOperatoriSq"),String)
@@ -2787,7 +2787,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Provincia")>  _
         Public ReadOnly Property fSquadreArflProvinciaSq() As String
             Get
                 Return CType(Me("fSquadreArflProvinciaSq"),String)
@@ -2796,7 +2796,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre iscritte:")>  _
         Public ReadOnly Property fSquadreArflSquadreIscritte() As String
             Get
                 Return CType(Me("fSquadreArflSquadreIscritte"),String)
@@ -2805,7 +2805,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Tel. fisso")>  _
         Public ReadOnly Property fSquadreArflTelRef() As String
             Get
                 Return CType(Me("fSquadreArflTelRef"),String)
@@ -2814,7 +2814,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre Occasionali")>  _
         Public ReadOnly Property fSquadreOccasionali() As String
             Get
                 Return CType(Me("fSquadreOccasionali"),String)
@@ -2823,7 +2823,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Annulla")>  _
         Public ReadOnly Property fSquadreOccasionalibAnnulla() As String
             Get
                 Return CType(Me("fSquadreOccasionalibAnnulla"),String)
@@ -2832,7 +2832,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cancella")>  _
         Public ReadOnly Property fSquadreOccasionalibCancSq() As String
             Get
                 Return CType(Me("fSquadreOccasionalibCancSq"),String)
@@ -2841,7 +2841,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nuova")>  _
         Public ReadOnly Property fSquadreOccasionalibNuovaSq() As String
             Get
                 Return CType(Me("fSquadreOccasionalibNuovaSq"),String)
@@ -2850,7 +2850,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Ok")>  _
         Public ReadOnly Property fSquadreOccasionalibOk() As String
             Get
                 Return CType(Me("fSquadreOccasionalibOk"),String)
@@ -2859,7 +2859,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Operatori")>  _
         Public ReadOnly Property fSquadreOccasionaliColOperatoriValtatroHeaderText() As String
             Get
                 Return CType(Me("fSquadreOccasionaliColOperatoriValtatroHeaderText"),String)
@@ -2868,7 +2868,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Seleziona")>  _
         Public ReadOnly Property fSquadreOccasionaliColSelezionaOpHeaderText() As String
             Get
                 Return CType(Me("fSquadreOccasionaliColSelezionaOpHeaderText"),String)
@@ -2877,7 +2877,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Seleziona")>  _
         Public ReadOnly Property fSquadreOccasionaliColSelezionaSqHeaderText() As String
             Get
                 Return CType(Me("fSquadreOccasionaliColSelezionaSqHeaderText"),String)
@@ -2886,7 +2886,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome")>  _
         Public ReadOnly Property fSquadreOccasionaliColSquadreValtatroHeaderText() As String
             Get
                 Return CType(Me("fSquadreOccasionaliColSquadreValtatroHeaderText"),String)
@@ -2895,7 +2895,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Dati Squadra Occasionale")>  _
         Public ReadOnly Property fSquadreOccasionaligbDatiSq() As String
             Get
                 Return CType(Me("fSquadreOccasionaligbDatiSq"),String)
@@ -2904,7 +2904,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome")>  _
         Public ReadOnly Property fSquadreOccasionalilNomeSq() As String
             Get
                 Return CType(Me("fSquadreOccasionalilNomeSq"),String)
@@ -2913,7 +2913,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Note")>  _
         Public ReadOnly Property fSquadreOccasionalilNoteSq() As String
             Get
                 Return CType(Me("fSquadreOccasionalilNoteSq"),String)
@@ -2922,7 +2922,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Eventuali")>  _
         Public ReadOnly Property fSquadreOccasionalilSquadreOccasionali() As String
             Get
                 Return CType(Me("fSquadreOccasionalilSquadreOccasionali"),String)
@@ -2931,7 +2931,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Operatori")>  _
         Public ReadOnly Property fSquadreOccasionalilTabellaOper() As String
             Get
                 Return CType(Me("fSquadreOccasionalilTabellaOper"),String)
@@ -2940,7 +2940,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre")>  _
         Public ReadOnly Property fSquadreOccasionalilTabellaSqValtatro() As String
             Get
                 Return CType(Me("fSquadreOccasionalilTabellaSqValtatro"),String)
@@ -2949,7 +2949,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Squadre VALTATRO")>  _
         Public ReadOnly Property fSquadreValtatro() As String
             Get
                 Return CType(Me("fSquadreValtatro"),String)
@@ -2958,7 +2958,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("No")>  _
         Public ReadOnly Property fSquadreValtatroCodCascNo() As String
             Get
                 Return CType(Me("fSquadreValtatroCodCascNo"),String)
@@ -2967,7 +2967,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Sì")>  _
         Public ReadOnly Property fSquadreValtatroCodCascSi() As String
             Get
                 Return CType(Me("fSquadreValtatroCodCascSi"),String)
@@ -2976,7 +2976,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("CodCaschetto")>  _
         Public ReadOnly Property fSquadreValtatroColCodCaschettoHeaderText() As String
             Get
                 Return CType(Me("fSquadreValtatroColCodCaschettoHeaderText"),String)
@@ -2985,7 +2985,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("CodOperatore")>  _
         Public ReadOnly Property fSquadreValtatroColCodOperatoreHeaderText() As String
             Get
                 Return CType(Me("fSquadreValtatroColCodOperatoreHeaderText"),String)
@@ -2994,7 +2994,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nome")>  _
         Public ReadOnly Property fSquadreValtatroColNomeHeaderText() As String
             Get
                 Return CType(Me("fSquadreValtatroColNomeHeaderText"),String)
@@ -3003,7 +3003,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Cod.")>  _
         Public ReadOnly Property fSquadreValtatroColPresenzaCodHeaderText() As String
             Get
                 Return CType(Me("fSquadreValtatroColPresenzaCodHeaderText"),String)
@@ -3012,7 +3012,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Nella versione demo il numero di operatori è limitato.")>  _
         Public ReadOnly Property fSquadreValtatroDemoOperatori() As String
             Get
                 Return CType(Me("fSquadreValtatroDemoOperatori"),String)
@@ -3081,7 +3081,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Scegliere una cartella diversa da quella del programma.")>  _
         Public ReadOnly Property mFunzioniDestDiversa() As String
             Get
                 Return CType(Me("mFunzioniDestDiversa"),String)
@@ -3090,7 +3090,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Esportazione non riuscita.")>  _
         Public ReadOnly Property mFunzioniEspNonRiuscita() As String
             Get
                 Return CType(Me("mFunzioniEspNonRiuscita"),String)
@@ -3099,7 +3099,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Archivio esportato")>  _
         Public ReadOnly Property mFunzioniSaveFilter() As String
             Get
                 Return CType(Me("mFunzioniSaveFilter"),String)
@@ -3108,7 +3108,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Sei sicuro di voler continuare?")>  _
         Public ReadOnly Property mFunzioniSicurodiContinuare() As String
             Get
                 Return CType(Me("mFunzioniSicurodiContinuare"),String)
@@ -3129,7 +3129,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute(" - errore nella cancellazione del campionato: ")>  _
         Public ReadOnly Property msgAblenFrmCancellaLog() As String
             Get
                 Return CType(Me("msgAblenFrmCancellaLog"),String)
@@ -3138,7 +3138,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute(" - errore nel caricamento dei campionati: ")>  _
         Public ReadOnly Property msgAblenFrmEsiste() As String
             Get
                 Return CType(Me("msgAblenFrmEsiste"),String)
@@ -3147,7 +3147,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute(" - errore nella modifica dei campionati: ")>  _
         Public ReadOnly Property msgAblenFrmModCampionati() As String
             Get
                 Return CType(Me("msgAblenFrmModCampionati"),String)
@@ -3156,7 +3156,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Attenzione")>  _
         Public ReadOnly Property msgAttenzione() As String
             Get
                 Return CType(Me("msgAttenzione"),String)
