@@ -2,66 +2,6 @@ Partial Public NotInheritable Class OperationsForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' These WithEvents fields let Handles clauses bind to the controls, so assigning a different
-    ''' control moves those handlers to the new instance.
-    ''' </summary>
-    Friend WithEvents tabPage As System.Windows.Forms.TabPage
-    Friend WithEvents tabControlTeams As System.Windows.Forms.TabControl
-    Friend WithEvents tabPageResults As System.Windows.Forms.TabPage
-    Friend WithEvents resultsGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents checkBoxFirst As System.Windows.Forms.CheckBox
-    Friend WithEvents durationLabel As System.Windows.Forms.Label
-    Friend WithEvents labelFive As System.Windows.Forms.Label
-    Friend WithEvents labelSix As System.Windows.Forms.Label
-    Friend WithEvents labelThree As System.Windows.Forms.Label
-    Friend WithEvents labelFour As System.Windows.Forms.Label
-    Friend WithEvents labelOne As System.Windows.Forms.Label
-    Friend WithEvents addOperationButton As System.Windows.Forms.Button
-    Friend WithEvents cancelOperationButton As System.Windows.Forms.Button
-    Friend WithEvents textBoxTwo As System.Windows.Forms.TextBox
-    Friend WithEvents label As System.Windows.Forms.Label
-    Friend WithEvents teamsGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents textBoxOne As System.Windows.Forms.TextBox
-    Friend WithEvents labelTwo As System.Windows.Forms.Label
-    Friend WithEvents operationNotesGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents operationNotesBox As System.Windows.Forms.TextBox
-    Friend WithEvents operationNotesLabel As System.Windows.Forms.Label
-
-    Friend WithEvents resultColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents resultColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents optionsContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents resetTeamMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents resetOperatorMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents operatorsColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents startTimeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents doNotAcquireColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents endTimeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents combinedHitsColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents combinedPointsColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents totalHitsColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents totalPointsColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents notesColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents operatorIdColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents teamColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents teamNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents teamHitsConcededColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents teamTotalPointsColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents teamIdColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-
-    ''' <summary>
     ''' Reads the start minute from _startMinute. SetSelectedIndex writes the same field.
     ''' </summary>
     Public Function GetSelectedIndex() As Integer

@@ -226,7 +226,7 @@ Partial Public NotInheritable Class OperationsForm
 
     End Sub
 
-    Private Sub OnEditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub OnEditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles _resultsGrid.EditingControlShowing
 
 
         If TypeOf e.Control Is DataGridViewTextBoxEditingControl Then

@@ -60,7 +60,7 @@ Partial Public NotInheritable Class OperationsForm
         End With
     End Sub
 
-    Private Sub ValidateCell(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs)
+    Private Sub ValidateCell(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs) Handles _resultsGrid.CellValidating
         Try
             If _isLoaded Then
                 Dim rowIndex As Integer = e.RowIndex
@@ -113,7 +113,7 @@ Partial Public NotInheritable Class OperationsForm
         End Try
     End Sub
 
-    Private Sub CommitCellValue(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub CommitCellValue(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles _resultsGrid.CellValueChanged
         Try
             Dim rowIndex As Integer = e.RowIndex
             Dim colIndex As Integer = e.ColumnIndex
@@ -191,7 +191,7 @@ Partial Public NotInheritable Class OperationsForm
         End Try
     End Sub
 
-    Private Sub ToggleDetailsPanel(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDetailsPanel(ByVal sender As Object, ByVal e As EventArgs) Handles _resetTeamMenuItem.Click, _resetOperatorMenuItem.Click
         If Not _isDetailsExpanded Then
             ' Expanding adds 136 px to the form (459 to 595) and moves the tabs down 134 px (25 to
             ' 159) to make room for the options group.
@@ -207,7 +207,7 @@ Partial Public NotInheritable Class OperationsForm
         End If
     End Sub
 
-    Private Sub SaveSquadName(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveSquadName(ByVal sender As Object, ByVal e As EventArgs) Handles _textBoxOne.TextChanged
         If _isLoaded Then
             Try
                 ' The name is written to the database on every text change, but only once the form
