@@ -319,8 +319,8 @@ Partial Public NotInheritable Class OperationsForm
     End Function
 
     Private Sub FinalizeDay(moment As Date)
-        ' The official start is stored as the culture-formatted string of the moment.
-        DataAccess.UpdateOperazioneField(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().OraInizioUfficialeColumn.ColumnName, moment.ToString)
+        ' The end of the operation (DataFine) is stored as the culture-formatted string of the moment.
+        DataAccess.UpdateOperazioneField(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
         Me.Text = Me.Text & moment.ToString
 
         ' Once the day is finalized, the main form's start, config, stop, report and edit items

@@ -200,7 +200,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim objI, objNumObiet As Integer
 
         Try
-            objCodSqOp = DataAccess.InsertSquadraOperazione(GetSelectedIndex(), prCodSquad, prTipo, 0, 0, String.Empty, False, 0)
+            objCodSqOp = DataAccess.InsertSquadraOperazione(GetSelectedIndex(), prCodSquad, 0, 0, 0, String.Empty, False, prTipo)
             objCount = GetGrids().Count
             ' Only type 0 gets a row in the results grid. Other tabs have none, which is why
             ' FindRowIndex can return -1 for them.

@@ -23,10 +23,10 @@ Partial Public NotInheritable Class OperationsForm
                     Dim code As Integer = CType(.Item(StringResources.ResolveString(803244974), rowIndex).Value, Integer)
                     Dim sName As String = .Columns(colIndex).Name
                     If sName = StringResources.ResolveString(803256638) Then
-                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.CodOperatoreColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
-                        ' Uses the first matching operator row, so the operator code is expected
-                        ' to exist in the table.
-                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.CodSquadraSocietaColumn.ColumnName), Integer)
+                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.IdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
+                        ' Uses the first matching operator row, so the row's id is expected to
+                        ' exist in the table; its operator code is the one renamed.
+                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.OperatoriValtatroIdColumn.ColumnName), Integer)
                         DataAccess.UpdateSquadraSocieta(iCodSquadraSocieta, newValue)
                     ElseIf sName = StringResources.ResolveString(803255505) Then
                         DataAccess.UpdateOperatoreOperazione(code, .Columns(colIndex).Name, newValue)
@@ -96,8 +96,8 @@ Partial Public NotInheritable Class OperationsForm
                                 If CType(.Item(colIndex - 1, rowIndex).Value, Boolean) Then
                                     DataAccess.RunQuery(StringResources.ResolveString(803213823) & CStr(CInt(.Columns(colIndex - 1).Name)))
                                     If CType(FormattedValue, String) <> String.Empty Then
-                                        If CType(FormattedValue, Integer) > CInt(DataAccess.GetQueryResult(0)(StringResources.ResolveString(803219826))) Then
-                                            MsgBox(SettingsAccessor.GetSettings.fOperazioneNumMaxCecch & DataAccess.GetQueryResult(0)(StringResources.ResolveString(803219826)).ToString, MsgBoxStyle.Exclamation, _messageTitle)
+                                        If CType(FormattedValue, Integer) > CInt(DataAccess.GetQueryResult().Rows(0)(StringResources.ResolveString(803219826))) Then
+                                            MsgBox(SettingsAccessor.GetSettings.fOperazioneNumMaxCecch & DataAccess.GetQueryResult().Rows(0)(StringResources.ResolveString(803219826)).ToString, MsgBoxStyle.Exclamation, _messageTitle)
                                             e.Cancel = True
                                         End If
                                     End If

@@ -178,7 +178,7 @@ Partial Public NotInheritable Class OperationsForm
                         playerDBKey = CInt(schierRows(0)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
 
                         'Cancelliamo la vecchia Pattuglia
-                        DataAccess.DeleteSquadraOperazione(sessionKPlayer)
+                        DataAccess.ckDObiettivo(sessionKPlayer)
                         RemoveTabControls(playerDBKey)
 
                         'Rimuoviamo le colonne corrispondenti alla pattuglia
@@ -212,7 +212,7 @@ Partial Public NotInheritable Class OperationsForm
 
                 Case 3
                     'new Partita inserted
-                    DataAccess.InsertSquadraOperazione(GetSelectedIndex(), sessionKeySquadra, kGiornataOperazione)
+                    DataAccess.ckSObiettivo(GetSelectedIndex(), sessionKeySquadra, kGiornataOperazione)
 
                     Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().OperazioneIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex()).Length
                     _acquireColumn = New DataGridViewCheckBoxColumn
@@ -332,7 +332,7 @@ Partial Public NotInheritable Class OperationsForm
 
                     ' The patrol record is updated only after its members are in line with the
                     ' list.
-                    Call DataAccess.UpdateSquadraOperazione(sessionKPlayer, sessionKeySquadra, kGiornataOperazione)
+                    Call DataAccess.ckUObiettivo(sessionKPlayer, sessionKeySquadra, kGiornataOperazione)
 
                 Case 2
                     RemoveTabById(playerDBKey)
