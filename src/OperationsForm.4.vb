@@ -226,7 +226,7 @@ Partial Public NotInheritable Class OperationsForm
 
     End Sub
 
-    Private Sub OnEditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub OnEditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles _resultsGrid.EditingControlShowing
 
 
         If TypeOf e.Control Is DataGridViewTextBoxEditingControl Then
@@ -319,7 +319,7 @@ Partial Public NotInheritable Class OperationsForm
     End Function
 
     Private Sub FinalizeDay(moment As Date)
-        ' The end of the operation is stored as the culture-formatted string of the moment.
+        ' The end of the operation (DataFine) is stored as the culture-formatted string of the moment.
         DataAccess.UpdateOperazioneField(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
         Me.Text = Me.Text & moment.ToString
 
