@@ -95,7 +95,7 @@ Friend Module ApplicationUtilities
         Try
             ' A source with no selection throws here, before the target is cleared, so the target
             ' keeps its old items.
-            DataAccess.ExecuteQuery(StringResources.ResolveString(803228567) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803228444))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803228567) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803228444))
             target.Items.Clear()
             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                 target.Items.Add(StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512))
@@ -125,9 +125,9 @@ Friend Module ApplicationUtilities
             If source.SelectedItem IsNot Nothing Then
                 Select Case selector
                     Case 0
-                        DataAccess.ExecuteQuery(StringResources.ResolveString(803227856) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803228444))
+                        DataAccess.OperazioneQuery(StringResources.ResolveString(803227856) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803228444))
                     Case 1
-                        DataAccess.ExecuteQuery(StringResources.ResolveString(803227742) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803228444))
+                        DataAccess.OperazioneQuery(StringResources.ResolveString(803227742) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803228444))
                 End Select
             End If
             target.Items.Clear()
@@ -157,9 +157,9 @@ Friend Module ApplicationUtilities
             If source.SelectedItem IsNot Nothing Then
                 Select Case selector
                     Case 0
-                        DataAccess.ExecuteQuery(StringResources.ResolveString(803228076) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803225022))
+                        DataAccess.OperazioneQuery(StringResources.ResolveString(803228076) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803225022))
                     Case 2
-                        DataAccess.ExecuteQuery(StringResources.ResolveString(803227940) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803225022))
+                        DataAccess.OperazioneQuery(StringResources.ResolveString(803227940) & DateFormatHelper.QuoteText(source.SelectedItem.ToString()) & StringResources.ResolveString(803225022))
                 End Select
             End If
             target.Items.Clear()
@@ -228,7 +228,7 @@ Friend Module ApplicationUtilities
             zip.Password = StringResources.ResolveString(803227221)
             ' Passing True overwrites a file of the same name in the application folder. The
             ' password must be set first for encrypted entries to extract.
-            zip.Extract(entryName, startupPath, True)
+            zip(entryName).Extract(startupPath, ExtractExistingFileAction.OverwriteSilently)
             zip.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)

@@ -132,14 +132,14 @@ Public NotInheritable Class GridCheckFilter
                         lists.Add(New CheckedListBox)
                         With GetCheckedListBoxes().Item(lists.Count - 1)
                             .Name = currentListName
-                            DataAccess.ExecuteQuery(StringResources.ResolveString(803256782) & query & StringResources.ResolveString(803256658))
+                            DataAccess.OperazioneQuery(StringResources.ResolveString(803256782) & query & StringResources.ResolveString(803256658))
                             If DataAccess.GetQueryResult().Rows.Count > 0 Then
 
                                 For Each itemRow As DataRow In DataAccess.GetQueryResult().Rows
                                     .Items.Add(itemRow.Item(StringResources.ResolveString(803256638)), False)
                                 Next
 
-                                DataAccess.ExecuteQuery(StringResources.ResolveString(803256619) & operationId & StringResources.ResolveString(803256559) & currentKey & StringResources.ResolveString(803255872) & objectFilter)
+                                DataAccess.OperazioneQuery(StringResources.ResolveString(803256619) & operationId & StringResources.ResolveString(803256559) & currentKey & StringResources.ResolveString(803255872) & objectFilter)
 
                                 If DataAccess.GetQueryResult().Rows.Count > 0 Then
 
@@ -173,7 +173,7 @@ Public NotInheritable Class GridCheckFilter
                         newList = New CheckedListBox
                         With newList
                             .Name = currentListName
-                            DataAccess.ExecuteQuery(StringResources.ResolveString(803256782) & query & StringResources.ResolveString(803256658))
+                            DataAccess.OperazioneQuery(StringResources.ResolveString(803256782) & query & StringResources.ResolveString(803256658))
                             If DataAccess.GetQueryResult().Rows.Count > 0 Then
 
                                 For Each itemRow As DataRow In DataAccess.GetQueryResult().Rows

@@ -48,8 +48,8 @@ Public NotInheritable Class ModemSession
     Public Sub New()
         Try
             link = New SerialLink()
-            Me.link.AddDataReceived(AddressOf HandleSerialEvent)
-            Me.link.AddStatusChanged(AddressOf HandleSerialEvent)
+            AddHandler Me.link.DataReceived, AddressOf HandleSerialEvent
+            AddHandler Me.link.StatusChanged, AddressOf HandleSerialEvent
         Catch ex2 As Exception
             MsgBox(ex2.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
             ' The line number comes from the exception's last stack frame, which is this method's

@@ -14,8 +14,8 @@ Public NotInheritable Class PdfReportWriter
     Private mNomePdf As String
 
     Public Sub New()
-        fontTitolo = New Font(Font.FontFamily.TIMES_ROMAN, 12, 1)
-        fontDati = New Font(Font.FontFamily.TIMES_ROMAN, 11)
+        fontTitolo = New Font(Font.TIMES_ROMAN, 12, 1)
+        fontDati = New Font(Font.TIMES_ROMAN, 11)
         doc = New Document(PageSize.A4.Rotate)
     End Sub
 

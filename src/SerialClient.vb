@@ -17,8 +17,8 @@ Public Class SerialClient
         Try
             slot = New SerialLink
             ' Data and status events share one handler; Stato tells them apart.
-            slot.AddDataReceived(AddressOf SlotRx)
-            slot.AddStatusChanged(AddressOf SlotRx)
+            AddHandler slot.DataReceived, AddressOf SlotRx
+            AddHandler slot.StatusChanged, AddressOf SlotRx
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings.msgAttenzione)
             ApplicationUtilities.AppendLog(Me.GetType.Name & " (" & ex.Message & "|" & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber)

@@ -73,7 +73,7 @@ Public Class fMDIARF
                 TipoConnToolStripStatusLabel.Text = ApplicationUtilities.ConnectionType.radio.ToString.ToUpper
             Else
                 RaggiInfrarossiToolStripMenuItem.Checked = True
-                TipoConnToolStripStatusLabel.Text = ApplicationUtilities.ConnectionType.ir.ToString.ToUpper
+                TipoConnToolStripStatusLabel.Text = ApplicationUtilities.ConnectionType.Local.ToString.ToUpper
             End If
 
             'Controllo visualizzazione form
@@ -689,10 +689,10 @@ Public Class fMDIARF
     Private Sub RaggiInfrarossiToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RaggiInfrarossiToolStripMenuItem.Click
         If Not RaggiInfrarossiToolStripMenuItem.Checked Then
             RaggiInfrarossiToolStripMenuItem.Checked = True
-            My.Settings.TipoConnessione = ApplicationUtilities.ConnectionType.ir.ToString
+            My.Settings.TipoConnessione = ApplicationUtilities.ConnectionType.Local.ToString
             My.Settings.Save()
             RadioToolStripMenuItem.Checked = False
-            TipoConnToolStripStatusLabel.Text = ApplicationUtilities.ConnectionType.ir.ToString.ToUpper
+            TipoConnToolStripStatusLabel.Text = ApplicationUtilities.ConnectionType.Local.ToString.ToUpper
             MsgBox(My.Settings.fMDIARFRifareTestConn, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
         End If
     End Sub
