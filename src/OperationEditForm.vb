@@ -75,7 +75,7 @@ Public NotInheritable Class OperationEditForm
         ' This filter works on the squad grid and is keyed on the operator-count column. Its
         ' checked list boxes, named SquadCode plus the squad ID, supply the operators on save.
         _AggSqIDSq = New GridCheckFilter(dgvSqOp, ColNumOperatori.Name, True, Nothing, _IDOperazione, 0)
-        _AggSqIDSq.AddSelectionChanged(New GridCheckFilter.SelectionChangedHandler(AddressOf TrackCurrentSquadraRow))
+        AddHandler _AggSqIDSq.SelectionChanged, New GridCheckFilter.SelectionChangedHandler(AddressOf TrackCurrentSquadraRow)
         ' The form starts as modified, so closing before a successful save always asks for
         ' confirmation, even when nothing was changed.
         SetModified(True)
