@@ -282,7 +282,7 @@ Public NotInheritable Class DatabaseBackupExporter
         Try
             Dim mStr As String = String.Empty
             If nIDOperazione > 0 Then
-                DataAccess.agj(StringResources.ResolveString(803252039) & nIDOperazione & StringResources.ResolveString(803251406))
+                DataAccess.OperazioneQuery(StringResources.ResolveString(803252039) & nIDOperazione & StringResources.ResolveString(803251406))
                 If DataAccess.GetQueryResult.Rows.Count > 0 Then
                     mStr &= ApplicationUtilities.GetStoredTextTwo & StringResources.ResolveString(803253079)
                     For Each mRowFrazioneDB As DataRow In DataAccess.GetQueryResult.Rows
@@ -296,7 +296,7 @@ Public NotInheritable Class DatabaseBackupExporter
                         cFrazioni += 1
                     Next
                 End If
-                DataAccess.agj(StringResources.ResolveString(803251369) & nIDOperazione & StringResources.ResolveString(803251279))
+                DataAccess.OperazioneQuery(StringResources.ResolveString(803251369) & nIDOperazione & StringResources.ResolveString(803251279))
                 If DataAccess.GetVieTable.Rows.Count > 0 Then
                     mStr &= ApplicationUtilities.GetStoredTextThree & StringResources.ResolveString(803253079)
                     For Each mRowViaDB As DataRow In DataAccess.GetQueryResult.Rows
@@ -353,7 +353,7 @@ Public NotInheritable Class DatabaseBackupExporter
             ' The header is written even when no team row follows.
             Dim mStr As String = ApplicationUtilities.GetStoredTextFour & StringResources.ResolveString(803253079)
             If nIDOperazione > 0 Then
-                DataAccess.agj(StringResources.ResolveString(803251655) & nIDOperazione)
+                DataAccess.OperazioneQuery(StringResources.ResolveString(803251655) & nIDOperazione)
                 If DataAccess.GetQueryResult.Rows.Count > 0 Then
                     For Each mRowSquadraDB As DataRow In DataAccess.GetQueryResult.Rows
                         For c As Integer = 0 To DataAccess.GetSquadreValtatroTable.Columns.Count - 1
@@ -400,7 +400,7 @@ Public NotInheritable Class DatabaseBackupExporter
             mStr &= ExportImpostazioni(nIDOperazione)
             mStr &= ExportSquadre(nIDOperazione)
             mStr &= ApplicationUtilities.GetStoredTextFive & StringResources.ResolveString(803253079)
-            DataAccess.agj(StringResources.ResolveString(803251480) & nIDOperazione)
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803251480) & nIDOperazione)
             For Each mRowOperatoreDB As DataRow In DataAccess.GetQueryResult.Rows
                 ' Only consecutive rows with the same id (column 803250818) are collapsed, so
                 ' duplicates are removed only if the query returns rows grouped by that id.
@@ -415,7 +415,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 mIDPrecedente = CInt(mRowOperatoreDB(StringResources.ResolveString(803250818)))
             Next
             mStr &= ApplicationUtilities.GetStoredTextSix & StringResources.ResolveString(803253079)
-            DataAccess.agj(StringResources.ResolveString(803250807) & nIDOperazione)
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803250807) & nIDOperazione)
             ' The previous loop leaves its last operator id here, so it must be reset or a
             ' matching first helmet row would be dropped.
             mIDPrecedente = 0

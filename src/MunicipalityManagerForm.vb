@@ -137,7 +137,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
             ' Streets are listed for the whole municipality. The id is an Integer, so only digits
             ' reach the query text.
-            DataAccess.ExecuteQuery("Select * From VIE_VW Where ID_Comune = " & _idcom & " ORDER BY Denominazione")
+            DataAccess.OperazioneQuery("Select * From VIE_VW Where ID_Comune = " & _idcom & " ORDER BY Denominazione")
 
             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                 For Each dr As DataRow In DataAccess.GetQueryResult().Rows
@@ -269,9 +269,9 @@ Public NotInheritable Class MunicipalityManagerForm
 
                             If _dr.Length = 0 Then
                                 _frazione = _frazionevalue
-                                ' InsertFrazione returns the new id, which is kept in the hidden
+                                ' ckSFrazioni returns the new id, which is kept in the hidden
                                 ' column so later renames and deletes can find the row.
-                                .Item(HamletIdColumn.Name, e.RowIndex).Value = DataAccess.InsertFrazione(_frazionevalue, MunicipalitiesGrid(MunicipalityIdColumn.Name, MunicipalitiesGrid.CurrentRow.Index).Value)
+                                .Item(HamletIdColumn.Name, e.RowIndex).Value = DataAccess.ckSFrazioni(_frazionevalue, MunicipalitiesGrid(MunicipalityIdColumn.Name, MunicipalitiesGrid.CurrentRow.Index).Value)
                                 HamletColumn.Items.Add(_frazionevalue)
                             Else
                                 MsgBox("Frazione già presente", MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -283,7 +283,7 @@ Public NotInheritable Class MunicipalityManagerForm
                             If MsgBox("Modificare la denominazione della frazione?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
                                 Dim _id As Integer = .Item(HamletIdColumn.Name, e.RowIndex).Value
 
-                                DataAccess.UpdateFrazione(_id, _frazionevalue)
+                                DataAccess.ckUFrazioni(_id, _frazionevalue)
 
                                 ' Keeps the hamlet list of the street combo column in line with
                                 ' the new name. Street cells whose value is not in Items cannot be
@@ -330,16 +330,16 @@ Public NotInheritable Class MunicipalityManagerForm
                                 _initdgvProvider = False
                                 .Item(HamletColumn.Name, i).Value = String.Empty
                                 _initdgvProvider = True
-                                DataAccess.ExecuteQuery("updAnagraficaDenominazione " & CInt(.Item(StreetIdColumn.Name, i).Value))
+                                DataAccess.OperazioneQuery("updAnagraficaDenominazione " & CInt(.Item(StreetIdColumn.Name, i).Value))
                             End If
                         Next
                     End With
 
                     ' Dependent street rows are handled first, then this procedure runs for the
                     ' hamlet, and only then is the hamlet itself deleted.
-                    DataAccess.ExecuteQuery("DelfinFRAZIONI " & _idcomune)
+                    DataAccess.OperazioneQuery("DelfinFRAZIONI " & _idcomune)
 
-                    DataAccess.DeleteFrazione(_idcomune)
+                    DataAccess.ckDFrazioni(_idcomune)
 
                 End With
             Else
@@ -401,7 +401,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
                                 ' The municipality is taken from the current row of the
                                 ' municipalities grid, so one must have been chosen.
-                                .Item(StreetIdColumn.Name, e.RowIndex).Value = DataAccess.InsertVia(_provinciastr, _viastr, MunicipalitiesGrid(MunicipalityIdColumn.Name, MunicipalitiesGrid.CurrentRow.Index).Value, _comune)
+                                .Item(StreetIdColumn.Name, e.RowIndex).Value = DataAccess.ckSVie(_provinciastr, _viastr, MunicipalitiesGrid(MunicipalityIdColumn.Name, MunicipalitiesGrid.CurrentRow.Index).Value, _comune)
 
                                 _updatenew = False
                             Else
@@ -410,7 +410,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
                         Else
                             If MsgBox("Modificare la descrizione della via?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
-                                DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().GetNameColumn.ColumnName, _viastr)
+                                DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetNameColumn.ColumnName, _viastr)
                             Else
                                 .Item(DescriptionColumn.Name, e.RowIndex).Value = _descrizione
                             End If
@@ -425,12 +425,12 @@ Public NotInheritable Class MunicipalityManagerForm
                         End If
                     End If
 
-                    ' On a new row the toponym and the hamlet travel with InsertVia, so they are
+                    ' On a new row the toponym and the hamlet travel with ckSVie, so they are
                     ' only written separately for existing rows.
                     If _provinciastr <> _toponimo Then
                         If Not _updatenew Then
                             If MsgBox("Modificare il toponimo della via?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
-                                DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().GetTypeColumn.ColumnName, _provinciastr)
+                                DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetTypeColumn.ColumnName, _provinciastr)
                             Else
                                 .Item(StreetColumn.Name, e.RowIndex).Value = _toponimo
                             End If
@@ -444,7 +444,7 @@ Public NotInheritable Class MunicipalityManagerForm
                                     If HamletsGrid.Item(HamletNameColumn.Name, i).Value.ToString = _comunestr Then
                                         ' The hamlet is matched by name, and its id is passed as
                                         ' text.
-                                        DataAccess.UpdateViaField(_idvia, DataAccess.GetVieTable().GetRankColumn.ColumnName, HamletsGrid.Item(HamletIdColumn.Name, i).Value.ToString)
+                                        DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetRankColumn.ColumnName, HamletsGrid.Item(HamletIdColumn.Name, i).Value.ToString)
                                         Exit For
                                     End If
                                 Next
@@ -470,9 +470,9 @@ Public NotInheritable Class MunicipalityManagerForm
                     Try
                         _idstr = .Item(StreetIdColumn.Name, .CurrentRow.Index).Value
 
-                        ' The procedure runs before DeleteVia removes the street itself.
-                        DataAccess.ExecuteQuery("delVieCOMP " & _idstr)
-                        DataAccess.DeleteVia(_idstr)
+                        ' The procedure runs before ckDVie removes the street itself.
+                        DataAccess.OperazioneQuery("delVieCOMP " & _idstr)
+                        DataAccess.ckDVie(_idstr)
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
                         ApplicationUtilities.AppendLog(" dgvVie_UserDeletingRow effettua cancellazione_ " & ex.Message & " riga " & New StackTrace(ex, True).GetFrame(New StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())

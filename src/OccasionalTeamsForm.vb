@@ -284,7 +284,7 @@ Public Class OccasionalTeamsForm
             Next
 
             If Not OpInOperazione Then
-                DataAccess.DelSquadraValtatro(CodSq)
+                DataAccess.ckDSquadraRef(CodSq)
                 SquadreSempliciTA.Fill(DBARF_DataSet.GetTableEleven())
                 lbSquadre.SelectedIndex = -1
                 PulisciCampi()
@@ -365,19 +365,19 @@ Public Class OccasionalTeamsForm
             ' The new team's key returned here is used for every operator link below.
             If InsNuovaSquadra Then
                 ' add new row to Table and get key
-                CodSq = DataAccess.AggSquadra_VALTATRO(tbNomeSq.Text, ApplicationUtilities.SquadSource.SquadreOccasionali.ToString, tbNote.Text)
+                CodSq = DataAccess.ckSSquadraRef(tbNomeSq.Text, ApplicationUtilities.SquadSource.SquadreOccasionali.ToString, tbNote.Text)
 
                 For I = 0 To dgvOperatoriValtatro.Rows.Count - 1
                     If CBool(dgvOperatoriValtatro.Item(Me.ColSelezionaOp.Name, I).Value) = True Then
-                        keyAss = DataAccess.AggAssociazioneOperatoreOccasionale(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
-                        DataAccess.AggPartitaInsieme(keyAss, dgvOperatoriValtatro.Item(ColCodCaschetto.Name, I).Value.ToString, True)
+                        keyAss = DataAccess.ckSOperatoreValtatro(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
+                        DataAccess.ckSCodiceCaschetto(keyAss, dgvOperatoriValtatro.Item(ColCodCaschetto.Name, I).Value.ToString, True)
                     End If
                 Next
                 InsNuovaSquadra = False
             Else
 
                 ' Updates the team loaded in the editor, passing blanks for the other fields.
-                DataAccess.ModSquadra_VALTATRO(tmpCodSq, tbNomeSq.Text, ApplicationUtilities.SquadSource.SquadreOccasionali.ToString, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, tbNote.Text)
+                DataAccess.ckUSquadraRef(tmpCodSq, tbNomeSq.Text, ApplicationUtilities.SquadSource.SquadreOccasionali.ToString, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, tbNote.Text)
                 For I = 0 To dgvOperatoriValtatro.Rows.Count - 1
                     ' The row's occasional-operator code decides the action: ticked with no
                     ' existing operator adds it, unticked with an existing one removes its link.
@@ -385,12 +385,12 @@ Public Class OccasionalTeamsForm
                     rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
                     If CBool(dgvOperatoriValtatro.Item(Me.ColSelezionaOp.Name, I).Value) = True Then
                         If rowsEsistenti.Length = 0 Then
-                            keyAss = DataAccess.AggAssociazioneOperatoreOccasionale(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
-                            DataAccess.AggPartitaInsieme(keyAss, dgvOperatoriValtatro.Item(ColCodCaschetto.Name, I).Value.ToString, True)
+                            keyAss = DataAccess.ckSOperatoreValtatro(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
+                            DataAccess.ckSCodiceCaschetto(keyAss, dgvOperatoriValtatro.Item(ColCodCaschetto.Name, I).Value.ToString, True)
                         End If
                     Else
                         If rowsEsistenti.Length <> 0 Then
-                            DataAccess.DelPartitaInsieme(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value))
+                            DataAccess.ckDOperatoreValtatro(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value))
                         End If
 
                     End If
@@ -398,7 +398,7 @@ Public Class OccasionalTeamsForm
                 Dim myForm As Form
                 ' A rename is pushed into the open operations windows: their result grid, their
                 ' tabs and their helmet input boxes.
-                For Each myForm In frmMdi.MdiChildren
+                For Each myForm In My.Forms.fMDIARF.MdiChildren
 
                     If TypeOf myForm Is OperationsForm Then
 
@@ -637,9 +637,9 @@ Public Class OccasionalTeamsForm
         Dim rowsTeam As DataRow
         Try
             If Nuova Then
-                DataAccess.EseguiQuery(StringResources.ResolveString(803240297) & CStr(CodSquadra) & StringResources.ResolveString(803239630) & CStr(CodSquadra) & StringResources.ResolveString(803239470))
+                DataAccess.OperazioneQuery(StringResources.ResolveString(803240297) & CStr(CodSquadra) & StringResources.ResolveString(803239630) & CStr(CodSquadra) & StringResources.ResolveString(803239470))
             Else
-                DataAccess.EseguiQuery(StringResources.ResolveString(803239461) & CStr(CodSquadra) & StringResources.ResolveString(803241287))
+                DataAccess.OperazioneQuery(StringResources.ResolveString(803239461) & CStr(CodSquadra) & StringResources.ResolveString(803241287))
             End If
             For Each rowsTeam In DataAccess.GetQueryResult().Rows
                 With dgvOperatoriValtatro

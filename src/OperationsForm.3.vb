@@ -20,17 +20,17 @@ Partial Public NotInheritable Class OperationsForm
         Try
             _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
 
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem1().Enabled = True
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem2().Enabled = True
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem3().Enabled = True
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem4().Enabled = True
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem5().Enabled = False
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem6().Enabled = False
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem7().Enabled = False
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem8().Enabled = False
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem9().Enabled = False
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem10().Enabled = False
-            AppHost.GetForms().GetMainForm().GetOperationMenuItem11().Enabled = True
+            My.Forms.fMDIARF.GetOperationMenuItem1().Enabled = True
+            My.Forms.fMDIARF.GetOperationMenuItem2().Enabled = True
+            My.Forms.fMDIARF.GetOperationMenuItem3().Enabled = True
+            My.Forms.fMDIARF.GetOperationMenuItem4().Enabled = True
+            My.Forms.fMDIARF.GetOperationMenuItem5().Enabled = False
+            My.Forms.fMDIARF.GetOperationMenuItem6().Enabled = False
+            My.Forms.fMDIARF.GetOperationMenuItem7().Enabled = False
+            My.Forms.fMDIARF.GetOperationMenuItem8().Enabled = False
+            My.Forms.fMDIARF.GetOperationMenuItem9().Enabled = False
+            My.Forms.fMDIARF.GetOperationMenuItem10().Enabled = False
+            My.Forms.fMDIARF.GetOperationMenuItem11().Enabled = True
             GetOpenMenuItem().Enabled = True
             GetCloseMenuItem().Enabled = True
 
@@ -43,16 +43,16 @@ Partial Public NotInheritable Class OperationsForm
                 ' With a start date but no end date, items 7 to 11 are enabled; with neither date,
                 ' items 5 to 8 are enabled instead.
                 If DateFormatHelper.ToSafeDate(_currentOperation.DataInizio) <> DateFormatHelper.GetDefaultDate() Then
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem7().Enabled = True
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem8().Enabled = True
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem9().Enabled = True
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem10().Enabled = True
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem11().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem7().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem8().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem9().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem10().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem11().Enabled = True
                 Else
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem5().Enabled = True
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem6().Enabled = True
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem7().Enabled = True
-                    AppHost.GetForms().GetMainForm().GetOperationMenuItem8().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem5().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem6().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem7().Enabled = True
+                    My.Forms.fMDIARF.GetOperationMenuItem8().Enabled = True
                 End If
             End If
 
@@ -186,7 +186,7 @@ Partial Public NotInheritable Class OperationsForm
             GetOperationNotesTextBox().Text = DateFormatHelper.ToSafeString(_currentOperation.Note)
 
             'query select delle squadre dell'operazione
-            DataAccess.ExecuteQuery(StringResources.ResolveString(803216089) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803216312))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803216089) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803216312))
 
             _currentRowIndex = 0
             ' The rank padding width comes from the number of teams returned.
@@ -352,7 +352,7 @@ Partial Public NotInheritable Class OperationsForm
             'corrispondenze minuti
             timeDurStartObj = CLng(arrTimeDurStartObj(0)) * 24 * 60 + CLng(arrTimeDurStartObj(1)) * 60 + CLng(arrTimeDurStartObj(2))
 
-            DataAccess.ExecuteQuery(StringResources.ResolveString(803215552) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803255872) & strObiett & StringResources.ResolveString(803215791))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803215552) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803255872) & strObiett & StringResources.ResolveString(803215791))
 
             'scorro tutte le obiettivi rows
             For Each StartRow In DataAccess.GetQueryResult().Rows

@@ -320,16 +320,16 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub FinalizeDay(moment As Date)
         ' The end of the operation is stored as the culture-formatted string of the moment.
-        DataAccess.UpdateOperazioneField(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
+        DataAccess.ckUOperazione(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
         Me.Text = Me.Text & moment.ToString
 
         ' Once the day is finalized, the main form's start, config, stop, report and edit items
         ' are disabled, along with this form's open and close items.
-        AppHost.GetForms().GetMainForm().GetStartMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetConfigMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetStopMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetReportMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetEditMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetStartMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetConfigMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetStopMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetReportMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetEditMenuItem().Enabled = False
         GetOpenMenuItem().Enabled = False
         GetCloseMenuItem().Enabled = False
 
@@ -363,7 +363,7 @@ Partial Public NotInheritable Class OperationsForm
                         ' The moment is sent as a #-delimited date literal. The Id comes from the
                         ' hidden CodiceQuadruplo column through ToSafeInteger, so only a number
                         ' reaches the SQL.
-                        DataAccess.ExecuteCommand("Update SpareggioSq Set DataFine = #" & DateFormatHelper.FormatQuotedDate(moment) & "# WHERE Id = " & DateFormatHelper.ToSafeInteger(row.Cells("CodiceQuadruplo").Value).ToString)
+                        DataAccess.OperazioneQuery("Update SpareggioSq Set DataFine = #" & DateFormatHelper.FormatQuotedDate(moment) & "# WHERE Id = " & DateFormatHelper.ToSafeInteger(row.Cells("CodiceQuadruplo").Value).ToString)
                     End If
                 Next
 
@@ -528,8 +528,8 @@ Partial Public NotInheritable Class OperationsForm
                 ' again, and Contains still works with that.
                 _configuredIndexes.Add(tabId)
                 RefreshOperationState(gridIndex, tabId)
-                AppHost.GetForms().GetMainForm().GetStopMenuItem().Enabled = True
-                AppHost.GetForms().GetMainForm().GetReportMenuItem().Enabled = True
+                My.Forms.fMDIARF.GetStopMenuItem().Enabled = True
+                My.Forms.fMDIARF.GetReportMenuItem().Enabled = True
             End If
 
 
@@ -547,7 +547,7 @@ Partial Public NotInheritable Class OperationsForm
                 For Each row As DataGridViewRow In .Rows
                     ' Rows that are not skipped and still have no end get DataInizio stamped.
                     If Not CBool(row.Cells("NonAcquire").Value) And DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(row.Cells("DataFine").Value)) = String.Empty Then
-                        DataAccess.ExecuteCommand("Update SpareggioSq Set DataInizio = #" & DateFormatHelper.FormatQuotedDate(moment) & "# WHERE Id = " & DateFormatHelper.ToSafeInteger(row.Cells("CodiceQuadruplo").Value).ToString)
+                        DataAccess.OperazioneQuery("Update SpareggioSq Set DataInizio = #" & DateFormatHelper.FormatQuotedDate(moment) & "# WHERE Id = " & DateFormatHelper.ToSafeInteger(row.Cells("CodiceQuadruplo").Value).ToString)
                     End If
                 Next
 

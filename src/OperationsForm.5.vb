@@ -9,7 +9,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim dataAtt As DateTime
 
         Try
-            DataAccess.ExecuteQuery(StringResources.ResolveString(803214395) + DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate()) + StringResources.ResolveString(803214741) + CStr(GetSelectedIndex()))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803214395) + DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate()) + StringResources.ResolveString(803214741) + CStr(GetSelectedIndex()))
 
             ' Rows(0) on an empty result throws. The catch shows and logs the error, and the start
             ' date stays as it was.
@@ -18,13 +18,13 @@ Partial Public NotInheritable Class OperationsForm
             ' on the first entry and never overwritten. Only then are the title and main-menu
             ' items updated.
             If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
-                DataAccess.UpdateOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
+                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
 
                 Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
 
-                AppHost.GetForms().GetMainForm().GetAcquisizProprieSquadMenuItem().Enabled = False
-                AppHost.GetForms().GetMainForm().GetSchemiFormazMenuItem().Enabled = False
-                AppHost.GetForms().GetMainForm().GetRosaProprieSquadMenuItem().Enabled = True
+                My.Forms.fMDIARF.GetAcquisizProprieSquadMenuItem().Enabled = False
+                My.Forms.fMDIARF.GetSchemiFormazMenuItem().Enabled = False
+                My.Forms.fMDIARF.GetRosaProprieSquadMenuItem().Enabled = True
             End If
 
             ' This runs on every call, even when the start date was already set.
@@ -76,7 +76,7 @@ Partial Public NotInheritable Class OperationsForm
                 ' The database and results grid change only when the dialog reports output
                 ' written.
                 If _configDialog.IsOutputWritten() Then
-                    DataAccess.ExecuteQuery(StringResources.ResolveString(803214615) + CStr(GetSelectedIndex()))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803214615) + CStr(GetSelectedIndex()))
                     _lastInsertedId = UpdateTabTimes(objIndex, CDate(DataAccess.GetQueryResult().Rows(0).Item(StringResources.ResolveString(803215657))), objCodOp, SaveMode.Edit)
 
                     objNumOp = FindRowIndex(objCodOp)
@@ -97,17 +97,17 @@ Partial Public NotInheritable Class OperationsForm
     ''' Closing disables every main-menu item listed here before the form disposes itself.
     ''' </summary>
     Private Sub HandleFormClosing(ByVal e As System.Object, ByVal r As System.EventArgs) Handles Me.FormClosing
-        AppHost.GetForms().GetMainForm().GetDataOperazMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetAddTabMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetAcquisizProprieSquadMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetSchemiFormazMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetDelTabMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetInserimFascMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetInserimProspMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetInserimRefMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetRosaProprieSquadMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetInserimListaMenuItem().Enabled = False
-        AppHost.GetForms().GetMainForm().GetSalvRosaMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetDataOperazMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetAddTabMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetAcquisizProprieSquadMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetSchemiFormazMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetDelTabMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetInserimFascMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetInserimProspMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetInserimRefMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetRosaProprieSquadMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetInserimListaMenuItem().Enabled = False
+        My.Forms.fMDIARF.GetSalvRosaMenuItem().Enabled = False
         Me.Dispose()
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim flagFormat As String
 
         Try
-            objId = DataAccess.InsertSquadraOperatore(prCodOperatore, prCodSquad, Date.MinValue, Date.MinValue, 0, String.Empty)
+            objId = DataAccess.ckSOperatoreVALTATROSq(prCodOperatore, prCodSquad, Date.MinValue, Date.MinValue, 0, String.Empty)
             objIndex = FindTabIndex(prCodSquad)
             ' _isLoaded is cleared while the row is filled so handlers that test it skip these
             ' changes made by code. The database insert comes first because its id is stored in
@@ -178,7 +178,7 @@ Partial Public NotInheritable Class OperationsForm
                     ' renumbered from 1. Example: deleting the 2nd of 4 rows leaves numbers 1, 2,
                     ' 3.
                     objRiga = .CurrentRow.Index
-                    DataAccess.DeleteSquadraOperatore(CInt(.Item(StringResources.ResolveString(803244974), objRiga).Value))
+                    DataAccess.ckDOperatoreVALTATROSq(CInt(.Item(StringResources.ResolveString(803244974), objRiga).Value))
                     .Rows.RemoveAt(objRiga)
                     flagFormat = ApplicationUtilities.BuildZeroPadding(.RowCount)
                     For objI = 1 To .RowCount
@@ -200,7 +200,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim objI, objNumObiet As Integer
 
         Try
-            objCodSqOp = DataAccess.InsertSquadraOperazione(GetSelectedIndex(), prCodSquad, prTipo, 0, 0, String.Empty, False, 0)
+            objCodSqOp = DataAccess.ckSSquadraOperazioniValtatro(GetSelectedIndex(), prCodSquad, 0, 0, 0, String.Empty, False, prTipo)
             objCount = GetGrids().Count
             ' Only type 0 gets a row in the results grid. Other tabs have none, which is why
             ' FindRowIndex can return -1 for them.
@@ -296,7 +296,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The database row goes first. RemoveTabControls must run before the page goes so
             ' FindTabIndex still finds the grid. The page is removed by its key, the code as text.
-            DataAccess.DeleteSquadraOperazione(prNumSquad)
+            DataAccess.ckDSquadraOperazioniValtatro(prNumSquad)
             RemoveTabControls(prNumSquad)
             GetTabContainer().TabPages.RemoveByKey(prNumSquad.ToString())
         Catch ex As Exception
@@ -371,7 +371,7 @@ Partial Public NotInheritable Class OperationsForm
 
                     ' The master team record is renamed after the tabs are updated. The name then
                     ' becomes the accepted one for the next clash check.
-                    DataAccess.UpdateSquadraValtatro(objCodSquad, DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName, nomeSq)
+                    DataAccess.ckUSquadraRef(objCodSquad, DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName, nomeSq)
 
                     _operatorNameText = nomeSq
                 End If
@@ -391,7 +391,7 @@ Partial Public NotInheritable Class OperationsForm
         If _isLoaded Then
             Dim objIndice As Integer = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
             Try
-                DataAccess.UpdateSquadraOperazione(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSixthColumn().ColumnName, _notesBoxes(objIndice).Text)
+                DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSixthColumn().ColumnName, _notesBoxes(objIndice).Text)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803213521) & ex.Message & StringResources.ResolveString(803253873) & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
@@ -409,14 +409,14 @@ Partial Public NotInheritable Class OperationsForm
                 objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
 
                 If _flagCheckBoxes(objIndice).Checked Then
-                    DataAccess.UpdateSquadraOperazione(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213472))
+                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213472))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     ' Tabs with no results row get the flag stored but no colour.
                     If objIndice > -1 Then
                         GetResultsGrid().Rows.Item(objIndice).DefaultCellStyle.BackColor = Color.Red
                     End If
                 Else
-                    DataAccess.UpdateSquadraOperazione(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213469))
+                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213469))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     If objIndice > -1 Then
                         GetResultsGrid().Rows.Item(objIndice).DefaultCellStyle.BackColor = Color.White

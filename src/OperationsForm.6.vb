@@ -27,9 +27,9 @@ Partial Public NotInheritable Class OperationsForm
                         ' Uses the first matching operator row, so the operator code is expected
                         ' to exist in the table.
                         Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.OperatoriValtatroIdColumn.ColumnName), Integer)
-                        DataAccess.UpdateSquadraSocieta(iCodSquadraSocieta, newValue)
+                        DataAccess.ckUOperatoreValtatro(iCodSquadraSocieta, newValue)
                     ElseIf sName = StringResources.ResolveString(803255505) Then
-                        DataAccess.UpdateOperatoreOperazione(code, .Columns(colIndex).Name, newValue)
+                        DataAccess.ckUOperatoreVALTATROSq(code, .Columns(colIndex).Name, newValue)
                     ElseIf sName = StringResources.ResolveString(803256078) Then
                     ElseIf sName = StringResources.ResolveString(803255549) Then
                     ElseIf sName = StringResources.ResolveString(803244956) Then
@@ -94,10 +94,10 @@ Partial Public NotInheritable Class OperationsForm
                                 ' left is ticked, and it is read from the first row of the query
                                 ' result.
                                 If CType(.Item(colIndex - 1, rowIndex).Value, Boolean) Then
-                                    DataAccess.RunQuery(StringResources.ResolveString(803213823) & CStr(CInt(.Columns(colIndex - 1).Name)))
+                                    DataAccess.OperazioneQuery(StringResources.ResolveString(803213823) & CStr(CInt(.Columns(colIndex - 1).Name)))
                                     If CType(FormattedValue, String) <> String.Empty Then
-                                        If CType(FormattedValue, Integer) > CInt(DataAccess.GetQueryResult(0)(StringResources.ResolveString(803219826))) Then
-                                            MsgBox(SettingsAccessor.GetSettings.fOperazioneNumMaxCecch & DataAccess.GetQueryResult(0)(StringResources.ResolveString(803219826)).ToString, MsgBoxStyle.Exclamation, _messageTitle)
+                                        If CType(FormattedValue, Integer) > CInt(DataAccess.GetQueryResult().Rows(0)(StringResources.ResolveString(803219826))) Then
+                                            MsgBox(SettingsAccessor.GetSettings.fOperazioneNumMaxCecch & DataAccess.GetQueryResult().Rows(0)(StringResources.ResolveString(803219826)).ToString, MsgBoxStyle.Exclamation, _messageTitle)
                                             e.Cancel = True
                                         End If
                                     End If
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class OperationsForm
                     Dim cod As Integer = .Item(GetColumn30().Name, rowIndex).Value
                     Dim cellValue = .Item(colIndex, rowIndex).Value
                     If .Columns(colIndex).Name = GetColumn27().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
-                        DataAccess.UpdateSquadra(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
+                        DataAccess.ckUSquadraRef(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
                         ' Tab pages are named by the team code. Renaming the team also updates
                         ' that tab's input box and caption so they stay in step with the grid.
                         Dim num As Integer = FindTabIndex(cod)
@@ -138,7 +138,7 @@ Partial Public NotInheritable Class OperationsForm
                         ' sits immediately to its right, so colIndex - 1 reaches back to the
                         ' checkbox.
                         If Integer.TryParse(.Columns(colIndex).Name, tmpnCecchino) Then
-                            DataAccess.RunQuery(StringResources.ResolveString(803213609) & CStr(cod) & StringResources.ResolveString(803237608) & CStr(tmpnCecchino))
+                            DataAccess.OperazioneQuery(StringResources.ResolveString(803213609) & CStr(cod) & StringResources.ResolveString(803237608) & CStr(tmpnCecchino))
                             ' No stored entry means ticking creates one with value 0. An existing
                             ' entry is deleted only when the box is unticked. Other combinations
                             ' change nothing.
@@ -147,7 +147,7 @@ Partial Public NotInheritable Class OperationsForm
                                     If _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString Then
                                         .Item(StringResources.ResolveString(803216104) & CStr(tmpnCecchino), rowIndex).ReadOnly = False
                                     End If
-                                    DataAccess.InsertCecchino(cod, tmpnCecchino, 0)
+                                    DataAccess.ckSObiettsquadra(cod, tmpnCecchino, 0)
                                 End If
                             Else
                                 If Not CType(cellValue, Boolean) Then
@@ -158,23 +158,23 @@ Partial Public NotInheritable Class OperationsForm
                                         .Item(StringResources.ResolveString(803216104) & CStr(tmpnCecchino), rowIndex).Value = String.Empty
                                         .Item(StringResources.ResolveString(803216104) & CStr(tmpnCecchino), rowIndex).ReadOnly = True
                                     End If
-                                    DataAccess.DeleteCecchino(cod, tmpnCecchino)
+                                    DataAccess.ckDObiettsquadra(cod, tmpnCecchino)
                                 End If
                             End If
                         Else
                             If .Columns(colIndex).Name.Contains(StringResources.ResolveString(803216104)) AndAlso CType(.Item(colIndex - 1, rowIndex).Value, Boolean) Then
-                                DataAccess.UpdateCecchino(cod, CInt(.Columns(colIndex - 1).Name), DateFormatHelper.ToSafeInteger(cellValue))
+                                DataAccess.ckUObiettsquadra(cod, CInt(.Columns(colIndex - 1).Name), DateFormatHelper.ToSafeInteger(cellValue))
                                 ' Writes the integer that was saved back into the cell, so the
                                 ' grid shows exactly the stored value.
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249018) Then
-                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.GetThirdColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetThirdColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249003) Then
-                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.GetFourthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetFourthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803248979) Then
-                                DataAccess.UpdateSquadraOperazione(cod, DataAccess.GetSquadreOperazioneTable.GetFifthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetFifthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             End If
                         End If
@@ -212,7 +212,7 @@ Partial Public NotInheritable Class OperationsForm
             Try
                 ' The name is written to the database on every text change, but only once the form
                 ' has loaded.
-                DataAccess.UpdateOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetNameTextBox().Text)
+                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetNameTextBox().Text)
             Catch eX As Exception
                 MsgBox(eX.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803237534) & eX.Message & StringResources.ResolveString(803253873) & CStr(New StackTrace(eX, True).GetFrame(New StackTrace(eX, True).FrameCount - 1).GetFileLineNumber))

@@ -84,7 +84,7 @@ Partial Public NotInheritable Class OperationsForm
                         targetDataGridView.Item(StringResources.ResolveString(803256638), idx).Value = DataAccess.GetOperatoriValtatroTable().FindById(operSquadraKeys(idx)).Nome
                         ' The returned assignment id is stored in the row so later syncs can find
                         ' this row.
-                        targetDataGridView.Item(StringResources.ResolveString(803244974), idx).Value = DataAccess.InsertOperatoreOperazione(operSquadraKeys(idx), playerDBKey, DateTime.MinValue, DateTime.MinValue, 0, String.Empty)
+                        targetDataGridView.Item(StringResources.ResolveString(803244974), idx).Value = DataAccess.ckSOperatoreVALTATROSq(operSquadraKeys(idx), playerDBKey, DateTime.MinValue, DateTime.MinValue, 0, String.Empty)
                     Next
 
                     ' Rows are numbered 1..n with the format built from the row count.
@@ -149,7 +149,7 @@ Partial Public NotInheritable Class OperationsForm
                                     If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
                                         ' The stored assignment is deleted before its grid row,
                                         ' while gridKey still holds its id.
-                                        DataAccess.DeleteOperatoreOperazione(gridKey)
+                                        DataAccess.ckDOperatoreVALTATROSq(gridKey)
                                         targetDataGridView.Rows.RemoveAt(physicalGridKey)
                                         Exit For
                                     End If
@@ -178,7 +178,7 @@ Partial Public NotInheritable Class OperationsForm
                         playerDBKey = CInt(schierRows(0)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
 
                         'Cancelliamo la vecchia Pattuglia
-                        DataAccess.DeleteSquadraOperazione(sessionKPlayer)
+                        DataAccess.ckDObiettivo(sessionKPlayer)
                         RemoveTabControls(playerDBKey)
 
                         'Rimuoviamo le colonne corrispondenti alla pattuglia
@@ -212,7 +212,7 @@ Partial Public NotInheritable Class OperationsForm
 
                 Case 3
                     'new Partita inserted
-                    DataAccess.InsertSquadraOperazione(GetSelectedIndex(), sessionKeySquadra, kGiornataOperazione)
+                    DataAccess.ckSObiettivo(GetSelectedIndex(), sessionKeySquadra, kGiornataOperazione)
 
                     Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex()).Length
                     _acquireColumn = New DataGridViewCheckBoxColumn
@@ -264,7 +264,7 @@ Partial Public NotInheritable Class OperationsForm
                                 .Rows.Add()
                                 .Item(StringResources.ResolveString(803209281), idx).Value = (idx + 1).ToString(wantedFormat)
                                 .Item(StringResources.ResolveString(803256638), idx).Value = list.CheckedItems(idx)
-                                .Item(StringResources.ResolveString(803244974), idx).Value = DataAccess.InsertOperatoreOperazione(guestplKeySquadra(idx), playerDBKey, DateTime.MinValue, DateTime.MinValue, 0, String.Empty)
+                                .Item(StringResources.ResolveString(803244974), idx).Value = DataAccess.ckSOperatoreVALTATROSq(guestplKeySquadra(idx), playerDBKey, DateTime.MinValue, DateTime.MinValue, 0, String.Empty)
                             End With
                         Next
 
@@ -312,7 +312,7 @@ Partial Public NotInheritable Class OperationsForm
                                 For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
                                     gridKey = CInt(targetgiocatoreRows.Item(StringResources.ResolveString(803244974), fisicalgiocIdx).Value)
                                     If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
-                                        DataAccess.DeleteOperatoreOperazione(gridKey)
+                                        DataAccess.ckDOperatoreVALTATROSq(gridKey)
                                         targetgiocatoreRows.Rows.RemoveAt(fisicalgiocIdx)
                                         Exit For
                                     End If
@@ -332,7 +332,7 @@ Partial Public NotInheritable Class OperationsForm
 
                     ' The patrol record is updated only after its members are in line with the
                     ' list.
-                    Call DataAccess.UpdateSquadraOperazione(sessionKPlayer, sessionKeySquadra, kGiornataOperazione)
+                    Call DataAccess.ckUObiettivo(sessionKPlayer, sessionKeySquadra, kGiornataOperazione)
 
                 Case 2
                     RemoveTabById(playerDBKey)

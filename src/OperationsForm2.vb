@@ -61,6 +61,14 @@ Public NotInheritable Class OperationsForm2
     Public Sub SetSelectionConfirmed(newval As Boolean)
         SelezioneEffettuata = newval
     End Sub
+
+    Public Function GetOperationsGrid() As DataGridView
+        Return dgvOperazioni
+    End Function
+
+    Public Function GetColOperationId() As DataGridViewColumn
+        Return ColIDOperazione
+    End Function
 #End Region
 
 #Region "Subs"
@@ -131,14 +139,14 @@ Public NotInheritable Class OperationsForm2
                     ' showing this operation is closed before its data is deleted. Option Compare
                     ' Text makes this name match ignore case.
                     Dim f As Form
-                    For Each f In AppHost.Forms.MainForm.MdiChildren
+                    For Each f In My.Forms.fMDIARF.MdiChildren
                         If TypeOf (f) Is OperationsForm Then
                             If f.Name = dgv(Me.ColIDOperazione.Name, dgv.CurrentRow.Index).Value.ToString Then
                                 f.Close()
                             End If
                         End If
                     Next
-                    DataAccess.DeleteOperazione(CInt(dgv(Me.ColIDOperazione.Name, dgv.CurrentRow.Index).Value))
+                    DataAccess.ckDOperazione(CInt(dgv(Me.ColIDOperazione.Name, dgv.CurrentRow.Index).Value))
                     ' The database row is already deleted, so the grid row is removed by hand to
                     ' keep the two in step.
                     dgv.Rows.RemoveAt(dgv.CurrentRow.Index)
@@ -167,7 +175,7 @@ Public NotInheritable Class OperationsForm2
                             e.Cancel = True
                             Exit Sub
                         End If
-                        DataAccess.DeleteOperazione(CInt(dgr(Me.ColIDOperazione.Name, dgr.CurrentRow.Index).Value))
+                        DataAccess.ckDOperazione(CInt(dgr(Me.ColIDOperazione.Name, dgr.CurrentRow.Index).Value))
                         AsttaNumeriRighe()
                     Else
                         e.Cancel = True
@@ -221,9 +229,9 @@ Public NotInheritable Class OperationsForm2
                 Dim nc = dgv.Columns(e.ColumnIndex).Name
                 Select Case nc
                     Case Me.ColNomeOperazione.Name
-                        DataAccess.UpdateOperazioneField(np, DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
+                        DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                     Case Me.ColNote.Name
-                        DataAccess.UpdateOperazioneField(np, DataAccess.GetOperazioniTable.NoteColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
+                        DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.NoteColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                 End Select
                 dgv = Nothing
             End If
@@ -263,7 +271,7 @@ Public NotInheritable Class OperationsForm2
                         .Item(Me.ColDataFine.Name, .CurrentRow.Index).Value = String.Empty
                     End With
                     Dim f As Form
-                    For Each f In AppHost.Forms.MainForm.MdiChildren
+                    For Each f In My.Forms.fMDIARF.MdiChildren
                         If TypeOf (f) Is OperationsForm Then
                             If f.Name = i.ToString Then
                                 f.Close()
@@ -273,11 +281,11 @@ Public NotInheritable Class OperationsForm2
                     ' These commands reset the operation's stored dates to the default date and
                     ' clear its related data for ID i. They run after the grid cells are cleared
                     ' and the open windows are closed.
-                    DataAccess.ExecuteCommand(StringResources.ResolveString(803234361) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803237868) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803234327) & CStr(i))
-                    DataAccess.ExecuteCommand(StringResources.ResolveString(803214489) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803237868) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803234802) & CStr(i) & StringResources.ResolveString(803256827))
-                    DataAccess.ExecuteCommand(StringResources.ResolveString(803234714) & CStr(i))
-                    DataAccess.ExecuteCommand(StringResources.ResolveString(803214489) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803237868) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803234578) & CStr(i) & StringResources.ResolveString(803256827))
-                    DataAccess.ExecuteCommand(StringResources.ResolveString(803233960) & CStr(i) & StringResources.ResolveString(803256827))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803234361) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803237868) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803234327) & CStr(i))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803214489) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803237868) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803234802) & CStr(i) & StringResources.ResolveString(803256827))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803234714) & CStr(i))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803214489) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803237868) & DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate) & StringResources.ResolveString(803234578) & CStr(i) & StringResources.ResolveString(803256827))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803233960) & CStr(i) & StringResources.ResolveString(803256827))
                 End If
             End If
         Catch ex As Exception

@@ -75,7 +75,7 @@ Public NotInheritable Class ReportMailer
 
             ' The mail is sent only if the ping answers within 3000 ms. Otherwise the files stay
             ' for a later run.
-            If AppHost.xc().Network.Ping("connectivity.example", 3000) Then
+            If My.Computer.Network.Ping("connectivity.example", 3000) Then
                 smtp.Send(mail)
                 Me.bInvioEsito = True
             End If

@@ -28,7 +28,7 @@ Partial Public Class StandingsForm
         Try
 
             'CREA LA TABELLA DI APPOGGIO PER IL LOOP DEI RISULTATI PER CAMPIONATO
-            DataAccess.ExecuteQuery("Permanent Table T_Punteggio as Select Squadre.Squadra, Sum(Risultato.Risultato) AS Somma FROM Squadre " & _
+            DataAccess.OperazioneQuery("Permanent Table T_Punteggio as Select Squadre.Squadra, Sum(Risultato.Risultato) AS Somma FROM Squadre " & _
                    "LEFT Join Risultato ON (Risultato.Squadra1 = Squadre.Squadra)AND(Risultato.idCampionato = " & idCampionato & ") " & _
                    "GROUP BY Squadre.Squadra")
 

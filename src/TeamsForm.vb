@@ -277,7 +277,7 @@ Public NotInheritable Class TeamsForm
                 tbNote.Text = drSquadra.Note
 
                 'inserisce gli operatori della squadra selezionata
-                DataAccess.agj("IDSquadraRef='" & Me.idSelSquadra & "'")
+                DataAccess.OperazioneQuery("SELECT OperatoriVALTATRO.Nome, OperatoriVALTATRO.CodOperatore, CodiciCaschetti.CodCaschetto FROM OperatoriVALTATRO LEFT JOIN CodiciCaschetti ON OperatoriVALTATRO.CodOperatore = CodiciCaschetti.CodOperatore WHERE OperatoriVALTATRO.CodSquadra=" & Me.idSelSquadra)
 
                 Dim tempNome As String = String.Empty
                 ' The query can return several rows for one operator. Only rows next to each other
@@ -486,7 +486,7 @@ Public NotInheritable Class TeamsForm
                 Next
                 'se nessuna finestra usa la squadra è lecito cancellare
                 If bcancella = False Then
-                    DataAccess.agy(idSq) 'comando che cancella la squadra dal database
+                    DataAccess.ckDSquadraRef(idSq) 'comando che cancella la squadra dal database
                     'aggiorna l'elenco delle squadre e svuota il form
                     Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetTableEleven())
                     Me.lbSquadreValtatro.SelectedIndex = -1
@@ -544,7 +544,7 @@ Public NotInheritable Class TeamsForm
             'aggiornamento dei dati della squadra o inserimento dei nuovi dati
             If Me.bClickSqAgg = True Then
                 'se la squadra è nuova
-                Me.idSelSquadra = DataAccess.agw(Me.tbNomeSq.Text, Me.tbNomeRef.Text, DateFormatHelper.ToSafeString(Me.cbProvinceRef.SelectedItem), _
+                Me.idSelSquadra = DataAccess.ckSSquadraRef(Me.tbNomeSq.Text, Me.tbNomeRef.Text, DateFormatHelper.ToSafeString(Me.cbProvinceRef.SelectedItem), _
                     DateFormatHelper.ToSafeString(Me.cbComuniRef.SelectedItem), DateFormatHelper.ToSafeString(Me.cbFrazioniRef.SelectedItem), _
                     DateFormatHelper.ToSafeString(Me.cbVieRef.SelectedItem), Me.tbTelRef.Text, Me.tbCellRef.Text, Me.tbEmailRef.Text, Me.tbNote.Text)
                 'inserimento degli operatori
@@ -552,15 +552,15 @@ Public NotInheritable Class TeamsForm
                     ' For a new team, every grid row is inserted with the operator code it got in
                     ' the grid. A helmet code is linked only for rows whose presence cell says
                     ' yes.
-                    DataAccess.ahv(Me.dgvOperatori.Item(Me.ColNome.Name, i).Value.ToString(), Me.idSelSquadra, CInt(Me.dgvOperatori.Item(Me.ColCodOperatore.Name, i).Value), 0)
+                    DataAccess.ckSOperatoreValtatro(Me.dgvOperatori.Item(Me.ColNome.Name, i).Value.ToString(), Me.idSelSquadra, CInt(Me.dgvOperatori.Item(Me.ColCodOperatore.Name, i).Value), 0)
                     If DateFormatHelper.ToSafeString(Me.dgvOperatori.Item(Me.ColPresenzaCod.Name, i).Value) = My.Settings.fSquadreValtatroCodCascSi Then
-                        DataAccess.ahs(CInt(Me.dgvOperatori.Item(Me.ColCodOperatore.Name, i).Value), Me.dgvOperatori.Item(Me.ColCodCaschetto.Name, i).Value.ToString, True)
+                        DataAccess.ckSCodiceCaschetto(CInt(Me.dgvOperatori.Item(Me.ColCodOperatore.Name, i).Value), Me.dgvOperatori.Item(Me.ColCodCaschetto.Name, i).Value.ToString, True)
                     End If
                 Next
                 Me.bClickSqAgg = False
             Else
                 ' The update uses the team that was loaded, not the current list selection.
-                DataAccess.agz(Me.idSelSquadraTemp, Me.tbNomeSq.Text, Me.tbNomeRef.Text, DateFormatHelper.ToSafeString(Me.cbProvinceRef.SelectedItem), _
+                DataAccess.ckUSquadraRef(Me.idSelSquadraTemp, Me.tbNomeSq.Text, Me.tbNomeRef.Text, DateFormatHelper.ToSafeString(Me.cbProvinceRef.SelectedItem), _
                     DateFormatHelper.ToSafeString(Me.cbComuniRef.SelectedItem), DateFormatHelper.ToSafeString(Me.cbFrazioniRef.SelectedItem), _
                     DateFormatHelper.ToSafeString(Me.cbVieRef.SelectedItem), Me.tbTelRef.Text, Me.tbCellRef.Text, Me.tbEmailRef.Text, Me.tbNote.Text)
                 'modifiche registrate nella lista
@@ -578,34 +578,34 @@ Public NotInheritable Class TeamsForm
                     Select Case temp.GetIndex()
                         Case 7
                             'inserisce l'operatore associandolo alla squadra
-                            DataAccess.ahv(nomeOp, Me.idSelSquadraTemp, codOper, 0)
+                            DataAccess.ckSOperatoreValtatro(nomeOp, Me.idSelSquadraTemp, codOper, 0)
                         Case 8
                             'modifica il nome dell'operatore
-                            DataAccess.ahw(codOper, nomeOp)
+                            DataAccess.ckUOperatoreValtatro(codOper, nomeOp)
                         Case 9
                             'cancella l'operatore con il codOperatore corrispondente
-                            DataAccess.ahx(codOper)
+                            DataAccess.ckDOperatoreValtatro(codOper)
                         Case 10
                             'associa il caschetto codCasch all'operatore codOper
-                            DataAccess.ahs(codOper, codCasch, True)
+                            DataAccess.ckSCodiceCaschetto(codOper, codCasch, True)
                             ' After linking, every row this query returns for the operator is
-                            ' passed to ahs with the same code.
-                            DataAccess.agj("IDOperatoreVALTATRO=" & codOper) 'carica gli abbinamenti
+                            ' passed to ckSCodiceCaschetto with the same code.
+                            DataAccess.OperazioneQuery("SELECT CodOperatore FROM OperatoriVALTATRO WHERE CodOperatoreValtatro=" & codOper) 'carica gli abbinamenti
                             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                                    DataAccess.ahs(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName)), codCasch, True)
+                                    DataAccess.ckSCodiceCaschetto(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName)), codCasch, True)
                                 Next
                             End If
                         Case 11
                             'se esiste già il caschetto
-                            DataAccess.aht(codOper, codCasch, True)
+                            DataAccess.ckUCodiceCaschetto(codOper, codCasch, True)
                         Case 12
                             'cancella l'associazione con codCasch
-                            DataAccess.ahu(codCasch)
+                            DataAccess.ckDCodiceCaschetto(codCasch)
                     End Select
                 Next
                 'aggiorna le finestre aperte che mostrano la squadra modificata
-                For Each f As Form In My.Forms.Iscr_Valtatro.MdiChildren
+                For Each f As Form In My.Forms.fMDIARF.MdiChildren
                     If TypeOf f Is OperationsForm Then
                         Dim ssConfig As OperationsForm = CType(f, OperationsForm)
                         Dim nomeColGirIncr As String = ssConfig.GetColumn27().Name

@@ -56,7 +56,7 @@ Partial Public Class fConfigCampionato
             If (Me.NameTextBox.Text <> String.Empty) Then
                 Me.DataCreazione = Now.Date
                 ' .Date drops the time, so the start date is stored as midnight.
-                Me.IDCampionato = DataAccess.AggiungiCampionato(Me.NameTextBox.Text, Me.DataCreazione, Me.StartDatePicker.Value.Date, Nothing, Me.NotesTextBox.Text)
+                Me.IDCampionato = DataAccess.ckSCampionato(Me.NameTextBox.Text, Me.DataCreazione, Me.StartDatePicker.Value.Date, Nothing, Me.NotesTextBox.Text)
                 Me.Close()
             End If
         Catch ex As Exception

@@ -268,7 +268,7 @@ Public Class fMDIARF
             fOperazione = New OperationEditForm(0, idCamp, VersionDemo)
             fOperazione.ShowDialog()
             If Not fOperazione.IsModified() Then
-                Dim dRow As DataRow() = DataAccess.GetOperazioniTable().Select(DataAccess.GetOperazioniTable().IDColumn.ColumnName + "=" + DataAccess.GetOperazioniTable().IDColumn.ColumnName + "=0")
+                Dim dRow As DataRow() = DataAccess.GetOperazioniTable().Select(DataAccess.GetOperazioniTable().IDColumn.ColumnName + "=MAX(" + DataAccess.GetOperazioniTable().IDColumn.ColumnName + ")")
                 fArray.Add(New OperationsForm(CInt(dRow(0).Item(DataAccess.GetOperazioniTable().IDColumn.ColumnName)), VersionDemo))
                 fArray(fArray.Count - 1).MdiParent = Me
                 fArray(fArray.Count - 1).Show()
@@ -645,14 +645,14 @@ Public Class fMDIARF
                     If .GetTabContainer.SelectedIndex > 0 Then
                         Select Case ApplicationUtilities.ShowQuestion(My.Settings.fMDIARFStampaTutteSq + Chr(13) + My.Settings.fMDIARFStampaSq, True)
                             Case MsgBoxResult.Yes
-                                fPdfExportTab.Stampa(.GetGrids(), .GetTabContainer, auxOp.NomeOperazione)
+                                fPdfExportTab.CreaPdf(.GetGrids(), .GetTabContainer, auxOp.NomeOperazione)
                             Case MsgBoxResult.No
                                 Dim i As Integer
                                 For i = 0 To .GetGrids().Count - 1
                                     ' A grid is linked to its tab only by equal Name. If no grid
                                     ' name matches the selected tab, nothing is printed.
                                     If .GetGrids()(i).Name = .GetTabContainer.SelectedTab.Name Then
-                                        fPdfExportTab.PdfStampa(.GetGrids()(i), My.Settings.fMDIARFPdfNomeSq + "-" + .GetTabContainer.SelectedTab.Text, auxOp.NomeOperazione)
+                                        fPdfExportTab.CreaPdf(.GetGrids()(i), My.Settings.fMDIARFPdfNomeSq + "-" + .GetTabContainer.SelectedTab.Text, auxOp.NomeOperazione)
                                     End If
                                 Next
                             Case MsgBoxResult.Cancel
@@ -660,7 +660,7 @@ Public Class fMDIARF
                         End Select
 
                     ElseIf ApplicationUtilities.ShowQuestion(My.Settings.fMDIARFStampaRisultati, False) = MsgBoxResult.Yes Then
-                        fPdfExportTab.PdfStampa(.GetResultsGrid, My.Settings.fMDIARFPdfTabRisultati, auxOp.NomeOperazione)
+                        fPdfExportTab.CreaPdf(.GetResultsGrid, My.Settings.fMDIARFPdfTabRisultati, auxOp.NomeOperazione)
                     End If
                 End With
             End If

@@ -136,7 +136,7 @@ Public Class fRegistrazione
         Dim DES As New CodeEngine(CodeEngine.EngineMode.Modedes, True)
         Retour = DES.aly(New FixedLengthField(numeroseriale), New FixedLengthField(stringa))
 
-        Return Retour.mz()
+        Return Retour.GetString_RTF()
     End Function
 #End Region
 
@@ -273,10 +273,10 @@ Public Class fRegistrazione
             Dim Retour As FixedLengthField
             Dim DES As New CodeEngine(CodeEngine.EngineMode.Modedes, True)
             Dim chiaveE As New FixedLengthField
-            chiaveE.my(chiave)
+            chiaveE.SetString_RTF(chiave)
             Retour = DES.amd(chiaveE, New FixedLengthField(testo))
             If Retour IsNot Nothing Then
-                Return Retour.mv()
+                Return Retour.GetString()
             End If
 
             Return String.Empty

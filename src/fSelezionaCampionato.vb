@@ -6,6 +6,15 @@ Public Class fSelezionaCampionato
     Private fsDescrizione As String
     Public Property ApriCampionato As Boolean = False
     Public Property NuovaOperazione As Boolean = False
+
+    Public Function GetCampionatiGrid() As DataGridView
+        Return dgvCampionati
+    End Function
+
+    Public Function GetIdColumn() As DataGridViewColumn
+        Return ColIDCampionato
+    End Function
+
     Private IsSelectable As Boolean = False
     Private IsSortable As Boolean = False
 
@@ -166,7 +175,7 @@ Public Class fSelezionaCampionato
                     Else
 
                         'Cancella il campionato selezionato
-                        DataAccess.Cancella(CInt(.Item(ColIDCampionato.Name, .CurrentRow.Index).Value))
+                        DataAccess.ckDCampionato(CInt(.Item(ColIDCampionato.Name, .CurrentRow.Index).Value))
 
                         'Rimuove la riga corrente
                         .Rows.RemoveAt(.CurrentRow.Index)
@@ -237,23 +246,23 @@ Public Class fSelezionaCampionato
                         Select Case fsNomeColonna
 
                             Case ColDataInizio.Name
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().EndDateColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().EndDateColumn.ColumnName, fsNuovoValore)
 
                             Case ColDataFine.Name
 
                                 ' The "no date" display text is stored as the default date rather
                                 ' than as literal text.
-                                If fsNuovoValore = ApplicationUtilities.TestoNessunaData Then
+                                If fsNuovoValore = CStr(.DefaultCellStyle.NullValue) Then
                                     fsNuovoValore = DateFormatHelper.GetDefaultDate().ToString
                                 End If
 
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().RegistrationDateColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().RegistrationDateColumn.ColumnName, fsNuovoValore)
 
                             Case ColNomeCampionato.Name
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NameColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NameColumn.ColumnName, fsNuovoValore)
 
                             Case ColNote.Name
-                                DataAccess.AggiornaCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DescriptionColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DescriptionColumn.ColumnName, fsNuovoValore)
 
                         End Select
 
@@ -295,7 +304,7 @@ Public Class fSelezionaCampionato
                             e.Cancel = True
                         Else
                             'Cancella il record selezionato
-                            DataAccess.Cancella(CInt(.Item(ColIDCampionato.Name, .CurrentRow.Index).Value))
+                            DataAccess.ckDCampionato(CInt(.Item(ColIDCampionato.Name, .CurrentRow.Index).Value))
 
                             'Aggiorna il contatore dei campionati
                             AggiornaContatoreCampionato()
