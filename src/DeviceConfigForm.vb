@@ -78,20 +78,21 @@ Public Class DeviceConfigForm
 
     ''' <summary>
     ''' One row per operator of the team that is to be read: not left out in the tab grid and, when
-    ''' reading back, already started (LoadTabRows shows an end only for those). The row keeps the
-    ''' operator's OperatoriOperazione id and all its helmet codes.
+    ''' reading back, already started (LoadTabRows shows an end only for those), in the cached
+    ''' table's order. The row keeps the operator's OperatoriOperazione id and all its helmet codes.
     ''' </summary>
     Private Sub LoadOperators(ByVal grid As DataGridView)
         With DataAccess.GetOperatoriOperazioneTable()
-            For Each riga As DataRow In .Select(.SquadraIdColumn.ColumnName & " = " & mIdSquadra, .IdColumn.ColumnName)
+            For Each riga As DataRow In .Rows
+                If riga.RowState = DataRowState.Deleted OrElse DateFormatHelper.ToSafeInteger(riga(.SquadraIdColumn)) <> mIdSquadra Then Continue For
                 Dim codOperatore As Integer = DateFormatHelper.ToSafeInteger(riga(.OperatoriValtatroIdColumn))
                 Dim nome As String = DataAccess.GetOperatoriValtatroTable().FindById(codOperatore).Nome
                 If IsLeftOut(grid, nome) Then Continue For
                 If mModo = 0 AndAlso DateFormatHelper.ToSafeDate(riga(.StartDateColumn)) = DateFormatHelper.GetDefaultDate() Then Continue For
                 Dim codici As New List(Of String)
                 With DataAccess.GetCodiciCaschettiTable()
-                    For Each codice As DataRow In .Select(.GetValueColumn.ColumnName & " = " & codOperatore)
-                        codici.Add(DateFormatHelper.ToSafeString(codice(.GetCodeColumn)))
+                    For Each codice As DataRow In .Rows
+                        If codice.RowState <> DataRowState.Deleted AndAlso DateFormatHelper.ToSafeInteger(codice(.GetValueColumn)) = codOperatore Then codici.Add(DateFormatHelper.ToSafeString(codice(.GetCodeColumn)))
                     Next
                 End With
                 dgvCaschetti.Rows.Add(nome, String.Join(", ", codici.ToArray()), String.Empty, String.Empty, riga(.IdColumn))
