@@ -89,6 +89,14 @@ Public NotInheritable Class OperationEditForm
         _IsEnabledSaveValue = value
     End Sub
 
+    Public Function GetSquadreDataGrid() As DataGridView
+        Return dgvSqOp
+    End Function
+
+    Public Function GetColNome() As DataGridViewColumn
+        Return ColNome
+    End Function
+
     Private Sub OperationEditForm_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) _
         Handles Me.FormClosed
     End Sub
@@ -227,7 +235,7 @@ Public NotInheritable Class OperationEditForm
                             ' One query runs per objective, and the first row's column gives the
                             ' sniper count in ColNumCecchini. An empty result throws here and ends
                             ' the load.
-                            DataAccess.RunQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString)
+                            DataAccess.OperazioneQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString)
                             .Item(ColNumCecchini.Name, .Rows.Count - 1).Value = DataAccess.GetQueryResult().AsEnumerable().ElementAtOrDefault(0)(StringResources.ResolveString(803219826)).ToString
                             .Item(ColPuntiCecchino.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPointsColumn().ColumnName)
                             .Item(ColIDObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName)
@@ -566,7 +574,7 @@ Public NotInheritable Class OperationEditForm
                         _ListRowObietDel.Add(New RankedRow(dggv.Rows(e.RowIndex), 0))
                     End If
                     SqID = CInt(dggv.Item(ColNome.Name, e.RowIndex).Value)
-                    DataAccess.RunQuery(StringResources.ResolveString(803219147) & CStr(SqID))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803219147) & CStr(SqID))
                     ' This guard keeps the operator-count write from reaching the Else branch,
                     ' which would log the row again with code 1.
                     _InLoadCbTipoOperazione = True
@@ -980,9 +988,9 @@ Public NotInheritable Class OperationEditForm
             End If
             If _IDOperazione = 0 Then
                 ' A new operation is saved with Date.MinValue for both its start and end dates.
-                idOp = DataAccess.InsertOperazione(Me.cbTipoOperazione.SelectedItem.ToString, Me.tbNomeOperazione.Text, DateAndTime.Now.Date, DurataTot, CInt(Me.NumericUpDownDisAut.Value), Me.cbDisAutArma.Checked, CInt(Me.NumericUpDownPuntOp.Value), CInt(Me.NumericUpDownPuntRicon.Value), CInt(Me.NumericUpDownAltroPunt.Value), CInt(Me.NumericUpDownPuntPenalty.Value), _
+                idOp = DataAccess.ckSOperazione(Me.cbTipoOperazione.SelectedItem.ToString, Me.tbNomeOperazione.Text, DateAndTime.Now.Date, DurataTot, CInt(Me.NumericUpDownDisAut.Value), Me.cbDisAutArma.Checked, CInt(Me.NumericUpDownPuntOp.Value), CInt(Me.NumericUpDownPuntRicon.Value), CInt(Me.NumericUpDownAltroPunt.Value), CInt(Me.NumericUpDownPuntPenalty.Value), _
                                 DateFormatHelper.ToSafeString(Me.cbProvince.SelectedItem), DateFormatHelper.ToSafeString(Me.cbComuni.SelectedItem), DateFormatHelper.ToSafeString(Me.cbFrazioni.SelectedItem), DateFormatHelper.ToSafeString(Me.cbVie.SelectedItem), Date.MinValue, Date.MinValue, String.Empty, _IDOps)
-                DataAccess.InsertSquadreOperazione(idOp, Me.dgvSqOp, _AggSqIDSq.GetCheckedListBoxes())
+                DataAccess.ckSOpValtatroSq(idOp, Me.dgvSqOp, _AggSqIDSq.GetCheckedListBoxes())
                 ' CInt of Nothing gives 0 when no sniper squad is selected. The value is only used
                 ' inside the check below.
                 idsqcech = CInt(Me.cbSqCecchini.SelectedValue)
@@ -993,8 +1001,8 @@ Public NotInheritable Class OperationEditForm
                         ' linked by idObiett. Operators are linked only where a list box is named
                         ' ObjectId plus the ID just returned. That happens only when the ID the
                         ' row got from _IDObi equals the one the insert returns.
-                        idObiett = DataAccess.InsertObiettivo(idOp, CInt(rwOb.Cells.Item(Me.ColPuntiObiettivo.Name).Value), CInt(rwOb.Cells.Item(Me.ColPuntiCecchino.Name).Value))
-                        idSqOp = DataAccess.InsertSquadraOperazione(idOp, idsqcech, 0, 0, 0, String.Empty, False, idObiett)
+                        idObiett = DataAccess.ckSObiettivo(idOp, CInt(rwOb.Cells.Item(Me.ColPuntiObiettivo.Name).Value), CInt(rwOb.Cells.Item(Me.ColPuntiCecchino.Name).Value))
+                        idSqOp = DataAccess.ckSSquadraOperazioniValtatro(idOp, idsqcech, 0, 0, 0, String.Empty, False, idObiett)
                         With _AggSqIDobSq
                             For iChk = 0 To .GetCheckedListBoxes().Count - 1
                                 With .GetCheckedListBoxes()(iChk)
@@ -1007,7 +1015,7 @@ Public NotInheritable Class OperationEditForm
                                             ' the save in the Catch below, and rows inserted
                                             ' before that point stay written.
                                             idOper = CInt(rwOperlet(0).Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
-                                            DataAccess.InsertOperatoreOperazione(idOper, idSqOp, Date.MinValue, Date.MinValue, 0, String.Empty)
+                                            DataAccess.ckSOperatoreVALTATROSq(idOper, idSqOp, Date.MinValue, Date.MinValue, 0, String.Empty)
                                         Next
                                     End If
                                 End With
@@ -1017,11 +1025,11 @@ Public NotInheritable Class OperationEditForm
                 End If
                 SetModified(False)
             Else
-                DataAccess.UpdateOperazione(_IDOperazione, Me.cbTipoOperazione.SelectedItem.ToString, Me.tbNomeOperazione.Text, DurataTot, CInt(Me.NumericUpDownDisAut.Value), Me.cbDisAutArma.Checked, CInt(Me.NumericUpDownPuntOp.Value), CInt(Me.NumericUpDownPuntRicon.Value), CInt(Me.NumericUpDownAltroPunt.Value), CInt(Me.NumericUpDownPuntPenalty.Value), _
+                DataAccess.ckUOperazione(_IDOperazione, Me.cbTipoOperazione.SelectedItem.ToString, Me.tbNomeOperazione.Text, DurataTot, CInt(Me.NumericUpDownDisAut.Value), Me.cbDisAutArma.Checked, CInt(Me.NumericUpDownPuntOp.Value), CInt(Me.NumericUpDownPuntRicon.Value), CInt(Me.NumericUpDownAltroPunt.Value), CInt(Me.NumericUpDownPuntPenalty.Value), _
                             CStr(Me.cbProvince.SelectedItem), CStr(Me.cbComuni.SelectedItem), CStr(Me.cbFrazioni.SelectedItem), CStr(Me.cbVie.SelectedItem), _IDOps)
                 idSqCecUpd = CInt(Me.cbSqCecchini.SelectedValue)
                 ' Only an open OperationsForm whose Name equals this operation's ID is updated.
-                For Each rFormL In AppHost.GetInstance().GetMainForm().MdiChildren
+                For Each rFormL In My.Forms.fMDIARF.MdiChildren
                     If TypeOf rFormL Is OperationsForm AndAlso rFormL.Name = _IDOperazione.ToString Then
                         Obiett = Nothing
                         With CType(rFormL, OperationsForm)
@@ -1172,7 +1180,7 @@ Public NotInheritable Class OperationEditForm
             End If
             For Each rw In dgvSqOp.Rows
                 iSq = CInt(rw.Cells(Me.ColNome.Name).Value)
-                DataAccess.RunQuery(StringResources.ResolveString(803219147) & CStr(iSq))
+                DataAccess.OperazioneQuery(StringResources.ResolveString(803219147) & CStr(iSq))
                 ' This guard keeps the count write from being logged by dgvSqOp_CellValueChanged.
                 _InLoadCbTipoOperazione = True
                 rw.Cells(Me.ColNumOperatori.Name).Value = DataAccess.GetQueryResult().Rows.Count
