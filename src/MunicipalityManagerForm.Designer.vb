@@ -122,7 +122,6 @@ Partial Class MunicipalityManagerForm
         Me.ProvinceBindingSource.DataMember = "province"
         Me.ProvinceBindingSource.DataSource = Me.DataSet
         Me.ProvinceBindingSource.Filter = "sigla IN ('FC', 'RA')"
-        Me.ProvinceBindingSource.Sort = "Denominazione"
         '
         'DataSet
         '
@@ -270,6 +269,7 @@ Partial Class MunicipalityManagerForm
         CType(Me.DataSet, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HamletsGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.StreetsGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ProvinceBindingSource.Sort = "Denominazione"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

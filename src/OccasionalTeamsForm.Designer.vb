@@ -80,7 +80,6 @@ Partial Class OccasionalTeamsForm
         '
         Me.SquadreSempliciBindingSource.DataMember = "SquadreValtatro"
         Me.SquadreSempliciBindingSource.DataSource = Me.DBARF_DataSet
-        Me.SquadreSempliciBindingSource.Sort = "Nome"
         '
         'DBARF_DataSet
         '
@@ -229,7 +228,6 @@ Partial Class OccasionalTeamsForm
         '
         Me.SquadreValtatroBindingSource.DataMember = "SquadreValtatro"
         Me.SquadreValtatroBindingSource.DataSource = Me.DBARF_DataSet_Valtatro
-        Me.SquadreValtatroBindingSource.Sort = "Nome"
         '
         'DBARF_DataSet_Valtatro
         '
@@ -358,6 +356,8 @@ Partial Class OccasionalTeamsForm
         CType(Me.dgvSquadreValtatro, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SquadreValtatroBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DBARF_DataSet_Valtatro, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SquadreSempliciBindingSource.Sort = "Nome"
+        Me.SquadreValtatroBindingSource.Sort = "Nome"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
