@@ -184,7 +184,6 @@ Partial Class OperationEditForm
         Me.SquadreValtatroBindingSource.DataMember = "SquadreValtatro"
         Me.SquadreValtatroBindingSource.DataSource = Me.DBARF_DataSet
         Me.SquadreValtatroBindingSource.Filter = String.Empty
-        Me.SquadreValtatroBindingSource.Sort = "bss"
         '
         'DBARF_DataSet
         '
@@ -663,6 +662,7 @@ Partial Class OperationEditForm
         CType(Me.NumericUpDownPuntOb, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDownPuntCe, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDownPuntOp, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SquadreValtatroBindingSource.Sort = "bss"
         Me.ResumeLayout(False)
 
     End Sub

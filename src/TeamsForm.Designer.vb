@@ -92,7 +92,6 @@ Partial Class TeamsForm
         '
         Me.SquadreValtatroBindingSource.DataMember = "SquadreValtatro"
         Me.SquadreValtatroBindingSource.DataSource = Me.DBARF_DataSet
-        Me.SquadreValtatroBindingSource.Sort = "Nome"
         '
         'DBARF_DataSet
         '
@@ -549,6 +548,7 @@ Partial Class TeamsForm
         Me.gbDatiRef.ResumeLayout(False)
         Me.gbDatiRef.PerformLayout()
         CType(Me.NumericUpDownNumOper, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SquadreValtatroBindingSource.Sort = "Nome"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
