@@ -127,8 +127,10 @@ Public Class fMDIARF
         Select Case My.Settings.Lingua
             Case enLingua.it.ToString
                 ItalianoToolStripMenuItem.Checked = True
+                System.Threading.Thread.CurrentThread.CurrentUICulture = System.Globalization.CultureInfo.CreateSpecificCulture(My.Settings.Lingua)
             Case enLingua.en.ToString
                 IngleseToolStripMenuItem.Checked = True
+                System.Threading.Thread.CurrentThread.CurrentUICulture = System.Globalization.CultureInfo.CreateSpecificCulture(My.Settings.Lingua)
                 LocalitàToolStripMenuItem.Visible = False
             Case Else
                 Dim UnderCulture As String = System.Threading.Thread.CurrentThread.CurrentUICulture.ToString
