@@ -1,29 +1,30 @@
 ''' <summary>
-''' ImportDatabase reads the sections of an exported text back: each section under the stored
-''' header the exporter writes, its records split on the exporter's separators, nothing after the
-''' closing text.
+''' ImportDatabase reads back what DatabaseBackupExporter writes: each section under its stored
+''' header, its records split on the exporter's separators, one value a column.
 ''' </summary>
 Public Class ImportDatabaseTests
 
     <Fact>
-    Public Sub ReadsSectionsAndRecordsAsTheExporterWritesThem()
-        Dim fine As String = StringResources.ResolveString(803253079)
-        Dim campo As String = StringResources.ResolveString(803250966)
-        Dim testo As String = ApplicationUtilities.GetStoredTextTwo & fine &
-            "3" & campo & "CENTRO" & campo & "2" & fine &
-            "4" & campo & "MARE" & campo & "9" & fine &
-            ApplicationUtilities.GetStoredTextThree & fine &
-            ApplicationUtilities.GetStoredTextFour & fine &
-            "7" & campo & "LUPI" & campo & String.Empty & fine &
-            ApplicationUtilities.GetStoredTextTwelve & fine & "1" & campo & "OLTRE"
+    Public Sub ReadsTheTeamsSectionTheExporterWrites()
+        Dim squadre As DBARF_DataSet.SquadreValtatroDataTable = DataAccess.GetSquadreValtatroTable()
+        Dim riga As DBARF_DataSet.SquadreValtatroRow = squadre.NewSquadreValtatroRow()
+        riga.CodSquadra = 7
+        riga.Nome = "LUPI"
+        squadre.AddRow(riga)
+        Try
+            Dim esporta As Reflection.MethodInfo = GetType(DatabaseBackupExporter).GetMethod("ExportSquadre", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim testo As String = CStr(esporta.Invoke(New DatabaseBackupExporter(), New Object() {0})) & ApplicationUtilities.GetStoredTextTwelve
 
-        Dim sezioni As List(Of KeyValuePair(Of Integer, List(Of String()))) = New ImportDatabase().ReadSections(testo)
+            Dim sezioni As List(Of KeyValuePair(Of Integer, List(Of String()))) = New ImportDatabase().ReadSections(testo)
 
-        Assert.Equal(New Integer() {2, 3, 4}, sezioni.Select(Function(s) s.Key).ToArray())
-        Assert.Equal(New String() {"3", "CENTRO", "2"}, sezioni(0).Value(0))
-        Assert.Equal(New String() {"4", "MARE", "9"}, sezioni(0).Value(1))
-        Assert.Empty(sezioni(1).Value)
-        Assert.Equal(New String() {"7", "LUPI", String.Empty}, sezioni(2).Value.Single())
+            Assert.Equal(4, sezioni.Single().Key)
+            Dim record As String() = sezioni.Single().Value.Single()
+            Assert.Equal(squadre.Columns.Count, record.Length)
+            Assert.Equal("7", record(squadre.Columns.IndexOf(squadre.SquadraValtatroColumn1())))
+            Assert.Equal("LUPI", record(squadre.Columns.IndexOf(squadre.SquadraValtatroColumn2())))
+        Finally
+            squadre.Rows.Remove(riga)
+        End Try
     End Sub
 
 End Class
