@@ -34,18 +34,6 @@ Public Class WindowJobsTests
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
-    ''' <summary>
-    ''' Mono's settings provider stores a user setting still at its default as an empty value, which
-    ''' later runs read back instead of the default (README, On Mono). Each user setting is set to
-    ''' its own value, so that the dialogs' Save stores the real ones.
-    ''' </summary>
-    Public Sub New()
-        Dim s = SettingsAccessor.GetSettings()
-        For Each p As System.Configuration.SettingsProperty In s.Properties
-            If p.Attributes.Contains(GetType(System.Configuration.UserScopedSettingAttribute)) Then s(p.Name) = s(p.Name)
-        Next
-    End Sub
-
     <Fact>
     Public Sub ConfigureSoftwareShowsTheStoredOptionsAndStoresEachChangeAtOnce()
         Dim s = SettingsAccessor.GetSettings()

@@ -27,5 +27,17 @@ Namespace My
                 MyBase.Item(propertyName) = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Mono's settings provider writes a user setting still at its default as an empty value,
+        ''' which the next start reads back instead of the default; each user setting is first set
+        ''' to its own value, so the file holds what the program reads.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
+                If p.Attributes.Contains(GetType(Global.System.Configuration.UserScopedSettingAttribute)) Then MyBase.Item(p.Name) = MyBase.Item(p.Name)
+            Next
+            MyBase.Save()
+        End Sub
     End Class
 End Namespace
