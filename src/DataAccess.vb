@@ -431,7 +431,7 @@ Module DataAccess
     ''' </summary>
     ''' <param name="SQL">una stringa di sql specifica in base all'azione che si vuole compiere</param>
     ''' <remarks></remarks>
-    Public Sub OperazioneQuery(ByVal SQL As String)
+    Public Sub OperazioneQuery(ByVal SQL As String, ByVal ParamArray valori() As Object)
 
         ' Runs any SQL text, queries and action statements alike, through the one shared
         ' connection, command, adapter and result table. Fill executes the command in both cases,
@@ -444,6 +444,11 @@ Module DataAccess
             _DBCmd.Connection = _DBConn
             'Definisco quale comando (query) sarà eseguito
             _DBCmd.CommandText = SQL
+            ' The values of the SQL's ? placeholders, in order; none for SQL that has none.
+            _DBCmd.Parameters.Clear()
+            For Each valore As Object In valori
+                _DBCmd.Parameters.AddWithValue(String.Empty, valore)
+            Next
             'libero le risorse dall'adapter
             GetDataAdapter().Dispose()
             'azzero il datatable

@@ -277,7 +277,7 @@ Public NotInheritable Class TeamsForm
                 tbNote.Text = drSquadra.Note
 
                 'inserisce gli operatori della squadra selezionata
-                DataAccess.OperazioneQuery("SELECT OperatoriVALTATRO.Nome, OperatoriVALTATRO.CodOperatore, CodiciCaschetti.CodCaschetto FROM OperatoriVALTATRO LEFT JOIN CodiciCaschetti ON OperatoriVALTATRO.CodOperatore = CodiciCaschetti.CodOperatore WHERE OperatoriVALTATRO.CodSquadra=" & Me.idSelSquadra)
+                DataAccess.OperazioneQuery("SELECT OperatoriVALTATRO.Nome, OperatoriVALTATRO.CodOperatore, CodiciCaschetti.CodCaschetto FROM OperatoriVALTATRO LEFT JOIN CodiciCaschetti ON OperatoriVALTATRO.CodOperatore = CodiciCaschetti.CodOperatore WHERE OperatoriVALTATRO.CodSquadra = ?", Me.idSelSquadra)
 
                 Dim tempNome As String = String.Empty
                 ' The query can return several rows for one operator. Only rows next to each other
@@ -590,7 +590,7 @@ Public NotInheritable Class TeamsForm
                             DataAccess.ckSCodiceCaschetto(codOper, codCasch, True)
                             ' After linking, every row this query returns for the operator is
                             ' passed to ckSCodiceCaschetto with the same code.
-                            DataAccess.OperazioneQuery("SELECT CodOperatore FROM OperatoriVALTATRO WHERE CodOperatoreValtatro=" & codOper) 'carica gli abbinamenti
+                            DataAccess.OperazioneQuery("SELECT CodOperatore FROM OperatoriVALTATRO WHERE CodOperatoreValtatro = ?", codOper) 'carica gli abbinamenti
                             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
                                     DataAccess.ckSCodiceCaschetto(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName)), codCasch, True)

@@ -33,12 +33,13 @@ Public Class DataAccessTests
         Assert.Equal("Coppa di prova", DataAccess.GetCampionatiTable().FindById(7).NomeCampionato)
         Assert.True(File.Exists(Path.Combine(_dir, "Personale.mdb")))
 
-        DataAccess.OperazioneQuery("SELECT NomeCampionato FROM Campionati WHERE IDCampionato = 7")
+        ' A value given after the SQL fills its ? placeholder.
+        DataAccess.OperazioneQuery("SELECT NomeCampionato FROM Campionati WHERE IDCampionato = ?", 7)
         Assert.Equal(1, DataAccess.GetQueryResult().Rows.Count)
         ' The shared result table keeps the columns of earlier queries: callers read by name.
         Assert.Equal("Coppa di prova", DataAccess.GetQueryResult().Rows(0)("NomeCampionato"))
 
-        ' The next query starts from a cleared result table.
+        ' The next query starts from a cleared result table and no earlier value.
         DataAccess.OperazioneQuery("SELECT NomeCampionato FROM Campionati WHERE IDCampionato = 8")
         Assert.Equal(0, DataAccess.GetQueryResult().Rows.Count)
     End Sub
