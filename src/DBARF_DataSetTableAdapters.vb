@@ -13,9 +13,6 @@ Option Explicit On
 Public MustInherit Class DBARF_TableAdapterBase(Of TTable As DataTable)
     Inherits Global.System.ComponentModel.Component
 
-    ' ApplicationUtilities.ScopeKind.personale.ToString: il valore di TipoDb che sceglie il db personale
-    Friend Const ScopePersonale As String = "personale"
-
     Private ReadOnly _nomeTabella As String
     Private ReadOnly _nomiColonne() As String
     Private ReadOnly _chiaveAutomatica As Boolean
@@ -49,7 +46,7 @@ Public MustInherit Class DBARF_TableAdapterBase(Of TTable As DataTable)
     ''' La stringa di connessione che DataAccess.ConfigureConnectionString sceglie per TipoDb.
     ''' </summary>
     Friend Shared Function GetConnectionString() As String
-        If (SettingsAccessor.GetSettings().TipoDb = ScopePersonale) Then
+        If (SettingsAccessor.GetSettings().TipoDb = ApplicationUtilities.ScopeKind.personale.ToString) Then
             Return SettingsAccessor.GetSettings().DBARFConnectionString_personale
         Else
             Return SettingsAccessor.GetSettings().DBARFConnectionString_campionato
@@ -211,9 +208,6 @@ End Class
 Public Class SquadreValtatroTableAdapter
     Inherits DBARF_TableAdapterBase(Of DBARF_DataSet.SquadreValtatroDataTable)
 
-    ' ApplicationUtilities.SquadSource.SquadreOccasionali.ToString: il NomeRef di una squadra occasionale
-    Private Const SquadreOccasionali As String = "SquadreOccasionali"
-
     Public Sub New()
         MyBase.New("SquadreValtatro", False, "CodSquadra", "Nome", "IDProvincia", "IDComune", "IDFrazione", "IDVia", "Telefono", "Cellulare", "Email", "NomeRef", "IDProvinciaRef", "IDComuneRef", "IDFrazioneRef", "IDViaRef", "TelRef", "CellRef", "EmailRef", "Note")
     End Sub
@@ -226,14 +220,14 @@ Public Class SquadreValtatroTableAdapter
     ''' Riempie la tabella con le sole squadre occasionali.
     ''' </summary>
     Public Function FillByOccasionali(ByVal dataTable As DBARF_DataSet.SquadreValtatroDataTable) As Integer
-        Return FillWhere(dataTable, "[NomeRef] = ?", SquadreOccasionali)
+        Return FillWhere(dataTable, "[NomeRef] = ?", ApplicationUtilities.SquadSource.SquadreOccasionali.ToString)
     End Function
 
     ''' <summary>
     ''' Riempie la tabella con le sole squadre VALTATRO (non occasionali).
     ''' </summary>
     Public Function FillSquadreValtatro(ByVal dataTable As DBARF_DataSet.SquadreValtatroDataTable) As Integer
-        Return FillWhere(dataTable, "[NomeRef] IS NULL OR [NomeRef] <> ?", SquadreOccasionali)
+        Return FillWhere(dataTable, "[NomeRef] IS NULL OR [NomeRef] <> ?", ApplicationUtilities.SquadSource.SquadreOccasionali.ToString)
     End Function
 End Class
 
