@@ -198,10 +198,10 @@ Public Class OperationsTableAdapter
     End Function
 
     ''' <summary>
-    ''' Riempie la tabella con la sola operazione IDOperazione.
+    ''' Riempie la tabella con le sole operazioni del campionato IDCampionato.
     ''' </summary>
-    Public Function FillBySingleOperazione(ByVal dataTable As DBARF_DataSet.OperazioniDataTable, ByVal IDOperazione As Integer) As Integer
-        Return FillWhere(dataTable, "[IDOperazione] = ?", IDOperazione)
+    Public Function FillBySingleOperazione(ByVal dataTable As DBARF_DataSet.OperazioniDataTable, ByVal IDCampionato As Integer) As Integer
+        Return FillWhere(dataTable, "[IDCampionato] = ?", IDCampionato)
     End Function
 End Class
 

@@ -116,7 +116,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _acquireColumn As DataGridViewCheckBoxColumn
 
     Private _operationRows As DataRow()
-    Private _messageTitle As String = _messageTitle
+    Private _messageTitle As String = SettingsAccessor.GetSettings().msgAttenzione
     Private _currentOperation As ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperazioniRow
     Private _configDialog As DeviceConfigForm
     Private _teamSelector As SerialLink

@@ -25,8 +25,8 @@ Public NotInheritable Class OperationsForm2
 
             ApplicaTestiLingua()
 
-            ' A positive number loads only that operation and shows the standings button. The
-            ' default of 0 lists every operation.
+            ' A positive number is a championship: it loads only that championship's operations and
+            ' shows the standings button. The default of 0 lists every operation.
             If NumOperazione > 0 Then
                 Me.OperazioniTA.FillBySingleOperazione(Me.DBARF_DataSet.GetTableNine(), NumOperazione)
 
@@ -244,8 +244,8 @@ Public NotInheritable Class OperationsForm2
     Private Sub bClassifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bClassifica.Click
         Try
 
-            ' The standings button is only visible when a single operation was loaded, so
-            ' NumOperazione is positive here.
+            ' The standings button is only visible when one championship's operations were loaded,
+            ' so NumOperazione is positive here.
             Dim ofea As New StandingsForm(NumOperazione)
             ofea.ShowDialog()
             ofea.Dispose()

@@ -1,11 +1,11 @@
 ''' <summary>
-''' How OperationsForm saves a team tab's times: Start and Insert record a start, Edit a change
-''' after reading the helmets, Finish an end (only Finish has its own branch in UpdateTabTimes and
-''' LoadTabRows).
+''' How OperationsForm saves a team tab's times: Start records a start, Finish an end (only Finish
+''' has its own branch in UpdateTabTimes and LoadTabRows). Insert is the start that Avvia records,
+''' Edit the end that Acquisisci dati records after reading the helmets.
 ''' </summary>
 Public Enum SaveMode
     Start = 0
     Finish = 1
-    Insert = 2
-    Edit = 3
+    Insert = Start
+    Edit = Finish
 End Enum

@@ -27,7 +27,7 @@ Public Class fAcquisisciCodCaschetto
             ApplicationUtilities.ReleaseConnection(LettoreCasch, EseguiCmdSetting)
             Me.Dispose()
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
             ' The last frame is the outermost one, so the line logged belongs to this method
             ' rather than to the throw point. It is 0 without debug symbols.
             ApplicationUtilities.AppendLog(Me.Name & ".fAcquisisciCodCaschetto_FormClosed" & ex.Message & " StackTrace: " & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber.ToString)
@@ -108,7 +108,7 @@ Public Class fAcquisisciCodCaschetto
                 lStato.Text &= "."
             End If
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
             ApplicationUtilities.AppendLog(Me.Name & ".TimerLettura_Tick" & ex.Message & " StackTrace: " & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber.ToString)
         End Try
     End Sub
@@ -161,7 +161,7 @@ Public Class fAcquisisciCodCaschetto
             'Chiudo il form 
             Me.Close()
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
             ApplicationUtilities.AppendLog(Me.Name & ".bOk_Click" & ex.Message & " StackTrace: " & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber.ToString)
         End Try
     End Sub

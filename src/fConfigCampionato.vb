@@ -60,7 +60,7 @@ Partial Public Class fConfigCampionato
                 Me.Close()
             End If
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, My.Settings.msgAttenzione)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Settings.msgAttenzione)
             ' The last stack frame is this handler, so the logged line is the call here that
             ' failed. It is 0 when no symbol file is available.
             ApplicationUtilities.AppendLog(Me.Name & " --- ERRORE: " & ex.Message & " - Linea: " & CStr(New StackTrace(ex, True).GetFrame(New StackTrace(ex, True).FrameCount - 1).GetFileLineNumber()))

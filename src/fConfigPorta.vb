@@ -61,7 +61,7 @@ Public Class fConfigPorta
             End If
 
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, My.Settings.msgAttenzione)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Settings.msgAttenzione)
             ' The last frame of the exception's trace is this handler, so the logged line is the
             ' failing call here. It is 0 without debug symbols.
             ApplicationUtilities.AppendLog(Me.Name & " - Error: " & ex.Message & " (line: " & New Diagnostics.StackTrace(ex, True).GetFrame(New Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber)
@@ -187,7 +187,7 @@ Public Class fConfigPorta
 
             End If
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, My.Settings.msgAttenzione)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Settings.msgAttenzione)
             ApplicationUtilities.AppendLog(Me.Name & " - Error: " & ex.Message & " (line: " & New Diagnostics.StackTrace(ex, True).GetFrame(New Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber)
         End Try
     End Sub

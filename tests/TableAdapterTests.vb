@@ -193,17 +193,25 @@ Public Class TableAdapterTests
         squadre.ClearBeforeFill = False
         squadre.FillByOccasionali(t)
         Assert.Equal({1, 2, 3}, Ids(t))
+    End Sub
 
-        Dim operazioni As New OperationsTableAdapter
+    ' fMDIARF.AddCampAperto opens the operations window with a championship's id.
+    <Fact>
+    Public Sub OperationsWindowOpenedForAChampionshipListsItsOperationsAlone()
         Dim o As New DBARF_DataSet.OperazioniDataTable
-        For id As Integer = 1 To 2
+        For Each idCampionato As Integer In {2, 1, 2}
             Dim r = o.NewOperazioniRow()
-            r.IDOperazione = id : r.NomeOperazione = "Op" & id
+            r.IDOperazione = o.Rows.Count + 1 : r.NomeOperazione = "Op" & r.IDOperazione : r.IDCampionato = idCampionato
             o.Rows.Add(r)
         Next
-        operazioni.Update(o)
-        Assert.Equal(1, operazioni.FillBySingleOperazione(o, 2))
-        Assert.Equal({2}, Ids(o))
+        Call New OperationsTableAdapter().Update(o)
+
+        WindowJobsTests.OnUiThread(Sub()
+                                       Using f As New OperationsForm2(2)
+                                           f.Show()
+                                           Assert.Equal({1, 3}, Ids(f.DBARF_DataSet.GetTableNine()))
+                                       End Using
+                                   End Sub)
     End Sub
 
     <Fact>

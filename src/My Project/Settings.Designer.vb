@@ -912,7 +912,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Verifica i prima di effettuare la stampa del PDF")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Mostra la finestra Cosa vuoi fare? all'avvio del programma")>  _
         Public ReadOnly Property fConfigSoftwarecbCosaVuoiFare() As String
             Get
                 Return CType(Me("fConfigSoftwarecbCosaVuoiFare"),String)
@@ -2091,7 +2091,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Inserire un server SMTP corretto.")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Inserire un utente SMTP corretto (un indirizzo email).")>  _
         Public ReadOnly Property fRiportaErroriEmailSmtpCorretta() As String
             Get
                 Return CType(Me("fRiportaErroriEmailSmtpCorretta"),String)
