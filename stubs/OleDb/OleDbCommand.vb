@@ -6,13 +6,12 @@ Namespace Global.System.Data.OleDb
 
     Public NotInheritable Class OleDbCommand
         Inherits Common.DbCommand
-        Implements ICloneable
 
         Private _commandText As String = ""
         Private _commandTimeout As Integer = 30
         Private _commandType As CommandType = CommandType.Text
         Private _connection As OleDbConnection
-        Private _transaction As OleDbTransaction
+        Private _transaction As Global.Mono.Data.Sqlite.SqliteTransaction
         Private ReadOnly _parameters As New OleDbParameterCollection()
         Private _updatedRowSource As UpdateRowSource = UpdateRowSource.Both
         Private _designTimeVisible As Boolean = True
@@ -20,18 +19,9 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
-        Public Sub New(ByVal cmdText As String)
-            CommandText = cmdText
-        End Sub
-
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             CommandText = cmdText
             _connection = connection
-        End Sub
-
-        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection, ByVal transaction As OleDbTransaction)
-            Me.New(cmdText, connection)
-            _transaction = transaction
         End Sub
 
         Public Overrides Property CommandText As String
@@ -79,21 +69,12 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Public Shadows Property Transaction As OleDbTransaction
-            Get
-                Return _transaction
-            End Get
-            Set(ByVal value As OleDbTransaction)
-                _transaction = value
-            End Set
-        End Property
-
         Protected Overrides Property DbTransaction As Common.DbTransaction
             Get
                 Return _transaction
             End Get
             Set(ByVal value As Common.DbTransaction)
-                _transaction = DirectCast(value, OleDbTransaction)
+                _transaction = DirectCast(value, Global.Mono.Data.Sqlite.SqliteTransaction)
             End Set
         End Property
 
@@ -127,12 +108,8 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Public Shadows Function CreateParameter() As OleDbParameter
-            Return New OleDbParameter()
-        End Function
-
         Protected Overrides Function CreateDbParameter() As Common.DbParameter
-            Return CreateParameter()
+            Return New OleDbParameter()
         End Function
 
         Public Overrides Sub Cancel()
@@ -153,11 +130,7 @@ Namespace Global.System.Data.OleDb
             End Using
         End Function
 
-        Public Shadows Function ExecuteReader() As OleDbDataReader
-            Return ExecuteReader(CommandBehavior.Default)
-        End Function
-
-        Public Shadows Function ExecuteReader(ByVal behavior As CommandBehavior) As OleDbDataReader
+        Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As Common.DbDataReader
             Dim command As Global.Mono.Data.Sqlite.SqliteCommand = ProviderCommand("ExecuteReader")
             Try
                 Dim reader As Global.Mono.Data.Sqlite.SqliteDataReader = command.ExecuteReader(behavior And Not CommandBehavior.CloseConnection)
@@ -168,22 +141,6 @@ Namespace Global.System.Data.OleDb
             End Try
         End Function
 
-        Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As Common.DbDataReader
-            Return ExecuteReader(behavior)
-        End Function
-
-        Public Function Clone() As Object Implements ICloneable.Clone
-            Dim copy As New OleDbCommand(_commandText, _connection, _transaction)
-            copy._commandTimeout = _commandTimeout
-            copy._commandType = _commandType
-            copy._updatedRowSource = _updatedRowSource
-            copy._designTimeVisible = _designTimeVisible
-            For Each p As OleDbParameter In _parameters
-                copy._parameters.Add(DirectCast(p.Clone(), OleDbParameter))
-            Next
-            Return copy
-        End Function
-
         ''' <summary>An SQLite command with this command's text and its parameters' values in order.</summary>
         Private Function ProviderCommand(ByVal method As String) As Global.Mono.Data.Sqlite.SqliteCommand
             If _connection Is Nothing Then Throw New InvalidOperationException(method & ": Connection property has not been initialized.")
@@ -191,7 +148,7 @@ Namespace Global.System.Data.OleDb
             Dim command As Global.Mono.Data.Sqlite.SqliteCommand = _connection.Inner.CreateCommand()
             command.CommandText = Text.RegularExpressions.Regex.Replace(_commandText, "@@IDENTITY\b", "last_insert_rowid()", Text.RegularExpressions.RegexOptions.IgnoreCase)
             command.CommandTimeout = _commandTimeout
-            If _transaction IsNot Nothing Then command.Transaction = _transaction.Inner
+            If _transaction IsNot Nothing Then command.Transaction = _transaction
             For Each p As OleDbParameter In _parameters
                 If p.Direction = ParameterDirection.Input OrElse p.Direction = ParameterDirection.InputOutput Then
                     Dim bound As Global.Mono.Data.Sqlite.SqliteParameter = command.CreateParameter()

@@ -11,7 +11,6 @@ Namespace Global.System.Data.OleDb
 
     Public NotInheritable Class OleDbConnection
         Inherits Common.DbConnection
-        Implements ICloneable
 
         Private _connectionString As String = ""
         Private _inner As Global.Mono.Data.Sqlite.SqliteConnection
@@ -45,14 +44,6 @@ Namespace Global.System.Data.OleDb
             Get
                 Dim value As Object = Nothing
                 If Parse(_connectionString).TryGetValue("Data Source", value) Then Return CStr(value)
-                Return ""
-            End Get
-        End Property
-
-        Public ReadOnly Property Provider As String
-            Get
-                Dim value As Object = Nothing
-                If Parse(_connectionString).TryGetValue("Provider", value) Then Return CStr(value)
                 Return ""
             End Get
         End Property
@@ -109,29 +100,13 @@ Namespace Global.System.Data.OleDb
             Throw New NotSupportedException("A Jet database file has no other databases.")
         End Sub
 
-        Public Shadows Function BeginTransaction() As OleDbTransaction
-            Return BeginTransaction(IsolationLevel.Unspecified)
-        End Function
-
-        Public Shadows Function BeginTransaction(ByVal isolationLevel As IsolationLevel) As OleDbTransaction
-            Return DirectCast(BeginDbTransaction(isolationLevel), OleDbTransaction)
-        End Function
-
         Protected Overrides Function BeginDbTransaction(ByVal isolationLevel As IsolationLevel) As Common.DbTransaction
             If _inner Is Nothing Then Throw New InvalidOperationException("BeginTransaction requires an open and available Connection. The connection's current state is closed.")
-            Return New OleDbTransaction(Me, _inner.BeginTransaction(), isolationLevel)
-        End Function
-
-        Public Shadows Function CreateCommand() As OleDbCommand
-            Return New OleDbCommand(String.Empty, Me)
+            Return _inner.BeginTransaction()
         End Function
 
         Protected Overrides Function CreateDbCommand() As Common.DbCommand
-            Return CreateCommand()
-        End Function
-
-        Public Function Clone() As Object Implements ICloneable.Clone
-            Return New OleDbConnection(_connectionString)
+            Return New OleDbCommand(String.Empty, Me)
         End Function
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)

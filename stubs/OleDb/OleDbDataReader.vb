@@ -93,16 +93,6 @@ Namespace Global.System.Data.OleDb
             MyBase.Dispose(disposing)
         End Sub
 
-        Public Overrides Function GetSchemaTable() As DataTable
-            Dim schema As DataTable = _inner.GetSchemaTable()
-            If schema IsNot Nothing AndAlso schema.Columns.Contains("DataType") Then
-                For Each row As DataRow In schema.Rows
-                    If row("DataType") Is GetType(Long) Then row("DataType") = GetType(Integer)
-                Next
-            End If
-            Return schema
-        End Function
-
         Public Overrides Function GetFieldType(ByVal ordinal As Integer) As Type
             Return JetType(_inner.GetFieldType(ordinal))
         End Function

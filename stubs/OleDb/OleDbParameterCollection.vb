@@ -22,24 +22,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Default Public Shadows Property Item(ByVal index As Integer) As OleDbParameter
-            Get
-                Return _items(index)
-            End Get
-            Set(ByVal value As OleDbParameter)
-                _items(index) = value
-            End Set
-        End Property
-
-        Default Public Shadows Property Item(ByVal parameterName As String) As OleDbParameter
-            Get
-                Return _items(RequiredIndexOf(parameterName))
-            End Get
-            Set(ByVal value As OleDbParameter)
-                _items(RequiredIndexOf(parameterName)) = value
-            End Set
-        End Property
-
         Public Overloads Function Add(ByVal value As OleDbParameter) As OleDbParameter
             If value Is Nothing Then Throw New ArgumentNullException(NameOf(value))
             _items.Add(value)
@@ -49,22 +31,6 @@ Namespace Global.System.Data.OleDb
         Public Overloads Overrides Function Add(ByVal value As Object) As Integer
             Add(DirectCast(value, OleDbParameter))
             Return _items.Count - 1
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, value))
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType))
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType, ByVal size As Integer) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType, size))
-        End Function
-
-        Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType, ByVal size As Integer, ByVal sourceColumn As String) As OleDbParameter
-            Return Add(New OleDbParameter(parameterName, oleDbType, size, sourceColumn))
         End Function
 
         Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
