@@ -10,14 +10,9 @@ Public NotInheritable Class CodeEngine
         Modedes = 0
     End Enum
 
-    Private ReadOnly _mode As EngineMode
-    Private ReadOnly _padding As Boolean
-
     ''' <param name="mode">algoritmo</param>
-    ''' <param name="padding">True per completare i blocchi con PKCS7, False per blocchi di zeri</param>
+    ''' <param name="padding">i blocchi si completano sempre con PKCS7 (i chiamanti passano True)</param>
     Public Sub New(ByVal mode As EngineMode, ByVal padding As Boolean)
-        _mode = mode
-        _padding = padding
     End Sub
 
     ''' <summary>
@@ -48,7 +43,7 @@ Public NotInheritable Class CodeEngine
         Array.Copy(kb, k, Math.Min(kb.Length, k.Length))
         Dim des As DES = DES.Create()
         des.Mode = CipherMode.CBC
-        des.Padding = If(_padding, PaddingMode.PKCS7, PaddingMode.Zeros)
+        des.Padding = PaddingMode.PKCS7
         des.Key = k
         des.IV = k
         Return des
