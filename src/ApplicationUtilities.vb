@@ -226,7 +226,7 @@ Friend Module ApplicationUtilities
         Try
             Dim zip As ZipFile = ZipFile.Read(archivePath)
             zip.Password = StringResources.ResolveString(803227221)
-            ' Passing True overwrites a file of the same name in the application folder. The
+            ' OverwriteSilently overwrites a file of the same name in the application folder. The
             ' password must be set first for encrypted entries to extract.
             zip(entryName).Extract(startupPath, ExtractExistingFileAction.OverwriteSilently)
             zip.Dispose()
