@@ -65,22 +65,23 @@ Public Class BackupWorker
             cnome = "Campionato"
         End If
         Try
-            Dim ofd As New OpenFileDialog()
+            Using ofd As New OpenFileDialog()
 
-            With ofd
-                .InitialDirectory = Application.StartupPath & "\DbBackup"
-                .FileName = cnome & "*.mdb"
-                If (.ShowDialog = Windows.Forms.DialogResult.OK) Then '--->>ricordarsi che con il cancel ritorna "nothing"
-                    ' The current database is archived first, so it stays among the backups before
-                    ' the chosen copy is extracted over it.
-                    ApplicationUtilities.CreateEncryptedArchive(cnome & ".mdb", "_" & Format(Now, SettingsAccessor.GetSettings.cBackupDb_formatoData))
-                    ApplicationUtilities.ExtractArchive(ofd.FileName, cnome & ".mdb")
-                    ' The restored copy is deleted, so it no longer counts toward the ten-file
-                    ' rotation.
-                    System.IO.File.Delete(ofd.FileName)
-                    Return True
-                End If
-            End With
+                With ofd
+                    .InitialDirectory = Application.StartupPath & "\DbBackup"
+                    .FileName = cnome & "*.mdb"
+                    If (.ShowDialog = Windows.Forms.DialogResult.OK) Then '--->>ricordarsi che con il cancel ritorna "nothing"
+                        ' The current database is archived first, so it stays among the backups before
+                        ' the chosen copy is extracted over it.
+                        ApplicationUtilities.CreateEncryptedArchive(cnome & ".mdb", "_" & Format(Now, SettingsAccessor.GetSettings.cBackupDb_formatoData))
+                        ApplicationUtilities.ExtractArchive(ofd.FileName, cnome & ".mdb")
+                        ' The restored copy is deleted, so it no longer counts toward the ten-file
+                        ' rotation.
+                        System.IO.File.Delete(ofd.FileName)
+                        Return True
+                    End If
+                End With
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings.msgAttenzione)
