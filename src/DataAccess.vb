@@ -332,7 +332,7 @@ Module DataAccess
             ' Reads only the character at index 2 of the three-part version string. With a
             ' one-digit major version that is the first digit of the minor version: "1.5.3" gives
             ' 5 and runs the statement, while "1.6.0" gives 6 and skips it. Any failure here,
-            ' including one from the statement, is dropped without logging, so startup carries on.
+            ' including one from the statement, is logged, and startup carries on.
             If CInt(My.Application.Info.Version.ToString(3).Substring(2, 1)) < 6 Then
                 ' Goes through OperazioneQuery, so the connection string must already be
                 ' configured. Unless the statement starts with the prefix checked there, all
@@ -340,6 +340,7 @@ Module DataAccess
                 OperazioneQuery(StringResources.ResolveString(803239758))
             End If
         Catch ex As Exception
+            ApplicationUtilities.AppendLog(ex.Message & StringResources.ResolveString(803253873) & New StackTrace(ex, True).GetFrame(New StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
 
         End Try
 
