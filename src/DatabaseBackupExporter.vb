@@ -193,10 +193,11 @@ Public NotInheritable Class DatabaseBackupExporter
                 End If
                 ' False overwrites an existing file of the same name. StreamWriter writes UTF-8 by
                 ' default.
-                Dim mSW As New IO.StreamWriter(filedlg.FileName, False)
-                ' The closing stored text follows all sections.
-                mSW.Write(nStringa & ApplicationUtilities.GetStoredTextTwelve)
-                mSW.Close()
+                Using mSW As New IO.StreamWriter(filedlg.FileName, False)
+                    ' The closing stored text follows all sections.
+                    mSW.Write(nStringa & ApplicationUtilities.GetStoredTextTwelve)
+                    mSW.Close()
+                End Using
                 ' The summary is built only after the file has been closed.
                 Dim mMsg As String = StringResources.ResolveString(803251940) & ExportInfoExport()
                 MsgBox(mMsg, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, SettingsAccessor.GetSettings.msgAttenzione)
@@ -244,26 +245,29 @@ Public NotInheritable Class DatabaseBackupExporter
         Dim mStr As String = String.Empty
         Dim mRowCampionatoDB As DataRow()
         With frmMain
-            .ShowDialog()
-            If .ApriCampionato Then
-                mIDCampionatoCorrente = CInt(.GetCampionatiGrid()(StringResources.ResolveString(803252050), .GetCampionatiGrid().CurrentRow.Index).Value)
-                mRowCampionatoDB = DataAccess.GetCampionatiTable.Select(StringResources.ResolveString(803252330) & mIDCampionatoCorrente)
-                mStr &= ApplicationUtilities.GetStoredTextOne & StringResources.ResolveString(803253079)
-                For c As Integer = 0 To DataAccess.GetCampionatiTable.Columns.Count - 1
-                    ' Index 0 requires the selected id to exist in the championship table; if it
-                    ' does not, the exception reaches the caller's Catch.
-                    mStr &= ECV(mRowCampionatoDB(0)(c).ToString, DataAccess.GetCampionatiTable.Columns.Count, c)
-                    ' Column 1 of the championship row becomes the date in the file name, unless
-                    ' ExportOperazione overwrites it later.
-                    If c = 1 Then mDataBackupCampionato = mRowCampionatoDB(0)(c).ToString
-                Next
-                mStr &= StringResources.ResolveString(803253079)
-                cCampionati += 1
-                cCampionato = True
-            Else
-                cCampionato = False
-            End If
-            .Dispose()
+            Try
+                .ShowDialog()
+                If .ApriCampionato Then
+                    mIDCampionatoCorrente = CInt(.GetCampionatiGrid()(StringResources.ResolveString(803252050), .GetCampionatiGrid().CurrentRow.Index).Value)
+                    mRowCampionatoDB = DataAccess.GetCampionatiTable.Select(StringResources.ResolveString(803252330) & mIDCampionatoCorrente)
+                    mStr &= ApplicationUtilities.GetStoredTextOne & StringResources.ResolveString(803253079)
+                    For c As Integer = 0 To DataAccess.GetCampionatiTable.Columns.Count - 1
+                        ' Index 0 requires the selected id to exist in the championship table; if it
+                        ' does not, the exception reaches the caller's Catch.
+                        mStr &= ECV(mRowCampionatoDB(0)(c).ToString, DataAccess.GetCampionatiTable.Columns.Count, c)
+                        ' Column 1 of the championship row becomes the date in the file name, unless
+                        ' ExportOperazione overwrites it later.
+                        If c = 1 Then mDataBackupCampionato = mRowCampionatoDB(0)(c).ToString
+                    Next
+                    mStr &= StringResources.ResolveString(803253079)
+                    cCampionati += 1
+                    cCampionato = True
+                Else
+                    cCampionato = False
+                End If
+            Finally
+                .Dispose()
+            End Try
         End With
         Return mStr
     End Function
@@ -297,7 +301,7 @@ Public NotInheritable Class DatabaseBackupExporter
                     Next
                 End If
                 DataAccess.OperazioneQuery(StringResources.ResolveString(803251369) & nIDOperazione & StringResources.ResolveString(803251279))
-                If DataAccess.GetVieTable.Rows.Count > 0 Then
+                If DataAccess.GetQueryResult.Rows.Count > 0 Then
                     mStr &= ApplicationUtilities.GetStoredTextThree & StringResources.ResolveString(803253079)
                     For Each mRowViaDB As DataRow In DataAccess.GetQueryResult.Rows
                         For c As Integer = 0 To DataAccess.GetVieTable.Columns.Count - 1
