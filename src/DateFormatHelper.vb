@@ -115,8 +115,8 @@ Friend Module DateFormatHelper
         ' that one value.
         If (p_value Is DBNull.Value Or p_value Is Nothing) OrElse _
                 (p_value.ToString() = String.Empty) OrElse _
-                (CDate(p_value) = GetDefaultDate()) OrElse _
                 (CStr(p_value) = cnANNULLED) OrElse _
+                (CDate(p_value) = GetDefaultDate()) OrElse _
                 (CDate(p_value) = CDate(cnANNULLEDdate)) Then
             Return (GetDefaultDate())
         End If
