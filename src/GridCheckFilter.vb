@@ -69,7 +69,7 @@ Public NotInheritable Class GridCheckFilter
         Dim isNew As Boolean
         Dim selectedKeys As String
         Try
-            If e.Button = MouseButtons.Right And e.ColumnIndex = GetGrid().Columns(columnName).Index Then
+            If e.Button = MouseButtons.Right And e.ColumnIndex = GetGrid().Columns(columnName).Index AndAlso e.RowIndex >= 0 Then
                 currentRow = e.RowIndex
 
                 'resetto per associazione in modo da impedire che non iniziali il mancatoRinnovo a .checked
@@ -196,6 +196,7 @@ Public NotInheritable Class GridCheckFilter
 
                         End With
 
+                        GetCheckedListBoxes().Item(listIndex).Dispose()
                         GetCheckedListBoxes().Item(listIndex) = newList
 
                         ConfigureDropDown(listIndex)
@@ -208,7 +209,7 @@ Public NotInheritable Class GridCheckFilter
                 End If
 
 
-                dropDown.Show(GetGrid().PointToScreen(New Point(e.X, e.Y)))
+                If dropDown IsNot Nothing Then dropDown.Show(GetGrid().PointToScreen(New Point(e.X, e.Y)))
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
@@ -238,6 +239,10 @@ Public NotInheritable Class GridCheckFilter
         End With
 
 
+        If dropDown IsNot Nothing Then
+            dropDown.Items.Clear()
+            dropDown.Dispose()
+        End If
         dropDown = New ToolStripDropDown
         With dropDown
             .Padding = Padding.Empty
