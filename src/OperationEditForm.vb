@@ -197,7 +197,7 @@ Public NotInheritable Class OperationEditForm
 
                 For Each Rw In RwOpe
                     With Me.dgvSqOp
-                        If _IsDemoVersionOrOldDB AndAlso .Rows.Count = 2 Then
+                        If _IsDemoVersionOrOldDB AndAlso .Rows.Count >= Me.NumericUpDown_NSq.Maximum Then
                             MsgBox(SettingsAccessor.GetSettings().fConfigOperazioneDemoSquadre, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
                             Exit For
                         End If
@@ -725,8 +725,8 @@ Public NotInheritable Class OperationEditForm
                                     _IsFinestraCancellata = False
                                 Else
                                     .Rows.RemoveAt(.Rows.Count - 1)
+                                    _IDObi -= 1
                                 End If
-                                _IDObi -= 1
                             Next
                         End If
                         ' rinumera le righe
@@ -878,10 +878,10 @@ Public NotInheritable Class OperationEditForm
                 dgvObj = dgvObiettivi
                 ' The limits are the matching spinner's Minimum and Maximum, 0 to 1000 as
                 ' designed.
-                If (dgvObj.Columns(e.ColumnIndex).Name = ColPuntiObiettivo.Name And (CDec(dgvObj.Item(ColPuntiObiettivo.Name, dgvObj.CurrentRow.Index).Value) < Me.NumericUpDownPuntOb.Minimum Or CDec(dgvObj.Item(ColPuntiObiettivo.Name, dgvObj.CurrentRow.Index).Value) > Me.NumericUpDownPuntOb.Maximum)) Then
+                If (dgvObj.Columns(e.ColumnIndex).Name = ColPuntiObiettivo.Name AndAlso IsNumeric(e.FormattedValue) AndAlso (CDec(e.FormattedValue) < Me.NumericUpDownPuntOb.Minimum Or CDec(e.FormattedValue) > Me.NumericUpDownPuntOb.Maximum)) Then
                     MsgBox(SettingsAccessor.GetSettings().fConfigOperazionePuntObiet & " " & CStr(Me.NumericUpDownPuntOb.Minimum) & StringResources.ResolveString(803254071) & CStr(Me.NumericUpDownPuntOb.Maximum), MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
                     e.Cancel = True
-                ElseIf (dgvObj.Columns(e.ColumnIndex).Name = ColPuntiCecchino.Name And (CDec(dgvObj.Item(ColPuntiCecchino.Name, dgvObj.CurrentRow.Index).Value) < Me.NumericUpDownPuntCe.Minimum Or CDec(dgvObj.Item(ColPuntiCecchino.Name, dgvObj.CurrentRow.Index).Value) > Me.NumericUpDownPuntCe.Maximum)) Then
+                ElseIf (dgvObj.Columns(e.ColumnIndex).Name = ColPuntiCecchino.Name AndAlso IsNumeric(e.FormattedValue) AndAlso (CDec(e.FormattedValue) < Me.NumericUpDownPuntCe.Minimum Or CDec(e.FormattedValue) > Me.NumericUpDownPuntCe.Maximum)) Then
                     MsgBox(SettingsAccessor.GetSettings().fConfigOperazionePuntCecchini & " " & CStr(Me.NumericUpDownPuntCe.Minimum) & StringResources.ResolveString(803254071) & CStr(Me.NumericUpDownPuntCe.Maximum), MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
                     e.Cancel = True
                 End If
@@ -976,7 +976,7 @@ Public NotInheritable Class OperationEditForm
                         ' A squad chosen in two rows blocks the save.
                         For rr = 0 To .Rows.Count - 1
                             If Not rr = riga.Index And _
-                               .Item(ColNome.Name, rr).Value.ToString = .Item(ColNome.Name, riga.Index).Value.ToString Then
+                               CStr(.Item(ColNome.Name, rr).Value) = CStr(.Item(ColNome.Name, riga.Index).Value) Then
                                 MsgBox(SettingsAccessor.GetSettings().fConfigOperazioneSqUguali, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
                                 Return
                             End If
@@ -1045,6 +1045,7 @@ Public NotInheritable Class OperationEditForm
                         End With
                         ' Per ogni riga modificata cerca la lista degli operatori e la passa alla finestra
                         For iRow = 0 To _ListRowObietDel.Count - 1
+                            Obiett = Nothing
                             ' Entries are replayed in recorded order. Codes 5, 3 and 4 find the
                             ' objective's list box by ColIDObiettivo, and codes 0 and 1 find the
                             ' squad's list box by ColNome.
