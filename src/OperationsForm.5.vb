@@ -355,8 +355,8 @@ Partial Public NotInheritable Class OperationsForm
                     ' Raised so the text changes below do not re-enter this handler.
                     HasChanges = True
                     ' One row means the team is on only this tab of the operation. More rows mean
-                    ' the same team is on several tabs, and each of their name boxes gets the new
-                    ' name.
+                    ' the same team is on several tabs, and each of their name boxes, tab headers
+                    ' and result rows gets the new name.
                     If foundRows.Length = 1 Then
                         GetTabContainer().SelectedTab.Text = nomeSq
                         GetResultsGrid()(GetColumn27().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
@@ -365,6 +365,10 @@ Partial Public NotInheritable Class OperationsForm
                             objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
                             objIndex = FindTabIndex(objCodSqOp)
                             GetInputBoxes()(objIndex).Text = nomeSq
+                            If FindRowIndex(objCodSqOp) > -1 Then
+                                GetTabContainer().TabPages(objCodSqOp.ToString()).Text = nomeSq
+                                GetResultsGrid()(GetColumn27().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
+                            End If
                         Next
                     End If
                     HasChanges = False
