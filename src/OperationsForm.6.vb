@@ -50,10 +50,10 @@ Partial Public NotInheritable Class OperationsForm
         Dim rowIndex As Integer = e.RowIndex
         Dim colIndex As Integer = e.ColumnIndex
         With GetGrids(tabIndex)
-            If colIndex > -1 Then
+            If colIndex > -1 AndAlso rowIndex > -1 Then
                 ' The cell becomes editable only once the row already has a value in the related
                 ' column.
-                If .Columns(colIndex).Name = StringResources.ResolveString(803255549) And .Item(StringResources.ResolveString(803256078), rowIndex).Value.ToString <> String.Empty Then
+                If .Columns(colIndex).Name = StringResources.ResolveString(803255549) AndAlso DateFormatHelper.ToSafeString(.Item(StringResources.ResolveString(803256078), rowIndex).Value) <> String.Empty Then
                     .Item(colIndex, rowIndex).ReadOnly = False
                 End If
             End If
@@ -186,6 +186,7 @@ Partial Public NotInheritable Class OperationsForm
                 End With
             End If
         Catch EX As Exception
+            HasChanges = False
             MsgBox(EX.Message, MsgBoxStyle.Exclamation, _messageTitle)
             ApplicationUtilities.AppendLog(StringResources.ResolveString(803237579) & EX.Message & StringResources.ResolveString(803253873) & CStr(New StackTrace(EX, True).GetFrame(New StackTrace(EX, True).FrameCount - 1).GetFileLineNumber))
         End Try
