@@ -20,6 +20,7 @@ Public NotInheritable Class PdfReportWriter
     End Sub
 
     Public Sub CreaPdf(dgw As DataGridView, aTitolo As String, aNomeOperaz As String)
+        Dim fs As FileStream = Nothing
         Try
             'PER PRIMA COSA CHIEDO IL PERCORSO IN CUI SALVARE IL FILE
             mNomePdf = chiediNomeFile()
@@ -27,7 +28,9 @@ Public NotInheritable Class PdfReportWriter
             'Se l'utente non annulla la richiesta del percorso lo creo
             If mNomePdf <> String.Empty Then
                 'CREO IL PDF
-                Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(mNomePdf, FileMode.Create))
+                doc = New Document(PageSize.A4.Rotate)
+                fs = New FileStream(mNomePdf, FileMode.Create)
+                Dim writer As PdfWriter = PdfWriter.GetInstance(doc, fs)
 
                 'Apro il PDF
                 doc.Open()
@@ -50,10 +53,14 @@ Public NotInheritable Class PdfReportWriter
             MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
             'SCRIVO NEL FILE DI LOG
             ApplicationUtilities.AppendLog(StringResources.ResolveString(803253070) & ex.Message & StringResources.ResolveString(803253873) & New StackTrace(ex, True).GetFrame(New StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
+        Finally
+            'Rilascio il file anche se la scrittura non è terminata
+            If fs IsNot Nothing Then fs.Dispose()
         End Try
     End Sub
 
     Public Sub CreaPdf(dgw As List(Of DataGridView), tabPagine As TabControl, aNomeOperaz As String)
+        Dim fs As FileStream = Nothing
         Try
             'PER PRIMA COSA CHIEDO IL PERCORSO IN CUI SALVARE IL FILE
             mNomePdf = chiediNomeFile()
@@ -61,7 +68,9 @@ Public NotInheritable Class PdfReportWriter
             'Se l'utente non annulla la richiesta del percorso lo creo
             If mNomePdf <> String.Empty Then
                 'CREO IL PDF
-                Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(mNomePdf, FileMode.Create))
+                doc = New Document(PageSize.A4.Rotate)
+                fs = New FileStream(mNomePdf, FileMode.Create)
+                Dim writer As PdfWriter = PdfWriter.GetInstance(doc, fs)
 
                 'Apro il PDF
                 doc.Open()
@@ -86,13 +95,16 @@ Public NotInheritable Class PdfReportWriter
             MsgBox(ex.Message, MsgBoxStyle.Critical, SettingsAccessor.GetSettings().msgAttenzione)
             'SCRIVO NEL FILE DI LOG
             ApplicationUtilities.AppendLog(StringResources.ResolveString(803253024) & ex.Message & StringResources.ResolveString(803253873) & New StackTrace(ex, True).GetFrame(New StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
+        Finally
+            'Rilascio il file anche se la scrittura non è terminata
+            If fs IsNot Nothing Then fs.Dispose()
         End Try
     End Sub
 
     Private Sub scrivi(dgw As DataGridView, aTitolo As String)
-        ' The column count assumes exactly two grid columns are hidden, because the header and
+        ' The column count is the number of visible grid columns, because the header and
         ' each row add one cell per visible column only.
-        pdfTable = New PdfPTable(dgw.Columns.Count - 2)
+        pdfTable = New PdfPTable(dgw.Columns.GetColumnCount(DataGridViewElementStates.Visible))
 
         'give the table some width.
         With pdfTable
