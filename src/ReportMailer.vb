@@ -66,19 +66,20 @@ Public NotInheritable Class ReportMailer
 
             Dim credenziali As New Net.NetworkCredential(SettingsAccessor.GetSettings().UtenteSmtp, SettingsAccessor.GetSettings().PwdSmtp)
 
-            Dim smtp As New System.Net.Mail.SmtpClient(SettingsAccessor.GetSettings().ServerSmtp, CInt(SettingsAccessor.GetSettings().PortaSmtp))
-            With smtp
-                .DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
-                .Credentials = credenziali
-                .Timeout = 3000
-            End With
+            Using smtp As New System.Net.Mail.SmtpClient(SettingsAccessor.GetSettings().ServerSmtp, CInt(SettingsAccessor.GetSettings().PortaSmtp))
+                With smtp
+                    .DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
+                    .Credentials = credenziali
+                    .Timeout = 3000
+                End With
 
-            ' The mail is sent only if the ping answers within 3000 ms. Otherwise the files stay
-            ' for a later run.
-            If My.Computer.Network.Ping("connectivity.example", 3000) Then
-                smtp.Send(mail)
-                Me.bInvioEsito = True
-            End If
+                ' The mail is sent only if the ping answers within 3000 ms. Otherwise the files stay
+                ' for a later run.
+                If My.Computer.Network.Ping("connectivity.example", 3000) Then
+                    smtp.Send(mail)
+                    Me.bInvioEsito = True
+                End If
+            End Using
 
         Catch ex As Exception
             sErrore = ex.Message
