@@ -39,6 +39,11 @@ Public NotInheritable Class SerialLink
     ''' </summary>
     Private p_serialPort As IO.Ports.SerialPort = New IO.Ports.SerialPort()
 
+    ''' <summary>
+    ''' Indica che la stampa del messaggio di errore è in corso
+    ''' </summary>
+    Private p_inPrintDebug As Boolean = False
+
 #End Region
 
 #Region "Ctor & Dtor"
@@ -49,9 +54,9 @@ Public NotInheritable Class SerialLink
     Public Sub New()
         ' Configuro il ComPort
         Try
-            ' Port settings and polling are applied only if the configured port exists at
-            ' construction. Any exception is routed to printDebugData.
-            If getComPorts() Then
+            ' Port settings and polling are applied at construction, whether or not the
+            ' configured port exists yet. Any exception is routed to printDebugData.
+            If Not IsNothing(GetSerialPort()) Then
                 With GetSerialPort()
                     .PortName = SettingsAccessor.GetSettings().ComPort
                     ' Option Compare Text makes this comparison case-insensitive. A local
@@ -306,6 +311,8 @@ Public NotInheritable Class SerialLink
                     AddHandler GetSerialPort().DataReceived, New IO.Ports.SerialDataReceivedEventHandler(AddressOf SerialPort_DataReceived)
                     ' Attach a method to be called when there is an error in the serial communication
                     AddHandler GetSerialPort().ErrorReceived, New IO.Ports.SerialErrorReceivedEventHandler(AddressOf SerialPort_ErrorReceived)
+                    ' Riavvio il Timer di controllo del ComPort
+                    GetPollTimer().Start()
                 End If
             End If
         Catch exIOp As InvalidOperationException
@@ -397,21 +404,27 @@ Public NotInheritable Class SerialLink
     Private Sub printDebugData(ByVal _exeption As Exception, ByVal _titolo As String)
         ' Nothing is logged or raised unless the configured port is listed. An error that occurs
         ' while the port is missing leaves no trace.
-        If getComPorts() Then
-            ' Chiudo il ComPort corrente
-            Dim port As IO.Ports.SerialPort = GetSerialPort()
-            ' ClosePort takes the port ByRef, and the reference is stored back afterwards.
-            ClosePort(port)
-            SetSerialPort(port)
+        If p_inPrintDebug Then Return
+        p_inPrintDebug = True
+        Try
+            If getComPorts() Then
+                ' Chiudo il ComPort corrente
+                Dim port As IO.Ports.SerialPort = GetSerialPort()
+                ' ClosePort takes the port ByRef, and the reference is stored back afterwards.
+                ClosePort(port)
+                SetSerialPort(port)
 
-            Dim err As String = StringResources.ResolveString(803254127) & _exeption.Message & StringResources.ResolveString(803254109) & _exeption.TargetSite.Name
-            ' The line number comes from the outermost frame of the exception's stack trace. It is
-            ' 0 when no debug symbols are available.
-            Dim errZz As String = StringResources.ResolveString(803254082) & _titolo & StringResources.ResolveString(803254071) & err & StringResources.ResolveString(803253873) & CStr(New System.Diagnostics.StackTrace(_exeption, True).GetFrame(New System.Diagnostics.StackTrace(_exeption, True).FrameCount - 1).GetFileLineNumber())
-            ApplicationUtilities.AppendLog(errZz)
-            ' Invio evento di errore con notifica al chiamante
-            RaiseEvent StatusChanged(StringResources.ResolveString(803254257), Nothing, err)
-        End If
+                Dim err As String = StringResources.ResolveString(803254127) & _exeption.Message & StringResources.ResolveString(803254109) & _exeption.TargetSite.Name
+                ' The line number comes from the outermost frame of the exception's stack trace. It is
+                ' 0 when no debug symbols are available.
+                Dim errZz As String = StringResources.ResolveString(803254082) & _titolo & StringResources.ResolveString(803254071) & err & StringResources.ResolveString(803253873) & CStr(New System.Diagnostics.StackTrace(_exeption, True).GetFrame(New System.Diagnostics.StackTrace(_exeption, True).FrameCount - 1).GetFileLineNumber())
+                ApplicationUtilities.AppendLog(errZz)
+                ' Invio evento di errore con notifica al chiamante
+                RaiseEvent StatusChanged(StringResources.ResolveString(803254257), Nothing, err)
+            End If
+        Finally
+            p_inPrintDebug = False
+        End Try
     End Sub
 
 #End Region
@@ -453,7 +466,7 @@ Public NotInheritable Class SerialLink
                     eventType = StringResources.ResolveString(803253447)
             End Select
 
-            ApplicationUtilities.AppendLog(StringResources.ResolveString(803253421) & eventType & StringResources.ResolveString(803253873) & CStr(New System.Diagnostics.StackTrace(CInt(errorType), True).GetFrame(New System.Diagnostics.StackTrace(CInt(errorType), True).FrameCount - 1).GetFileLineNumber()))
+            ApplicationUtilities.AppendLog(StringResources.ResolveString(803253421) & eventType & StringResources.ResolveString(803253873) & CStr(New System.Diagnostics.StackTrace(True).GetFrame(New System.Diagnostics.StackTrace(True).FrameCount - 1).GetFileLineNumber()))
         End If
     End Sub
 #End Region

@@ -18,4 +18,22 @@ Public Class ModemSessionTests
         End Try
     End Sub
 
+    ' An antenna plugged in after start is opened with the configured name and speed.
+    <Fact>
+    Public Sub ThePortIsSetUpFromTheSettingsWhileTheAntennaIsStillUnplugged()
+        Dim settings = SettingsAccessor.GetSettings()
+        Dim oldPort As String = settings.ComPort
+        Dim oldType As String = settings.TipoConnessione
+        settings.ComPort = "COM_ASSENTE"
+        settings.TipoConnessione = ApplicationUtilities.ConnectionType.Local.ToString()
+        Try
+            Dim link As New SerialLink()
+            Assert.Equal("COM_ASSENTE", link.GetSerialPort().PortName)
+            Assert.Equal(IO.Ports.Parity.Even, link.GetSerialPort().Parity)
+        Finally
+            settings.ComPort = oldPort
+            settings.TipoConnessione = oldType
+        End Try
+    End Sub
+
 End Class
