@@ -41,7 +41,7 @@ Partial Public Class StandingsForm
                 For Each dr As DataRow In DataAccess.GetQueryResult.Rows
                     .Rows.Add()
                     .Item(ColSquadra.Name, i).Value = dr("Squadra")
-                    .Item(ColPunteggio.Name, i).Value = dr("Somma")
+                    .Item(ColPunteggio.Name, i).Value = If(IsDBNull(dr("Somma")), Convert.ChangeType(0, dr.Table.Columns("Somma").DataType), dr("Somma"))
                     i = i + 1
                 Next
                 'ORDINA PER LA COLONNA PUNTI (DECRESCERE)
