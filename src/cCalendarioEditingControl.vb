@@ -18,6 +18,7 @@ Public Class cCalendarioEditingControl
     Public Sub New()
         ' Gives the picker the same format string that cCellaDgvCalendario uses to display the
         ' cell.
+        Me.Format = DateTimePickerFormat.Custom
         Me.CustomFormat = DateFormatHelper.GetDateFormat()
     End Sub
     Public Property EditingControlFormattedValue() As Object Implements IDataGridViewEditingControl.EditingControlFormattedValue
