@@ -15,7 +15,7 @@ Public Class cCellaDgvCalendario
         ' EditType makes the grid create this control type, so the cast matches.
         Dim ctl As cCalendarioEditingControl = DirectCast(Me.DataGridView.EditingControl, cCalendarioEditingControl)
         ' When the cell is DBNull or empty, the picker keeps whatever date it already showed.
-        If Me.Value IsNot DBNull.Value And Me.Value.ToString <> String.Empty Then
+        If Me.Value IsNot Nothing AndAlso Me.Value IsNot DBNull.Value AndAlso Me.Value.ToString <> String.Empty Then
 
             ctl.Value = CDate(Me.Value)
         End If
