@@ -67,13 +67,16 @@ Public Class cCellaDgvCheckedListBox
 
         MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
         ' This covers everything the base drew, so only the list image below is visible.
-        graphics.FillRectangle(New SolidBrush(cellStyle.BackColor), cellBounds)
+        Using backBrush As New SolidBrush(cellStyle.BackColor)
+            graphics.FillRectangle(backBrush, cellBounds)
+        End Using
         If mCheckedListBox Is Nothing Then
             ' One hidden CheckedListBox per cell is used only to render the list into a bitmap.
             mCheckedListBox = New CheckedListBox
             mCheckedListBox.Items.Clear()
         End If
 
+        mCheckedListBox.Items.Clear()
         Dim listOfItems As ICollection = TryCast(value, ICollection)
         ' Anything that is not a collection leaves the cell painted plainly in the background
         ' colour.
@@ -85,9 +88,10 @@ Public Class cCellaDgvCheckedListBox
             Next
             ' A cell cannot host a live control, so the list is drawn off-screen at the cell's
             ' size and copied in.
-            Dim img As New Bitmap(cellBounds.Width, cellBounds.Height)
-            mCheckedListBox.DrawToBitmap(img, New Rectangle(0, 0, img.Width, img.Height))
-            graphics.DrawImage(img, cellBounds, New Rectangle(0, 0, img.Width, img.Height), GraphicsUnit.Pixel)
+            Using img As New Bitmap(cellBounds.Width, cellBounds.Height)
+                mCheckedListBox.DrawToBitmap(img, New Rectangle(0, 0, img.Width, img.Height))
+                graphics.DrawImage(img, cellBounds, New Rectangle(0, 0, img.Width, img.Height), GraphicsUnit.Pixel)
+            End Using
         End If
 
     End Sub
