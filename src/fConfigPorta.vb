@@ -136,6 +136,7 @@ Public Class fConfigPorta
                         StopScan(.GetLastCommand())
                         ' Cleared so the same error is not reported again by a later tick or test.
                         .SetLastCommand(String.Empty)
+                        Exit Sub
                     End If
 
                     If .IsAcknowledged() Then
@@ -161,6 +162,7 @@ Public Class fConfigPorta
                     If .GetLastReceivedText() <> String.Empty Then
                         StopScan(.GetLastReceivedText())
                         .SetLastReceivedText(String.Empty)
+                        Exit Sub
                     End If
 
                     If .GetIsBusy() Then
