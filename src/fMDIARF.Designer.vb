@@ -624,7 +624,7 @@ Partial Class fMDIARF
         '
         'SaveFileDialog
         '
-        Me.SaveFileDialog.CheckFileExists = True
+        Me.SaveFileDialog.CheckFileExists = False
         Me.SaveFileDialog.Filter = "Tutti i file|*.*"
         '
         'fMDIARF
