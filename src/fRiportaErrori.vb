@@ -14,12 +14,13 @@ Public Class fRiportaErrori
     End Sub
 
     Private Function _controlloPresenzaCampi() As Boolean
-        ' The port is not part of this check. When a format check below fails, nothing is saved
-        ' and False is returned by default.
-        If Me.tbMittEmail.Text <> String.Empty And Me.tbServerSmtp.Text <> String.Empty And Me.tbPwdSmtp.Text <> String.Empty And Me.tbUtenteSmtp.Text <> String.Empty Then
+        ' The port and the SMTP user, which only some servers need, are not part of this check; a
+        ' user that is given must be an address. When a format check below fails, nothing is
+        ' saved and False is returned by default.
+        If Me.tbMittEmail.Text <> String.Empty And Me.tbServerSmtp.Text <> String.Empty And Me.tbPwdSmtp.Text <> String.Empty Then
             If Not Me.EmailAddressCheck(Me.tbMittEmail.Text) Then
                 MsgBox(My.Settings.fRiportaErroriEmailMittenteCorretta, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
-            ElseIf Not Me.EmailAddressCheck(Me.tbUtenteSmtp.Text) Then
+            ElseIf Me.tbUtenteSmtp.Text <> String.Empty AndAlso Not Me.EmailAddressCheck(Me.tbUtenteSmtp.Text) Then
                 MsgBox(My.Settings.fRiportaErroriEmailSmtpCorretta, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
             ElseIf Me.tbPortaSmtp.Text.Length = 0 Then
                 MsgBox(My.Settings.fRiportaErroriPortaSmtpCorretta, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
@@ -39,7 +40,7 @@ Public Class fRiportaErrori
     End Function
 
     Public Function EmailAddressCheck(ByVal emailAddress As String) As Boolean
-        Dim pattern As String = "^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]{2,4}$"
+        Dim pattern As String = "^[a-zA-Z]([\w\.-]*[a-zA-Z0-9])?@[a-zA-Z0-9]([\w\.-]*[a-zA-Z0-9])?\.([a-zA-Z][a-zA-Z\.]*)?[a-zA-Z]{2,4}$"
         Dim emailAddressMatch As Match = Regex.Match(emailAddress, pattern)
 
         If emailAddressMatch.Success Then
@@ -108,8 +109,8 @@ Public Class fRiportaErrori
     End Sub
 
     Private Sub tbPortaSmtp_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbPortaSmtp.KeyPress
-        ' Any other key, Backspace included, is swallowed.
-        If InStr("1234567890", e.KeyChar.ToString) = 0 Then
+        ' Any other key except Backspace is swallowed.
+        If InStr("1234567890", e.KeyChar.ToString) = 0 AndAlso e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub

@@ -129,6 +129,15 @@ Public Class WindowJobsTests
                                Assert.Equal("utente@posta.example", s.UtenteSmtp)
                                Assert.Equal("587", s.PortaSmtp)
                            End Using
+                           ' A two-letter country domain, and no user for a server that needs none.
+                           Using f As New fRiportaErrori
+                               f.Show()
+                               f.tbMittEmail.Text = "mario.rossi@posta.it"
+                               f.tbUtenteSmtp.Text = String.Empty
+                               f.bOk.PerformClick()
+                               Assert.Equal("mario.rossi@posta.it", s.MittEmail)
+                               Assert.Equal(String.Empty, s.UtenteSmtp)
+                           End Using
                        End Sub)
         Finally
             s.MittEmail = saved(0) : s.ServerSmtp = saved(1) : s.PwdSmtp = saved(2) : s.UtenteSmtp = saved(3) : s.PortaSmtp = saved(4)
