@@ -13,70 +13,70 @@ Friend Module ApplicationUtilities
     ''' These texts are resolved once, when the module is first used. The getters below return the
     ''' cached values.
     ''' </summary>
-    Private storedTextOne As String = StringResources.ResolveString(803228954)
-    Private storedTextTwo As String = StringResources.ResolveString(803228934)
-    Private storedTextThree As String = StringResources.ResolveString(803228379)
-    Private storedTextFour As String = StringResources.ResolveString(803228355)
-    Private storedTextFive As String = StringResources.ResolveString(803228323)
-    Private storedTextSix As String = StringResources.ResolveString(803228289)
-    Private storedTextSeven As String = StringResources.ResolveString(803228262)
-    Private storedTextEight As String = StringResources.ResolveString(803228225)
-    Private storedTextNine As String = StringResources.ResolveString(803228179)
-    Private storedTextTen As String = StringResources.ResolveString(803228655)
-    Private storedTextEleven As String = StringResources.ResolveString(803228601)
-    Private storedTextTwelve As String = StringResources.ResolveString(803257024)
+    Private campionatiSectionHeader As String = StringResources.ResolveString(803228954)
+    Private frazioniPaesiSectionHeader As String = StringResources.ResolveString(803228934)
+    Private vieSectionHeader As String = StringResources.ResolveString(803228379)
+    Private squadreValtatroSectionHeader As String = StringResources.ResolveString(803228355)
+    Private operatoriValtatroSectionHeader As String = StringResources.ResolveString(803228323)
+    Private codiciCaschettiSectionHeader As String = StringResources.ResolveString(803228289)
+    Private operazioniSectionHeader As String = StringResources.ResolveString(803228262)
+    Private obiettiviSectionHeader As String = StringResources.ResolveString(803228225)
+    Private squadreOperazioneSectionHeader As String = StringResources.ResolveString(803228179)
+    Private operatoriOperazioneSectionHeader As String = StringResources.ResolveString(803228655)
+    Private obietSquadraSectionHeader As String = StringResources.ResolveString(803228601)
+    Private backupEndMarker As String = StringResources.ResolveString(803257024)
     ''' <summary>
     ''' The startup folder is captured once and used as the base for every archive path in this
     ''' module.
     ''' </summary>
     Private startupPath As String = Application.StartupPath
 
-    Public Function GetStoredTextOne() As String
-        Return storedTextOne
+    Public Function GetCampionatiSectionHeader() As String
+        Return campionatiSectionHeader
     End Function
 
-    Public Function GetStoredTextTwo() As String
-        Return storedTextTwo
+    Public Function GetFrazioniPaesiSectionHeader() As String
+        Return frazioniPaesiSectionHeader
     End Function
 
-    Public Function GetStoredTextThree() As String
-        Return storedTextThree
+    Public Function GetVieSectionHeader() As String
+        Return vieSectionHeader
     End Function
 
-    Public Function GetStoredTextFour() As String
-        Return storedTextFour
+    Public Function GetSquadreValtatroSectionHeader() As String
+        Return squadreValtatroSectionHeader
     End Function
 
-    Public Function GetStoredTextFive() As String
-        Return storedTextFive
+    Public Function GetOperatoriValtatroSectionHeader() As String
+        Return operatoriValtatroSectionHeader
     End Function
 
-    Public Function GetStoredTextSix() As String
-        Return storedTextSix
+    Public Function GetCodiciCaschettiSectionHeader() As String
+        Return codiciCaschettiSectionHeader
     End Function
 
-    Public Function GetStoredTextSeven() As String
-        Return storedTextSeven
+    Public Function GetOperazioniSectionHeader() As String
+        Return operazioniSectionHeader
     End Function
 
-    Public Function GetStoredTextEight() As String
-        Return storedTextEight
+    Public Function GetObiettiviSectionHeader() As String
+        Return obiettiviSectionHeader
     End Function
 
-    Public Function GetStoredTextNine() As String
-        Return storedTextNine
+    Public Function GetSquadreOperazioneSectionHeader() As String
+        Return squadreOperazioneSectionHeader
     End Function
 
-    Public Function GetStoredTextTen() As String
-        Return storedTextTen
+    Public Function GetOperatoriOperazioneSectionHeader() As String
+        Return operatoriOperazioneSectionHeader
     End Function
 
-    Public Function GetStoredTextEleven() As String
-        Return storedTextEleven
+    Public Function GetObietSquadraSectionHeader() As String
+        Return obietSquadraSectionHeader
     End Function
 
-    Public Function GetStoredTextTwelve() As String
-        Return storedTextTwelve
+    Public Function GetBackupEndMarker() As String
+        Return backupEndMarker
     End Function
 
     Public Function ShowQuestion(ByVal message As String, ByVal withCancel As Boolean) As MsgBoxResult

@@ -195,7 +195,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 ' default.
                 Using mSW As New IO.StreamWriter(filedlg.FileName, False)
                     ' The closing stored text follows all sections.
-                    mSW.Write(nStringa & ApplicationUtilities.GetStoredTextTwelve)
+                    mSW.Write(nStringa & ApplicationUtilities.GetBackupEndMarker)
                     mSW.Close()
                 End Using
                 ' The summary is built only after the file has been closed.
@@ -250,7 +250,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 If .ApriCampionato Then
                     mIDCampionatoCorrente = CInt(.GetCampionatiGrid()(StringResources.ResolveString(803252050), .GetCampionatiGrid().CurrentRow.Index).Value)
                     mRowCampionatoDB = DataAccess.GetCampionatiTable.Select(StringResources.ResolveString(803252330) & mIDCampionatoCorrente)
-                    mStr &= ApplicationUtilities.GetStoredTextOne & StringResources.ResolveString(803253079)
+                    mStr &= ApplicationUtilities.GetCampionatiSectionHeader & StringResources.ResolveString(803253079)
                     For c As Integer = 0 To DataAccess.GetCampionatiTable.Columns.Count - 1
                         ' Index 0 requires the selected id to exist in the championship table; if it
                         ' does not, the exception reaches the caller's Catch.
@@ -288,7 +288,7 @@ Public NotInheritable Class DatabaseBackupExporter
             If nIDOperazione > 0 Then
                 DataAccess.OperazioneQuery(StringResources.ResolveString(803252039) & nIDOperazione & StringResources.ResolveString(803251406))
                 If DataAccess.GetQueryResult.Rows.Count > 0 Then
-                    mStr &= ApplicationUtilities.GetStoredTextTwo & StringResources.ResolveString(803253079)
+                    mStr &= ApplicationUtilities.GetFrazioniPaesiSectionHeader & StringResources.ResolveString(803253079)
                     For Each mRowFrazioneDB As DataRow In DataAccess.GetQueryResult.Rows
                         For c As Integer = 0 To DataAccess.GetFrazioniPaesiTable.Columns.Count - 1
                             ' Values are read by the column names of the full table, so the query
@@ -302,7 +302,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 End If
                 DataAccess.OperazioneQuery(StringResources.ResolveString(803251369) & nIDOperazione & StringResources.ResolveString(803251279))
                 If DataAccess.GetQueryResult.Rows.Count > 0 Then
-                    mStr &= ApplicationUtilities.GetStoredTextThree & StringResources.ResolveString(803253079)
+                    mStr &= ApplicationUtilities.GetVieSectionHeader & StringResources.ResolveString(803253079)
                     For Each mRowViaDB As DataRow In DataAccess.GetQueryResult.Rows
                         For c As Integer = 0 To DataAccess.GetVieTable.Columns.Count - 1
                             mStr &= ECV(mRowViaDB(DataAccess.GetVieTable.Columns(c).ColumnName).ToString, DataAccess.GetVieTable.Columns.Count, c)
@@ -313,7 +313,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 End If
             Else
                 If DataAccess.GetFrazioniPaesiTable.Rows.Count > 0 Then
-                    mStr &= ApplicationUtilities.GetStoredTextTwo & StringResources.ResolveString(803253079)
+                    mStr &= ApplicationUtilities.GetFrazioniPaesiSectionHeader & StringResources.ResolveString(803253079)
                     For Each mRowFrazioneDB As DataRow In DataAccess.GetFrazioniPaesiTable.Select(StringResources.ResolveString(803251248), StringResources.ResolveString(803251227))
                         For c As Integer = 0 To DataAccess.GetFrazioniPaesiTable.Columns.Count - 1
                             mStr &= ECV(mRowFrazioneDB(c).ToString, DataAccess.GetFrazioniPaesiTable.Columns.Count, c)
@@ -323,7 +323,7 @@ Public NotInheritable Class DatabaseBackupExporter
                     Next
                 End If
                 If DataAccess.GetVieTable.Rows.Count > 0 Then
-                    mStr &= ApplicationUtilities.GetStoredTextThree & StringResources.ResolveString(803253079)
+                    mStr &= ApplicationUtilities.GetVieSectionHeader & StringResources.ResolveString(803253079)
                     For Each mRowViaDB As DataRow In DataAccess.GetVieTable.Select(StringResources.ResolveString(803251214), StringResources.ResolveString(803251710))
                         For c As Integer = 0 To DataAccess.GetVieTable.Columns.Count - 1
                             mStr &= ECV(mRowViaDB(c).ToString, DataAccess.GetVieTable.Columns.Count, c)
@@ -355,7 +355,7 @@ Public NotInheritable Class DatabaseBackupExporter
         Dim mStrReturn As String
         Try
             ' The header is written even when no team row follows.
-            Dim mStr As String = ApplicationUtilities.GetStoredTextFour & StringResources.ResolveString(803253079)
+            Dim mStr As String = ApplicationUtilities.GetSquadreValtatroSectionHeader & StringResources.ResolveString(803253079)
             If nIDOperazione > 0 Then
                 DataAccess.OperazioneQuery(StringResources.ResolveString(803251655) & nIDOperazione)
                 If DataAccess.GetQueryResult.Rows.Count > 0 Then
@@ -403,7 +403,7 @@ Public NotInheritable Class DatabaseBackupExporter
             Dim mStr As String = String.Empty
             mStr &= ExportImpostazioni(nIDOperazione)
             mStr &= ExportSquadre(nIDOperazione)
-            mStr &= ApplicationUtilities.GetStoredTextFive & StringResources.ResolveString(803253079)
+            mStr &= ApplicationUtilities.GetOperatoriValtatroSectionHeader & StringResources.ResolveString(803253079)
             DataAccess.OperazioneQuery(StringResources.ResolveString(803251480) & nIDOperazione)
             For Each mRowOperatoreDB As DataRow In DataAccess.GetQueryResult.Rows
                 ' Only consecutive rows with the same id (column 803250818) are collapsed, so
@@ -418,7 +418,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 End If
                 mIDPrecedente = CInt(mRowOperatoreDB(StringResources.ResolveString(803250818)))
             Next
-            mStr &= ApplicationUtilities.GetStoredTextSix & StringResources.ResolveString(803253079)
+            mStr &= ApplicationUtilities.GetCodiciCaschettiSectionHeader & StringResources.ResolveString(803253079)
             DataAccess.OperazioneQuery(StringResources.ResolveString(803250807) & nIDOperazione)
             ' The previous loop leaves its last operator id here, so it must be reset or a
             ' matching first helmet row would be dropped.
@@ -433,7 +433,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 End If
                 mIDPrecedente = CInt(mRowCaschettoDB(StringResources.ResolveString(803250818)))
             Next
-            mStr &= ApplicationUtilities.GetStoredTextSeven & StringResources.ResolveString(803253079)
+            mStr &= ApplicationUtilities.GetOperazioniSectionHeader & StringResources.ResolveString(803253079)
             ' At least one operation row must match. Index 0 throws otherwise, and the Catch then
             ' returns an empty string for the whole operation.
             Dim mRowOperazioneDB As DataRow() = DataAccess.GetOperazioniTable.Select(StringResources.ResolveString(803251117) & nIDOperazione, StringResources.ResolveString(803251095))
@@ -447,7 +447,7 @@ Public NotInheritable Class DatabaseBackupExporter
             cOperazioni += 1
             ' The operation is a single record, so its separator is added once, after all of its
             ' columns.
-            mStr &= StringResources.ResolveString(803253079) & ApplicationUtilities.GetStoredTextEight & StringResources.ResolveString(803253079)
+            mStr &= StringResources.ResolveString(803253079) & ApplicationUtilities.GetObiettiviSectionHeader & StringResources.ResolveString(803253079)
             Dim mRowObiettiviDB As DataRow() = DataAccess.GetObiettiviTable.Select(StringResources.ResolveString(803251117) & nIDOperazione, StringResources.ResolveString(803251095))
             For Each mRowObiettivoDB As DataRow In mRowObiettiviDB
                 For c As Integer = 0 To DataAccess.GetObiettiviTable.Columns.Count - 1
@@ -456,7 +456,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 mStr &= StringResources.ResolveString(803253079)
                 cObiettivi += 1
             Next
-            mStr &= ApplicationUtilities.GetStoredTextNine & StringResources.ResolveString(803253079)
+            mStr &= ApplicationUtilities.GetSquadreOperazioneSectionHeader & StringResources.ResolveString(803253079)
             ' The array is kept because the operators and team objectives loops below walk the
             ' same teams in the same order.
             Dim mRowSquadreOperazioneDB As DataRow() = DataAccess.GetSquadreOperazioneTable.Select(StringResources.ResolveString(803251117) & nIDOperazione, StringResources.ResolveString(803251095))
@@ -467,7 +467,7 @@ Public NotInheritable Class DatabaseBackupExporter
                 mStr &= StringResources.ResolveString(803253079)
                 cSquadreOperazione += 1
             Next
-            mStr &= ApplicationUtilities.GetStoredTextTen & StringResources.ResolveString(803253079)
+            mStr &= ApplicationUtilities.GetOperatoriOperazioneSectionHeader & StringResources.ResolveString(803253079)
             For Each mRowSquadraDB As DataRow In mRowSquadreOperazioneDB
                 ' Operators are filtered by each team's id column, so their output is grouped team
                 ' by team in the order of the teams above.
@@ -480,7 +480,7 @@ Public NotInheritable Class DatabaseBackupExporter
                     cOperatoriOperazione += 1
                 Next
             Next
-            mStr &= ApplicationUtilities.GetStoredTextEleven & StringResources.ResolveString(803253079)
+            mStr &= ApplicationUtilities.GetObietSquadraSectionHeader & StringResources.ResolveString(803253079)
             Dim mCntSquadre As Integer = 0
             Dim mCntObiettivi As Integer = 0
             For Each mRowSquadraDB As DataRow In mRowSquadreOperazioneDB

@@ -99,17 +99,17 @@ Public NotInheritable Class ImportDatabase
 
     ''' <summary>
     ''' Splits an exported text into its sections, in file order. The exporter writes each section
-    ''' as its stored header text (GetStoredTextOne to Eleven, numbered 1 to 11 here) and then its
+    ''' as its stored header text (GetCampionatiSectionHeader to GetObietSquadraSectionHeader, numbered 1 to 11 here) and then its
     ''' records, each followed by the record separator, its fields joined by the field delimiter;
-    ''' GetStoredTextTwelve closes the file. Values keep what the exporter wrote, including its
+    ''' GetBackupEndMarker closes the file. Values keep what the exporter wrote, including its
     ''' replacement of separators found inside them.
     ''' </summary>
     Friend Function ReadSections(ByVal nTesto As String) As List(Of KeyValuePair(Of Integer, List(Of String())))
-        Dim mIntestazioni As String() = {ApplicationUtilities.GetStoredTextOne, ApplicationUtilities.GetStoredTextTwo, ApplicationUtilities.GetStoredTextThree, ApplicationUtilities.GetStoredTextFour, ApplicationUtilities.GetStoredTextFive, ApplicationUtilities.GetStoredTextSix, ApplicationUtilities.GetStoredTextSeven, ApplicationUtilities.GetStoredTextEight, ApplicationUtilities.GetStoredTextNine, ApplicationUtilities.GetStoredTextTen, ApplicationUtilities.GetStoredTextEleven}
+        Dim mIntestazioni As String() = {ApplicationUtilities.GetCampionatiSectionHeader, ApplicationUtilities.GetFrazioniPaesiSectionHeader, ApplicationUtilities.GetVieSectionHeader, ApplicationUtilities.GetSquadreValtatroSectionHeader, ApplicationUtilities.GetOperatoriValtatroSectionHeader, ApplicationUtilities.GetCodiciCaschettiSectionHeader, ApplicationUtilities.GetOperazioniSectionHeader, ApplicationUtilities.GetObiettiviSectionHeader, ApplicationUtilities.GetSquadreOperazioneSectionHeader, ApplicationUtilities.GetOperatoriOperazioneSectionHeader, ApplicationUtilities.GetObietSquadraSectionHeader}
         Dim mSezioni As New List(Of KeyValuePair(Of Integer, List(Of String())))
         Dim mRecord As List(Of String()) = Nothing
         For Each mRiga As String In nTesto.Split(New String() {StringResources.ResolveString(803253079)}, StringSplitOptions.None)
-            If mRiga = ApplicationUtilities.GetStoredTextTwelve Then Exit For
+            If mRiga = ApplicationUtilities.GetBackupEndMarker Then Exit For
             Dim mIndice As Integer = Array.IndexOf(mIntestazioni, mRiga)
             If mIndice >= 0 Then
                 mRecord = New List(Of String())

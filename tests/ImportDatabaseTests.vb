@@ -13,7 +13,7 @@ Public Class ImportDatabaseTests
         squadre.AddRow(riga)
         Try
             Dim esporta As Reflection.MethodInfo = GetType(DatabaseBackupExporter).GetMethod("ExportSquadre", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            Dim testo As String = CStr(esporta.Invoke(New DatabaseBackupExporter(), New Object() {0})) & ApplicationUtilities.GetStoredTextTwelve
+            Dim testo As String = CStr(esporta.Invoke(New DatabaseBackupExporter(), New Object() {0})) & ApplicationUtilities.GetBackupEndMarker
 
             Dim sezioni As List(Of KeyValuePair(Of Integer, List(Of String()))) = New ImportDatabase().ReadSections(testo)
 
