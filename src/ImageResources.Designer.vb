@@ -40,82 +40,82 @@ Friend Class ImageResources
         resourceCulture = value
     End Sub
 
-    Friend Shared Function GetBitmap01() As System.Drawing.Bitmap
+    Friend Shared Function GetAddClienteImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("img_AddCliente", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetBitmap02() As System.Drawing.Bitmap
+    Friend Shared Function GetBanconotaImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("img_Banconota", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetBitmap03() As System.Drawing.Bitmap
+    Friend Shared Function GetConnessioneImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("img_Connessione", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetBitmap04() As System.Drawing.Bitmap
+    Friend Shared Function GetConnessioneNuovoImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("img_ConnessioneNuovo", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetPoint01() As System.Drawing.Point
+    Friend Shared Function GetNegLocation() As System.Drawing.Point
         Dim obj As Object = GetResourceManager().GetObject("neg_Loc", resourceCulture)
         Return CType(obj, System.Drawing.Point)
     End Function
 
-    Friend Shared Function GetBitmap05() As System.Drawing.Bitmap
+    Friend Shared Function GetClienteObImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("ClienteOb", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetBitmap06() As System.Drawing.Bitmap
+    Friend Shared Function GetCondominioImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("IMG_Condominio", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetBitmap07() As System.Drawing.Bitmap
+    Friend Shared Function GetExitImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("img_Exit", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetPoint02() As System.Drawing.Point
+    Friend Shared Function GetGegateLocation() As System.Drawing.Point
         Dim obj As Object = GetResourceManager().GetObject("Gegate_Loc", resourceCulture)
         Return CType(obj, System.Drawing.Point)
     End Function
 
-    Friend Shared Function GetBitmap08() As System.Drawing.Bitmap
+    Friend Shared Function GetFestaImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("img_Festa", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetBitmap09() As System.Drawing.Bitmap
+    Friend Shared Function GetInfoImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("IMAGE_Info", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetPoint03() As System.Drawing.Point
+    Friend Shared Function GetIvieBypassLocation() As System.Drawing.Point
         Dim obj As Object = GetResourceManager().GetObject("ivieBypass_Loc", resourceCulture)
         Return CType(obj, System.Drawing.Point)
     End Function
 
-    Friend Shared Function GetBitmap10() As System.Drawing.Bitmap
+    Friend Shared Function GetPlayImage() As System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject("img_Play", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
     End Function
 
-    Friend Shared Function GetPoint04() As System.Drawing.Point
+    Friend Shared Function GetRitardoLocation() As System.Drawing.Point
         Dim obj As Object = GetResourceManager().GetObject("Ritardo_Loc", resourceCulture)
         Return CType(obj, System.Drawing.Point)
     End Function
 
-    Friend Shared Function GetPoint05() As System.Drawing.Point
+    Friend Shared Function GetValidazioneLocation() As System.Drawing.Point
         Dim obj As Object = GetResourceManager().GetObject("Validazione_Loc", resourceCulture)
         Return CType(obj, System.Drawing.Point)
     End Function
 
-    Friend Shared Function GetPoint06() As System.Drawing.Point
+    Friend Shared Function GetVisitatoriLocation() As System.Drawing.Point
         Dim obj As Object = GetResourceManager().GetObject("Visitatori_Loc", resourceCulture)
         Return CType(obj, System.Drawing.Point)
     End Function
