@@ -1,7 +1,7 @@
 Option Compare Text
 ''' <summary>
-''' Holds a list box reference and three counters: First is the current count, Second the total,
-''' Third the checked count.
+''' Holds a list box reference and three counters: the current count, the total and the checked
+''' count.
 ''' </summary>
 Public NotInheritable Class ListBoxSelection
     Private m_clbPartiteDaEsportare As Windows.Forms.CheckedListBox = New Windows.Forms.CheckedListBox()
@@ -16,9 +16,9 @@ Public NotInheritable Class ListBoxSelection
     Sub New(ByVal clbPartiteDaEsportare As System.Windows.Forms.CheckedListBox, ByVal p_CurrentCount As Integer, _
             ByVal p_TotCount As Integer, ByVal p_CheckCount As Integer)
         Call Me.SetListBox(clbPartiteDaEsportare)
-        Call Me.SetFirstValue(p_CurrentCount)
-        Call Me.SetThirdValue(p_CheckCount)
-        Call Me.SetSecondValue(p_TotCount)
+        Call Me.SetCurrentCount(p_CurrentCount)
+        Call Me.SetCheckedCount(p_CheckCount)
+        Call Me.SetTotalCount(p_TotCount)
     End Sub
 
     Public Function GetListBox() As Windows.Forms.CheckedListBox
@@ -29,27 +29,27 @@ Public NotInheritable Class ListBoxSelection
         m_clbPartiteDaEsportare = value
     End Sub
 
-    Public Function GetFirstValue() As Integer
+    Public Function GetCurrentCount() As Integer
         Return m_intCurrentCount
     End Function
 
-    Public Sub SetFirstValue(ByVal value As Integer)
+    Public Sub SetCurrentCount(ByVal value As Integer)
         m_intCurrentCount = value
     End Sub
 
-    Public Function GetThirdValue() As Integer
+    Public Function GetCheckedCount() As Integer
         Return m_intCheckCount
     End Function
 
-    Public Sub SetThirdValue(ByVal value As Integer)
+    Public Sub SetCheckedCount(ByVal value As Integer)
         m_intCheckCount = value
     End Sub
 
-    Public Function GetSecondValue() As Integer
+    Public Function GetTotalCount() As Integer
         Return m_intTotCount
     End Function
 
-    Public Sub SetSecondValue(ByVal value As Integer)
+    Public Sub SetTotalCount(ByVal value As Integer)
         m_intTotCount = value
     End Sub
 
