@@ -20,17 +20,17 @@ Partial Public NotInheritable Class OperationsForm
         Try
             _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
 
-            My.Forms.fMDIARF.GetOperationMenuItem1().Enabled = True
-            My.Forms.fMDIARF.GetOperationMenuItem2().Enabled = True
-            My.Forms.fMDIARF.GetOperationMenuItem3().Enabled = True
-            My.Forms.fMDIARF.GetOperationMenuItem4().Enabled = True
-            My.Forms.fMDIARF.GetOperationMenuItem5().Enabled = False
-            My.Forms.fMDIARF.GetOperationMenuItem6().Enabled = False
-            My.Forms.fMDIARF.GetOperationMenuItem7().Enabled = False
-            My.Forms.fMDIARF.GetOperationMenuItem8().Enabled = False
-            My.Forms.fMDIARF.GetOperationMenuItem9().Enabled = False
-            My.Forms.fMDIARF.GetOperationMenuItem10().Enabled = False
-            My.Forms.fMDIARF.GetOperationMenuItem11().Enabled = True
+            My.Forms.fMDIARF.GetConfiguraToolStripMenuItem().Enabled = True
+            My.Forms.fMDIARF.GetConfiguraToolStripButton().Enabled = True
+            My.Forms.fMDIARF.GetStampaToolStripMenuItem().Enabled = True
+            My.Forms.fMDIARF.GetStampaToolStripButton().Enabled = True
+            My.Forms.fMDIARF.GetAggiungiSquadraToolStripMenuItem().Enabled = False
+            My.Forms.fMDIARF.GetCancellaSquadraToolStripMenuItem().Enabled = False
+            My.Forms.fMDIARF.GetAvviaOperazioneToolStripMenuItem().Enabled = False
+            My.Forms.fMDIARF.GetAvviaToolStripButton().Enabled = False
+            My.Forms.fMDIARF.GetAcquisisciDatiToolStripMenuItem().Enabled = False
+            My.Forms.fMDIARF.GetAcquisisciToolStripButton().Enabled = False
+            My.Forms.fMDIARF.GetFineOperazioneToolStripMenuItem().Enabled = True
             GetOpenMenuItem().Enabled = True
             GetCloseMenuItem().Enabled = True
 
@@ -43,16 +43,16 @@ Partial Public NotInheritable Class OperationsForm
                 ' With a start date but no end date, items 7 to 11 are enabled; with neither date,
                 ' items 5 to 8 are enabled instead.
                 If DateFormatHelper.ToSafeDate(_currentOperation.DataInizio) <> DateFormatHelper.GetDefaultDate() Then
-                    My.Forms.fMDIARF.GetOperationMenuItem7().Enabled = True
-                    My.Forms.fMDIARF.GetOperationMenuItem8().Enabled = True
-                    My.Forms.fMDIARF.GetOperationMenuItem9().Enabled = True
-                    My.Forms.fMDIARF.GetOperationMenuItem10().Enabled = True
-                    My.Forms.fMDIARF.GetOperationMenuItem11().Enabled = True
+                    My.Forms.fMDIARF.GetAvviaOperazioneToolStripMenuItem().Enabled = True
+                    My.Forms.fMDIARF.GetAvviaToolStripButton().Enabled = True
+                    My.Forms.fMDIARF.GetAcquisisciDatiToolStripMenuItem().Enabled = True
+                    My.Forms.fMDIARF.GetAcquisisciToolStripButton().Enabled = True
+                    My.Forms.fMDIARF.GetFineOperazioneToolStripMenuItem().Enabled = True
                 Else
-                    My.Forms.fMDIARF.GetOperationMenuItem5().Enabled = True
-                    My.Forms.fMDIARF.GetOperationMenuItem6().Enabled = True
-                    My.Forms.fMDIARF.GetOperationMenuItem7().Enabled = True
-                    My.Forms.fMDIARF.GetOperationMenuItem8().Enabled = True
+                    My.Forms.fMDIARF.GetAggiungiSquadraToolStripMenuItem().Enabled = True
+                    My.Forms.fMDIARF.GetCancellaSquadraToolStripMenuItem().Enabled = True
+                    My.Forms.fMDIARF.GetAvviaOperazioneToolStripMenuItem().Enabled = True
+                    My.Forms.fMDIARF.GetAvviaToolStripButton().Enabled = True
                 End If
             End If
 

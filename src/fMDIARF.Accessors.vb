@@ -1,53 +1,55 @@
 ''' <summary>
 ''' The Operazione menu items and toolbar buttons that the operation windows switch on and off
 ''' (OperationsForm.UpdateButtonStates, FinalizeDay, ConfigureSelected, RefreshOperationState and
-''' HandleFormClosing). Items 1-4 are always on, 5-6 only before the first start, 7-8 until the
-''' end, 9-10 from the start to the end, 11 is Fine operazione. The other names reach the same
+''' HandleFormClosing), numbered in the order UpdateButtonStates lists them. Items 1-4 (the
+''' Configura and Stampa items and buttons) are always on, 5-6 (AggiungiSquadra, CancellaSquadra)
+''' only before the first start, 7-8 (AvviaOperazione, Avvia) until the end, 9-10 (AcquisisciDati,
+''' Acquisisci) from the start to the end, 11 is Fine operazione. The other names reach the same
 ''' items by the role the calling code gives them.
 ''' </summary>
 Partial Class fMDIARF
 
-    Public Function GetOperationMenuItem1() As ToolStripItem
+    Public Function GetConfiguraToolStripMenuItem() As ToolStripItem
         Return ConfiguraToolStripMenuItem
     End Function
 
-    Public Function GetOperationMenuItem2() As ToolStripItem
+    Public Function GetConfiguraToolStripButton() As ToolStripItem
         Return ConfiguraToolStripButton
     End Function
 
-    Public Function GetOperationMenuItem3() As ToolStripItem
+    Public Function GetStampaToolStripMenuItem() As ToolStripItem
         Return StampaToolStripMenuItem
     End Function
 
-    Public Function GetOperationMenuItem4() As ToolStripItem
+    Public Function GetStampaToolStripButton() As ToolStripItem
         Return StampaToolStripButton
     End Function
 
-    Public Function GetOperationMenuItem5() As ToolStripItem
+    Public Function GetAggiungiSquadraToolStripMenuItem() As ToolStripItem
         Return AggiungiSquadraToolStripMenuItem
     End Function
 
-    Public Function GetOperationMenuItem6() As ToolStripItem
+    Public Function GetCancellaSquadraToolStripMenuItem() As ToolStripItem
         Return CancellaSquadraToolStripMenuItem
     End Function
 
-    Public Function GetOperationMenuItem7() As ToolStripItem
+    Public Function GetAvviaOperazioneToolStripMenuItem() As ToolStripItem
         Return AvviaOperazioneToolStripMenuItem
     End Function
 
-    Public Function GetOperationMenuItem8() As ToolStripItem
+    Public Function GetAvviaToolStripButton() As ToolStripItem
         Return AvviaToolStripButton
     End Function
 
-    Public Function GetOperationMenuItem9() As ToolStripItem
+    Public Function GetAcquisisciDatiToolStripMenuItem() As ToolStripItem
         Return AcquisisciDatiToolStripMenuItem
     End Function
 
-    Public Function GetOperationMenuItem10() As ToolStripItem
+    Public Function GetAcquisisciToolStripButton() As ToolStripItem
         Return AcquisisciToolStripButton
     End Function
 
-    Public Function GetOperationMenuItem11() As ToolStripItem
+    Public Function GetFineOperazioneToolStripMenuItem() As ToolStripItem
         Return FineOperazioneToolStripMenuItem
     End Function
 
