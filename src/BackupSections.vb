@@ -2,17 +2,17 @@
 ' (rptBcp, rptClassifica, rptClassificaMarcatori, rptConfrontoTeam, rptStatisticheSquadre).
 ' Nothing reads or writes their members, so they have none.
 
-Public NotInheritable Class BackupSectionA
+Public NotInheritable Class BackupReportItem
 End Class
 
-Public NotInheritable Class BackupSectionB
+Public NotInheritable Class ClassificaReportItem
 End Class
 
-Public NotInheritable Class BackupSectionC
+Public NotInheritable Class ClassificaMarcatoriReportItem
 End Class
 
-Public NotInheritable Class BackupSectionE
+Public NotInheritable Class ConfrontoTeamReportItem
 End Class
 
-Public NotInheritable Class BackupSectionF
+Public NotInheritable Class StatisticheSquadreReportItem
 End Class

@@ -6,12 +6,12 @@ Option Compare Text
 Public NotInheritable Class DatabaseBackupExporter
 
 #Region "Variabili"
-    Private rptBcp As List(Of BackupSectionA)
-    Private rptClassifica As List(Of BackupSectionB)
-    Private rptClassificaMarcatori As List(Of BackupSectionC)
+    Private rptBcp As List(Of BackupReportItem)
+    Private rptClassifica As List(Of ClassificaReportItem)
+    Private rptClassificaMarcatori As List(Of ClassificaMarcatoriReportItem)
     Private rptClassificaPortieri As List(Of IdMapping)
-    Private rptConfrontoTeam As List(Of BackupSectionE)
-    Private rptStatisticheSquadre As List(Of BackupSectionF)
+    Private rptConfrontoTeam As List(Of ConfrontoTeamReportItem)
+    Private rptStatisticheSquadre As List(Of StatisticheSquadreReportItem)
     Private backupCampionato As OperationsForm2
 #End Region
 
