@@ -4,9 +4,9 @@ Imports System.IO.Ports
 
 Public NotInheritable Class ModemSession
     Private commandText01 As String = StringResources.ResolveString(803253706)
-    Private commandText02 As String = StringResources.ResolveString(803253696)
-    Private commandText03 As String = StringResources.ResolveString(803253694)
-    Private commandText04 As String = StringResources.ResolveString(803253684)
+    Private networkAddressCommand As String = StringResources.ResolveString(803253696)
+    Private deviceAddressCommand As String = StringResources.ResolveString(803253694)
+    Private targetAddressCommand As String = StringResources.ResolveString(803253684)
     Private commandText05 As String = StringResources.ResolveString(803253666)
     Private commandText06 As String = StringResources.ResolveString(803253656)
     Private commandText07 As String = StringResources.ResolveString(803253654)
@@ -22,7 +22,7 @@ Public NotInheritable Class ModemSession
     Private commandText17 As String = StringResources.ResolveString(803253546)
     Private commandText18 As String = StringResources.ResolveString(803253536)
     Private commandText19 As String = StringResources.ResolveString(803253534)
-    Private commandText20 As String = StringResources.ResolveString(803253524)
+    Private payloadFrameCommand As String = StringResources.ResolveString(803253524)
     Private commandText21 As String = StringResources.ResolveString(803253506)
     Private commandText22 As String = StringResources.ResolveString(803252984)
     Private commandText23 As String = StringResources.ResolveString(803252982)
@@ -124,9 +124,9 @@ Public NotInheritable Class ModemSession
                             End If
                         Else
                             stepIndex += 1
-                            ' Steps starting with commandText20 go out as the binary frame from
+                            ' Steps starting with payloadFrameCommand go out as the binary frame from
                             ' BuildPayload instead of as text.
-                            If commandSequence(stepIndex).Substring(0, 3) = commandText20 Then
+                            If commandSequence(stepIndex).Substring(0, 3) = payloadFrameCommand Then
                                 link.SendData(BuildPayload(commandSequence(stepIndex)), String.Empty)
                             Else
                                 link.SendData(Nothing, commandSequence(stepIndex))
@@ -185,7 +185,7 @@ Public NotInheritable Class ModemSession
                 SettingsAccessor.GetSettings().DevAddr = StringResources.ResolveString(803252809)
                 SettingsAccessor.GetSettings().Save()
             End If
-            Me.commandSequence = New String() {Me.commandText12 & StringResources.ResolveString(803252917), Me.commandText02 & StringResources.ResolveString(803252806), Me.commandText03 & StringResources.ResolveString(803252809), Me.commandText05 & StringResources.ResolveString(803252787), Me.commandText06 & Me.commandText25, Me.commandText15 & StringResources.ResolveString(803252778), Me.commandText14 & Me.commandText26, Me.commandText13 & StringResources.ResolveString(803252769), Me.commandText01 & Me.commandText27, Me.commandText09 & Me.commandText28, Me.commandText08 & StringResources.ResolveString(803252917), Me.commandText10 & StringResources.ResolveString(803252917), Me.commandText07, Me.commandText11, Me.commandText18 & StringResources.ResolveString(803252934)}
+            Me.commandSequence = New String() {Me.commandText12 & StringResources.ResolveString(803252917), Me.networkAddressCommand & StringResources.ResolveString(803252806), Me.deviceAddressCommand & StringResources.ResolveString(803252809), Me.commandText05 & StringResources.ResolveString(803252787), Me.commandText06 & Me.commandText25, Me.commandText15 & StringResources.ResolveString(803252778), Me.commandText14 & Me.commandText26, Me.commandText13 & StringResources.ResolveString(803252769), Me.commandText01 & Me.commandText27, Me.commandText09 & Me.commandText28, Me.commandText08 & StringResources.ResolveString(803252917), Me.commandText10 & StringResources.ResolveString(803252917), Me.commandText07, Me.commandText11, Me.commandText18 & StringResources.ResolveString(803252934)}
             Me.transferMode = String.Empty
             Me.SetIsBusy(False)
             Me.stepIndex = 0
@@ -207,7 +207,7 @@ Public NotInheritable Class ModemSession
                 SettingsAccessor.GetSettings().DevAddr = StringResources.ResolveString(803253239)
                 SettingsAccessor.GetSettings().NetAddr = e
                 SettingsAccessor.GetSettings().Save()
-                Me.commandSequence = New String() {Me.commandText12 & StringResources.ResolveString(803252917), Me.commandText02 & e, Me.commandText03 & StringResources.ResolveString(803253239), Me.commandText05 & StringResources.ResolveString(803252787), Me.commandText06 & Me.commandText25, Me.commandText15 & StringResources.ResolveString(803253228), Me.commandText14 & Me.commandText26, Me.commandText01 & Me.commandText27, Me.commandText09 & Me.commandText28, Me.commandText08 & StringResources.ResolveString(803252934), Me.commandText10 & StringResources.ResolveString(803252934), Me.commandText07, Me.commandText11, Me.commandText18 & StringResources.ResolveString(803252934)}
+                Me.commandSequence = New String() {Me.commandText12 & StringResources.ResolveString(803252917), Me.networkAddressCommand & e, Me.deviceAddressCommand & StringResources.ResolveString(803253239), Me.commandText05 & StringResources.ResolveString(803252787), Me.commandText06 & Me.commandText25, Me.commandText15 & StringResources.ResolveString(803253228), Me.commandText14 & Me.commandText26, Me.commandText01 & Me.commandText27, Me.commandText09 & Me.commandText28, Me.commandText08 & StringResources.ResolveString(803252934), Me.commandText10 & StringResources.ResolveString(803252934), Me.commandText07, Me.commandText11, Me.commandText18 & StringResources.ResolveString(803252934)}
                 Me.transferMode = String.Empty
                 Me.SetIsBusy(False)
                 Me.stepIndex = 0
@@ -230,7 +230,7 @@ Public NotInheritable Class ModemSession
         Try
             Me.transferMode = e
             Me.payloadBytes = data
-            Me.commandSequence = New String() {Me.commandText12 & StringResources.ResolveString(803252917), Me.commandText04 & s, Me.commandText20 & Me.transferMode, Me.commandText21}
+            Me.commandSequence = New String() {Me.commandText12 & StringResources.ResolveString(803252917), Me.targetAddressCommand & s, Me.payloadFrameCommand & Me.transferMode, Me.commandText21}
             Me.SetIsReady(False)
             Me.stepIndex = 0
             SetLastReceivedText(String.Empty)
