@@ -57,7 +57,7 @@ Public NotInheritable Class TeamsForm
     ''' </summary>
     Private SotbNomeSq As String
     Private TabellaCod As SerialClient
-    Private SerialPort As ModemSession
+    Private RadioModemSession As ModemSession
     Private CodCascValido As String
     Private CodCascLetto As String
     Private CodAcq As String
@@ -1123,7 +1123,7 @@ Public NotInheritable Class TeamsForm
                     If My.Settings.TipoConnessione = ApplicationUtilities.ConnectionType.Local.ToString Then
                         TabellaCod = New SerialClient
                     Else
-                        SerialPort = New ModemSession
+                        RadioModemSession = New ModemSession
                     End If
                     Me.TimerLettura.Start()
                 End If
@@ -1170,7 +1170,7 @@ Public NotInheritable Class TeamsForm
                     End If
                 End With
             Else
-                With SerialPort
+                With RadioModemSession
                     If .GetLastReceivedText() <> String.Empty Then
                         Me.FermaTest()
                         MsgBox(.GetLastReceivedText(), MsgBoxStyle.Critical, My.Settings.msgAttenzione)
