@@ -419,7 +419,7 @@ Public Class OccasionalTeamsForm
                                 End With
                             Next 'row
 
-                            If Not ApplicationUtilities.RecordExists(CodSq, .GetSelectedIndex) Then
+                            If Not ApplicationUtilities.RecordExists(CodSq, .GetOperationId) Then
                                 ' Tab 0 is skipped, and the other tab names hold operation-team
                                 ' codes.
                                 For Ix As Integer = 1 To .GetTabContainer.TabCount - 1 'operazione

@@ -2,18 +2,18 @@ Partial Public NotInheritable Class OperationsForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Reads the start minute from _startMinute. SetSelectedIndex writes the same field.
+    ''' Reads the operation id from _operationId. SetOperationId writes the same field.
     ''' </summary>
-    Public Function GetSelectedIndex() As Integer
-        Return _startMinute
+    Public Function GetOperationId() As Integer
+        Return _operationId
     End Function
 
     ''' <summary>
     ''' No range check here or in the other integer setters, so negative and out-of-range values are
     ''' stored as given.
     ''' </summary>
-    Public Sub SetSelectedIndex(ByVal e As Integer)
-        _startMinute = e
+    Public Sub SetOperationId(ByVal e As Integer)
+        _operationId = e
     End Sub
 
     ''' <summary>

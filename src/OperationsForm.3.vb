@@ -18,7 +18,7 @@ Partial Public NotInheritable Class OperationsForm
     ''' </summary>
     Private Sub UpdateButtonStates(sender As Object, e As EventArgs) Handles Me.Enter
         Try
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
 
             My.Forms.fMDIARF.GetConfiguraToolStripMenuItem().Enabled = True
             My.Forms.fMDIARF.GetConfiguraToolStripButton().Enabled = True
@@ -86,7 +86,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' A missing date is detected by comparing ToSafeDate against GetDefaultDate. Without a
             ' date, _endDateText and _notesText stay Nothing and add nothing to the caption.
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
 
             If DateFormatHelper.ToSafeDate(_currentOperation.DataFine) <> DateFormatHelper.GetDefaultDate() Then _endDateText = _currentOperation.DataFine.ToString()
             If DateFormatHelper.ToSafeDate(_currentOperation.DataInizio) <> DateFormatHelper.GetDefaultDate() Then _notesText = _currentOperation.DataInizio.ToString()
@@ -101,7 +101,7 @@ Partial Public NotInheritable Class OperationsForm
 
 
             'creazione colonna datagrid degli obiettivi
-            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()), DataAccess.GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219531))
+            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()), DataAccess.GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219531))
             ' Each objective adds a check column named by its Id and a read-only sniper column
             ' named with a prefix plus the same Id. The row fill below finds both cells by these
             ' names, so the two naming schemes must stay in step.
@@ -186,7 +186,7 @@ Partial Public NotInheritable Class OperationsForm
             GetOperationNotesTextBox().Text = DateFormatHelper.ToSafeString(_currentOperation.Note)
 
             'query select delle squadre dell'operazione
-            DataAccess.OperazioneQuery(StringResources.ResolveString(803216089) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803216312))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803216089) & CStr(GetOperationId()) & StringResources.ResolveString(803216312))
 
             _currentRowIndex = 0
             ' The rank padding width comes from the number of teams returned.
@@ -343,7 +343,7 @@ Partial Public NotInheritable Class OperationsForm
                 strObiett = StringResources.ResolveString(803215584)
             End If
 
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
 
             ' DurataTeorica must hold at least three numbers separated by ";" as
             ' days;hours;minutes; anything else raises an error that is caught below. For example
@@ -352,7 +352,7 @@ Partial Public NotInheritable Class OperationsForm
             'corrispondenze minuti
             timeDurStartObj = CLng(arrTimeDurStartObj(0)) * 24 * 60 + CLng(arrTimeDurStartObj(1)) * 60 + CLng(arrTimeDurStartObj(2))
 
-            DataAccess.OperazioneQuery(StringResources.ResolveString(803215552) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803255872) & strObiett & StringResources.ResolveString(803215791))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803215552) & CStr(GetOperationId()) & StringResources.ResolveString(803255872) & strObiett & StringResources.ResolveString(803215791))
 
             'scorro tutte le obiettivi rows
             For Each StartRow In DataAccess.GetQueryResult().Rows
@@ -430,7 +430,7 @@ Partial Public NotInheritable Class OperationsForm
                         .Item(StringResources.ResolveString(803244956), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
 
                         'punti
-                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).PuntiOperColpito
+                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetOperationId()).PuntiOperColpito
 
                         'calcolo differenza tra data fine e data inizio
                         HighlightTimeViolation(_pendingDeletes, RowIndex, timeDurStartObj)

@@ -103,7 +103,7 @@ Partial Public NotInheritable Class OperationsForm
             .SetBounds(466, 336, 71, 21)
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Right, AnchorStyles)
             ' Confirm and cancel are disabled once the operation has a non-default start date.
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
             .TabIndex = 10
             AddHandler .Click, AddressOf FocusSelectedTab
         End With
@@ -117,7 +117,7 @@ Partial Public NotInheritable Class OperationsForm
             End If
             .SetBounds(553, 336, 71, 21)
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Right, AnchorStyles)
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
             .TabIndex = 11
             AddHandler .Click, AddressOf RemoveGridRow
         End With
@@ -130,7 +130,7 @@ Partial Public NotInheritable Class OperationsForm
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Left, AnchorStyles)
             .TabIndex = 12
             ' The withdrawal checkbox is disabled once the operation has a non-default end date.
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataFine) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataFine) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
             AddHandler .CheckedChanged, AddressOf ApplyRowHighlight
         End With
         Dim skipButton As New Button
@@ -263,7 +263,7 @@ Partial Public NotInheritable Class OperationsForm
 
     Public Sub OpenEntryDialog(ByVal entryMode As Boolean)
         Try
-            _entryDialog = New OperationEditForm(Me.GetSelectedIndex, 0, entryMode)
+            _entryDialog = New OperationEditForm(Me.GetOperationId, 0, entryMode)
             _entryDialog.ShowDialog()
             _entryDialog.Dispose()
             If Not _entryDialog.IsModified Then Me.RecalculateScores(-1) : RefreshAllTabs()
@@ -320,7 +320,7 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub FinalizeDay(moment As Date)
         ' The end of the operation (DataFine) is stored as the culture-formatted string of the moment.
-        DataAccess.ckUOperazione(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
+        DataAccess.ckUOperazione(Me.GetOperationId, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
         Me.Text = Me.Text & moment.ToString
 
         ' Once the day is finalized, the main form's start, config, stop, report and edit items
@@ -426,7 +426,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The team's operator rows come newest Id first.
             Dim rows() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & " = " & tabId, DataAccess.GetOperatoriOperazioneTable().IdColumn.ColumnName & " DESC")
-            Dim parts() As String = DataAccess.GetOperazioniTable().FindById(Me.GetSelectedIndex()).DurataTeorica.Split(";")
+            Dim parts() As String = DataAccess.GetOperazioniTable().FindById(Me.GetOperationId()).DurataTeorica.Split(";")
             ' DurataTeorica is read as "days;hours;minutes" and flattened to minutes. For example,
             ' "1;2;30" gives 1*1440 + 2*60 + 30 = 1590. Fewer than three fields, or a non-numeric
             ' field, throws, and the catch below handles it.
@@ -456,7 +456,7 @@ Partial Public NotInheritable Class OperationsForm
                             .Item("NumColpi", Me.RowIndex).Value = DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
                             ' Points are the operation's points per hit times this row's hits. For
                             ' example, 5 per hit and 3 hits give 15.
-                            .Item("Punti", Me.RowIndex).Value = DataAccess.GetOperazioniTable().FindById(Me.GetSelectedIndex()).PuntiOperColpito * DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
+                            .Item("Punti", Me.RowIndex).Value = DataAccess.GetOperazioniTable().FindById(Me.GetOperationId()).PuntiOperColpito * DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
                             Me.HighlightTimeViolation(gridIndex, Me.RowIndex, expectedMinutes)
                         End If
                         ' The cursor advances for every DataRow, including skipped ones, so the
@@ -519,7 +519,7 @@ Partial Public NotInheritable Class OperationsForm
             If Me.IsNotAcquired(gridIndex) Then Exit Sub
             ' A tab that is already configured is reconfigured only if the user answers Yes.
             If _configuredIndexes.Contains(tabId) AndAlso ApplicationUtilities.ShowQuestion(SettingsAccessor.GetSettings().fOperazioneSqConfigurata, False) = MsgBoxResult.No Then Exit Sub
-            _configDialog = New DeviceConfigForm(Me.GetSelectedIndex, tabId, tabTitle, Me.GetGrids()(gridIndex), 1)
+            _configDialog = New DeviceConfigForm(Me.GetOperationId, tabId, tabTitle, Me.GetGrids()(gridIndex), 1)
             _configDialog.ShowDialog()
             ' The tab counts as configured, and stop and report are enabled, only when the dialog
             ' wrote output.

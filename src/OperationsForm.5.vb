@@ -9,7 +9,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim dataAtt As DateTime
 
         Try
-            DataAccess.OperazioneQuery(StringResources.ResolveString(803214395) + DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate()) + StringResources.ResolveString(803214741) + CStr(GetSelectedIndex()))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803214395) + DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate()) + StringResources.ResolveString(803214741) + CStr(GetOperationId()))
 
             ' Rows(0) on an empty result throws. The catch shows and logs the error, and the start
             ' date stays as it was.
@@ -17,10 +17,10 @@ Partial Public NotInheritable Class OperationsForm
             ' The start date is written only while it still equals the default date, so it is set
             ' on the first entry and never overwritten. Only then are the title and main-menu
             ' items updated.
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
-                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
+                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
 
-                Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
+                Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetOperationId()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
 
                 My.Forms.fMDIARF.GetAcquisizProprieSquadMenuItem().Enabled = False
                 My.Forms.fMDIARF.GetSchemiFormazMenuItem().Enabled = False
@@ -71,12 +71,12 @@ Partial Public NotInheritable Class OperationsForm
 
             objIndex = FindTabIndex(objCodOp)
             If Not IsNotAcquired(objIndex) Then
-                _configDialog = New DeviceConfigForm(GetSelectedIndex(), objCodOp, objNomeOp, GetGrids()(objIndex), 0)
+                _configDialog = New DeviceConfigForm(GetOperationId(), objCodOp, objNomeOp, GetGrids()(objIndex), 0)
                 _configDialog.ShowDialog()
                 ' The database and results grid change only when the dialog reports output
                 ' written.
                 If _configDialog.IsOutputWritten() Then
-                    DataAccess.OperazioneQuery(StringResources.ResolveString(803214615) + CStr(GetSelectedIndex()))
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803214615) + CStr(GetOperationId()))
                     _lastInsertedId = UpdateTabTimes(objIndex, CDate(DataAccess.GetQueryResult().Rows(0).Item(StringResources.ResolveString(803215657))), objCodOp, SaveMode.Edit)
 
                     objNumOp = FindRowIndex(objCodOp)
@@ -200,7 +200,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim objI, objNumObiet As Integer
 
         Try
-            objCodSqOp = DataAccess.ckSSquadraOperazioniValtatro(GetSelectedIndex(), prCodSquad, 0, 0, 0, String.Empty, False, prTipo)
+            objCodSqOp = DataAccess.ckSSquadraOperazioniValtatro(GetOperationId(), prCodSquad, 0, 0, 0, String.Empty, False, prTipo)
             objCount = GetGrids().Count
             ' Only type 0 gets a row in the results grid. Other tabs have none, which is why
             ' FindRowIndex can return -1 for them.
@@ -218,7 +218,7 @@ Partial Public NotInheritable Class OperationsForm
                     Next objI
                 End With
                 HasChanges = False
-                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName + StringResources.ResolveString(803219504))
+                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName + StringResources.ResolveString(803219504))
                 ' The insert position is the number of rows the filter matches, counted after the
                 ' new row was stored. Tab 0 holds the results grid.
                 GetTabContainer().TabPages.Insert(foundRows.Length, objCodSqOp.ToString(), prNome)
@@ -227,7 +227,7 @@ Partial Public NotInheritable Class OperationsForm
                 ' after the If relies on that.
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), False)
             Else
-                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex())).Length
+                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId())).Length
                 GetTabContainer().TabPages.Add(objCodSqOp.ToString(), SettingsAccessor.GetSettings().fOperazioneTabObiet + CStr(objNumObiet))
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), True)
             End If
@@ -252,7 +252,7 @@ Partial Public NotInheritable Class OperationsForm
 
             AllRows2 = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803214207) & _
                                                                       DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & StringResources.ResolveString(803221099) & GetTabContainer().SelectedTab.Name & StringResources.ResolveString(803255872) & _
-                                                                      DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()))
+                                                                      DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()))
             ' If exactly one row matches this filter, deletion is blocked with a warning.
             If AllRows2.Length = 1 Then
                 MsgBox(SettingsAccessor.GetSettings().fOperazioneCancSqCecch, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -350,7 +350,7 @@ Partial Public NotInheritable Class OperationsForm
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
                     GetInputBoxes()(objIndex).Text = _operatorNameText
                 Else
-                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + _
+                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + _
                                                  DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
                     ' Raised so the text changes below do not re-enter this handler.
                     HasChanges = True

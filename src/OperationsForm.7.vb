@@ -186,7 +186,7 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetResultsGrid().Columns.Remove(StringResources.ResolveString(803216104) & sessionKPlayer.ToString())
 
                         Dim giocScudetto As Integer = 1
-                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
                         'Aggiorniamo le intestazioni delle colonne
                         For Each rigaObiettivo As DataRow In allpattRows
                             GetResultsGrid().Columns(rigaObiettivo(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237474) & giocScudetto
@@ -198,7 +198,7 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetTabContainer().TabPages.RemoveByKey(playerDBKey.ToString())
 
                         'Leggo le Pattuglie rimaste
-                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504))
+                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504))
 
                         'Loop per rinumerare i tabs
                         Dim newNumTab As Integer = 1 + allpattRows.Length
@@ -212,9 +212,9 @@ Partial Public NotInheritable Class OperationsForm
 
                 Case 3
                     'new Partita inserted
-                    DataAccess.ckSObiettivo(GetSelectedIndex(), sessionKeySquadra, kGiornataOperazione)
+                    DataAccess.ckSObiettivo(GetOperationId(), sessionKeySquadra, kGiornataOperazione)
 
-                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex()).Length
+                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId()).Length
                     _acquireColumn = New DataGridViewCheckBoxColumn
                     With _acquireColumn
                         .Name = sessionKPlayer.ToString()
@@ -241,7 +241,7 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _checkTextColumn)
 
                         ' The team key comes from the selected operation, not from the row.
-                        plKeySquadra = ApplicationUtilities.FindRecordId(GetSelectedIndex())
+                        plKeySquadra = ApplicationUtilities.FindRecordId(GetOperationId())
                         playerSquadra = DataAccess.GetSquadreValtatroTable().FindById(plKeySquadra).Nome
                         playerDBKey = CreateTab(plKeySquadra, sessionKPlayer, playerSquadra)
 
@@ -350,7 +350,7 @@ Partial Public NotInheritable Class OperationsForm
     Private Sub RecalculateScores(ByVal e As Integer)
         Try
             'Legge i coefficienti dell'operazione corrente
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
             _altroPunteggio = _currentOperation.AltroPunteggio
             _puntiRicon = _currentOperation.PuntiRicon
             ' _columnIndex holds PuntiPenalty and is both the penalty multiplier and the switch
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The objective rows are stored for RecalculateRowScore, which walks them in
             ' ObiettivoId sort order.
-            _operationRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+            _operationRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
 
             ' A row index scores one row, and any negative value scores every row.
             If e > -1 Then

@@ -76,7 +76,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _columnIndex As Integer
     Private _puntiOperColpito As Integer
     Private _lastInsertedId As Integer
-    Private _startMinute As Integer
+    Private _operationId As Integer
     Private _endMinute As Integer
     Private _maxHits As Integer
     Private _minHits As Integer
@@ -133,15 +133,15 @@ Partial Public NotInheritable Class OperationsForm
             Me.InitializeComponent()
 
             ' Called after InitializeComponent, so any controls it touches already exist.
-            Me.SetSelectedIndex(e)
+            Me.SetOperationId(e)
 
-            ' This is set after SetSelectedIndex, so during that call _isDemoMode still holds its
+            ' This is set after SetOperationId, so during that call _isDemoMode still holds its
             ' default of False.
             Me._isDemoMode = [as]
 
-            ' The form's Name becomes the index as text, so 3 gives "3". It is read only after
-            ' SetSelectedIndex has run.
-            Me.Name = Me.GetSelectedIndex().ToString
+            ' The form's Name becomes the operation id as text, so 3 gives "3". It is read only after
+            ' SetOperationId has run.
+            Me.Name = Me.GetOperationId().ToString
         Catch ex As Exception
             ' A failure is shown and logged instead of thrown, so the caller always gets a form,
             ' set up only as far as the step that failed.

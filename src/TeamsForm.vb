@@ -624,7 +624,7 @@ Public NotInheritable Class TeamsForm
                             End If
                         Next
                         'modifica anche il nome della squadra nel tabControl
-                        If ApplicationUtilities.RecordExists(idSelSquadra, ssConfig.GetSelectedIndex()) = False Then
+                        If ApplicationUtilities.RecordExists(idSelSquadra, ssConfig.GetOperationId()) = False Then
                             For i = 1 To ssConfig.GetTabContainer().TabCount - 1
                                 Dim tab As TabControl = ssConfig.GetTabContainer()
                                 Dim codSqSqComp As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(tab.TabPages(i).Name)).CodSquadra

@@ -421,7 +421,7 @@ Public Class fMDIARF
 
     ''' <summary>
     ''' Returns the fArray index of the operation window that has focus, or -1 when no
-    ''' OperationsForm child has focus. Matching is by GetSelectedIndex, not by form reference. If
+    ''' OperationsForm child has focus. Matching is by GetOperationId, not by form reference. If
     ''' two windows report the same value, the earliest live entry in fArray is returned.
     ''' </summary>
     Private Function SelezionaMdiClass() As Integer
@@ -430,7 +430,7 @@ Public Class fMDIARF
             For Each ChildForm As System.Windows.Forms.Form In Me.MdiChildren
                 If TypeOf ChildForm Is OperationsForm And ChildForm.ContainsFocus Then
                     For Ret = 0 To fArray.Count - 1
-                        If fArray(Ret).GetSelectedIndex() = DirectCast(ChildForm, OperationsForm).GetSelectedIndex() And Not fArray(Ret).IsDisposed Then
+                        If fArray(Ret).GetOperationId() = DirectCast(ChildForm, OperationsForm).GetOperationId() And Not fArray(Ret).IsDisposed Then
                             Return Ret
                         End If
                     Next
@@ -643,7 +643,7 @@ Public Class fMDIARF
                 With fArray(ifArray)
                     ' FindByID returns Nothing when no row has that id. The NullReferenceException
                     ' on NomeOperazione is then reported by the handler below.
-                    Dim auxOp As DBARF_DataSet.OperazioniRow = DataAccess.GetOperazioniTable().FindByID(.GetSelectedIndex())
+                    Dim auxOp As DBARF_DataSet.OperazioniRow = DataAccess.GetOperazioniTable().FindByID(.GetOperationId())
                     If .GetTabContainer.SelectedIndex > 0 Then
                         Select Case ApplicationUtilities.ShowQuestion(My.Settings.fMDIARFStampaTutteSq + Chr(13) + My.Settings.fMDIARFStampaSq, True)
                             Case MsgBoxResult.Yes
