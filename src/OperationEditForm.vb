@@ -1035,7 +1035,7 @@ Public NotInheritable Class OperationEditForm
                         With CType(rFormL, OperationsForm)
                             ' This passes this form's column positions, so the window can read
                             ' cells from the rows it receives.
-                            .SetErrorCount(Me.ColNumOperatori.Index)
+                            .SetOperatorCountColumnIndex(Me.ColNumOperatori.Index)
                             .SetWarningCount(Me.ColNome.Index)
                             .SetPageNumber(Me.ColIDSquadra.Index)
                             .SetPageSize(Me.ColPuntiObiettivo.Index)

@@ -46,14 +46,14 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Reads the end minute from _endMinute. SetErrorCount writes it.
+    ''' Reads the operator-count column index from _operatorCountColumnIndex. SetOperatorCountColumnIndex writes it.
     ''' </summary>
-    Public Function GetErrorCount() As Integer
-        Return _endMinute
+    Public Function GetOperatorCountColumnIndex() As Integer
+        Return _operatorCountColumnIndex
     End Function
 
-    Public Sub SetErrorCount(ByVal e As Integer)
-        _endMinute = e
+    Public Sub SetOperatorCountColumnIndex(ByVal e As Integer)
+        _operatorCountColumnIndex = e
     End Sub
 
     ''' <summary>

@@ -77,7 +77,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _puntiOperColpito As Integer
     Private _lastInsertedId As Integer
     Private _operationId As Integer
-    Private _endMinute As Integer
+    Private _operatorCountColumnIndex As Integer
     Private _maxHits As Integer
     Private _minHits As Integer
     Private _totalTeams As Integer
