@@ -1036,7 +1036,7 @@ Public NotInheritable Class OperationEditForm
                             ' This passes this form's column positions, so the window can read
                             ' cells from the rows it receives.
                             .SetOperatorCountColumnIndex(Me.ColNumOperatori.Index)
-                            .SetWarningCount(Me.ColNome.Index)
+                            .SetTeamColumnIndex(Me.ColNome.Index)
                             .SetPageNumber(Me.ColIDSquadra.Index)
                             .SetPageSize(Me.ColPuntiObiettivo.Index)
                             .SetMaxRows(Me.ColNumCecchini.Index)

@@ -57,14 +57,14 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Reads _maxHits, which SetWarningCount writes.
+    ''' Reads _teamColumnIndex, which SetTeamColumnIndex writes.
     ''' </summary>
-    Public Function GetWarningCount() As Integer
-        Return _maxHits
+    Public Function GetTeamColumnIndex() As Integer
+        Return _teamColumnIndex
     End Function
 
-    Public Sub SetWarningCount(ByVal e As Integer)
-        _maxHits = e
+    Public Sub SetTeamColumnIndex(ByVal e As Integer)
+        _teamColumnIndex = e
     End Sub
 
     ''' <summary>

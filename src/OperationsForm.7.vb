@@ -26,7 +26,7 @@ Partial Public NotInheritable Class OperationsForm
             If partType = 0 Or partType = 1 Or partType = 2 Then
                 playerDBKey = CInt(e.Cells(GetPageNumber()).Value)
                 kGiornataSquadra = CInt(e.Cells(GetOperatorCountColumnIndex()).Value)
-                plKeySquadra = CInt(e.Cells(GetWarningCount()).Value)
+                plKeySquadra = CInt(e.Cells(GetTeamColumnIndex()).Value)
                 playerSquadra = DataAccess.GetSquadreValtatroTable().FindById(plKeySquadra).Nome
 
             ElseIf partType = 3 Or partType = 4 Or partType = 5 Then

@@ -78,7 +78,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _lastInsertedId As Integer
     Private _operationId As Integer
     Private _operatorCountColumnIndex As Integer
-    Private _maxHits As Integer
+    Private _teamColumnIndex As Integer
     Private _minHits As Integer
     Private _totalTeams As Integer
     Private _extraValue As Integer
