@@ -1037,7 +1037,7 @@ Public NotInheritable Class OperationEditForm
                             ' cells from the rows it receives.
                             .SetOperatorCountColumnIndex(Me.ColNumOperatori.Index)
                             .SetTeamColumnIndex(Me.ColNome.Index)
-                            .SetPageNumber(Me.ColIDSquadra.Index)
+                            .SetTeamIdColumnIndex(Me.ColIDSquadra.Index)
                             .SetPageSize(Me.ColPuntiObiettivo.Index)
                             .SetMaxRows(Me.ColNumCecchini.Index)
                             .SetMinRows(Me.ColPuntiCecchino.Index)

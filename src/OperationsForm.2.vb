@@ -68,14 +68,14 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Reads _minHits, which SetPageNumber writes.
+    ''' Reads _teamIdColumnIndex, which SetTeamIdColumnIndex writes.
     ''' </summary>
-    Public Function GetPageNumber() As Integer
-        Return _minHits
+    Public Function GetTeamIdColumnIndex() As Integer
+        Return _teamIdColumnIndex
     End Function
 
-    Public Sub SetPageNumber(ByVal e As Integer)
-        _minHits = e
+    Public Sub SetTeamIdColumnIndex(ByVal e As Integer)
+        _teamIdColumnIndex = e
     End Sub
 
     ''' <summary>

@@ -24,7 +24,7 @@ Partial Public NotInheritable Class OperationsForm
 
             'Riga di schieramento, serve solo come pretesto x capire quale funzione attivare
             If partType = 0 Or partType = 1 Or partType = 2 Then
-                playerDBKey = CInt(e.Cells(GetPageNumber()).Value)
+                playerDBKey = CInt(e.Cells(GetTeamIdColumnIndex()).Value)
                 kGiornataSquadra = CInt(e.Cells(GetOperatorCountColumnIndex()).Value)
                 plKeySquadra = CInt(e.Cells(GetTeamColumnIndex()).Value)
                 playerSquadra = DataAccess.GetSquadreValtatroTable().FindById(plKeySquadra).Nome

@@ -79,7 +79,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _operationId As Integer
     Private _operatorCountColumnIndex As Integer
     Private _teamColumnIndex As Integer
-    Private _minHits As Integer
+    Private _teamIdColumnIndex As Integer
     Private _totalTeams As Integer
     Private _extraValue As Integer
     Private _lastSavedId As Integer
