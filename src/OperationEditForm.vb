@@ -1038,7 +1038,7 @@ Public NotInheritable Class OperationEditForm
                             .SetOperatorCountColumnIndex(Me.ColNumOperatori.Index)
                             .SetTeamColumnIndex(Me.ColNome.Index)
                             .SetTeamIdColumnIndex(Me.ColIDSquadra.Index)
-                            .SetPageSize(Me.ColPuntiObiettivo.Index)
+                            .SetObjectivePointsColumnIndex(Me.ColPuntiObiettivo.Index)
                             .SetMaxRows(Me.ColNumCecchini.Index)
                             .SetMinRows(Me.ColPuntiCecchino.Index)
                             .SetOffset(Me.ColIDObiettivo.Index)

@@ -79,14 +79,14 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Reads the team count from _totalTeams. SetPageSize writes it.
+    ''' Reads the objective-points column index from _objectivePointsColumnIndex. SetObjectivePointsColumnIndex writes it.
     ''' </summary>
-    Public Function GetPageSize() As Integer
-        Return _totalTeams
+    Public Function GetObjectivePointsColumnIndex() As Integer
+        Return _objectivePointsColumnIndex
     End Function
 
-    Public Sub SetPageSize(ByVal e As Integer)
-        _totalTeams = e
+    Public Sub SetObjectivePointsColumnIndex(ByVal e As Integer)
+        _objectivePointsColumnIndex = e
     End Sub
 
     ''' <summary>

@@ -32,7 +32,7 @@ Partial Public NotInheritable Class OperationsForm
             ElseIf partType = 3 Or partType = 4 Or partType = 5 Then
                 'Valida il tipo ed il giocatore
                 sessionKPlayer = CInt(e.Cells(GetOffset()).Value)
-                sessionKeySquadra = CInt(e.Cells(GetPageSize()).Value)
+                sessionKeySquadra = CInt(e.Cells(GetObjectivePointsColumnIndex()).Value)
                 ' Mode depends on whether the GetMaxRows cell is visible. Only Pattuglia reads
                 ' playerType and kGiornataOperazione; in Combat both stay 0.
                 If e.Cells(GetMaxRows()).Visible = True Then

@@ -80,7 +80,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _operatorCountColumnIndex As Integer
     Private _teamColumnIndex As Integer
     Private _teamIdColumnIndex As Integer
-    Private _totalTeams As Integer
+    Private _objectivePointsColumnIndex As Integer
     Private _extraValue As Integer
     Private _lastSavedId As Integer
     Private _currentStep As Integer
