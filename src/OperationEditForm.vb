@@ -1039,7 +1039,7 @@ Public NotInheritable Class OperationEditForm
                             .SetTeamColumnIndex(Me.ColNome.Index)
                             .SetTeamIdColumnIndex(Me.ColIDSquadra.Index)
                             .SetObjectivePointsColumnIndex(Me.ColPuntiObiettivo.Index)
-                            .SetMaxRows(Me.ColNumCecchini.Index)
+                            .SetSniperCountColumnIndex(Me.ColNumCecchini.Index)
                             .SetMinRows(Me.ColPuntiCecchino.Index)
                             .SetOffset(Me.ColIDObiettivo.Index)
                         End With

@@ -90,14 +90,14 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Reads _operationCount, which SetMaxRows writes.
+    ''' Reads _sniperCountColumnIndex, which SetSniperCountColumnIndex writes.
     ''' </summary>
-    Public Function GetMaxRows() As Integer
-        Return _operationCount
+    Public Function GetSniperCountColumnIndex() As Integer
+        Return _sniperCountColumnIndex
     End Function
 
-    Public Sub SetMaxRows(ByVal e As Integer)
-        _operationCount = e
+    Public Sub SetSniperCountColumnIndex(ByVal e As Integer)
+        _sniperCountColumnIndex = e
     End Sub
 
     ''' <summary>

@@ -33,11 +33,11 @@ Partial Public NotInheritable Class OperationsForm
                 'Valida il tipo ed il giocatore
                 sessionKPlayer = CInt(e.Cells(GetOffset()).Value)
                 sessionKeySquadra = CInt(e.Cells(GetObjectivePointsColumnIndex()).Value)
-                ' Mode depends on whether the GetMaxRows cell is visible. Only Pattuglia reads
+                ' Mode depends on whether the GetSniperCountColumnIndex cell is visible. Only Pattuglia reads
                 ' playerType and kGiornataOperazione; in Combat both stay 0.
-                If e.Cells(GetMaxRows()).Visible = True Then
+                If e.Cells(GetSniperCountColumnIndex()).Visible = True Then
                     _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()
-                    playerType = CInt(e.Cells(GetMaxRows()).Value)
+                    playerType = CInt(e.Cells(GetSniperCountColumnIndex()).Value)
                     kGiornataOperazione = CInt(e.Cells(GetMinRows()).Value)
                 Else
                     _currentMode = ApplicationUtilities.SquadType.Combat.ToString()

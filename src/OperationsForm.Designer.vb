@@ -1,8 +1,8 @@
 Partial Public NotInheritable Class OperationsForm
     Inherits System.Windows.Forms.Form
 
-    'Campo di GetMaxRows/SetMaxRows.
-    Private _operationCount As Integer
+    'Campo di GetSniperCountColumnIndex/SetSniperCountColumnIndex.
+    Private _sniperCountColumnIndex As Integer
 
     'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
     'Può essere modificata in Progettazione Windows Form.  
