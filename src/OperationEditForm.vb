@@ -1040,7 +1040,7 @@ Public NotInheritable Class OperationEditForm
                             .SetTeamIdColumnIndex(Me.ColIDSquadra.Index)
                             .SetObjectivePointsColumnIndex(Me.ColPuntiObiettivo.Index)
                             .SetSniperCountColumnIndex(Me.ColNumCecchini.Index)
-                            .SetMinRows(Me.ColPuntiCecchino.Index)
+                            .SetSniperPointsColumnIndex(Me.ColPuntiCecchino.Index)
                             .SetOffset(Me.ColIDObiettivo.Index)
                         End With
                         ' Per ogni riga modificata cerca la lista degli operatori e la passa alla finestra

@@ -101,14 +101,14 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Reads the last saved record id from _lastSavedId. SetMinRows writes it.
+    ''' Reads the sniper-points column index from _sniperPointsColumnIndex. SetSniperPointsColumnIndex writes it.
     ''' </summary>
-    Public Function GetMinRows() As Integer
-        Return _lastSavedId
+    Public Function GetSniperPointsColumnIndex() As Integer
+        Return _sniperPointsColumnIndex
     End Function
 
-    Public Sub SetMinRows(ByVal e As Integer)
-        _lastSavedId = e
+    Public Sub SetSniperPointsColumnIndex(ByVal e As Integer)
+        _sniperPointsColumnIndex = e
     End Sub
 
     ''' <summary>

@@ -38,7 +38,7 @@ Partial Public NotInheritable Class OperationsForm
                 If e.Cells(GetSniperCountColumnIndex()).Visible = True Then
                     _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()
                     playerType = CInt(e.Cells(GetSniperCountColumnIndex()).Value)
-                    kGiornataOperazione = CInt(e.Cells(GetMinRows()).Value)
+                    kGiornataOperazione = CInt(e.Cells(GetSniperPointsColumnIndex()).Value)
                 Else
                     _currentMode = ApplicationUtilities.SquadType.Combat.ToString()
                 End If

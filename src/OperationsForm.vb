@@ -82,7 +82,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _teamIdColumnIndex As Integer
     Private _objectivePointsColumnIndex As Integer
     Private _extraValue As Integer
-    Private _lastSavedId As Integer
+    Private _sniperPointsColumnIndex As Integer
     Private _currentStep As Integer
     Private _currentMode As String
     Private _operatorNameText As String
