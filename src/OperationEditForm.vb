@@ -1041,7 +1041,7 @@ Public NotInheritable Class OperationEditForm
                             .SetObjectivePointsColumnIndex(Me.ColPuntiObiettivo.Index)
                             .SetSniperCountColumnIndex(Me.ColNumCecchini.Index)
                             .SetSniperPointsColumnIndex(Me.ColPuntiCecchino.Index)
-                            .SetOffset(Me.ColIDObiettivo.Index)
+                            .SetObjectiveIdColumnIndex(Me.ColIDObiettivo.Index)
                         End With
                         ' Per ogni riga modificata cerca la lista degli operatori e la passa alla finestra
                         For iRow = 0 To _ListRowObietDel.Count - 1

@@ -112,14 +112,14 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Reads the current step from _currentStep. SetOffset writes it.
+    ''' Reads the objective-id column index from _objectiveIdColumnIndex. SetObjectiveIdColumnIndex writes it.
     ''' </summary>
-    Public Function GetOffset() As Integer
-        Return _currentStep
+    Public Function GetObjectiveIdColumnIndex() As Integer
+        Return _objectiveIdColumnIndex
     End Function
 
-    Public Sub SetOffset(ByVal e As Integer)
-        _currentStep = e
+    Public Sub SetObjectiveIdColumnIndex(ByVal e As Integer)
+        _objectiveIdColumnIndex = e
     End Sub
 
 End Class

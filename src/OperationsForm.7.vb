@@ -31,7 +31,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ElseIf partType = 3 Or partType = 4 Or partType = 5 Then
                 'Valida il tipo ed il giocatore
-                sessionKPlayer = CInt(e.Cells(GetOffset()).Value)
+                sessionKPlayer = CInt(e.Cells(GetObjectiveIdColumnIndex()).Value)
                 sessionKeySquadra = CInt(e.Cells(GetObjectivePointsColumnIndex()).Value)
                 ' Mode depends on whether the GetSniperCountColumnIndex cell is visible. Only Pattuglia reads
                 ' playerType and kGiornataOperazione; in Combat both stay 0.

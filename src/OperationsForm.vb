@@ -83,7 +83,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _objectivePointsColumnIndex As Integer
     Private _extraValue As Integer
     Private _sniperPointsColumnIndex As Integer
-    Private _currentStep As Integer
+    Private _objectiveIdColumnIndex As Integer
     Private _currentMode As String
     Private _operatorNameText As String
     Private _notesText As String = String.Empty
