@@ -404,8 +404,8 @@ Public Class OccasionalTeamsForm
 
                         With CType(myForm, OperationsForm)
 
-                            ColonnaNome = .GetColumn27.Name
-                            ColonnaCodice = .GetColumn30.Name
+                            ColonnaNome = .GetTeamNameColumn.Name
+                            ColonnaCodice = .GetTeamIdColumn.Name
                             .HasChanges = True
                             For i = 0 To .GetResultsGrid.Rows.Count - 1
                                 With .GetResultsGrid

@@ -204,11 +204,11 @@ Partial Public NotInheritable Class OperationsForm
                     End If
                     .Rows.Add()
                     'inserimento posizione in classifica
-                    .Item(GetColumn26().Name, _currentRowIndex).Value = (_currentRowIndex + 1).ToString(numForm)
+                    .Item(GetTeamRankColumn().Name, _currentRowIndex).Value = (_currentRowIndex + 1).ToString(numForm)
                     'inserimento nome squadra
-                    .Item(GetColumn27().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName)
+                    .Item(GetTeamNameColumn().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName)
                     'inserimento colpi da squadra
-                    .Item(GetColumn28().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
+                    .Item(GetTeamHitsConcededColumn().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
 
                     'selezione righe con obiettivi specifici da operaz
                     StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().OperationIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName & StringResources.ResolveString(803219531))
@@ -251,7 +251,7 @@ Partial Public NotInheritable Class OperationsForm
                         .Item(_columnFourCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
                     End If
                     'inserimento identificativo riga
-                    .Item(GetColumn30().Name, _currentRowIndex).Value = fSqId
+                    .Item(GetTeamIdColumn().Name, _currentRowIndex).Value = fSqId
 
                     ' Teams whose flag is set get a red row.
                     If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
@@ -288,8 +288,8 @@ Partial Public NotInheritable Class OperationsForm
             GetHintLabel().Text = .fOperazionelNoteSq
             GetOptionsGroupBox().Text = .fOperazionegbNoteOperazione
             GetSecondTabPage().Text = .fOperazionetpRisultati
-            GetColumn27().HeaderText = .fOperazioneColNomeSquadra
-            GetColumn28().HeaderText = .fOperazioneColNumColpiSubitiSq
+            GetTeamNameColumn().HeaderText = .fOperazioneColNomeSquadra
+            GetTeamHitsConcededColumn().HeaderText = .fOperazioneColNumColpiSubitiSq
             GetTotalPointsColumn().HeaderText = .fOperazioneColPuntiTotSquadra
         End With
     End Sub

@@ -238,14 +238,14 @@ Partial Public NotInheritable Class OperationsForm
                 Dim gridIndex As Integer = FindTabIndex(tabId)
                 With GetGrids()(gridIndex)
                     ' Only the operator column gets upper-case typing on team tabs. The results
-                    ' grid uses column 27.
+                    ' grid uses GetTeamNameColumn.
                     If .Columns(.CurrentCell.ColumnIndex).Name = "Operatore" Then
                         AddHandler e.Control.KeyPress, AddressOf OnKeyPressUpper
                     End If
                 End With
             Else
                 With GetResultsGrid()
-                    If .Columns(.CurrentCell.ColumnIndex).Name = GetColumn27().Name Then
+                    If .Columns(.CurrentCell.ColumnIndex).Name = GetTeamNameColumn().Name Then
                         AddHandler e.Control.KeyPress, AddressOf OnKeyPressUpper
                     End If
                 End With
@@ -512,8 +512,8 @@ Partial Public NotInheritable Class OperationsForm
             Else
                 ' On the results tab, the team id and title come from the current row. With no
                 ' current row this throws and the catch handles it.
-                tabId = CInt(GetResultsGrid()(GetColumn30().Name, GetResultsGrid().CurrentRow.Index).Value)
-                tabTitle = GetResultsGrid()(GetColumn27().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
+                tabId = CInt(GetResultsGrid()(GetTeamIdColumn().Name, GetResultsGrid().CurrentRow.Index).Value)
+                tabTitle = GetResultsGrid()(GetTeamNameColumn().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
             End If
             gridIndex = Me.FindTabIndex(tabId)
             If Me.IsNotAcquired(gridIndex) Then Exit Sub

@@ -65,8 +65,8 @@ Partial Public NotInheritable Class OperationsForm
                 objCodOp = CInt(GetTabContainer().SelectedTab.Name)
                 objNomeOp = GetTabContainer().SelectedTab.Text
             Else
-                objCodOp = CInt(GetResultsGrid()(GetColumn30().Name, GetResultsGrid().CurrentRow.Index).Value)
-                objNomeOp = GetResultsGrid()(GetColumn27().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
+                objCodOp = CInt(GetResultsGrid()(GetTeamIdColumn().Name, GetResultsGrid().CurrentRow.Index).Value)
+                objNomeOp = GetResultsGrid()(GetTeamNameColumn().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
             End If
 
             objIndex = FindTabIndex(objCodOp)
@@ -82,7 +82,7 @@ Partial Public NotInheritable Class OperationsForm
                     objNumOp = FindRowIndex(objCodOp)
                     ' Teams without a results row are skipped.
                     If objNumOp > -1 Then
-                        GetResultsGrid()(GetColumn28().Name, objNumOp).Value = _lastInsertedId
+                        GetResultsGrid()(GetTeamHitsConcededColumn().Name, objNumOp).Value = _lastInsertedId
                         RecalculateScores(objNumOp)
                     End If
                 End If
@@ -210,11 +210,11 @@ Partial Public NotInheritable Class OperationsForm
                 HasChanges = True
                 With GetResultsGrid()
                     .Rows.Add()
-                    .Item(GetColumn27().Name, .RowCount - 1).Value = DataAccess.GetSquadreValtatroTable().FindById(prCodSquad).Nome
-                    .Item(GetColumn30().Name, .RowCount - 1).Value = objCodSqOp
+                    .Item(GetTeamNameColumn().Name, .RowCount - 1).Value = DataAccess.GetSquadreValtatroTable().FindById(prCodSquad).Nome
+                    .Item(GetTeamIdColumn().Name, .RowCount - 1).Value = objCodSqOp
                     flagFormat = ApplicationUtilities.BuildZeroPadding(.RowCount)
                     For objI = 0 To .RowCount - 1
-                        .Item(GetColumn26().Name, objI).Value = (objI + 1).ToString(flagFormat)
+                        .Item(GetTeamRankColumn().Name, objI).Value = (objI + 1).ToString(flagFormat)
                     Next objI
                 End With
                 HasChanges = False
@@ -280,7 +280,7 @@ Partial Public NotInheritable Class OperationsForm
                 For Each objRow In .Rows
                     ' Only the first results row with this code is removed; the rest are then
                     ' renumbered from 1. HasChanges is raised meanwhile, as in CreateTab.
-                    If CInt(objRow.Cells(GetColumn30().Name).Value) = prNumSquad Then
+                    If CInt(objRow.Cells(GetTeamIdColumn().Name).Value) = prNumSquad Then
                         .Rows.Remove(objRow)
                         Exit For
                     End If
@@ -288,7 +288,7 @@ Partial Public NotInheritable Class OperationsForm
                 HasChanges = True
                 flagSquad = ApplicationUtilities.BuildZeroPadding(.RowCount)
                 For objI = 1 To .RowCount
-                    .Item(GetColumn26().Name, objI - 1).Value = objI.ToString(flagSquad)
+                    .Item(GetTeamRankColumn().Name, objI - 1).Value = objI.ToString(flagSquad)
                 Next
                 HasChanges = False
 
@@ -359,7 +359,7 @@ Partial Public NotInheritable Class OperationsForm
                     ' and result rows gets the new name.
                     If foundRows.Length = 1 Then
                         GetTabContainer().SelectedTab.Text = nomeSq
-                        GetResultsGrid()(GetColumn27().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
+                        GetResultsGrid()(GetTeamNameColumn().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
                     Else
                         For Each riga In foundRows
                             objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
@@ -367,7 +367,7 @@ Partial Public NotInheritable Class OperationsForm
                             GetInputBoxes()(objIndex).Text = nomeSq
                             If FindRowIndex(objCodSqOp) > -1 Then
                                 GetTabContainer().TabPages(objCodSqOp.ToString()).Text = nomeSq
-                                GetResultsGrid()(GetColumn27().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
+                                GetResultsGrid()(GetTeamNameColumn().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
                             End If
                         Next
                     End If
@@ -440,7 +440,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim objI As Integer
 
         For objI = 0 To GetResultsGrid().RowCount - 1
-            If CInt(GetResultsGrid()(GetColumn30().Name, objI).Value) = prCodSqOp Then
+            If CInt(GetResultsGrid()(GetTeamIdColumn().Name, objI).Value) = prCodSqOp Then
                 Return objI
             End If
         Next objI

@@ -67,7 +67,7 @@ Partial Public NotInheritable Class OperationsForm
                 Dim colIndex As Integer = e.ColumnIndex
                 Dim FormattedValue As Object = e.FormattedValue
                 With GetResultsGrid()
-                    If .Columns(colIndex).Name = GetColumn27().Name Then
+                    If .Columns(colIndex).Name = GetTeamNameColumn().Name Then
                         ' Any matching row in the teams table means the typed name is already
                         ' taken.
                         Dim row() As System.Data.DataRow = DataAccess.GetSquadreValtatroTable.Select(DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803255872) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803213314) & DateFormatHelper.QuoteText(.Item(colIndex, rowIndex).Value.ToString))
@@ -122,9 +122,9 @@ Partial Public NotInheritable Class OperationsForm
             If _isLoaded And rowIndex > -1 And Not HasChanges And GetTabContainer().SelectedIndex = 0 Then
                 HasChanges = True
                 With GetResultsGrid()
-                    Dim cod As Integer = .Item(GetColumn30().Name, rowIndex).Value
+                    Dim cod As Integer = .Item(GetTeamIdColumn().Name, rowIndex).Value
                     Dim cellValue = .Item(colIndex, rowIndex).Value
-                    If .Columns(colIndex).Name = GetColumn27().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
+                    If .Columns(colIndex).Name = GetTeamNameColumn().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
                         DataAccess.ckUSquadraRef(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
                         ' Tab pages are named by the team code. Renaming the team also updates
                         ' that tab's input box and caption so they stay in step with the grid.

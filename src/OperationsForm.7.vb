@@ -384,10 +384,10 @@ Partial Public NotInheritable Class OperationsForm
         Dim playerScore As Integer
         Dim playerOper As DataRow
         Dim targetPattugliagiocatoreRows As DataGridView = GetResultsGrid()
-        ' Base score is the value in the GetColumn28 cell times PuntiOperColpito. Example: 2 × 10
+        ' Base score is the value in the GetTeamHitsConcededColumn cell times PuntiOperColpito. Example: 2 × 10
         ' = 20. A checked objective worth 5, with 2 in its extra cell and PuntiExtra 3, adds 5 + 2
         ' × 3 = 11, for 31 in total.
-        playerScore = CInt(targetPattugliagiocatoreRows(GetColumn28().Name, e).Value) * _puntiOperColpito
+        playerScore = CInt(targetPattugliagiocatoreRows(GetTeamHitsConcededColumn().Name, e).Value) * _puntiOperColpito
         For Each playerOper In _operationRows
             ' Objectives count only in Pattuglia mode, and the Combat branch adds nothing.
             ' _currentMode is set by ApplyCheckedItems for types 3–5, so it keeps the last value

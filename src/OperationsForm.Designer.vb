@@ -14,7 +14,7 @@ Partial Public NotInheritable Class OperationsForm
         Me._tabControlTeams = New System.Windows.Forms.TabControl()
         Me._tabPageResults = New System.Windows.Forms.TabPage()
         Me._resultsGrid = New System.Windows.Forms.DataGridView()
-        Me._teamColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me._teamRankColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamHitsConcededColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamTotalPointsColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -88,7 +88,7 @@ Partial Public NotInheritable Class OperationsForm
         Me._resultsGrid.AllowUserToAddRows = False
         Me._resultsGrid.AllowUserToDeleteRows = False
         Me._resultsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me._resultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._teamColumn, Me._teamNameColumn, Me._teamHitsConcededColumn, Me._teamTotalPointsColumn, Me._teamIdColumn})
+        Me._resultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._teamRankColumn, Me._teamNameColumn, Me._teamHitsConcededColumn, Me._teamTotalPointsColumn, Me._teamIdColumn})
         Me._resultsGrid.Dock = System.Windows.Forms.DockStyle.Fill
         Me._resultsGrid.Location = New System.Drawing.Point(3, 3)
         Me._resultsGrid.MultiSelect = False
@@ -97,12 +97,12 @@ Partial Public NotInheritable Class OperationsForm
         Me._resultsGrid.Size = New System.Drawing.Size(626, 363)
         Me._resultsGrid.TabIndex = 0
         '
-        '_teamColumn
+        '_teamRankColumn
         '
-        Me._teamColumn.HeaderText = "Pos."
-        Me._teamColumn.Name = "Column26"
-        Me._teamColumn.ReadOnly = True
-        Me._teamColumn.Visible = False
+        Me._teamRankColumn.HeaderText = "Pos."
+        Me._teamRankColumn.Name = "Column26"
+        Me._teamRankColumn.ReadOnly = True
+        Me._teamRankColumn.Visible = False
         '
         '_teamNameColumn
         '
@@ -435,15 +435,15 @@ Partial Public NotInheritable Class OperationsForm
     ''' Rank column of the results grid. It is hidden: with the team id it makes the two hidden
     ''' columns that the PDF print leaves out of its table.
     ''' </summary>
-    Public Function GetColumn26() As DataGridViewTextBoxColumn
-        Return _teamColumn
+    Public Function GetTeamRankColumn() As DataGridViewTextBoxColumn
+        Return _teamRankColumn
     End Function
 
-    Public Function GetColumn27() As DataGridViewTextBoxColumn
+    Public Function GetTeamNameColumn() As DataGridViewTextBoxColumn
         Return _teamNameColumn
     End Function
 
-    Public Function GetColumn28() As DataGridViewTextBoxColumn
+    Public Function GetTeamHitsConcededColumn() As DataGridViewTextBoxColumn
         Return _teamHitsConcededColumn
     End Function
 
@@ -461,7 +461,7 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Hidden team id, the last column of the results grid.
     ''' </summary>
-    Public Function GetColumn30() As DataGridViewTextBoxColumn
+    Public Function GetTeamIdColumn() As DataGridViewTextBoxColumn
         Return _teamIdColumn
     End Function
 

@@ -60,7 +60,7 @@ Partial Public NotInheritable Class OperationsForm
     Friend WithEvents _totalPointsColumn As DataGridViewTextBoxColumn
     Friend WithEvents _notesColumn As DataGridViewTextBoxColumn
     Friend WithEvents _operatorIdColumn As DataGridViewTextBoxColumn
-    Friend WithEvents _teamColumn As DataGridViewTextBoxColumn
+    Friend WithEvents _teamRankColumn As DataGridViewTextBoxColumn
     Friend WithEvents _teamNameColumn As DataGridViewTextBoxColumn
     Friend WithEvents _teamHitsConcededColumn As DataGridViewTextBoxColumn
     Friend WithEvents _teamTotalPointsColumn As DataGridViewTextBoxColumn

@@ -608,8 +608,8 @@ Public NotInheritable Class TeamsForm
                 For Each f As Form In My.Forms.fMDIARF.MdiChildren
                     If TypeOf f Is OperationsForm Then
                         Dim ssConfig As OperationsForm = CType(f, OperationsForm)
-                        Dim nomeColGirIncr As String = ssConfig.GetColumn27().Name
-                        Dim nomeColSqComp As String = ssConfig.GetColumn30().Name
+                        Dim nomeColGirIncr As String = ssConfig.GetTeamNameColumn().Name
+                        Dim nomeColSqComp As String = ssConfig.GetTeamIdColumn().Name
 
                         'blocca la finestra durante l'aggiornamento
                         ssConfig.HasChanges = True
