@@ -287,7 +287,7 @@ Partial Public NotInheritable Class OperationsForm
         With SettingsAccessor.GetSettings()
             GetHintLabel().Text = .fOperazionelNoteSq
             GetOptionsGroupBox().Text = .fOperazionegbNoteOperazione
-            GetSecondTabPage().Text = .fOperazionetpRisultati
+            GetResultsTabPage().Text = .fOperazionetpRisultati
             GetTeamNameColumn().HeaderText = .fOperazioneColNomeSquadra
             GetTeamHitsConcededColumn().HeaderText = .fOperazioneColNumColpiSubitiSq
             GetTotalPointsColumn().HeaderText = .fOperazioneColPuntiTotSquadra

@@ -423,7 +423,7 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' The results tab, index 0 of GetTabContainer.
     ''' </summary>
-    Public Function GetSecondTabPage() As TabPage
+    Public Function GetResultsTabPage() As TabPage
         Return _tabPageResults
     End Function
 
