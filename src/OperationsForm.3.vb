@@ -285,8 +285,8 @@ Partial Public NotInheritable Class OperationsForm
 
     Public Sub ApplyLocalizedText()
         With SettingsAccessor.GetSettings()
-            GetHintLabel().Text = .fOperazionelNoteSq
-            GetOptionsGroupBox().Text = .fOperazionegbNoteOperazione
+            GetOperationNotesLabel().Text = .fOperazionelNoteSq
+            GetOperationNotesGroupBox().Text = .fOperazionegbNoteOperazione
             GetResultsTabPage().Text = .fOperazionetpRisultati
             GetTeamNameColumn().HeaderText = .fOperazioneColNomeSquadra
             GetTeamHitsConcededColumn().HeaderText = .fOperazioneColNumColpiSubitiSq

@@ -195,14 +195,14 @@ Partial Public NotInheritable Class OperationsForm
     Private Sub ToggleDetailsPanel(ByVal sender As Object, ByVal e As EventArgs) Handles _resetTeamMenuItem.Click, _resetOperatorMenuItem.Click
         If Not _isDetailsExpanded Then
             ' Expanding adds 136 px to the form (459 to 595) and moves the tabs down 134 px (25 to
-            ' 159) to make room for the options group.
+            ' 159) to make room for the operation-notes group.
             Me.Height = 595
             GetTabContainer().Top = 159
-            GetOptionsGroupBox().Visible = True
+            GetOperationNotesGroupBox().Visible = True
             _isDetailsExpanded = True
         Else
             Me.Height = 459
-            GetOptionsGroupBox().Visible = False
+            GetOperationNotesGroupBox().Visible = False
             GetTabContainer().Top = 25
             _isDetailsExpanded = False
         End If

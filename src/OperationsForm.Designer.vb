@@ -465,11 +465,11 @@ Partial Public NotInheritable Class OperationsForm
         Return _teamIdColumn
     End Function
 
-    Public Function GetOptionsGroupBox() As GroupBox
+    Public Function GetOperationNotesGroupBox() As GroupBox
         Return _operationNotesGroup
     End Function
 
-    Public Function GetHintLabel() As Label
+    Public Function GetOperationNotesLabel() As Label
         Return _operationNotesLabel
     End Function
 
