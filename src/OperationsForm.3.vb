@@ -13,7 +13,7 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Runs each time the form gets focus and reloads the operation, so the menu always matches its
     ''' current start and end dates. Items 1 to 4 and 11 start enabled and items 5 to 10 start
-    ''' disabled; the checks below only turn items on, or turn off the form's own open and close
+    ''' disabled; the checks below only turn items on, or turn off the form's own show-notes and hide-notes
     ''' items.
     ''' </summary>
     Private Sub UpdateButtonStates(sender As Object, e As EventArgs) Handles Me.Enter
@@ -31,14 +31,14 @@ Partial Public NotInheritable Class OperationsForm
             My.Forms.fMDIARF.GetAcquisisciDatiToolStripMenuItem().Enabled = False
             My.Forms.fMDIARF.GetAcquisisciToolStripButton().Enabled = False
             My.Forms.fMDIARF.GetFineOperazioneToolStripMenuItem().Enabled = True
-            GetOpenMenuItem().Enabled = True
-            GetCloseMenuItem().Enabled = True
+            GetShowNotesMenuItem().Enabled = True
+            GetHideNotesMenuItem().Enabled = True
 
-            ' An operation with an end date keeps items 5 to 10 disabled and also disables open
-            ' and close.
+            ' An operation with an end date keeps items 5 to 10 disabled and also disables show-notes
+            ' and hide-notes.
             If DateFormatHelper.ToSafeDate(_currentOperation.DataFine) <> DateFormatHelper.GetDefaultDate() Then
-                GetOpenMenuItem().Enabled = False
-                GetCloseMenuItem().Enabled = False
+                GetShowNotesMenuItem().Enabled = False
+                GetHideNotesMenuItem().Enabled = False
             Else
                 ' With a start date but no end date, items 7 to 11 are enabled; with neither date,
                 ' items 5 to 8 are enabled instead.

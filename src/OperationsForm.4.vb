@@ -324,14 +324,14 @@ Partial Public NotInheritable Class OperationsForm
         Me.Text = Me.Text & moment.ToString
 
         ' Once the day is finalized, the main form's start, config, stop, report and edit items
-        ' are disabled, along with this form's open and close items.
+        ' are disabled, along with this form's show-notes and hide-notes items.
         My.Forms.fMDIARF.GetStartMenuItem().Enabled = False
         My.Forms.fMDIARF.GetConfigMenuItem().Enabled = False
         My.Forms.fMDIARF.GetStopMenuItem().Enabled = False
         My.Forms.fMDIARF.GetReportMenuItem().Enabled = False
         My.Forms.fMDIARF.GetEditMenuItem().Enabled = False
-        GetOpenMenuItem().Enabled = False
-        GetCloseMenuItem().Enabled = False
+        GetShowNotesMenuItem().Enabled = False
+        GetHideNotesMenuItem().Enabled = False
 
         ' Passing 0 disables the withdrawal checkbox on every tab.
         Me.DisableAcquiredChecks(0)

@@ -192,7 +192,7 @@ Partial Public NotInheritable Class OperationsForm
         End Try
     End Sub
 
-    Private Sub ToggleDetailsPanel(ByVal sender As Object, ByVal e As EventArgs) Handles _resetTeamMenuItem.Click, _resetOperatorMenuItem.Click
+    Private Sub ToggleDetailsPanel(ByVal sender As Object, ByVal e As EventArgs) Handles _showNotesMenuItem.Click, _hideNotesMenuItem.Click
         If Not _isDetailsExpanded Then
             ' Expanding adds 136 px to the form (459 to 595) and moves the tabs down 134 px (25 to
             ' 159) to make room for the operation-notes group.

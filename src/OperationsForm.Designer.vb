@@ -48,8 +48,8 @@ Partial Public NotInheritable Class OperationsForm
         Me._operationNotesLabel = New System.Windows.Forms.Label()
         Me._operationNotesBox = New System.Windows.Forms.TextBox()
         Me._optionsContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me._resetTeamMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._resetOperatorMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._showNotesMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._hideNotesMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me._tabControlTeams.SuspendLayout()
         Me._tabPageResults.SuspendLayout()
         CType(Me._resultsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -375,21 +375,21 @@ Partial Public NotInheritable Class OperationsForm
         '
         '_optionsContextMenu
         '
-        Me._optionsContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._resetTeamMenuItem, Me._resetOperatorMenuItem})
+        Me._optionsContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._showNotesMenuItem, Me._hideNotesMenuItem})
         Me._optionsContextMenu.Name = "cmsOpzioni"
         Me._optionsContextMenu.Size = New System.Drawing.Size(201, 48)
         '
-        '_resetTeamMenuItem
+        '_showNotesMenuItem
         '
-        Me._resetTeamMenuItem.Name = "MostraNoteToolStripMenuItem"
-        Me._resetTeamMenuItem.Size = New System.Drawing.Size(200, 22)
-        Me._resetTeamMenuItem.Text = "Mostra note operazione"
+        Me._showNotesMenuItem.Name = "MostraNoteToolStripMenuItem"
+        Me._showNotesMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me._showNotesMenuItem.Text = "Mostra note operazione"
         '
-        '_resetOperatorMenuItem
+        '_hideNotesMenuItem
         '
-        Me._resetOperatorMenuItem.Name = "NascondiNoteToolStripMenuItem"
-        Me._resetOperatorMenuItem.Size = New System.Drawing.Size(200, 22)
-        Me._resetOperatorMenuItem.Text = "Nascondi note operazione"
+        Me._hideNotesMenuItem.Name = "NascondiNoteToolStripMenuItem"
+        Me._hideNotesMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me._hideNotesMenuItem.Text = "Nascondi note operazione"
         '
         'OperationsForm
         '
@@ -487,12 +487,12 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' The context-menu items that show and hide the operation notes.
     ''' </summary>
-    Public Function GetOpenMenuItem() As ToolStripMenuItem
-        Return _resetTeamMenuItem
+    Public Function GetShowNotesMenuItem() As ToolStripMenuItem
+        Return _showNotesMenuItem
     End Function
 
-    Public Function GetCloseMenuItem() As ToolStripMenuItem
-        Return _resetOperatorMenuItem
+    Public Function GetHideNotesMenuItem() As ToolStripMenuItem
+        Return _hideNotesMenuItem
     End Function
 
 End Class

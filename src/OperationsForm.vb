@@ -48,8 +48,8 @@ Partial Public NotInheritable Class OperationsForm
     Friend WithEvents _resultColumn14 As DataGridViewTextBoxColumn
     Friend WithEvents _resultColumn15 As DataGridViewTextBoxColumn
     Friend WithEvents _optionsContextMenu As ContextMenuStrip
-    Friend WithEvents _resetTeamMenuItem As ToolStripMenuItem
-    Friend WithEvents _resetOperatorMenuItem As ToolStripMenuItem
+    Friend WithEvents _showNotesMenuItem As ToolStripMenuItem
+    Friend WithEvents _hideNotesMenuItem As ToolStripMenuItem
     Friend WithEvents _operatorsColumn As DataGridViewTextBoxColumn
     Friend WithEvents _startTimeColumn As DataGridViewTextBoxColumn
     Friend WithEvents _doNotAcquireColumn As DataGridViewTextBoxColumn
