@@ -208,12 +208,12 @@ Partial Public NotInheritable Class OperationsForm
         End If
     End Sub
 
-    Private Sub SaveSquadName(ByVal sender As Object, ByVal e As EventArgs) Handles _textBoxOne.TextChanged
+    Private Sub SaveSquadName(ByVal sender As Object, ByVal e As EventArgs) Handles _teamNameBox.TextChanged
         If _isLoaded Then
             Try
                 ' The name is written to the database on every text change, but only once the form
                 ' has loaded.
-                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetNameTextBox().Text)
+                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetTeamNameTextBox().Text)
             Catch eX As Exception
                 MsgBox(eX.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803237534) & eX.Message & StringResources.ResolveString(803253873) & CStr(New StackTrace(eX, True).GetFrame(New StackTrace(eX, True).FrameCount - 1).GetFileLineNumber))

@@ -19,21 +19,21 @@ Partial Public NotInheritable Class OperationsForm
         Me._teamHitsConcededColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamTotalPointsColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamIdColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me._tabPage = New System.Windows.Forms.TabPage()
-        Me._labelOne = New System.Windows.Forms.Label()
-        Me._labelTwo = New System.Windows.Forms.Label()
-        Me._labelThree = New System.Windows.Forms.Label()
-        Me._labelFour = New System.Windows.Forms.Label()
+        Me._teamTabPage = New System.Windows.Forms.TabPage()
+        Me._startDateLabel = New System.Windows.Forms.Label()
+        Me._startDateValueLabel = New System.Windows.Forms.Label()
+        Me._endDateLabel = New System.Windows.Forms.Label()
+        Me._endDateValueLabel = New System.Windows.Forms.Label()
         Me._durationLabel = New System.Windows.Forms.Label()
-        Me._labelFive = New System.Windows.Forms.Label()
-        Me._label = New System.Windows.Forms.Label()
-        Me._textBoxOne = New System.Windows.Forms.TextBox()
-        Me._labelSix = New System.Windows.Forms.Label()
-        Me._textBoxTwo = New System.Windows.Forms.TextBox()
+        Me._durationValueLabel = New System.Windows.Forms.Label()
+        Me._teamNameLabel = New System.Windows.Forms.Label()
+        Me._teamNameBox = New System.Windows.Forms.TextBox()
+        Me._teamNotesLabel = New System.Windows.Forms.Label()
+        Me._teamNotesBox = New System.Windows.Forms.TextBox()
         Me._addOperationButton = New System.Windows.Forms.Button()
         Me._cancelOperationButton = New System.Windows.Forms.Button()
-        Me._checkBoxFirst = New System.Windows.Forms.CheckBox()
-        Me._teamsGrid = New System.Windows.Forms.DataGridView()
+        Me._withdrawnCheckBox = New System.Windows.Forms.CheckBox()
+        Me._operatorsGrid = New System.Windows.Forms.DataGridView()
         Me._operatorsColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._startTimeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._doNotAcquireColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -53,8 +53,8 @@ Partial Public NotInheritable Class OperationsForm
         Me._tabControlTeams.SuspendLayout()
         Me._tabPageResults.SuspendLayout()
         CType(Me._resultsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me._tabPage.SuspendLayout()
-        CType(Me._teamsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me._teamTabPage.SuspendLayout()
+        CType(Me._operatorsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me._operationNotesGroup.SuspendLayout()
         Me._optionsContextMenu.SuspendLayout()
         Me.SuspendLayout()
@@ -65,7 +65,7 @@ Partial Public NotInheritable Class OperationsForm
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me._tabControlTeams.ContextMenuStrip = Me._optionsContextMenu
         Me._tabControlTeams.Controls.Add(Me._tabPageResults)
-        Me._tabControlTeams.Controls.Add(Me._tabPage)
+        Me._tabControlTeams.Controls.Add(Me._teamTabPage)
         Me._tabControlTeams.Location = New System.Drawing.Point(6, 25)
         Me._tabControlTeams.Name = "tabControlTeams"
         Me._tabControlTeams.SelectedIndex = 0
@@ -131,61 +131,61 @@ Partial Public NotInheritable Class OperationsForm
         Me._teamIdColumn.ReadOnly = True
         Me._teamIdColumn.Visible = False
         '
-        '_tabPage
+        '_teamTabPage
         '
-        Me._tabPage.Controls.Add(Me._labelOne)
-        Me._tabPage.Controls.Add(Me._labelTwo)
-        Me._tabPage.Controls.Add(Me._labelThree)
-        Me._tabPage.Controls.Add(Me._labelFour)
-        Me._tabPage.Controls.Add(Me._durationLabel)
-        Me._tabPage.Controls.Add(Me._labelFive)
-        Me._tabPage.Controls.Add(Me._label)
-        Me._tabPage.Controls.Add(Me._textBoxOne)
-        Me._tabPage.Controls.Add(Me._labelSix)
-        Me._tabPage.Controls.Add(Me._textBoxTwo)
-        Me._tabPage.Controls.Add(Me._addOperationButton)
-        Me._tabPage.Controls.Add(Me._cancelOperationButton)
-        Me._tabPage.Controls.Add(Me._teamsGrid)
-        Me._tabPage.Controls.Add(Me._checkBoxFirst)
-        Me._tabPage.Location = New System.Drawing.Point(4, 22)
-        Me._tabPage.Name = "tpSquadra"
-        Me._tabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me._tabPage.Size = New System.Drawing.Size(632, 369)
-        Me._tabPage.TabIndex = 1
-        Me._tabPage.Text = "Squadra"
-        Me._tabPage.UseVisualStyleBackColor = True
+        Me._teamTabPage.Controls.Add(Me._startDateLabel)
+        Me._teamTabPage.Controls.Add(Me._startDateValueLabel)
+        Me._teamTabPage.Controls.Add(Me._endDateLabel)
+        Me._teamTabPage.Controls.Add(Me._endDateValueLabel)
+        Me._teamTabPage.Controls.Add(Me._durationLabel)
+        Me._teamTabPage.Controls.Add(Me._durationValueLabel)
+        Me._teamTabPage.Controls.Add(Me._teamNameLabel)
+        Me._teamTabPage.Controls.Add(Me._teamNameBox)
+        Me._teamTabPage.Controls.Add(Me._teamNotesLabel)
+        Me._teamTabPage.Controls.Add(Me._teamNotesBox)
+        Me._teamTabPage.Controls.Add(Me._addOperationButton)
+        Me._teamTabPage.Controls.Add(Me._cancelOperationButton)
+        Me._teamTabPage.Controls.Add(Me._operatorsGrid)
+        Me._teamTabPage.Controls.Add(Me._withdrawnCheckBox)
+        Me._teamTabPage.Location = New System.Drawing.Point(4, 22)
+        Me._teamTabPage.Name = "tpSquadra"
+        Me._teamTabPage.Padding = New System.Windows.Forms.Padding(3)
+        Me._teamTabPage.Size = New System.Drawing.Size(632, 369)
+        Me._teamTabPage.TabIndex = 1
+        Me._teamTabPage.Text = "Squadra"
+        Me._teamTabPage.UseVisualStyleBackColor = True
         '
-        '_labelOne
+        '_startDateLabel
         '
-        Me._labelOne.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._labelOne.Location = New System.Drawing.Point(6, 6)
-        Me._labelOne.Name = "lDataInizio"
-        Me._labelOne.Size = New System.Drawing.Size(72, 13)
-        Me._labelOne.TabIndex = 0
-        Me._labelOne.Text = "Data inizio:"
+        Me._startDateLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._startDateLabel.Location = New System.Drawing.Point(6, 6)
+        Me._startDateLabel.Name = "lDataInizio"
+        Me._startDateLabel.Size = New System.Drawing.Size(72, 13)
+        Me._startDateLabel.TabIndex = 0
+        Me._startDateLabel.Text = "Data inizio:"
         '
-        '_labelTwo
+        '_startDateValueLabel
         '
-        Me._labelTwo.Location = New System.Drawing.Point(84, 6)
-        Me._labelTwo.Name = "lDataInizioSq"
-        Me._labelTwo.Size = New System.Drawing.Size(129, 18)
-        Me._labelTwo.TabIndex = 1
+        Me._startDateValueLabel.Location = New System.Drawing.Point(84, 6)
+        Me._startDateValueLabel.Name = "lDataInizioSq"
+        Me._startDateValueLabel.Size = New System.Drawing.Size(129, 18)
+        Me._startDateValueLabel.TabIndex = 1
         '
-        '_labelThree
+        '_endDateLabel
         '
-        Me._labelThree.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._labelThree.Location = New System.Drawing.Point(12, 24)
-        Me._labelThree.Name = "lDataFine"
-        Me._labelThree.Size = New System.Drawing.Size(66, 13)
-        Me._labelThree.TabIndex = 2
-        Me._labelThree.Text = "Data fine:"
+        Me._endDateLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._endDateLabel.Location = New System.Drawing.Point(12, 24)
+        Me._endDateLabel.Name = "lDataFine"
+        Me._endDateLabel.Size = New System.Drawing.Size(66, 13)
+        Me._endDateLabel.TabIndex = 2
+        Me._endDateLabel.Text = "Data fine:"
         '
-        '_labelFour
+        '_endDateValueLabel
         '
-        Me._labelFour.Location = New System.Drawing.Point(84, 24)
-        Me._labelFour.Name = "lDataFineSq"
-        Me._labelFour.Size = New System.Drawing.Size(142, 18)
-        Me._labelFour.TabIndex = 3
+        Me._endDateValueLabel.Location = New System.Drawing.Point(84, 24)
+        Me._endDateValueLabel.Name = "lDataFineSq"
+        Me._endDateValueLabel.Size = New System.Drawing.Size(142, 18)
+        Me._endDateValueLabel.TabIndex = 3
         '
         '_durationLabel
         '
@@ -196,46 +196,46 @@ Partial Public NotInheritable Class OperationsForm
         Me._durationLabel.TabIndex = 4
         Me._durationLabel.Text = "Durata:"
         '
-        '_labelFive
+        '_durationValueLabel
         '
-        Me._labelFive.Location = New System.Drawing.Point(84, 42)
-        Me._labelFive.Name = "lDurataSq"
-        Me._labelFive.Size = New System.Drawing.Size(100, 18)
-        Me._labelFive.TabIndex = 5
+        Me._durationValueLabel.Location = New System.Drawing.Point(84, 42)
+        Me._durationValueLabel.Name = "lDurataSq"
+        Me._durationValueLabel.Size = New System.Drawing.Size(100, 18)
+        Me._durationValueLabel.TabIndex = 5
         '
-        '_label
+        '_teamNameLabel
         '
-        Me._label.Location = New System.Drawing.Point(253, 6)
-        Me._label.Name = "lNomeSq"
-        Me._label.Size = New System.Drawing.Size(81, 13)
-        Me._label.TabIndex = 6
-        Me._label.Text = "Nome squadra:"
+        Me._teamNameLabel.Location = New System.Drawing.Point(253, 6)
+        Me._teamNameLabel.Name = "lNomeSq"
+        Me._teamNameLabel.Size = New System.Drawing.Size(81, 13)
+        Me._teamNameLabel.TabIndex = 6
+        Me._teamNameLabel.Text = "Nome squadra:"
         '
-        '_textBoxOne
+        '_teamNameBox
         '
-        Me._textBoxOne.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me._textBoxOne.Location = New System.Drawing.Point(256, 20)
-        Me._textBoxOne.Name = "tbNomeSq"
-        Me._textBoxOne.Size = New System.Drawing.Size(155, 20)
-        Me._textBoxOne.TabIndex = 7
+        Me._teamNameBox.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me._teamNameBox.Location = New System.Drawing.Point(256, 20)
+        Me._teamNameBox.Name = "tbNomeSq"
+        Me._teamNameBox.Size = New System.Drawing.Size(155, 20)
+        Me._teamNameBox.TabIndex = 7
         '
-        '_labelSix
+        '_teamNotesLabel
         '
-        Me._labelSix.Location = New System.Drawing.Point(426, 6)
-        Me._labelSix.Name = "lNoteSq"
-        Me._labelSix.Size = New System.Drawing.Size(33, 13)
-        Me._labelSix.TabIndex = 8
-        Me._labelSix.Text = "Note:"
+        Me._teamNotesLabel.Location = New System.Drawing.Point(426, 6)
+        Me._teamNotesLabel.Name = "lNoteSq"
+        Me._teamNotesLabel.Size = New System.Drawing.Size(33, 13)
+        Me._teamNotesLabel.TabIndex = 8
+        Me._teamNotesLabel.Text = "Note:"
         '
-        '_textBoxTwo
+        '_teamNotesBox
         '
-        Me._textBoxTwo.AcceptsReturn = True
-        Me._textBoxTwo.Location = New System.Drawing.Point(429, 20)
-        Me._textBoxTwo.Multiline = True
-        Me._textBoxTwo.Name = "tbNoteSq"
-        Me._textBoxTwo.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me._textBoxTwo.Size = New System.Drawing.Size(195, 35)
-        Me._textBoxTwo.TabIndex = 9
+        Me._teamNotesBox.AcceptsReturn = True
+        Me._teamNotesBox.Location = New System.Drawing.Point(429, 20)
+        Me._teamNotesBox.Multiline = True
+        Me._teamNotesBox.Name = "tbNoteSq"
+        Me._teamNotesBox.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me._teamNotesBox.Size = New System.Drawing.Size(195, 35)
+        Me._teamNotesBox.TabIndex = 9
         '
         '_addOperationButton
         '
@@ -257,32 +257,32 @@ Partial Public NotInheritable Class OperationsForm
         Me._cancelOperationButton.Text = "Cancella"
         Me._cancelOperationButton.UseVisualStyleBackColor = True
         '
-        '_checkBoxFirst
+        '_withdrawnCheckBox
         '
-        Me._checkBoxFirst.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me._checkBoxFirst.ForeColor = System.Drawing.Color.Red
-        Me._checkBoxFirst.Location = New System.Drawing.Point(9, 343)
-        Me._checkBoxFirst.Name = "cbSqRitirata"
-        Me._checkBoxFirst.Size = New System.Drawing.Size(110, 17)
-        Me._checkBoxFirst.TabIndex = 12
-        Me._checkBoxFirst.Text = "Squadra ritirata"
-        Me._checkBoxFirst.UseVisualStyleBackColor = True
+        Me._withdrawnCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me._withdrawnCheckBox.ForeColor = System.Drawing.Color.Red
+        Me._withdrawnCheckBox.Location = New System.Drawing.Point(9, 343)
+        Me._withdrawnCheckBox.Name = "cbSqRitirata"
+        Me._withdrawnCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me._withdrawnCheckBox.TabIndex = 12
+        Me._withdrawnCheckBox.Text = "Squadra ritirata"
+        Me._withdrawnCheckBox.UseVisualStyleBackColor = True
         '
-        '_teamsGrid
+        '_operatorsGrid
         '
-        Me._teamsGrid.AllowUserToAddRows = False
-        Me._teamsGrid.AllowUserToDeleteRows = False
-        Me._teamsGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me._operatorsGrid.AllowUserToAddRows = False
+        Me._operatorsGrid.AllowUserToDeleteRows = False
+        Me._operatorsGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me._teamsGrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
-        Me._teamsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me._teamsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._operatorsColumn, Me._startTimeColumn, Me._doNotAcquireColumn, Me._endTimeColumn, Me._combinedHitsColumn, Me._combinedPointsColumn, Me._totalHitsColumn, Me._totalPointsColumn, Me._notesColumn, Me._operatorIdColumn})
-        Me._teamsGrid.Location = New System.Drawing.Point(9, 68)
-        Me._teamsGrid.Name = "dgvOperatori"
-        Me._teamsGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me._teamsGrid.Size = New System.Drawing.Size(615, 262)
-        Me._teamsGrid.TabIndex = 14
+        Me._operatorsGrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me._operatorsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me._operatorsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._operatorsColumn, Me._startTimeColumn, Me._doNotAcquireColumn, Me._endTimeColumn, Me._combinedHitsColumn, Me._combinedPointsColumn, Me._totalHitsColumn, Me._totalPointsColumn, Me._notesColumn, Me._operatorIdColumn})
+        Me._operatorsGrid.Location = New System.Drawing.Point(9, 68)
+        Me._operatorsGrid.Name = "dgvOperatori"
+        Me._operatorsGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me._operatorsGrid.Size = New System.Drawing.Size(615, 262)
+        Me._operatorsGrid.TabIndex = 14
         '
         '_operatorsColumn
         '
@@ -406,9 +406,9 @@ Partial Public NotInheritable Class OperationsForm
         Me._tabControlTeams.ResumeLayout(False)
         Me._tabPageResults.ResumeLayout(False)
         CType(Me._resultsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me._tabPage.ResumeLayout(False)
-        Me._tabPage.PerformLayout()
-        CType(Me._teamsGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me._teamTabPage.ResumeLayout(False)
+        Me._teamTabPage.PerformLayout()
+        CType(Me._operatorsGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me._operationNotesGroup.ResumeLayout(False)
         Me._operationNotesGroup.PerformLayout()
         Me._optionsContextMenu.ResumeLayout(False)
@@ -480,8 +480,8 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' The name box of the designer's team tab, which LoadOperation removes.
     ''' </summary>
-    Public Function GetNameTextBox() As TextBox
-        Return _textBoxOne
+    Public Function GetTeamNameTextBox() As TextBox
+        Return _teamNameBox
     End Function
 
     ''' <summary>

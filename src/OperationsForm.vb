@@ -11,24 +11,24 @@ Partial Public NotInheritable Class OperationsForm
     ''' WithEvents lets Handles clauses bind to these controls. Assigning another instance to one of
     ''' these fields moves its handlers to the new control.
     ''' </summary>
-    Friend WithEvents _tabPage As TabPage
+    Friend WithEvents _teamTabPage As TabPage
     Friend WithEvents _tabControlTeams As TabControl
     Friend WithEvents _tabPageResults As TabPage
     Friend WithEvents _resultsGrid As DataGridView
-    Friend WithEvents _checkBoxFirst As CheckBox
+    Friend WithEvents _withdrawnCheckBox As CheckBox
     Friend WithEvents _durationLabel As Label
-    Friend WithEvents _labelFive As Label
-    Friend WithEvents _labelSix As Label
-    Friend WithEvents _labelThree As Label
-    Friend WithEvents _labelFour As Label
-    Friend WithEvents _labelOne As Label
+    Friend WithEvents _durationValueLabel As Label
+    Friend WithEvents _teamNotesLabel As Label
+    Friend WithEvents _endDateLabel As Label
+    Friend WithEvents _endDateValueLabel As Label
+    Friend WithEvents _startDateLabel As Label
     Friend WithEvents _addOperationButton As Button
     Friend WithEvents _cancelOperationButton As Button
-    Friend WithEvents _textBoxTwo As TextBox
-    Friend WithEvents _label As Label
-    Friend WithEvents _teamsGrid As DataGridView
-    Friend WithEvents _textBoxOne As TextBox
-    Friend WithEvents _labelTwo As Label
+    Friend WithEvents _teamNotesBox As TextBox
+    Friend WithEvents _teamNameLabel As Label
+    Friend WithEvents _operatorsGrid As DataGridView
+    Friend WithEvents _teamNameBox As TextBox
+    Friend WithEvents _startDateValueLabel As Label
     Friend WithEvents _operationNotesGroup As GroupBox
     Friend WithEvents _operationNotesBox As TextBox
     Friend WithEvents _operationNotesLabel As Label
