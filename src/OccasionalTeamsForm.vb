@@ -434,8 +434,8 @@ Public Class OccasionalTeamsForm
                             End If
 
                             ' lo stesso per i caschetti configurati
-                            For Iz As Integer = 0 To .GetInputBoxes.Count - 1 'caschetto
-                                With .GetInputBoxes
+                            For Iz As Integer = 0 To .GetTeamNameBoxes.Count - 1 'caschetto
+                                With .GetTeamNameBoxes
                                     If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(.Item(Iz).Name)).CodSquadra = Me.tmpCodSq Then
                                         .Item(Iz).Text = Me.tbNomeSq.Text
                                     End If

@@ -19,7 +19,7 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Returns the stored list itself. Callers that add or remove boxes change the form's own list.
     ''' </summary>
-    Public Function GetInputBoxes() As List(Of TextBox)
+    Public Function GetTeamNameBoxes() As List(Of TextBox)
         Return _teamTextBoxes
     End Function
 
@@ -27,19 +27,19 @@ Partial Public NotInheritable Class OperationsForm
     ''' Keeps the caller's reference without copying or checking for Nothing, so later changes by
     ''' the caller show up here.
     ''' </summary>
-    Public Sub SetInputBoxes(ByVal e As List(Of TextBox))
+    Public Sub SetTeamNameBoxes(ByVal e As List(Of TextBox))
         _teamTextBoxes = e
     End Sub
 
     ''' <summary>
-    ''' Returns the stored list itself, as GetInputBoxes does, so edits reach the form.
+    ''' Returns the stored list itself, as GetTeamNameBoxes does, so edits reach the form.
     ''' </summary>
     Public Function GetGrids() As List(Of DataGridView)
         Return _gridList
     End Function
 
     ''' <summary>
-    ''' Stored by reference and Nothing is accepted, as in SetInputBoxes.
+    ''' Stored by reference and Nothing is accepted, as in SetTeamNameBoxes.
     ''' </summary>
     Public Sub SetGrids(ByVal e As List(Of DataGridView))
         _gridList = e

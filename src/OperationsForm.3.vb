@@ -297,7 +297,7 @@ Partial Public NotInheritable Class OperationsForm
         _headerLabels = New List(Of Label)
         _endDateLabels = New List(Of Label)
         _durationLabels = New List(Of Label)
-        SetInputBoxes(New List(Of TextBox))
+        SetTeamNameBoxes(New List(Of TextBox))
         _confirmButtons = New List(Of Button)
         _cancelButtons = New List(Of Button)
         SetGrids(New List(Of DataGridView))
@@ -400,7 +400,7 @@ Partial Public NotInheritable Class OperationsForm
                 End If
 
                 'inserimento nome squadra
-                GetInputBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
+                GetTeamNameBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
 
                 _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
                 _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))

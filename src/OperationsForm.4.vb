@@ -59,8 +59,8 @@ Partial Public NotInheritable Class OperationsForm
             .SetBounds(253, 6, 81, 13)
             .TabIndex = 6
         End With
-        GetInputBoxes().Add(New System.Windows.Forms.TextBox)
-        With GetInputBoxes()(index)
+        GetTeamNameBoxes().Add(New System.Windows.Forms.TextBox)
+        With GetTeamNameBoxes()(index)
             .Name = tabName
             .SetBounds(256, 20, 155, 20)
             ' Names are stored upper case, and keys typed in the grid's operator cells are
@@ -214,7 +214,7 @@ Partial Public NotInheritable Class OperationsForm
             .Add(durationLabel)
             .Add(_durationLabels(index))
             .Add(nameLabel)
-            .Add(GetInputBoxes()(index))
+            .Add(GetTeamNameBoxes()(index))
             .Add(notesLabel)
             .Add(_notesBoxes(index))
             .Add(_confirmButtons(index))

@@ -231,7 +231,7 @@ Partial Public NotInheritable Class OperationsForm
                 GetTabContainer().TabPages.Add(objCodSqOp.ToString(), SettingsAccessor.GetSettings().fOperazioneTabObiet + CStr(objNumObiet))
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), True)
             End If
-            GetInputBoxes()(objCount).Text = prNome
+            GetTeamNameBoxes()(objCount).Text = prNome
             ' On any failure the message is shown and logged, and the function returns 0, the
             ' Integer default.
             CreateTab = objCodSqOp
@@ -317,7 +317,7 @@ Partial Public NotInheritable Class OperationsForm
         _headerLabels.RemoveAt(objIndex)
         _endDateLabels.RemoveAt(objIndex)
         _durationLabels.RemoveAt(objIndex)
-        GetInputBoxes().RemoveAt(objIndex)
+        GetTeamNameBoxes().RemoveAt(objIndex)
         _notesBoxes.RemoveAt(objIndex)
         _confirmButtons.RemoveAt(objIndex)
         _cancelButtons.RemoveAt(objIndex)
@@ -340,7 +340,7 @@ Partial Public NotInheritable Class OperationsForm
                 objCodSqOp = CInt(GetTabContainer().SelectedTab.Name)
                 objCodSquad = DataAccess.GetSquadreOperazioneTable().FindByKey(objCodSqOp).CodSquadra
                 objIndex = FindTabIndex(objCodSqOp)
-                nomeSq = GetInputBoxes()(objIndex).Text
+                nomeSq = GetTeamNameBoxes()(objIndex).Text
                 foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
 
                 ' Option Compare Text makes this comparison ignore case. _operatorNameText holds
@@ -348,7 +348,7 @@ Partial Public NotInheritable Class OperationsForm
                 ' reverts to that name.
                 If foundRows.Length > 0 And Not (nomeSq = _operatorNameText) Then
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
-                    GetInputBoxes()(objIndex).Text = _operatorNameText
+                    GetTeamNameBoxes()(objIndex).Text = _operatorNameText
                 Else
                     foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + _
                                                  DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class OperationsForm
                         For Each riga In foundRows
                             objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
                             objIndex = FindTabIndex(objCodSqOp)
-                            GetInputBoxes()(objIndex).Text = nomeSq
+                            GetTeamNameBoxes()(objIndex).Text = nomeSq
                             If FindRowIndex(objCodSqOp) > -1 Then
                                 GetTabContainer().TabPages(objCodSqOp.ToString()).Text = nomeSq
                                 GetResultsGrid()(GetTeamNameColumn().Name, FindRowIndex(objCodSqOp)).Value = nomeSq

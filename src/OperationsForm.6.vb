@@ -129,7 +129,7 @@ Partial Public NotInheritable Class OperationsForm
                         ' Tab pages are named by the team code. Renaming the team also updates
                         ' that tab's input box and caption so they stay in step with the grid.
                         Dim num As Integer = FindTabIndex(cod)
-                        GetInputBoxes(num).Text = DateFormatHelper.ToSafeString(cellValue)
+                        GetTeamNameBoxes(num).Text = DateFormatHelper.ToSafeString(cellValue)
                         GetTabContainer().TabPages(cod.ToString).Text = DateFormatHelper.ToSafeString(cellValue)
                     Else
                         Dim tmpnCecchino As Integer

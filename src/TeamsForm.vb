@@ -636,8 +636,8 @@ Public NotInheritable Class TeamsForm
                         End If
 
                         'aggiorna le textbox con il nome della squadra
-                        For i = 0 To ssConfig.GetInputBoxes().Count - 1
-                            Dim parOrDa As List(Of TextBox) = ssConfig.GetInputBoxes()
+                        For i = 0 To ssConfig.GetTeamNameBoxes().Count - 1
+                            Dim parOrDa As List(Of TextBox) = ssConfig.GetTeamNameBoxes()
                             Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(parOrDa(i).Name)).CodSquadra
                             If codSq = Me.idSelSquadraTemp Then
                                 parOrDa.Item(i).Text = Me.tbNomeSq.Text
