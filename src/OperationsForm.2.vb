@@ -34,15 +34,15 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Returns the stored list itself, as GetTeamNameBoxes does, so edits reach the form.
     ''' </summary>
-    Public Function GetGrids() As List(Of DataGridView)
-        Return _gridList
+    Public Function GetOperatorGrids() As List(Of DataGridView)
+        Return _operatorGrids
     End Function
 
     ''' <summary>
     ''' Stored by reference and Nothing is accepted, as in SetTeamNameBoxes.
     ''' </summary>
-    Public Sub SetGrids(ByVal e As List(Of DataGridView))
-        _gridList = e
+    Public Sub SetOperatorGrids(ByVal e As List(Of DataGridView))
+        _operatorGrids = e
     End Sub
 
     ''' <summary>

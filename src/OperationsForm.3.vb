@@ -300,7 +300,7 @@ Partial Public NotInheritable Class OperationsForm
         SetTeamNameBoxes(New List(Of TextBox))
         _confirmButtons = New List(Of Button)
         _cancelButtons = New List(Of Button)
-        SetGrids(New List(Of DataGridView))
+        SetOperatorGrids(New List(Of DataGridView))
         _notesBoxes = New List(Of TextBox)
         _flagCheckBoxes = New List(Of CheckBox)
         _configuredIndexes = New List(Of Integer)
@@ -412,7 +412,7 @@ Partial Public NotInheritable Class OperationsForm
                 isCellJustCompleted = False
                 ' The padding width comes from how many operators the team has.
                 numForm = ApplicationUtilities.BuildZeroPadding(objRows2.Length)
-                With GetGrids()(_pendingDeletes)
+                With GetOperatorGrids()(_pendingDeletes)
                     For Each objRow2 In objRows2
                         'se raggiungi il numero massimo di partenze allora salta
                         If _isDemoMode AndAlso .Rows.Count = 1 Then
@@ -472,7 +472,7 @@ Partial Public NotInheritable Class OperationsForm
 
         Try
             'è presente un orario in ingresso da partenza?
-            With GetGrids()(tabPosition)
+            With GetOperatorGrids()(tabPosition)
                 oraStrFine = .Item(StringResources.ResolveString(803255549), rowIdx).Value
                 oraStrInizio = .Item(StringResources.ResolveString(803256078), rowIdx).Value
 

@@ -162,9 +162,9 @@ Partial Public NotInheritable Class OperationsForm
             .Name = "DataFine"
             .DataPropertyName = "DataFine"
         End With
-        GetGrids().Add(New DataGridView)
+        GetOperatorGrids().Add(New DataGridView)
 
-        With GetGrids()(index)
+        With GetOperatorGrids()(index)
             .Columns.Clear()
             .TabIndex = 14
             .Name = tabName
@@ -199,11 +199,11 @@ Partial Public NotInheritable Class OperationsForm
             .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
         End With
 
-        AddHandler GetGrids()(index).CellValueChanged, AddressOf SaveCellChange
-        AddHandler GetGrids()(index).CellClick, AddressOf EnableEditableCell
-        AddHandler GetGrids()(index).MouseLeave, AddressOf FocusNextControl
-        AddHandler GetGrids()(index).CellValidating, AddressOf ValidateOperationName
-        AddHandler GetGrids()(index).EditingControlShowing, AddressOf OnEditingControlShowing
+        AddHandler GetOperatorGrids()(index).CellValueChanged, AddressOf SaveCellChange
+        AddHandler GetOperatorGrids()(index).CellClick, AddressOf EnableEditableCell
+        AddHandler GetOperatorGrids()(index).MouseLeave, AddressOf FocusNextControl
+        AddHandler GetOperatorGrids()(index).CellValidating, AddressOf ValidateOperationName
+        AddHandler GetOperatorGrids()(index).EditingControlShowing, AddressOf OnEditingControlShowing
 
         ' A tab page named tabName must already exist, or this lookup fails.
         With GetTabContainer().TabPages(tabName).Controls
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class OperationsForm
             .Add(_notesBoxes(index))
             .Add(_confirmButtons(index))
             .Add(_cancelButtons(index))
-            .Add(GetGrids()(index))
+            .Add(GetOperatorGrids()(index))
             .Add(_flagCheckBoxes(index))
             .Add(skipButton)
         End With
@@ -236,7 +236,7 @@ Partial Public NotInheritable Class OperationsForm
             If GetTabContainer().SelectedIndex > 0 Then
                 Dim tabId As Integer = CInt(GetTabContainer().SelectedTab.Name)
                 Dim gridIndex As Integer = FindTabIndex(tabId)
-                With GetGrids()(gridIndex)
+                With GetOperatorGrids()(gridIndex)
                     ' Only the operator column gets upper-case typing on team tabs. The results
                     ' grid uses GetTeamNameColumn.
                     If .Columns(.CurrentCell.ColumnIndex).Name = "Operatore" Then
@@ -354,7 +354,7 @@ Partial Public NotInheritable Class OperationsForm
         Try
 
 
-            With GetGrids()(gridIndex)
+            With GetOperatorGrids()(gridIndex)
 
                 For Each row As DataGridViewRow In .Rows
                     ' Only rows that are not skipped and already have a start get DataFine
@@ -436,7 +436,7 @@ Partial Public NotInheritable Class OperationsForm
 
                 Me.RowIndex = 0
                 Dim totalHits As Integer = 0
-                With GetGrids()(gridIndex)
+                With GetOperatorGrids()(gridIndex)
                     ' DataRows are paired with grid rows by position: the n-th entry of rows fills
                     ' the n-th grid row after this sort. The grid needs at least as many rows as
                     ' rows has, or Item throws.
@@ -478,7 +478,7 @@ Partial Public NotInheritable Class OperationsForm
                 Me.RowIndex = 0
                 Me._isLoaded = False
 
-                With GetGrids()(gridIndex)
+                With GetOperatorGrids()(gridIndex)
                     .Sort(.Columns("CodiceQuadruplo"), System.ComponentModel.ListSortDirection.Ascending)
                     For Each operatorRow As DataRow In rows
                         ' Start mode fills only rows that are not skipped and have no end yet, so
@@ -519,7 +519,7 @@ Partial Public NotInheritable Class OperationsForm
             If Me.IsNotAcquired(gridIndex) Then Exit Sub
             ' A tab that is already configured is reconfigured only if the user answers Yes.
             If _configuredIndexes.Contains(tabId) AndAlso ApplicationUtilities.ShowQuestion(SettingsAccessor.GetSettings().fOperazioneSqConfigurata, False) = MsgBoxResult.No Then Exit Sub
-            _configDialog = New DeviceConfigForm(Me.GetOperationId, tabId, tabTitle, Me.GetGrids()(gridIndex), 1)
+            _configDialog = New DeviceConfigForm(Me.GetOperationId, tabId, tabTitle, Me.GetOperatorGrids()(gridIndex), 1)
             _configDialog.ShowDialog()
             ' The tab counts as configured, and stop and report are enabled, only when the dialog
             ' wrote output.
@@ -542,7 +542,7 @@ Partial Public NotInheritable Class OperationsForm
     Private Sub NotifyPendingEnd(ByVal gridIndex As Integer, ByVal moment As Date)
         Try
 
-            With GetGrids()(gridIndex)
+            With GetOperatorGrids()(gridIndex)
 
                 For Each row As DataGridViewRow In .Rows
                     ' Rows that are not skipped and still have no end get DataInizio stamped.

@@ -45,8 +45,8 @@ Partial Public NotInheritable Class OperationsForm
     Private Function FindTabIndex(ByVal prCodOperaz As Integer) As Integer
         Dim objI As Integer
 
-        For objI = 0 To GetGrids().Count - 1
-            If CInt(GetGrids()(objI).Name) = prCodOperaz Then
+        For objI = 0 To GetOperatorGrids().Count - 1
+            If CInt(GetOperatorGrids()(objI).Name) = prCodOperaz Then
                 Return objI
             End If
         Next objI
@@ -71,7 +71,7 @@ Partial Public NotInheritable Class OperationsForm
 
             objIndex = FindTabIndex(objCodOp)
             If Not IsNotAcquired(objIndex) Then
-                _configDialog = New DeviceConfigForm(GetOperationId(), objCodOp, objNomeOp, GetGrids()(objIndex), 0)
+                _configDialog = New DeviceConfigForm(GetOperationId(), objCodOp, objNomeOp, GetOperatorGrids()(objIndex), 0)
                 _configDialog.ShowDialog()
                 ' The database and results grid change only when the dialog reports output
                 ' written.
@@ -120,7 +120,7 @@ Partial Public NotInheritable Class OperationsForm
             objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
             ' SelectNextControl moves focus to the control after the grid in tab order, wrapping
             ' around.
-            Me.SelectNextControl(GetGrids()(objIndice), True, True, True, True)
+            Me.SelectNextControl(GetOperatorGrids()(objIndice), True, True, True, True)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
             ApplicationUtilities.AppendLog(StringResources.ResolveString(803214315) & ex.Message & StringResources.ResolveString(803253873) & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
@@ -138,7 +138,7 @@ Partial Public NotInheritable Class OperationsForm
             ' changes made by code. The database insert comes first because its id is stored in
             ' the new row.
             _isLoaded = False
-            With GetGrids()(objIndex)
+            With GetOperatorGrids()(objIndex)
                 .Rows.Add()
                 objCount = .Rows.Count
                 flagFormat = ApplicationUtilities.BuildZeroPadding(objCount)
@@ -166,7 +166,7 @@ Partial Public NotInheritable Class OperationsForm
 
         Try
             objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
-            With GetGrids()(objIndice)
+            With GetOperatorGrids()(objIndice)
                 ' A tab must keep at least one player, so its last row cannot be deleted.
                 If .Rows.Count = 1 Then
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNumMinOper, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -186,7 +186,7 @@ Partial Public NotInheritable Class OperationsForm
                     Next objI
                 End If
             End With
-            Me.SelectNextControl(GetGrids()(objIndice), True, True, True, True)
+            Me.SelectNextControl(GetOperatorGrids()(objIndice), True, True, True, True)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
             ApplicationUtilities.AppendLog(StringResources.ResolveString(803214285) & ex.Message & StringResources.ResolveString(803253873) & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
@@ -201,7 +201,7 @@ Partial Public NotInheritable Class OperationsForm
 
         Try
             objCodSqOp = DataAccess.ckSSquadraOperazioniValtatro(GetOperationId(), prCodSquad, 0, 0, 0, String.Empty, False, prTipo)
-            objCount = GetGrids().Count
+            objCount = GetOperatorGrids().Count
             ' Only type 0 gets a row in the results grid. Other tabs have none, which is why
             ' FindRowIndex can return -1 for them.
             If prTipo = 0 Then
@@ -306,9 +306,9 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Every per-tab list has one entry per grid, at the same index as in GetGrids(). All nine
+    ''' Every per-tab list has one entry per grid, at the same index as in GetOperatorGrids(). All nine
     ''' lists must lose the same index together. The index is looked up first, while the grid is
-    ''' still in GetGrids().
+    ''' still in GetOperatorGrids().
     ''' </summary>
     Private Sub RemoveTabControls(ByVal prIndex As Integer)
         Dim objIndex As Integer
@@ -321,7 +321,7 @@ Partial Public NotInheritable Class OperationsForm
         _notesBoxes.RemoveAt(objIndex)
         _confirmButtons.RemoveAt(objIndex)
         _cancelButtons.RemoveAt(objIndex)
-        GetGrids().RemoveAt(objIndex)
+        GetOperatorGrids().RemoveAt(objIndex)
         _flagCheckBoxes.RemoveAt(objIndex)
     End Sub
 
@@ -453,7 +453,7 @@ Partial Public NotInheritable Class OperationsForm
 
         Try
             objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
-            With GetGrids()(objIndice)
+            With GetOperatorGrids()(objIndice)
                 For objI = 0 To .RowCount - 1
                     ' Writes 1 to the check column of every row of the selected tab; an empty grid
                     ' is left unchanged.
@@ -468,7 +468,7 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub FocusNextControl(ByVal e As System.Object, ByVal r As System.EventArgs)
         Dim objIndice As Integer = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
-        Me.SelectNextControl(GetGrids()(objIndice), True, True, True, True)
+        Me.SelectNextControl(GetOperatorGrids()(objIndice), True, True, True, True)
     End Sub
 
     Private Sub ValidateOperationName(ByVal e As System.Object, ByVal r As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
@@ -477,7 +477,7 @@ Partial Public NotInheritable Class OperationsForm
             Dim objIndex As Integer = FindTabIndex(objCodOper)
             Dim objI As Integer
 
-            With GetGrids()(objIndex)
+            With GetOperatorGrids()(objIndex)
                 If .Columns(r.ColumnIndex).Name = StringResources.ResolveString(803256638) Then
                     For objI = 0 To .Rows.Count - 1
                         ' Under Option Compare Text this equality ignores case, so two players

@@ -18,7 +18,7 @@ Partial Public NotInheritable Class OperationsForm
                 Dim tabIndex As Integer = FindTabIndex(tabCode)
                 Dim rowIndex As Integer = e.RowIndex
                 Dim colIndex As Integer = e.ColumnIndex
-                With GetGrids(tabIndex)
+                With GetOperatorGrids(tabIndex)
                     Dim newValue As String = DateFormatHelper.ToSafeString(.Item(colIndex, rowIndex).Value)
                     Dim code As Integer = CType(.Item(StringResources.ResolveString(803244974), rowIndex).Value, Integer)
                     Dim sName As String = .Columns(colIndex).Name
@@ -49,7 +49,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim tabIndex As Integer = FindTabIndex(tabCode)
         Dim rowIndex As Integer = e.RowIndex
         Dim colIndex As Integer = e.ColumnIndex
-        With GetGrids(tabIndex)
+        With GetOperatorGrids(tabIndex)
             If colIndex > -1 AndAlso rowIndex > -1 Then
                 ' The cell becomes editable only once the row already has a value in the related
                 ' column.

@@ -74,8 +74,8 @@ Partial Public NotInheritable Class OperationsForm
                     End If
 
                     'need this to acces the last (new) entry
-                    Dim newgiocDataGridView As Integer = GetGrids().Count - 1
-                    Dim targetDataGridView As DataGridView = GetGrids()(newgiocDataGridView)
+                    Dim newgiocDataGridView As Integer = GetOperatorGrids().Count - 1
+                    Dim targetDataGridView As DataGridView = GetOperatorGrids()(newgiocDataGridView)
 
                     ' kGiornataSquadra comes from the row, not from operSquadraKeys. It must not
                     ' exceed the number of keys collected above, since row idx takes key idx.
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class OperationsForm
                                     Call AddGridRow(operSquadraKKeys, playerDBKey)
                                 Else
                                     'Squadra esiste sia in lista che su db, regolari Modifiche
-                                    targetDataGridView = GetGrids()(newgiocDataGridView)
+                                    targetDataGridView = GetOperatorGrids()(newgiocDataGridView)
                                     ' A For loop fixes its upper bound once, so the loop stops as
                                     ' soon as the row is found. In the removal branch, going on
                                     ' after RemoveAt would index past the last row.
@@ -143,7 +143,7 @@ Partial Public NotInheritable Class OperationsForm
                                 End If
                             ElseIf schierOperazioni.Length > 0 Then
                                 'Squadra non selezionata ma presente su db: va rimossa
-                                targetDataGridView = GetGrids()(newgiocDataGridView)
+                                targetDataGridView = GetOperatorGrids()(newgiocDataGridView)
                                 For physicalGridKey As Integer = 0 To targetDataGridView.RowCount - 1
                                     gridKey = CInt(targetDataGridView.Item(StringResources.ResolveString(803244974), physicalGridKey).Value)
                                     If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class OperationsForm
                     End If
 
                     ' Renumbering after adds and removes keeps the numbers consecutive.
-                    targetDataGridView = GetGrids()(newgiocDataGridView)
+                    targetDataGridView = GetOperatorGrids()(newgiocDataGridView)
                     Dim wantedFormat As String = ApplicationUtilities.BuildZeroPadding(targetDataGridView.RowCount)
 
                     For idx As Integer = 0 To targetDataGridView.RowCount - 1
@@ -256,11 +256,11 @@ Partial Public NotInheritable Class OperationsForm
                             guestplKeySquadra(idxSquadra) = CInt(squadraGiocatoreRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
                         Next
 
-                        lngth = GetGrids().Count - 1
+                        lngth = GetOperatorGrids().Count - 1
                         Dim wantedFormat As String = ApplicationUtilities.BuildZeroPadding(playerType)
                         'Popolo con numero progressivo della maglia con i giocatori presenti
                         For idx As Integer = 0 To playerType - 1
-                            With GetGrids()(lngth)
+                            With GetOperatorGrids()(lngth)
                                 .Rows.Add()
                                 .Item(StringResources.ResolveString(803209281), idx).Value = (idx + 1).ToString(wantedFormat)
                                 .Item(StringResources.ResolveString(803256638), idx).Value = list.CheckedItems(idx)
@@ -294,7 +294,7 @@ Partial Public NotInheritable Class OperationsForm
                                     Call AddGridRow(giocPartavaDBKey, playerDBKey)
                                 Else
                                     'Squadra esiste sia in lista che su db, regolari Modifiche
-                                    targetgiocatoreRows = GetGrids()(lngth)
+                                    targetgiocatoreRows = GetOperatorGrids()(lngth)
                                     ' The grid row is found by assignment id, in the same way as
                                     ' in case 1.
                                     For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
@@ -308,7 +308,7 @@ Partial Public NotInheritable Class OperationsForm
                                 End If
                             ElseIf schierOperazioni.Length > 0 Then
                                 'Non selezionato ma presente su db: va rimosso
-                                targetgiocatoreRows = GetGrids()(lngth)
+                                targetgiocatoreRows = GetOperatorGrids()(lngth)
                                 For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
                                     gridKey = CInt(targetgiocatoreRows.Item(StringResources.ResolveString(803244974), fisicalgiocIdx).Value)
                                     If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
@@ -322,7 +322,7 @@ Partial Public NotInheritable Class OperationsForm
                         Next
                     End If
 
-                    targetgiocatoreRows = GetGrids()(lngth)
+                    targetgiocatoreRows = GetOperatorGrids()(lngth)
                     Dim wantedFormat As String = ApplicationUtilities.BuildZeroPadding(targetgiocatoreRows.RowCount)
 
                     For idx As Integer = 0 To targetgiocatoreRows.RowCount - 1

@@ -104,7 +104,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _confirmButtons As List(Of Button)
     Private _cancelButtons As List(Of Button)
     Private _flagCheckBoxes As List(Of CheckBox)
-    Private _gridList As List(Of DataGridView)
+    Private _operatorGrids As List(Of DataGridView)
     Private _configuredIndexes As List(Of Integer)
 
     Private _checkTextColumn As DataGridViewTextBoxColumn

@@ -649,7 +649,7 @@ Public NotInheritable Class TeamsForm
                             ' Only rename entries (code 8) are carried into the windows' operator
                             ' grids.
                             If Listasquadre.Item(i).GetIndex() = 8 Then
-                                Dim ListaDgvConfigSing As List(Of DataGridView) = ssConfig.GetGrids()
+                                Dim ListaDgvConfigSing As List(Of DataGridView) = ssConfig.GetOperatorGrids()
                                 For m As Integer = 0 To ListaDgvConfigSing.Count - 1
                                     Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(ListaDgvConfigSing.Item(m).Name)).CodSquadra
                                     If codSq = Me.idSelSquadraTemp Then

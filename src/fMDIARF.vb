@@ -647,14 +647,14 @@ Public Class fMDIARF
                     If .GetTabContainer.SelectedIndex > 0 Then
                         Select Case ApplicationUtilities.ShowQuestion(My.Settings.fMDIARFStampaTutteSq + Chr(13) + My.Settings.fMDIARFStampaSq, True)
                             Case MsgBoxResult.Yes
-                                fPdfExportTab.CreaPdf(.GetGrids(), .GetTabContainer, auxOp.NomeOperazione)
+                                fPdfExportTab.CreaPdf(.GetOperatorGrids(), .GetTabContainer, auxOp.NomeOperazione)
                             Case MsgBoxResult.No
                                 Dim i As Integer
-                                For i = 0 To .GetGrids().Count - 1
+                                For i = 0 To .GetOperatorGrids().Count - 1
                                     ' A grid is linked to its tab only by equal Name. If no grid
                                     ' name matches the selected tab, nothing is printed.
-                                    If .GetGrids()(i).Name = .GetTabContainer.SelectedTab.Name Then
-                                        fPdfExportTab.CreaPdf(.GetGrids()(i), My.Settings.fMDIARFPdfNomeSq + "-" + .GetTabContainer.SelectedTab.Text, auxOp.NomeOperazione)
+                                    If .GetOperatorGrids()(i).Name = .GetTabContainer.SelectedTab.Name Then
+                                        fPdfExportTab.CreaPdf(.GetOperatorGrids()(i), My.Settings.fMDIARFPdfNomeSq + "-" + .GetTabContainer.SelectedTab.Text, auxOp.NomeOperazione)
                                     End If
                                 Next
                             Case MsgBoxResult.Cancel
