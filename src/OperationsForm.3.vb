@@ -133,23 +133,23 @@ Partial Public NotInheritable Class OperationsForm
 
                 End If
             Next
-            ' _columnIndex holds the operation's penalty points.
+            ' _puntiPenalty holds the operation's penalty points.
             _altroPunteggio = _currentOperation.AltroPunteggio
             _puntiRicon = _currentOperation.PuntiRicon
-            _columnIndex = _currentOperation.PuntiPenalty
+            _puntiPenalty = _currentOperation.PuntiPenalty
             ' An Integer compared with Nothing is compared with 0, so a score type worth zero
             ' points gets no column. The same tests guard the cell writes further down, which
             ' would fail if a column were missing.
             If _puntiRicon <> Nothing Then
                 'agggiunta colonna punteggio ricon
-                _columnThreeCache = New DataGridViewTextBoxColumn()
-                With _columnThreeCache
+                _puntiRiconColumn = New DataGridViewTextBoxColumn()
+                With _puntiRiconColumn
                     .Name = StringResources.ResolveString(803249018)
                     .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumRicon
                     .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                     .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                 End With
-                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnThreeCache)
+                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiRiconColumn)
 
                 ' _extraColumnCount ends between 0 and 3, one for each optional score column
                 ' added.
@@ -168,16 +168,16 @@ Partial Public NotInheritable Class OperationsForm
 
                 _extraColumnCount += 1
             End If
-            If _columnIndex <> Nothing Then
+            If _puntiPenalty <> Nothing Then
                 'agggiunta colonna punteggio penalità
-                _columnFourCache = New DataGridViewTextBoxColumn()
-                With _columnFourCache
+                _puntiPenaltyColumn = New DataGridViewTextBoxColumn()
+                With _puntiPenaltyColumn
                     .Name = StringResources.ResolveString(803248979)
                     .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumPenalty
                     .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                     .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                 End With
-                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnFourCache)
+                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiPenaltyColumn)
 
                 _extraColumnCount += 1
             End If
@@ -242,13 +242,13 @@ Partial Public NotInheritable Class OperationsForm
 
                     'scrittura punteggi aggiuntivi
                     If _puntiRicon <> Nothing Then
-                        .Item(_columnThreeCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetThirdColumn.ColumnName))
+                        .Item(_puntiRiconColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetThirdColumn.ColumnName))
                     End If
                     If _altroPunteggio <> Nothing Then
                         .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFourthColumn.ColumnName))
                     End If
-                    If _columnIndex <> Nothing Then
-                        .Item(_columnFourCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
+                    If _puntiPenalty <> Nothing Then
+                        .Item(_puntiPenaltyColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
                     End If
                     'inserimento identificativo riga
                     .Item(GetTeamIdColumn().Name, _currentRowIndex).Value = fSqId

@@ -353,9 +353,9 @@ Partial Public NotInheritable Class OperationsForm
             _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
             _altroPunteggio = _currentOperation.AltroPunteggio
             _puntiRicon = _currentOperation.PuntiRicon
-            ' _columnIndex holds PuntiPenalty and is both the penalty multiplier and the switch
+            ' _puntiPenalty holds PuntiPenalty and is both the penalty multiplier and the switch
             ' for the penalty column.
-            _columnIndex = _currentOperation.PuntiPenalty
+            _puntiPenalty = _currentOperation.PuntiPenalty
             ' This must run before any row is scored, so that every optional column read below is
             ' present.
             UpdateScoreColumns()
@@ -411,8 +411,8 @@ Partial Public NotInheritable Class OperationsForm
         If _altroPunteggio <> 0 Then
             playerScore = playerScore + CInt(targetPattugliagiocatoreRows(StringResources.ResolveString(803249003), e).Value) * _altroPunteggio
         End If
-        If _columnIndex <> 0 Then
-            playerScore = playerScore + CInt(targetPattugliagiocatoreRows(StringResources.ResolveString(803248979), e).Value) * _columnIndex
+        If _puntiPenalty <> 0 Then
+            playerScore = playerScore + CInt(targetPattugliagiocatoreRows(StringResources.ResolveString(803248979), e).Value) * _puntiPenalty
         End If
         ' HasChanges is True only for the duration of the score write and is back to False
         ' afterwards.
@@ -424,9 +424,9 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub UpdateScoreColumns()
         'Gestisce la visualizzazione delle Colonne aggiuntive specifiche delle Operazioni
-        If _puntiRicon <> 0 And _columnThreeCache Is Nothing Then
-            _columnThreeCache = New DataGridViewTextBoxColumn
-            With _columnThreeCache
+        If _puntiRicon <> 0 And _puntiRiconColumn Is Nothing Then
+            _puntiRiconColumn = New DataGridViewTextBoxColumn
+            With _puntiRiconColumn
                 .Name = StringResources.ResolveString(803249018)
                 .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumRicon
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
@@ -434,13 +434,13 @@ Partial Public NotInheritable Class OperationsForm
             End With
             ' Inserting at ColumnCount - 2 keeps the last two grid columns at the end. Every extra
             ' column sits just before them, and _extraColumnCount records how many there are.
-            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnThreeCache)
-            ' _extraColumnCount must equal the number of non-Nothing column caches, because
+            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiRiconColumn)
+            ' _extraColumnCount must equal the number of non-Nothing score-column fields, because
             ' objective inserts subtract it to find their position.
             _extraColumnCount = _extraColumnCount + 1
-        ElseIf _puntiRicon = 0 And Not _columnThreeCache Is Nothing Then
-            GetResultsGrid().Columns.Remove(_columnThreeCache.Name)
-            _columnThreeCache = Nothing
+        ElseIf _puntiRicon = 0 And Not _puntiRiconColumn Is Nothing Then
+            GetResultsGrid().Columns.Remove(_puntiRiconColumn.Name)
+            _puntiRiconColumn = Nothing
             _extraColumnCount = _extraColumnCount - 1
         End If
         If _altroPunteggio <> 0 And _altroPunteggioColumn Is Nothing Then
@@ -458,19 +458,19 @@ Partial Public NotInheritable Class OperationsForm
             _altroPunteggioColumn = Nothing
             _extraColumnCount = _extraColumnCount - 1
         End If
-        If _columnIndex <> 0 And _columnFourCache Is Nothing Then
-            _columnFourCache = New DataGridViewTextBoxColumn
-            With _columnFourCache
+        If _puntiPenalty <> 0 And _puntiPenaltyColumn Is Nothing Then
+            _puntiPenaltyColumn = New DataGridViewTextBoxColumn
+            With _puntiPenaltyColumn
                 .Name = StringResources.ResolveString(803248979)
                 .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumPenalty
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                 .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
             End With
-            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnFourCache)
+            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiPenaltyColumn)
             _extraColumnCount = _extraColumnCount + 1
-        ElseIf _columnIndex = 0 And Not _columnFourCache Is Nothing Then
-            GetResultsGrid().Columns.Remove(_columnFourCache.Name)
-            _columnFourCache = Nothing
+        ElseIf _puntiPenalty = 0 And Not _puntiPenaltyColumn Is Nothing Then
+            GetResultsGrid().Columns.Remove(_puntiPenaltyColumn.Name)
+            _puntiPenaltyColumn = Nothing
             _extraColumnCount = _extraColumnCount - 1
         End If
     End Sub

@@ -73,7 +73,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _hitCount As Integer
     Private _altroPunteggio As Integer
     Private _puntiRicon As Integer
-    Private _columnIndex As Integer
+    Private _puntiPenalty As Integer
     Private _puntiOperColpito As Integer
     Private _lastInsertedId As Integer
     Private _operationId As Integer
@@ -109,8 +109,8 @@ Partial Public NotInheritable Class OperationsForm
 
     Private _checkTextColumn As DataGridViewTextBoxColumn
     Private _altroPunteggioColumn As DataGridViewTextBoxColumn
-    Private _columnThreeCache As DataGridViewTextBoxColumn
-    Private _columnFourCache As DataGridViewTextBoxColumn
+    Private _puntiRiconColumn As DataGridViewTextBoxColumn
+    Private _puntiPenaltyColumn As DataGridViewTextBoxColumn
     Private _columnFiveCache As DataGridViewTextBoxColumn
     Private _selectColumn As DataGridViewCheckBoxColumn
     Private _acquireColumn As DataGridViewCheckBoxColumn
