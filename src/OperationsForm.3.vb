@@ -106,29 +106,29 @@ Partial Public NotInheritable Class OperationsForm
             ' named with a prefix plus the same Id. The row fill below finds both cells by these
             ' names, so the two naming schemes must stay in step.
             For i = 0 To objRows.Length - 1
-                _acquireColumn = New DataGridViewCheckBoxColumn()
-                _acquireColumn.AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
+                _objectiveColumn = New DataGridViewCheckBoxColumn()
+                _objectiveColumn.AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                 'verifica se stai lavorando su operazione pattuglia
                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                     'aggiungi colonna obiettivo per operazione pattuglia
-                    _acquireColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
-                    _acquireColumn.HeaderText = SettingsAccessor.GetSettings().fOperazioneColObiet & CStr(i + 1)
+                    _objectiveColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
+                    _objectiveColumn.HeaderText = SettingsAccessor.GetSettings().fOperazioneColObiet & CStr(i + 1)
 
                     ' Inserting at ColumnCount - 2 keeps the last two designer columns at the
                     ' right end. Dynamic columns appear in insertion order: objectives, then
                     ' ricon, other score and penalty.
-                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _acquireColumn)
+                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _objectiveColumn)
 
                     'aggiungi colonna cecchino obiettivo data
-                    _checkTextColumn = New DataGridViewTextBoxColumn()
-                    With _checkTextColumn
+                    _sniperColumn = New DataGridViewTextBoxColumn()
+                    With _sniperColumn
                         .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                         .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
                         .HeaderText = SettingsAccessor.GetSettings().fOperazioneColCecch & CStr(i + 1)
                         .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                         .ReadOnly = True
                     End With
-                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _checkTextColumn)
+                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _sniperColumn)
                 ElseIf (_currentMode = ApplicationUtilities.SquadType.Combat.ToString()) Then
 
                 End If

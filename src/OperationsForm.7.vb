@@ -215,21 +215,21 @@ Partial Public NotInheritable Class OperationsForm
                     DataAccess.ckSObiettivo(GetOperationId(), sessionKeySquadra, kGiornataOperazione)
 
                     Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId()).Length
-                    _acquireColumn = New DataGridViewCheckBoxColumn
-                    With _acquireColumn
+                    _objectiveColumn = New DataGridViewCheckBoxColumn
+                    With _objectiveColumn
                         .Name = sessionKPlayer.ToString()
                         .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                     End With
 
                     If _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString() Then
-                        _acquireColumn.HeaderText = StringResources.ResolveString(803237474) & lastNumColDgvGioc
+                        _objectiveColumn.HeaderText = StringResources.ResolveString(803237474) & lastNumColDgvGioc
                         ' Objective columns go before the extra columns and the last two columns.
                         ' Example: with 10 columns and 2 extras the checkbox goes in at 6, the
                         ' extras move to 7–8 and the last two to 9–10.
-                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _acquireColumn)
+                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _objectiveColumn)
 
-                        _checkTextColumn = New DataGridViewTextBoxColumn
-                        With _checkTextColumn
+                        _sniperColumn = New DataGridViewTextBoxColumn
+                        With _sniperColumn
                             .Name = StringResources.ResolveString(803216104) & sessionKPlayer
                             .HeaderText = StringResources.ResolveString(803237464) & lastNumColDgvGioc
                             .ReadOnly = True
@@ -238,7 +238,7 @@ Partial Public NotInheritable Class OperationsForm
 
                         ' ColumnCount has grown by one since the checkbox insert, so the same
                         ' formula now places the text column right after its checkbox.
-                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _checkTextColumn)
+                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _sniperColumn)
 
                         ' The team key comes from the selected operation, not from the row.
                         plKeySquadra = ApplicationUtilities.FindRecordId(GetOperationId())
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The objective rows are stored for RecalculateRowScore, which walks them in
             ' ObiettivoId sort order.
-            _operationRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+            _objectiveRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
 
             ' A row index scores one row, and any negative value scores every row.
             If e > -1 Then
@@ -388,7 +388,7 @@ Partial Public NotInheritable Class OperationsForm
         ' = 20. A checked objective worth 5, with 2 in its extra cell and PuntiExtra 3, adds 5 + 2
         ' × 3 = 11, for 31 in total.
         playerScore = CInt(targetPattugliagiocatoreRows(GetTeamHitsConcededColumn().Name, e).Value) * _puntiOperColpito
-        For Each playerOper In _operationRows
+        For Each playerOper In _objectiveRows
             ' Objectives count only in Pattuglia mode, and the Combat branch adds nothing.
             ' _currentMode is set by ApplyCheckedItems for types 3–5, so it keeps the last value
             ' set there.

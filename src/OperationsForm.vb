@@ -107,15 +107,15 @@ Partial Public NotInheritable Class OperationsForm
     Private _operatorGrids As List(Of DataGridView)
     Private _configuredIndexes As List(Of Integer)
 
-    Private _checkTextColumn As DataGridViewTextBoxColumn
+    Private _sniperColumn As DataGridViewTextBoxColumn
     Private _altroPunteggioColumn As DataGridViewTextBoxColumn
     Private _puntiRiconColumn As DataGridViewTextBoxColumn
     Private _puntiPenaltyColumn As DataGridViewTextBoxColumn
     Private _columnFiveCache As DataGridViewTextBoxColumn
     Private _selectColumn As DataGridViewCheckBoxColumn
-    Private _acquireColumn As DataGridViewCheckBoxColumn
+    Private _objectiveColumn As DataGridViewCheckBoxColumn
 
-    Private _operationRows As DataRow()
+    Private _objectiveRows As DataRow()
     Private _messageTitle As String = SettingsAccessor.GetSettings().msgAttenzione
     Private _currentOperation As ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperazioniRow
     Private _configDialog As DeviceConfigForm
