@@ -294,7 +294,7 @@ Partial Public NotInheritable Class OperationsForm
         End With
     End Sub
     Private Sub InitializeLists()
-        _headerLabels = New List(Of Label)
+        _startDateLabels = New List(Of Label)
         _endDateLabels = New List(Of Label)
         _durationLabels = New List(Of Label)
         SetTeamNameBoxes(New List(Of TextBox))
@@ -388,14 +388,14 @@ Partial Public NotInheritable Class OperationsForm
                 objRows = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803215689) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fkStartObiettStartParte), DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803219531))
                 ' The header label shows the StartDate of the first row in ascending start order,
                 ' and stays unchanged when no rows match.
-                If objRows.Length > 0 Then _headerLabels(_pendingDeletes).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
+                If objRows.Length > 0 Then _startDateLabels(_pendingDeletes).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
                 _endDateLabels(_pendingDeletes).Text = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(StartRow(StringResources.ResolveString(803215657))))
                 ' Duration is computed only when both labels have text. CDate parses the label
                 ' text back, so FormatDate output must be readable by CDate in the current
                 ' culture.
-                If _endDateLabels(_pendingDeletes).Text <> String.Empty And _headerLabels(_pendingDeletes).Text <> String.Empty Then
+                If _endDateLabels(_pendingDeletes).Text <> String.Empty And _startDateLabels(_pendingDeletes).Text <> String.Empty Then
                     'calcolo differenza tra data fine e data inizio
-                    _durationLabels(_pendingDeletes).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_pendingDeletes).Text) - CDate(_headerLabels(_pendingDeletes).Text))
+                    _durationLabels(_pendingDeletes).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_pendingDeletes).Text) - CDate(_startDateLabels(_pendingDeletes).Text))
                     DisableAcquiredChecks(0)
                 End If
 

@@ -15,8 +15,8 @@ Partial Public NotInheritable Class OperationsForm
         End With
         ' The index must equal the current count of every per-tab list, because each list gets an
         ' Add and is then read at that index.
-        _headerLabels.Add(New Label)
-        With _headerLabels(index)
+        _startDateLabels.Add(New Label)
+        With _startDateLabels(index)
             .Name = tabName
             .Text = String.Empty
             .SetBounds(84, 6, 129, 18)
@@ -208,7 +208,7 @@ Partial Public NotInheritable Class OperationsForm
         ' A tab page named tabName must already exist, or this lookup fails.
         With GetTabContainer().TabPages(tabName).Controls
             .Add(startLabel)
-            .Add(_headerLabels(index))
+            .Add(_startDateLabels(index))
             .Add(endLabel)
             .Add(_endDateLabels(index))
             .Add(durationLabel)
@@ -382,14 +382,14 @@ Partial Public NotInheritable Class OperationsForm
             If mode = SaveMode.Finish Then
 
                 ' A finish without a recorded start changes nothing and returns 0.
-                If _headerLabels(gridIndex).Text = String.Empty Then Exit Function
+                If _startDateLabels(gridIndex).Text = String.Empty Then Exit Function
                 ' The default date means the end is cleared, not set.
                 If moment <> DateFormatHelper.GetDefaultDate Then
                     _endDateLabels(gridIndex).Text = moment.ToString
                     ' Duration is the end moment minus the start shown in the header label. That
                     ' text was written with Date.ToString, so CDate parses it back in the same
                     ' culture. For example, a 10:00 start and an 11:30 end give 1:30.
-                    _durationLabels(gridIndex).Text = DateFormatHelper.FormatDuration(moment - CDate(_headerLabels(gridIndex).Text))
+                    _durationLabels(gridIndex).Text = DateFormatHelper.FormatDuration(moment - CDate(_startDateLabels(gridIndex).Text))
                     DisableAcquiredChecks(gridIndex)
                 Else
                     _endDateLabels(gridIndex).Text = String.Empty
@@ -401,9 +401,9 @@ Partial Public NotInheritable Class OperationsForm
 
                 ' The default date clears the start label instead of showing it.
                 If moment = DateFormatHelper.GetDefaultDate Then
-                    _headerLabels(gridIndex).Text = String.Empty
+                    _startDateLabels(gridIndex).Text = String.Empty
                 Else
-                    _headerLabels(gridIndex).Text = moment.ToString
+                    _startDateLabels(gridIndex).Text = moment.ToString
                 End If
 
                 ' Once a start is recorded, confirm and cancel are disabled, matching the check

@@ -314,7 +314,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim objIndex As Integer
 
         objIndex = FindTabIndex(prIndex)
-        _headerLabels.RemoveAt(objIndex)
+        _startDateLabels.RemoveAt(objIndex)
         _endDateLabels.RemoveAt(objIndex)
         _durationLabels.RemoveAt(objIndex)
         GetTeamNameBoxes().RemoveAt(objIndex)

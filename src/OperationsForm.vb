@@ -96,7 +96,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _isDemoMode As Boolean = False
     Public HasChanges As Boolean = False
 
-    Private _headerLabels As List(Of Label)
+    Private _startDateLabels As List(Of Label)
     Private _endDateLabels As List(Of Label)
     Private _durationLabels As List(Of Label)
     Private _teamTextBoxes As List(Of TextBox)
