@@ -302,7 +302,7 @@ Partial Public NotInheritable Class OperationsForm
         _cancelButtons = New List(Of Button)
         SetOperatorGrids(New List(Of DataGridView))
         _notesBoxes = New List(Of TextBox)
-        _flagCheckBoxes = New List(Of CheckBox)
+        _withdrawnCheckBoxes = New List(Of CheckBox)
         _configuredIndexes = New List(Of Integer)
     End Sub
 
@@ -396,14 +396,14 @@ Partial Public NotInheritable Class OperationsForm
                 If _endDateLabels(_pendingDeletes).Text <> String.Empty And _startDateLabels(_pendingDeletes).Text <> String.Empty Then
                     'calcolo differenza tra data fine e data inizio
                     _durationLabels(_pendingDeletes).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_pendingDeletes).Text) - CDate(_startDateLabels(_pendingDeletes).Text))
-                    DisableAcquiredChecks(0)
+                    DisableWithdrawnChecks(0)
                 End If
 
                 'inserimento nome squadra
                 GetTeamNameBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
 
                 _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
-                _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
+                _withdrawnCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
 
 
                 'selezione operatori della squadra

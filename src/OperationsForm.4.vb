@@ -121,8 +121,8 @@ Partial Public NotInheritable Class OperationsForm
             .TabIndex = 11
             AddHandler .Click, AddressOf RemoveGridRow
         End With
-        _flagCheckBoxes.Add(New CheckBox)
-        With _flagCheckBoxes(index)
+        _withdrawnCheckBoxes.Add(New CheckBox)
+        With _withdrawnCheckBoxes(index)
             .Name = tabName
             .Text = SettingsAccessor.GetSettings().fOperazionecbSqRitirata
             .ForeColor = Color.Red
@@ -220,7 +220,7 @@ Partial Public NotInheritable Class OperationsForm
             .Add(_confirmButtons(index))
             .Add(_cancelButtons(index))
             .Add(GetOperatorGrids()(index))
-            .Add(_flagCheckBoxes(index))
+            .Add(_withdrawnCheckBoxes(index))
             .Add(skipButton)
         End With
 
@@ -310,8 +310,8 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Returns True, after showing a message, when the tab's withdrawal box is checked.
     ''' </summary>
-    Private Function IsNotAcquired(gridIndex As Integer) As Boolean
-        If _flagCheckBoxes(gridIndex).Checked Then
+    Private Function IsTeamWithdrawn(gridIndex As Integer) As Boolean
+        If _withdrawnCheckBoxes(gridIndex).Checked Then
             MsgBox(StringResources.ResolveString(803215322), MsgBoxStyle.Exclamation, _messageTitle)
             Return True
         End If
@@ -334,18 +334,18 @@ Partial Public NotInheritable Class OperationsForm
         GetHideNotesMenuItem().Enabled = False
 
         ' Passing 0 disables the withdrawal checkbox on every tab.
-        Me.DisableAcquiredChecks(0)
+        Me.DisableWithdrawnChecks(0)
     End Sub
 
-    Private Sub DisableAcquiredChecks(gridIndex As Integer)
+    Private Sub DisableWithdrawnChecks(gridIndex As Integer)
         ' Index 0 means every tab, so the first tab's checkbox is never disabled on its own.
         If gridIndex > 0 Then
-            _flagCheckBoxes(gridIndex).Enabled = False
+            _withdrawnCheckBoxes(gridIndex).Enabled = False
         Else
             ' The flag and button lists grow together in CreateTabPageControls, so their counts
             ' match.
             For i As Integer = 0 To Me._confirmButtons.Count - 1
-                Me._flagCheckBoxes(i).Enabled = False
+                Me._withdrawnCheckBoxes(i).Enabled = False
             Next
         End If
     End Sub
@@ -378,7 +378,7 @@ Partial Public NotInheritable Class OperationsForm
     Private Function UpdateTabTimes(gridIndex As Integer, ByVal moment As Date, ByVal tabId As Integer, ByVal mode As SaveMode) As Integer
         Try
             ' A withdrawn tab shows a message and nothing is updated. The return value is then 0.
-            If Me.IsNotAcquired(gridIndex) Then Exit Function
+            If Me.IsTeamWithdrawn(gridIndex) Then Exit Function
             If mode = SaveMode.Finish Then
 
                 ' A finish without a recorded start changes nothing and returns 0.
@@ -390,7 +390,7 @@ Partial Public NotInheritable Class OperationsForm
                     ' text was written with Date.ToString, so CDate parses it back in the same
                     ' culture. For example, a 10:00 start and an 11:30 end give 1:30.
                     _durationLabels(gridIndex).Text = DateFormatHelper.FormatDuration(moment - CDate(_startDateLabels(gridIndex).Text))
-                    DisableAcquiredChecks(gridIndex)
+                    DisableWithdrawnChecks(gridIndex)
                 Else
                     _endDateLabels(gridIndex).Text = String.Empty
                     _durationLabels(gridIndex).Text = String.Empty
@@ -516,7 +516,7 @@ Partial Public NotInheritable Class OperationsForm
                 tabTitle = GetResultsGrid()(GetTeamNameColumn().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
             End If
             gridIndex = Me.FindTabIndex(tabId)
-            If Me.IsNotAcquired(gridIndex) Then Exit Sub
+            If Me.IsTeamWithdrawn(gridIndex) Then Exit Sub
             ' A tab that is already configured is reconfigured only if the user answers Yes.
             If _configuredIndexes.Contains(tabId) AndAlso ApplicationUtilities.ShowQuestion(SettingsAccessor.GetSettings().fOperazioneSqConfigurata, False) = MsgBoxResult.No Then Exit Sub
             _configDialog = New DeviceConfigForm(Me.GetOperationId, tabId, tabTitle, Me.GetOperatorGrids()(gridIndex), 1)

@@ -70,7 +70,7 @@ Partial Public NotInheritable Class OperationsForm
             End If
 
             objIndex = FindTabIndex(objCodOp)
-            If Not IsNotAcquired(objIndex) Then
+            If Not IsTeamWithdrawn(objIndex) Then
                 _configDialog = New DeviceConfigForm(GetOperationId(), objCodOp, objNomeOp, GetOperatorGrids()(objIndex), 0)
                 _configDialog.ShowDialog()
                 ' The database and results grid change only when the dialog reports output
@@ -322,7 +322,7 @@ Partial Public NotInheritable Class OperationsForm
         _confirmButtons.RemoveAt(objIndex)
         _cancelButtons.RemoveAt(objIndex)
         GetOperatorGrids().RemoveAt(objIndex)
-        _flagCheckBoxes.RemoveAt(objIndex)
+        _withdrawnCheckBoxes.RemoveAt(objIndex)
     End Sub
 
 #End Region
@@ -412,7 +412,7 @@ Partial Public NotInheritable Class OperationsForm
             If _isLoaded Then
                 objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
 
-                If _flagCheckBoxes(objIndice).Checked Then
+                If _withdrawnCheckBoxes(objIndice).Checked Then
                     DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213472))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     ' Tabs with no results row get the flag stored but no colour.

@@ -103,7 +103,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _notesBoxes As List(Of TextBox)
     Private _confirmButtons As List(Of Button)
     Private _cancelButtons As List(Of Button)
-    Private _flagCheckBoxes As List(Of CheckBox)
+    Private _withdrawnCheckBoxes As List(Of CheckBox)
     Private _operatorGrids As List(Of DataGridView)
     Private _configuredIndexes As List(Of Integer)
 
