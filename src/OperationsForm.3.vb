@@ -310,7 +310,7 @@ Partial Public NotInheritable Class OperationsForm
 
     ''' <summary>
     ''' Adds one tab per team (operazPatt False) or per objective (True), each with its own operator
-    ''' grid. _pendingDeletes is the shared index into the per-tab control lists. It rises by one
+    ''' grid. _builtTabCount is the shared index into the per-tab control lists. It rises by one
     ''' per tab and is never reset here, so the second call continues after the first.
     ''' </summary>
     Private Sub BuildTabs(operazPatt As Boolean)
@@ -382,28 +382,28 @@ Partial Public NotInheritable Class OperationsForm
                 GetTabContainer().TabPages.Add(fkStartObiettStartParte.ToString(), tabText)
 
                 'creazione controlli generici
-                CreateTabPageControls(_pendingDeletes, fkStartObiettStartParte.ToString(), False)
+                CreateTabPageControls(_builtTabCount, fkStartObiettStartParte.ToString(), False)
 
                 'orario di inizio del primo operatore
                 objRows = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803215689) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fkStartObiettStartParte), DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803219531))
                 ' The header label shows the StartDate of the first row in ascending start order,
                 ' and stays unchanged when no rows match.
-                If objRows.Length > 0 Then _startDateLabels(_pendingDeletes).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
-                _endDateLabels(_pendingDeletes).Text = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(StartRow(StringResources.ResolveString(803215657))))
+                If objRows.Length > 0 Then _startDateLabels(_builtTabCount).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
+                _endDateLabels(_builtTabCount).Text = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(StartRow(StringResources.ResolveString(803215657))))
                 ' Duration is computed only when both labels have text. CDate parses the label
                 ' text back, so FormatDate output must be readable by CDate in the current
                 ' culture.
-                If _endDateLabels(_pendingDeletes).Text <> String.Empty And _startDateLabels(_pendingDeletes).Text <> String.Empty Then
+                If _endDateLabels(_builtTabCount).Text <> String.Empty And _startDateLabels(_builtTabCount).Text <> String.Empty Then
                     'calcolo differenza tra data fine e data inizio
-                    _durationLabels(_pendingDeletes).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_pendingDeletes).Text) - CDate(_startDateLabels(_pendingDeletes).Text))
+                    _durationLabels(_builtTabCount).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_builtTabCount).Text) - CDate(_startDateLabels(_builtTabCount).Text))
                     DisableWithdrawnChecks(0)
                 End If
 
                 'inserimento nome squadra
-                GetTeamNameBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
+                GetTeamNameBoxes()(_builtTabCount).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
 
-                _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
-                _withdrawnCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
+                _notesBoxes(_builtTabCount).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
+                _withdrawnCheckBoxes(_builtTabCount).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
 
 
                 'selezione operatori della squadra
@@ -412,7 +412,7 @@ Partial Public NotInheritable Class OperationsForm
                 isCellJustCompleted = False
                 ' The padding width comes from how many operators the team has.
                 numForm = ApplicationUtilities.BuildZeroPadding(objRows2.Length)
-                With GetOperatorGrids()(_pendingDeletes)
+                With GetOperatorGrids()(_builtTabCount)
                     For Each objRow2 In objRows2
                         'se raggiungi il numero massimo di partenze allora salta
                         If _isDemoMode AndAlso .Rows.Count = 1 Then
@@ -433,7 +433,7 @@ Partial Public NotInheritable Class OperationsForm
                         .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetOperationId()).PuntiOperColpito
 
                         'calcolo differenza tra data fine e data inizio
-                        HighlightTimeViolation(_pendingDeletes, RowIndex, timeDurStartObj)
+                        HighlightTimeViolation(_builtTabCount, RowIndex, timeDurStartObj)
 
                         'inserimento dgvNote
                         .Item(StringResources.ResolveString(803255505), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().NoteColumn.ColumnName)
@@ -453,7 +453,7 @@ Partial Public NotInheritable Class OperationsForm
                     Next
                 End With
                 _currentRowIndex += 1
-                _pendingDeletes += 1
+                _builtTabCount += 1
             Next
 
         Catch ex As Exception

@@ -89,7 +89,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _notesText As String = String.Empty
     Private _endDateText As String = String.Empty
     Private _extraColumnCount As Integer = 0
-    Private _pendingDeletes As Integer = 0
+    Private _builtTabCount As Integer = 0
     Private _isLoaded As Boolean = False
     Private _isDetailsExpanded As Boolean = False
     Private _isBusy As Boolean = False
