@@ -303,7 +303,7 @@ Partial Public NotInheritable Class OperationsForm
         SetOperatorGrids(New List(Of DataGridView))
         _notesBoxes = New List(Of TextBox)
         _withdrawnCheckBoxes = New List(Of CheckBox)
-        _configuredIndexes = New List(Of Integer)
+        _configuredTeamIds = New List(Of Integer)
     End Sub
 
 #End Region

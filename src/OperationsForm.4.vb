@@ -518,7 +518,7 @@ Partial Public NotInheritable Class OperationsForm
             gridIndex = Me.FindTabIndex(tabId)
             If Me.IsTeamWithdrawn(gridIndex) Then Exit Sub
             ' A tab that is already configured is reconfigured only if the user answers Yes.
-            If _configuredIndexes.Contains(tabId) AndAlso ApplicationUtilities.ShowQuestion(SettingsAccessor.GetSettings().fOperazioneSqConfigurata, False) = MsgBoxResult.No Then Exit Sub
+            If _configuredTeamIds.Contains(tabId) AndAlso ApplicationUtilities.ShowQuestion(SettingsAccessor.GetSettings().fOperazioneSqConfigurata, False) = MsgBoxResult.No Then Exit Sub
             _configDialog = New DeviceConfigForm(Me.GetOperationId, tabId, tabTitle, Me.GetOperatorGrids()(gridIndex), 1)
             _configDialog.ShowDialog()
             ' The tab counts as configured, and stop and report are enabled, only when the dialog
@@ -526,7 +526,7 @@ Partial Public NotInheritable Class OperationsForm
             If _configDialog.IsOutputWritten Then
                 ' The list holds team ids, not grid indexes. Reconfiguring can add the same id
                 ' again, and Contains still works with that.
-                _configuredIndexes.Add(tabId)
+                _configuredTeamIds.Add(tabId)
                 RefreshOperationState(gridIndex, tabId)
                 My.Forms.fMDIARF.GetStopMenuItem().Enabled = True
                 My.Forms.fMDIARF.GetReportMenuItem().Enabled = True

@@ -105,7 +105,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _cancelButtons As List(Of Button)
     Private _withdrawnCheckBoxes As List(Of CheckBox)
     Private _operatorGrids As List(Of DataGridView)
-    Private _configuredIndexes As List(Of Integer)
+    Private _configuredTeamIds As List(Of Integer)
 
     Private _sniperColumn As DataGridViewTextBoxColumn
     Private _altroPunteggioColumn As DataGridViewTextBoxColumn
