@@ -140,12 +140,12 @@ Partial Public NotInheritable Class OperationsForm
             .SetBounds(130, 338, 105, 25)
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Left, AnchorStyles)
             .TabIndex = 13
-            AddHandler .Click, AddressOf SelectAllRows
+            AddHandler .Click, AddressOf MarkAllRowsNotAcquired
         End With
         ' A column can belong to only one grid, so new column objects are made per tab. These
         ' fields keep only the last tab's columns.
-        _selectColumn = New DataGridViewCheckBoxColumn
-        With _selectColumn
+        _notAcquireColumn = New DataGridViewCheckBoxColumn
+        With _notAcquireColumn
             .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNonAcquisireSq
             .Name = "NonAcquire"
             .SortMode = DataGridViewColumnSortMode.Automatic
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class OperationsForm
             .Columns.Add("Operatore", SettingsAccessor.GetSettings().fOperazioneColOperatoreSq)
             ' Column order: hidden IdOperatore, Operatore, the skip checkbox, start, end, hits,
             ' points, duration, notes, then hidden CodiceQuadruplo.
-            .Columns.AddRange(_selectColumn, _resultCache, _endDateColumn)
+            .Columns.AddRange(_notAcquireColumn, _resultCache, _endDateColumn)
             .Columns.Add("NumColpi", SettingsAccessor.GetSettings().fOperazioneColNumColpiSq)
             .Columns("NumColpi").DefaultCellStyle.Format = "N0"
             .Columns.Add("Punti", SettingsAccessor.GetSettings().fOperazioneColPuntiSq)

@@ -448,7 +448,7 @@ Partial Public NotInheritable Class OperationsForm
         Return -1
     End Function
 
-    Private Sub SelectAllRows(ByVal e As System.Object, ByVal r As System.EventArgs)
+    Private Sub MarkAllRowsNotAcquired(ByVal e As System.Object, ByVal r As System.EventArgs)
         Dim objIndice, objI As Integer
 
         Try
@@ -457,7 +457,7 @@ Partial Public NotInheritable Class OperationsForm
                 For objI = 0 To .RowCount - 1
                     ' Writes 1 to the check column of every row of the selected tab; an empty grid
                     ' is left unchanged.
-                    .Item(_selectColumn.Name, objI).Value = 1
+                    .Item(_notAcquireColumn.Name, objI).Value = 1
                 Next objI
             End With
         Catch ex As Exception

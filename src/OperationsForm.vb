@@ -112,7 +112,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _puntiRiconColumn As DataGridViewTextBoxColumn
     Private _puntiPenaltyColumn As DataGridViewTextBoxColumn
     Private _columnFiveCache As DataGridViewTextBoxColumn
-    Private _selectColumn As DataGridViewCheckBoxColumn
+    Private _notAcquireColumn As DataGridViewCheckBoxColumn
     Private _objectiveColumn As DataGridViewCheckBoxColumn
 
     Private _objectiveRows As DataRow()
