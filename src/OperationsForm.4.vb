@@ -150,9 +150,9 @@ Partial Public NotInheritable Class OperationsForm
             .Name = "NonAcquire"
             .SortMode = DataGridViewColumnSortMode.Automatic
         End With
-        _resultCache = New CalendarColumn
+        _operatorStartDateColumn = New CalendarColumn
         _endDateColumn = New CalendarColumn
-        With _resultCache
+        With _operatorStartDateColumn
             .HeaderText = SettingsAccessor.GetSettings().fOperazioneColDataInizioSq
             .Name = "DataInizio"
             .DataPropertyName = "DataInizio"
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class OperationsForm
             .Columns.Add("Operatore", SettingsAccessor.GetSettings().fOperazioneColOperatoreSq)
             ' Column order: hidden IdOperatore, Operatore, the skip checkbox, start, end, hits,
             ' points, duration, notes, then hidden CodiceQuadruplo.
-            .Columns.AddRange(_notAcquireColumn, _resultCache, _endDateColumn)
+            .Columns.AddRange(_notAcquireColumn, _operatorStartDateColumn, _endDateColumn)
             .Columns.Add("NumColpi", SettingsAccessor.GetSettings().fOperazioneColNumColpiSq)
             .Columns("NumColpi").DefaultCellStyle.Format = "N0"
             .Columns.Add("Punti", SettingsAccessor.GetSettings().fOperazioneColPuntiSq)

@@ -121,7 +121,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _configDialog As DeviceConfigForm
     Private _teamSelector As SerialLink
     Private _entryDialog As OperationEditForm
-    Private _resultCache As CalendarColumn
+    Private _operatorStartDateColumn As CalendarColumn
     Private _endDateColumn As CalendarColumn
 
 #End Region
