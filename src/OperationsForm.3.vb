@@ -85,12 +85,12 @@ Partial Public NotInheritable Class OperationsForm
             InitializeLists()
 
             ' A missing date is detected by comparing ToSafeDate against GetDefaultDate. Without a
-            ' date, _endDateText and _notesText stay Nothing and add nothing to the caption.
+            ' date, _endDateText and _startDateText stay Nothing and add nothing to the caption.
             _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
 
             If DateFormatHelper.ToSafeDate(_currentOperation.DataFine) <> DateFormatHelper.GetDefaultDate() Then _endDateText = _currentOperation.DataFine.ToString()
-            If DateFormatHelper.ToSafeDate(_currentOperation.DataInizio) <> DateFormatHelper.GetDefaultDate() Then _notesText = _currentOperation.DataInizio.ToString()
-            Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz & StringResources.ResolveString(803253080) & _currentOperation.NomeOperazione & StringResources.ResolveString(803254071) & SettingsAccessor.GetSettings().fOperazioneDataInizio & StringResources.ResolveString(803253080) & _notesText & StringResources.ResolveString(803253032) & SettingsAccessor.GetSettings().fOperazioneDataFine & StringResources.ResolveString(803253080) & _endDateText
+            If DateFormatHelper.ToSafeDate(_currentOperation.DataInizio) <> DateFormatHelper.GetDefaultDate() Then _startDateText = _currentOperation.DataInizio.ToString()
+            Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz & StringResources.ResolveString(803253080) & _currentOperation.NomeOperazione & StringResources.ResolveString(803254071) & SettingsAccessor.GetSettings().fOperazioneDataInizio & StringResources.ResolveString(803253080) & _startDateText & StringResources.ResolveString(803253032) & SettingsAccessor.GetSettings().fOperazioneDataFine & StringResources.ResolveString(803253080) & _endDateText
             ' Option Compare Text makes the mode checks against SquadType names case-insensitive.
             _currentMode = _currentOperation.TipoOperazione
 

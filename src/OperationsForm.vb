@@ -86,7 +86,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _objectiveIdColumnIndex As Integer
     Private _currentMode As String
     Private _operatorNameText As String
-    Private _notesText As String = String.Empty
+    Private _startDateText As String = String.Empty
     Private _endDateText As String = String.Empty
     Private _extraColumnCount As Integer = 0
     Private _builtTabCount As Integer = 0
