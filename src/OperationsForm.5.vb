@@ -343,12 +343,12 @@ Partial Public NotInheritable Class OperationsForm
                 nomeSq = GetTeamNameBoxes()(objIndex).Text
                 foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
 
-                ' Option Compare Text makes this comparison ignore case. _operatorNameText holds
+                ' Option Compare Text makes this comparison ignore case. _lastAcceptedTeamName holds
                 ' the last accepted name, which may match its own record. On a clash the box
                 ' reverts to that name.
-                If foundRows.Length > 0 And Not (nomeSq = _operatorNameText) Then
+                If foundRows.Length > 0 And Not (nomeSq = _lastAcceptedTeamName) Then
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
-                    GetTeamNameBoxes()(objIndex).Text = _operatorNameText
+                    GetTeamNameBoxes()(objIndex).Text = _lastAcceptedTeamName
                 Else
                     foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + _
                                                  DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
@@ -377,7 +377,7 @@ Partial Public NotInheritable Class OperationsForm
                     ' becomes the accepted one for the next clash check.
                     DataAccess.ckUSquadraRef(objCodSquad, DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName, nomeSq)
 
-                    _operatorNameText = nomeSq
+                    _lastAcceptedTeamName = nomeSq
                 End If
             End If
 

@@ -85,7 +85,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _sniperPointsColumnIndex As Integer
     Private _objectiveIdColumnIndex As Integer
     Private _currentMode As String
-    Private _operatorNameText As String
+    Private _lastAcceptedTeamName As String
     Private _startDateText As String = String.Empty
     Private _endDateText As String = String.Empty
     Private _extraColumnCount As Integer = 0
