@@ -77,12 +77,12 @@ Partial Public NotInheritable Class OperationsForm
                 ' written.
                 If _configDialog.IsOutputWritten() Then
                     DataAccess.OperazioneQuery(StringResources.ResolveString(803214615) + CStr(GetOperationId()))
-                    _lastInsertedId = UpdateTabTimes(objIndex, CDate(DataAccess.GetQueryResult().Rows(0).Item(StringResources.ResolveString(803215657))), objCodOp, SaveMode.Edit)
+                    _teamHitsTotal = UpdateTabTimes(objIndex, CDate(DataAccess.GetQueryResult().Rows(0).Item(StringResources.ResolveString(803215657))), objCodOp, SaveMode.Edit)
 
                     objNumOp = FindRowIndex(objCodOp)
                     ' Teams without a results row are skipped.
                     If objNumOp > -1 Then
-                        GetResultsGrid()(GetTeamHitsConcededColumn().Name, objNumOp).Value = _lastInsertedId
+                        GetResultsGrid()(GetTeamHitsConcededColumn().Name, objNumOp).Value = _teamHitsTotal
                         RecalculateScores(objNumOp)
                     End If
                 End If

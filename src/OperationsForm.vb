@@ -75,7 +75,7 @@ Partial Public NotInheritable Class OperationsForm
     Private _puntiRicon As Integer
     Private _puntiPenalty As Integer
     Private _puntiOperColpito As Integer
-    Private _lastInsertedId As Integer
+    Private _teamHitsTotal As Integer
     Private _operationId As Integer
     Private _operatorCountColumnIndex As Integer
     Private _teamColumnIndex As Integer
