@@ -202,7 +202,7 @@ Partial Public NotInheritable Class OperationsForm
         AddHandler GetOperatorGrids()(index).CellValueChanged, AddressOf SaveCellChange
         AddHandler GetOperatorGrids()(index).CellClick, AddressOf EnableEditableCell
         AddHandler GetOperatorGrids()(index).MouseLeave, AddressOf FocusNextControl
-        AddHandler GetOperatorGrids()(index).CellValidating, AddressOf ValidateOperationName
+        AddHandler GetOperatorGrids()(index).CellValidating, AddressOf ValidateOperatorName
         AddHandler GetOperatorGrids()(index).EditingControlShowing, AddressOf OnEditingControlShowing
 
         ' A tab page named tabName must already exist, or this lookup fails.

@@ -471,7 +471,7 @@ Partial Public NotInheritable Class OperationsForm
         Me.SelectNextControl(GetOperatorGrids()(objIndice), True, True, True, True)
     End Sub
 
-    Private Sub ValidateOperationName(ByVal e As System.Object, ByVal r As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub ValidateOperatorName(ByVal e As System.Object, ByVal r As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
         If _isLoaded And GetTabContainer().SelectedIndex > 0 Then
             Dim objCodOper As Integer = CInt(GetTabContainer().SelectedTab.Name)
             Dim objIndex As Integer = FindTabIndex(objCodOper)
