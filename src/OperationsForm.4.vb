@@ -299,7 +299,7 @@ Partial Public NotInheritable Class OperationsForm
     Private Sub ApplyDate(tabId As Integer, ByVal gridIndex As Integer, ByVal moment As Date)
         Try
             ' The database rows are stamped before the tab's labels and grid are updated.
-            Me.NotifyPendingStart(gridIndex, moment)
+            Me.StampRowsEndDate(gridIndex, moment)
             Me.UpdateTabTimes(gridIndex, moment, tabId, SaveMode.Finish)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
@@ -350,7 +350,7 @@ Partial Public NotInheritable Class OperationsForm
         End If
     End Sub
 
-    Private Sub NotifyPendingStart(gridIndex As Integer, ByVal moment As Date)
+    Private Sub StampRowsEndDate(gridIndex As Integer, ByVal moment As Date)
         Try
 
 
@@ -539,7 +539,7 @@ Partial Public NotInheritable Class OperationsForm
         End Try
     End Sub
 
-    Private Sub NotifyPendingEnd(ByVal gridIndex As Integer, ByVal moment As Date)
+    Private Sub StampRowsStartDate(ByVal gridIndex As Integer, ByVal moment As Date)
         Try
 
             With GetOperatorGrids()(gridIndex)
