@@ -105,7 +105,7 @@ Partial Public NotInheritable Class OperationsForm
             ' Confirm and cancel are disabled once the operation has a non-default start date.
             If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
             .TabIndex = 10
-            AddHandler .Click, AddressOf FocusSelectedTab
+            AddHandler .Click, AddressOf OpenEntryDialogForTab
         End With
         _cancelButtons.Add(New Button)
         With _cancelButtons(index)

@@ -111,7 +111,7 @@ Partial Public NotInheritable Class OperationsForm
         Me.Dispose()
     End Sub
 
-    Private Sub FocusSelectedTab(ByVal e As System.Object, ByVal r As System.EventArgs)
+    Private Sub OpenEntryDialogForTab(ByVal e As System.Object, ByVal r As System.EventArgs)
         Dim objIndice As Integer
 
         Try
