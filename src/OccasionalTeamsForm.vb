@@ -404,8 +404,8 @@ Public Class OccasionalTeamsForm
 
                         With CType(myForm, OperationsForm)
 
-                            ColonnaNome = .GetColumn27.Name
-                            ColonnaCodice = .GetColumn30.Name
+                            ColonnaNome = .GetTeamNameColumn.Name
+                            ColonnaCodice = .GetTeamIdColumn.Name
                             .HasChanges = True
                             For i = 0 To .GetResultsGrid.Rows.Count - 1
                                 With .GetResultsGrid
@@ -419,7 +419,7 @@ Public Class OccasionalTeamsForm
                                 End With
                             Next 'row
 
-                            If Not ApplicationUtilities.RecordExists(CodSq, .GetSelectedIndex) Then
+                            If Not ApplicationUtilities.RecordExists(CodSq, .GetOperationId) Then
                                 ' Tab 0 is skipped, and the other tab names hold operation-team
                                 ' codes.
                                 For Ix As Integer = 1 To .GetTabContainer.TabCount - 1 'operazione
@@ -434,8 +434,8 @@ Public Class OccasionalTeamsForm
                             End If
 
                             ' lo stesso per i caschetti configurati
-                            For Iz As Integer = 0 To .GetInputBoxes.Count - 1 'caschetto
-                                With .GetInputBoxes
+                            For Iz As Integer = 0 To .GetTeamNameBoxes.Count - 1 'caschetto
+                                With .GetTeamNameBoxes
                                     If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(.Item(Iz).Name)).CodSquadra = Me.tmpCodSq Then
                                         .Item(Iz).Text = Me.tbNomeSq.Text
                                     End If

@@ -1035,13 +1035,13 @@ Public NotInheritable Class OperationEditForm
                         With CType(rFormL, OperationsForm)
                             ' This passes this form's column positions, so the window can read
                             ' cells from the rows it receives.
-                            .SetErrorCount(Me.ColNumOperatori.Index)
-                            .SetWarningCount(Me.ColNome.Index)
-                            .SetPageNumber(Me.ColIDSquadra.Index)
-                            .SetPageSize(Me.ColPuntiObiettivo.Index)
-                            .SetMaxRows(Me.ColNumCecchini.Index)
-                            .SetMinRows(Me.ColPuntiCecchino.Index)
-                            .SetOffset(Me.ColIDObiettivo.Index)
+                            .SetOperatorCountColumnIndex(Me.ColNumOperatori.Index)
+                            .SetTeamColumnIndex(Me.ColNome.Index)
+                            .SetTeamIdColumnIndex(Me.ColIDSquadra.Index)
+                            .SetObjectivePointsColumnIndex(Me.ColPuntiObiettivo.Index)
+                            .SetSniperCountColumnIndex(Me.ColNumCecchini.Index)
+                            .SetSniperPointsColumnIndex(Me.ColPuntiCecchino.Index)
+                            .SetObjectiveIdColumnIndex(Me.ColIDObiettivo.Index)
                         End With
                         ' Per ogni riga modificata cerca la lista degli operatori e la passa alla finestra
                         For iRow = 0 To _ListRowObietDel.Count - 1

@@ -1,8 +1,8 @@
 Partial Public NotInheritable Class OperationsForm
     Inherits System.Windows.Forms.Form
 
-    'Campo di GetMaxRows/SetMaxRows.
-    Private _operationCount As Integer
+    'Campo di GetSniperCountColumnIndex/SetSniperCountColumnIndex.
+    Private _sniperCountColumnIndex As Integer
 
     'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
     'Può essere modificata in Progettazione Windows Form.  
@@ -14,26 +14,26 @@ Partial Public NotInheritable Class OperationsForm
         Me._tabControlTeams = New System.Windows.Forms.TabControl()
         Me._tabPageResults = New System.Windows.Forms.TabPage()
         Me._resultsGrid = New System.Windows.Forms.DataGridView()
-        Me._teamColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me._teamRankColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamHitsConcededColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamTotalPointsColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._teamIdColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me._tabPage = New System.Windows.Forms.TabPage()
-        Me._labelOne = New System.Windows.Forms.Label()
-        Me._labelTwo = New System.Windows.Forms.Label()
-        Me._labelThree = New System.Windows.Forms.Label()
-        Me._labelFour = New System.Windows.Forms.Label()
+        Me._teamTabPage = New System.Windows.Forms.TabPage()
+        Me._startDateLabel = New System.Windows.Forms.Label()
+        Me._startDateValueLabel = New System.Windows.Forms.Label()
+        Me._endDateLabel = New System.Windows.Forms.Label()
+        Me._endDateValueLabel = New System.Windows.Forms.Label()
         Me._durationLabel = New System.Windows.Forms.Label()
-        Me._labelFive = New System.Windows.Forms.Label()
-        Me._label = New System.Windows.Forms.Label()
-        Me._textBoxOne = New System.Windows.Forms.TextBox()
-        Me._labelSix = New System.Windows.Forms.Label()
-        Me._textBoxTwo = New System.Windows.Forms.TextBox()
+        Me._durationValueLabel = New System.Windows.Forms.Label()
+        Me._teamNameLabel = New System.Windows.Forms.Label()
+        Me._teamNameBox = New System.Windows.Forms.TextBox()
+        Me._teamNotesLabel = New System.Windows.Forms.Label()
+        Me._teamNotesBox = New System.Windows.Forms.TextBox()
         Me._addOperationButton = New System.Windows.Forms.Button()
         Me._cancelOperationButton = New System.Windows.Forms.Button()
-        Me._checkBoxFirst = New System.Windows.Forms.CheckBox()
-        Me._teamsGrid = New System.Windows.Forms.DataGridView()
+        Me._withdrawnCheckBox = New System.Windows.Forms.CheckBox()
+        Me._operatorsGrid = New System.Windows.Forms.DataGridView()
         Me._operatorsColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._startTimeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me._doNotAcquireColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -48,13 +48,13 @@ Partial Public NotInheritable Class OperationsForm
         Me._operationNotesLabel = New System.Windows.Forms.Label()
         Me._operationNotesBox = New System.Windows.Forms.TextBox()
         Me._optionsContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me._resetTeamMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me._resetOperatorMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._showNotesMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._hideNotesMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me._tabControlTeams.SuspendLayout()
         Me._tabPageResults.SuspendLayout()
         CType(Me._resultsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me._tabPage.SuspendLayout()
-        CType(Me._teamsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me._teamTabPage.SuspendLayout()
+        CType(Me._operatorsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me._operationNotesGroup.SuspendLayout()
         Me._optionsContextMenu.SuspendLayout()
         Me.SuspendLayout()
@@ -65,7 +65,7 @@ Partial Public NotInheritable Class OperationsForm
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me._tabControlTeams.ContextMenuStrip = Me._optionsContextMenu
         Me._tabControlTeams.Controls.Add(Me._tabPageResults)
-        Me._tabControlTeams.Controls.Add(Me._tabPage)
+        Me._tabControlTeams.Controls.Add(Me._teamTabPage)
         Me._tabControlTeams.Location = New System.Drawing.Point(6, 25)
         Me._tabControlTeams.Name = "tabControlTeams"
         Me._tabControlTeams.SelectedIndex = 0
@@ -88,7 +88,7 @@ Partial Public NotInheritable Class OperationsForm
         Me._resultsGrid.AllowUserToAddRows = False
         Me._resultsGrid.AllowUserToDeleteRows = False
         Me._resultsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me._resultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._teamColumn, Me._teamNameColumn, Me._teamHitsConcededColumn, Me._teamTotalPointsColumn, Me._teamIdColumn})
+        Me._resultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._teamRankColumn, Me._teamNameColumn, Me._teamHitsConcededColumn, Me._teamTotalPointsColumn, Me._teamIdColumn})
         Me._resultsGrid.Dock = System.Windows.Forms.DockStyle.Fill
         Me._resultsGrid.Location = New System.Drawing.Point(3, 3)
         Me._resultsGrid.MultiSelect = False
@@ -97,12 +97,12 @@ Partial Public NotInheritable Class OperationsForm
         Me._resultsGrid.Size = New System.Drawing.Size(626, 363)
         Me._resultsGrid.TabIndex = 0
         '
-        '_teamColumn
+        '_teamRankColumn
         '
-        Me._teamColumn.HeaderText = "Pos."
-        Me._teamColumn.Name = "Column26"
-        Me._teamColumn.ReadOnly = True
-        Me._teamColumn.Visible = False
+        Me._teamRankColumn.HeaderText = "Pos."
+        Me._teamRankColumn.Name = "Column26"
+        Me._teamRankColumn.ReadOnly = True
+        Me._teamRankColumn.Visible = False
         '
         '_teamNameColumn
         '
@@ -131,61 +131,61 @@ Partial Public NotInheritable Class OperationsForm
         Me._teamIdColumn.ReadOnly = True
         Me._teamIdColumn.Visible = False
         '
-        '_tabPage
+        '_teamTabPage
         '
-        Me._tabPage.Controls.Add(Me._labelOne)
-        Me._tabPage.Controls.Add(Me._labelTwo)
-        Me._tabPage.Controls.Add(Me._labelThree)
-        Me._tabPage.Controls.Add(Me._labelFour)
-        Me._tabPage.Controls.Add(Me._durationLabel)
-        Me._tabPage.Controls.Add(Me._labelFive)
-        Me._tabPage.Controls.Add(Me._label)
-        Me._tabPage.Controls.Add(Me._textBoxOne)
-        Me._tabPage.Controls.Add(Me._labelSix)
-        Me._tabPage.Controls.Add(Me._textBoxTwo)
-        Me._tabPage.Controls.Add(Me._addOperationButton)
-        Me._tabPage.Controls.Add(Me._cancelOperationButton)
-        Me._tabPage.Controls.Add(Me._teamsGrid)
-        Me._tabPage.Controls.Add(Me._checkBoxFirst)
-        Me._tabPage.Location = New System.Drawing.Point(4, 22)
-        Me._tabPage.Name = "tpSquadra"
-        Me._tabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me._tabPage.Size = New System.Drawing.Size(632, 369)
-        Me._tabPage.TabIndex = 1
-        Me._tabPage.Text = "Squadra"
-        Me._tabPage.UseVisualStyleBackColor = True
+        Me._teamTabPage.Controls.Add(Me._startDateLabel)
+        Me._teamTabPage.Controls.Add(Me._startDateValueLabel)
+        Me._teamTabPage.Controls.Add(Me._endDateLabel)
+        Me._teamTabPage.Controls.Add(Me._endDateValueLabel)
+        Me._teamTabPage.Controls.Add(Me._durationLabel)
+        Me._teamTabPage.Controls.Add(Me._durationValueLabel)
+        Me._teamTabPage.Controls.Add(Me._teamNameLabel)
+        Me._teamTabPage.Controls.Add(Me._teamNameBox)
+        Me._teamTabPage.Controls.Add(Me._teamNotesLabel)
+        Me._teamTabPage.Controls.Add(Me._teamNotesBox)
+        Me._teamTabPage.Controls.Add(Me._addOperationButton)
+        Me._teamTabPage.Controls.Add(Me._cancelOperationButton)
+        Me._teamTabPage.Controls.Add(Me._operatorsGrid)
+        Me._teamTabPage.Controls.Add(Me._withdrawnCheckBox)
+        Me._teamTabPage.Location = New System.Drawing.Point(4, 22)
+        Me._teamTabPage.Name = "tpSquadra"
+        Me._teamTabPage.Padding = New System.Windows.Forms.Padding(3)
+        Me._teamTabPage.Size = New System.Drawing.Size(632, 369)
+        Me._teamTabPage.TabIndex = 1
+        Me._teamTabPage.Text = "Squadra"
+        Me._teamTabPage.UseVisualStyleBackColor = True
         '
-        '_labelOne
+        '_startDateLabel
         '
-        Me._labelOne.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._labelOne.Location = New System.Drawing.Point(6, 6)
-        Me._labelOne.Name = "lDataInizio"
-        Me._labelOne.Size = New System.Drawing.Size(72, 13)
-        Me._labelOne.TabIndex = 0
-        Me._labelOne.Text = "Data inizio:"
+        Me._startDateLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._startDateLabel.Location = New System.Drawing.Point(6, 6)
+        Me._startDateLabel.Name = "lDataInizio"
+        Me._startDateLabel.Size = New System.Drawing.Size(72, 13)
+        Me._startDateLabel.TabIndex = 0
+        Me._startDateLabel.Text = "Data inizio:"
         '
-        '_labelTwo
+        '_startDateValueLabel
         '
-        Me._labelTwo.Location = New System.Drawing.Point(84, 6)
-        Me._labelTwo.Name = "lDataInizioSq"
-        Me._labelTwo.Size = New System.Drawing.Size(129, 18)
-        Me._labelTwo.TabIndex = 1
+        Me._startDateValueLabel.Location = New System.Drawing.Point(84, 6)
+        Me._startDateValueLabel.Name = "lDataInizioSq"
+        Me._startDateValueLabel.Size = New System.Drawing.Size(129, 18)
+        Me._startDateValueLabel.TabIndex = 1
         '
-        '_labelThree
+        '_endDateLabel
         '
-        Me._labelThree.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._labelThree.Location = New System.Drawing.Point(12, 24)
-        Me._labelThree.Name = "lDataFine"
-        Me._labelThree.Size = New System.Drawing.Size(66, 13)
-        Me._labelThree.TabIndex = 2
-        Me._labelThree.Text = "Data fine:"
+        Me._endDateLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._endDateLabel.Location = New System.Drawing.Point(12, 24)
+        Me._endDateLabel.Name = "lDataFine"
+        Me._endDateLabel.Size = New System.Drawing.Size(66, 13)
+        Me._endDateLabel.TabIndex = 2
+        Me._endDateLabel.Text = "Data fine:"
         '
-        '_labelFour
+        '_endDateValueLabel
         '
-        Me._labelFour.Location = New System.Drawing.Point(84, 24)
-        Me._labelFour.Name = "lDataFineSq"
-        Me._labelFour.Size = New System.Drawing.Size(142, 18)
-        Me._labelFour.TabIndex = 3
+        Me._endDateValueLabel.Location = New System.Drawing.Point(84, 24)
+        Me._endDateValueLabel.Name = "lDataFineSq"
+        Me._endDateValueLabel.Size = New System.Drawing.Size(142, 18)
+        Me._endDateValueLabel.TabIndex = 3
         '
         '_durationLabel
         '
@@ -196,46 +196,46 @@ Partial Public NotInheritable Class OperationsForm
         Me._durationLabel.TabIndex = 4
         Me._durationLabel.Text = "Durata:"
         '
-        '_labelFive
+        '_durationValueLabel
         '
-        Me._labelFive.Location = New System.Drawing.Point(84, 42)
-        Me._labelFive.Name = "lDurataSq"
-        Me._labelFive.Size = New System.Drawing.Size(100, 18)
-        Me._labelFive.TabIndex = 5
+        Me._durationValueLabel.Location = New System.Drawing.Point(84, 42)
+        Me._durationValueLabel.Name = "lDurataSq"
+        Me._durationValueLabel.Size = New System.Drawing.Size(100, 18)
+        Me._durationValueLabel.TabIndex = 5
         '
-        '_label
+        '_teamNameLabel
         '
-        Me._label.Location = New System.Drawing.Point(253, 6)
-        Me._label.Name = "lNomeSq"
-        Me._label.Size = New System.Drawing.Size(81, 13)
-        Me._label.TabIndex = 6
-        Me._label.Text = "Nome squadra:"
+        Me._teamNameLabel.Location = New System.Drawing.Point(253, 6)
+        Me._teamNameLabel.Name = "lNomeSq"
+        Me._teamNameLabel.Size = New System.Drawing.Size(81, 13)
+        Me._teamNameLabel.TabIndex = 6
+        Me._teamNameLabel.Text = "Nome squadra:"
         '
-        '_textBoxOne
+        '_teamNameBox
         '
-        Me._textBoxOne.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me._textBoxOne.Location = New System.Drawing.Point(256, 20)
-        Me._textBoxOne.Name = "tbNomeSq"
-        Me._textBoxOne.Size = New System.Drawing.Size(155, 20)
-        Me._textBoxOne.TabIndex = 7
+        Me._teamNameBox.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me._teamNameBox.Location = New System.Drawing.Point(256, 20)
+        Me._teamNameBox.Name = "tbNomeSq"
+        Me._teamNameBox.Size = New System.Drawing.Size(155, 20)
+        Me._teamNameBox.TabIndex = 7
         '
-        '_labelSix
+        '_teamNotesLabel
         '
-        Me._labelSix.Location = New System.Drawing.Point(426, 6)
-        Me._labelSix.Name = "lNoteSq"
-        Me._labelSix.Size = New System.Drawing.Size(33, 13)
-        Me._labelSix.TabIndex = 8
-        Me._labelSix.Text = "Note:"
+        Me._teamNotesLabel.Location = New System.Drawing.Point(426, 6)
+        Me._teamNotesLabel.Name = "lNoteSq"
+        Me._teamNotesLabel.Size = New System.Drawing.Size(33, 13)
+        Me._teamNotesLabel.TabIndex = 8
+        Me._teamNotesLabel.Text = "Note:"
         '
-        '_textBoxTwo
+        '_teamNotesBox
         '
-        Me._textBoxTwo.AcceptsReturn = True
-        Me._textBoxTwo.Location = New System.Drawing.Point(429, 20)
-        Me._textBoxTwo.Multiline = True
-        Me._textBoxTwo.Name = "tbNoteSq"
-        Me._textBoxTwo.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me._textBoxTwo.Size = New System.Drawing.Size(195, 35)
-        Me._textBoxTwo.TabIndex = 9
+        Me._teamNotesBox.AcceptsReturn = True
+        Me._teamNotesBox.Location = New System.Drawing.Point(429, 20)
+        Me._teamNotesBox.Multiline = True
+        Me._teamNotesBox.Name = "tbNoteSq"
+        Me._teamNotesBox.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me._teamNotesBox.Size = New System.Drawing.Size(195, 35)
+        Me._teamNotesBox.TabIndex = 9
         '
         '_addOperationButton
         '
@@ -257,32 +257,32 @@ Partial Public NotInheritable Class OperationsForm
         Me._cancelOperationButton.Text = "Cancella"
         Me._cancelOperationButton.UseVisualStyleBackColor = True
         '
-        '_checkBoxFirst
+        '_withdrawnCheckBox
         '
-        Me._checkBoxFirst.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me._checkBoxFirst.ForeColor = System.Drawing.Color.Red
-        Me._checkBoxFirst.Location = New System.Drawing.Point(9, 343)
-        Me._checkBoxFirst.Name = "cbSqRitirata"
-        Me._checkBoxFirst.Size = New System.Drawing.Size(110, 17)
-        Me._checkBoxFirst.TabIndex = 12
-        Me._checkBoxFirst.Text = "Squadra ritirata"
-        Me._checkBoxFirst.UseVisualStyleBackColor = True
+        Me._withdrawnCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me._withdrawnCheckBox.ForeColor = System.Drawing.Color.Red
+        Me._withdrawnCheckBox.Location = New System.Drawing.Point(9, 343)
+        Me._withdrawnCheckBox.Name = "cbSqRitirata"
+        Me._withdrawnCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me._withdrawnCheckBox.TabIndex = 12
+        Me._withdrawnCheckBox.Text = "Squadra ritirata"
+        Me._withdrawnCheckBox.UseVisualStyleBackColor = True
         '
-        '_teamsGrid
+        '_operatorsGrid
         '
-        Me._teamsGrid.AllowUserToAddRows = False
-        Me._teamsGrid.AllowUserToDeleteRows = False
-        Me._teamsGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me._operatorsGrid.AllowUserToAddRows = False
+        Me._operatorsGrid.AllowUserToDeleteRows = False
+        Me._operatorsGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me._teamsGrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
-        Me._teamsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me._teamsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._operatorsColumn, Me._startTimeColumn, Me._doNotAcquireColumn, Me._endTimeColumn, Me._combinedHitsColumn, Me._combinedPointsColumn, Me._totalHitsColumn, Me._totalPointsColumn, Me._notesColumn, Me._operatorIdColumn})
-        Me._teamsGrid.Location = New System.Drawing.Point(9, 68)
-        Me._teamsGrid.Name = "dgvOperatori"
-        Me._teamsGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me._teamsGrid.Size = New System.Drawing.Size(615, 262)
-        Me._teamsGrid.TabIndex = 14
+        Me._operatorsGrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me._operatorsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me._operatorsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me._operatorsColumn, Me._startTimeColumn, Me._doNotAcquireColumn, Me._endTimeColumn, Me._combinedHitsColumn, Me._combinedPointsColumn, Me._totalHitsColumn, Me._totalPointsColumn, Me._notesColumn, Me._operatorIdColumn})
+        Me._operatorsGrid.Location = New System.Drawing.Point(9, 68)
+        Me._operatorsGrid.Name = "dgvOperatori"
+        Me._operatorsGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me._operatorsGrid.Size = New System.Drawing.Size(615, 262)
+        Me._operatorsGrid.TabIndex = 14
         '
         '_operatorsColumn
         '
@@ -375,21 +375,21 @@ Partial Public NotInheritable Class OperationsForm
         '
         '_optionsContextMenu
         '
-        Me._optionsContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._resetTeamMenuItem, Me._resetOperatorMenuItem})
+        Me._optionsContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._showNotesMenuItem, Me._hideNotesMenuItem})
         Me._optionsContextMenu.Name = "cmsOpzioni"
         Me._optionsContextMenu.Size = New System.Drawing.Size(201, 48)
         '
-        '_resetTeamMenuItem
+        '_showNotesMenuItem
         '
-        Me._resetTeamMenuItem.Name = "MostraNoteToolStripMenuItem"
-        Me._resetTeamMenuItem.Size = New System.Drawing.Size(200, 22)
-        Me._resetTeamMenuItem.Text = "Mostra note operazione"
+        Me._showNotesMenuItem.Name = "MostraNoteToolStripMenuItem"
+        Me._showNotesMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me._showNotesMenuItem.Text = "Mostra note operazione"
         '
-        '_resetOperatorMenuItem
+        '_hideNotesMenuItem
         '
-        Me._resetOperatorMenuItem.Name = "NascondiNoteToolStripMenuItem"
-        Me._resetOperatorMenuItem.Size = New System.Drawing.Size(200, 22)
-        Me._resetOperatorMenuItem.Text = "Nascondi note operazione"
+        Me._hideNotesMenuItem.Name = "NascondiNoteToolStripMenuItem"
+        Me._hideNotesMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me._hideNotesMenuItem.Text = "Nascondi note operazione"
         '
         'OperationsForm
         '
@@ -406,9 +406,9 @@ Partial Public NotInheritable Class OperationsForm
         Me._tabControlTeams.ResumeLayout(False)
         Me._tabPageResults.ResumeLayout(False)
         CType(Me._resultsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me._tabPage.ResumeLayout(False)
-        Me._tabPage.PerformLayout()
-        CType(Me._teamsGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me._teamTabPage.ResumeLayout(False)
+        Me._teamTabPage.PerformLayout()
+        CType(Me._operatorsGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me._operationNotesGroup.ResumeLayout(False)
         Me._operationNotesGroup.PerformLayout()
         Me._optionsContextMenu.ResumeLayout(False)
@@ -423,7 +423,7 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' The results tab, index 0 of GetTabContainer.
     ''' </summary>
-    Public Function GetSecondTabPage() As TabPage
+    Public Function GetResultsTabPage() As TabPage
         Return _tabPageResults
     End Function
 
@@ -435,15 +435,15 @@ Partial Public NotInheritable Class OperationsForm
     ''' Rank column of the results grid. It is hidden: with the team id it makes the two hidden
     ''' columns that the PDF print leaves out of its table.
     ''' </summary>
-    Public Function GetColumn26() As DataGridViewTextBoxColumn
-        Return _teamColumn
+    Public Function GetTeamRankColumn() As DataGridViewTextBoxColumn
+        Return _teamRankColumn
     End Function
 
-    Public Function GetColumn27() As DataGridViewTextBoxColumn
+    Public Function GetTeamNameColumn() As DataGridViewTextBoxColumn
         Return _teamNameColumn
     End Function
 
-    Public Function GetColumn28() As DataGridViewTextBoxColumn
+    Public Function GetTeamHitsConcededColumn() As DataGridViewTextBoxColumn
         Return _teamHitsConcededColumn
     End Function
 
@@ -461,15 +461,15 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Hidden team id, the last column of the results grid.
     ''' </summary>
-    Public Function GetColumn30() As DataGridViewTextBoxColumn
+    Public Function GetTeamIdColumn() As DataGridViewTextBoxColumn
         Return _teamIdColumn
     End Function
 
-    Public Function GetOptionsGroupBox() As GroupBox
+    Public Function GetOperationNotesGroupBox() As GroupBox
         Return _operationNotesGroup
     End Function
 
-    Public Function GetHintLabel() As Label
+    Public Function GetOperationNotesLabel() As Label
         Return _operationNotesLabel
     End Function
 
@@ -480,19 +480,19 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' The name box of the designer's team tab, which LoadOperation removes.
     ''' </summary>
-    Public Function GetNameTextBox() As TextBox
-        Return _textBoxOne
+    Public Function GetTeamNameTextBox() As TextBox
+        Return _teamNameBox
     End Function
 
     ''' <summary>
     ''' The context-menu items that show and hide the operation notes.
     ''' </summary>
-    Public Function GetOpenMenuItem() As ToolStripMenuItem
-        Return _resetTeamMenuItem
+    Public Function GetShowNotesMenuItem() As ToolStripMenuItem
+        Return _showNotesMenuItem
     End Function
 
-    Public Function GetCloseMenuItem() As ToolStripMenuItem
-        Return _resetOperatorMenuItem
+    Public Function GetHideNotesMenuItem() As ToolStripMenuItem
+        Return _hideNotesMenuItem
     End Function
 
 End Class

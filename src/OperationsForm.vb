@@ -11,24 +11,24 @@ Partial Public NotInheritable Class OperationsForm
     ''' WithEvents lets Handles clauses bind to these controls. Assigning another instance to one of
     ''' these fields moves its handlers to the new control.
     ''' </summary>
-    Friend WithEvents _tabPage As TabPage
+    Friend WithEvents _teamTabPage As TabPage
     Friend WithEvents _tabControlTeams As TabControl
     Friend WithEvents _tabPageResults As TabPage
     Friend WithEvents _resultsGrid As DataGridView
-    Friend WithEvents _checkBoxFirst As CheckBox
+    Friend WithEvents _withdrawnCheckBox As CheckBox
     Friend WithEvents _durationLabel As Label
-    Friend WithEvents _labelFive As Label
-    Friend WithEvents _labelSix As Label
-    Friend WithEvents _labelThree As Label
-    Friend WithEvents _labelFour As Label
-    Friend WithEvents _labelOne As Label
+    Friend WithEvents _durationValueLabel As Label
+    Friend WithEvents _teamNotesLabel As Label
+    Friend WithEvents _endDateLabel As Label
+    Friend WithEvents _endDateValueLabel As Label
+    Friend WithEvents _startDateLabel As Label
     Friend WithEvents _addOperationButton As Button
     Friend WithEvents _cancelOperationButton As Button
-    Friend WithEvents _textBoxTwo As TextBox
-    Friend WithEvents _label As Label
-    Friend WithEvents _teamsGrid As DataGridView
-    Friend WithEvents _textBoxOne As TextBox
-    Friend WithEvents _labelTwo As Label
+    Friend WithEvents _teamNotesBox As TextBox
+    Friend WithEvents _teamNameLabel As Label
+    Friend WithEvents _operatorsGrid As DataGridView
+    Friend WithEvents _teamNameBox As TextBox
+    Friend WithEvents _startDateValueLabel As Label
     Friend WithEvents _operationNotesGroup As GroupBox
     Friend WithEvents _operationNotesBox As TextBox
     Friend WithEvents _operationNotesLabel As Label
@@ -48,8 +48,8 @@ Partial Public NotInheritable Class OperationsForm
     Friend WithEvents _resultColumn14 As DataGridViewTextBoxColumn
     Friend WithEvents _resultColumn15 As DataGridViewTextBoxColumn
     Friend WithEvents _optionsContextMenu As ContextMenuStrip
-    Friend WithEvents _resetTeamMenuItem As ToolStripMenuItem
-    Friend WithEvents _resetOperatorMenuItem As ToolStripMenuItem
+    Friend WithEvents _showNotesMenuItem As ToolStripMenuItem
+    Friend WithEvents _hideNotesMenuItem As ToolStripMenuItem
     Friend WithEvents _operatorsColumn As DataGridViewTextBoxColumn
     Friend WithEvents _startTimeColumn As DataGridViewTextBoxColumn
     Friend WithEvents _doNotAcquireColumn As DataGridViewTextBoxColumn
@@ -60,7 +60,7 @@ Partial Public NotInheritable Class OperationsForm
     Friend WithEvents _totalPointsColumn As DataGridViewTextBoxColumn
     Friend WithEvents _notesColumn As DataGridViewTextBoxColumn
     Friend WithEvents _operatorIdColumn As DataGridViewTextBoxColumn
-    Friend WithEvents _teamColumn As DataGridViewTextBoxColumn
+    Friend WithEvents _teamRankColumn As DataGridViewTextBoxColumn
     Friend WithEvents _teamNameColumn As DataGridViewTextBoxColumn
     Friend WithEvents _teamHitsConcededColumn As DataGridViewTextBoxColumn
     Friend WithEvents _teamTotalPointsColumn As DataGridViewTextBoxColumn
@@ -73,55 +73,55 @@ Partial Public NotInheritable Class OperationsForm
     Private _hitCount As Integer
     Private _altroPunteggio As Integer
     Private _puntiRicon As Integer
-    Private _columnIndex As Integer
+    Private _puntiPenalty As Integer
     Private _puntiOperColpito As Integer
-    Private _lastInsertedId As Integer
-    Private _startMinute As Integer
-    Private _endMinute As Integer
-    Private _maxHits As Integer
-    Private _minHits As Integer
-    Private _totalTeams As Integer
+    Private _teamHitsTotal As Integer
+    Private _operationId As Integer
+    Private _operatorCountColumnIndex As Integer
+    Private _teamColumnIndex As Integer
+    Private _teamIdColumnIndex As Integer
+    Private _objectivePointsColumnIndex As Integer
     Private _extraValue As Integer
-    Private _lastSavedId As Integer
-    Private _currentStep As Integer
+    Private _sniperPointsColumnIndex As Integer
+    Private _objectiveIdColumnIndex As Integer
     Private _currentMode As String
-    Private _operatorNameText As String
-    Private _notesText As String = String.Empty
+    Private _lastAcceptedTeamName As String
+    Private _startDateText As String = String.Empty
     Private _endDateText As String = String.Empty
     Private _extraColumnCount As Integer = 0
-    Private _pendingDeletes As Integer = 0
+    Private _builtTabCount As Integer = 0
     Private _isLoaded As Boolean = False
     Private _isDetailsExpanded As Boolean = False
     Private _isBusy As Boolean = False
     Private _isDemoMode As Boolean = False
     Public HasChanges As Boolean = False
 
-    Private _headerLabels As List(Of Label)
+    Private _startDateLabels As List(Of Label)
     Private _endDateLabels As List(Of Label)
     Private _durationLabels As List(Of Label)
     Private _teamTextBoxes As List(Of TextBox)
     Private _notesBoxes As List(Of TextBox)
     Private _confirmButtons As List(Of Button)
     Private _cancelButtons As List(Of Button)
-    Private _flagCheckBoxes As List(Of CheckBox)
-    Private _gridList As List(Of DataGridView)
-    Private _configuredIndexes As List(Of Integer)
+    Private _withdrawnCheckBoxes As List(Of CheckBox)
+    Private _operatorGrids As List(Of DataGridView)
+    Private _configuredTeamIds As List(Of Integer)
 
-    Private _checkTextColumn As DataGridViewTextBoxColumn
+    Private _sniperColumn As DataGridViewTextBoxColumn
     Private _altroPunteggioColumn As DataGridViewTextBoxColumn
-    Private _columnThreeCache As DataGridViewTextBoxColumn
-    Private _columnFourCache As DataGridViewTextBoxColumn
+    Private _puntiRiconColumn As DataGridViewTextBoxColumn
+    Private _puntiPenaltyColumn As DataGridViewTextBoxColumn
     Private _columnFiveCache As DataGridViewTextBoxColumn
-    Private _selectColumn As DataGridViewCheckBoxColumn
-    Private _acquireColumn As DataGridViewCheckBoxColumn
+    Private _notAcquireColumn As DataGridViewCheckBoxColumn
+    Private _objectiveColumn As DataGridViewCheckBoxColumn
 
-    Private _operationRows As DataRow()
+    Private _objectiveRows As DataRow()
     Private _messageTitle As String = SettingsAccessor.GetSettings().msgAttenzione
     Private _currentOperation As ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperazioniRow
     Private _configDialog As DeviceConfigForm
     Private _teamSelector As SerialLink
     Private _entryDialog As OperationEditForm
-    Private _resultCache As CalendarColumn
+    Private _operatorStartDateColumn As CalendarColumn
     Private _endDateColumn As CalendarColumn
 
 #End Region
@@ -133,15 +133,15 @@ Partial Public NotInheritable Class OperationsForm
             Me.InitializeComponent()
 
             ' Called after InitializeComponent, so any controls it touches already exist.
-            Me.SetSelectedIndex(e)
+            Me.SetOperationId(e)
 
-            ' This is set after SetSelectedIndex, so during that call _isDemoMode still holds its
+            ' This is set after SetOperationId, so during that call _isDemoMode still holds its
             ' default of False.
             Me._isDemoMode = [as]
 
-            ' The form's Name becomes the index as text, so 3 gives "3". It is read only after
-            ' SetSelectedIndex has run.
-            Me.Name = Me.GetSelectedIndex().ToString
+            ' The form's Name becomes the operation id as text, so 3 gives "3". It is read only after
+            ' SetOperationId has run.
+            Me.Name = Me.GetOperationId().ToString
         Catch ex As Exception
             ' A failure is shown and logged instead of thrown, so the caller always gets a form,
             ' set up only as far as the step that failed.

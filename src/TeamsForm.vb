@@ -608,8 +608,8 @@ Public NotInheritable Class TeamsForm
                 For Each f As Form In My.Forms.fMDIARF.MdiChildren
                     If TypeOf f Is OperationsForm Then
                         Dim ssConfig As OperationsForm = CType(f, OperationsForm)
-                        Dim nomeColGirIncr As String = ssConfig.GetColumn27().Name
-                        Dim nomeColSqComp As String = ssConfig.GetColumn30().Name
+                        Dim nomeColGirIncr As String = ssConfig.GetTeamNameColumn().Name
+                        Dim nomeColSqComp As String = ssConfig.GetTeamIdColumn().Name
 
                         'blocca la finestra durante l'aggiornamento
                         ssConfig.HasChanges = True
@@ -624,7 +624,7 @@ Public NotInheritable Class TeamsForm
                             End If
                         Next
                         'modifica anche il nome della squadra nel tabControl
-                        If ApplicationUtilities.RecordExists(idSelSquadra, ssConfig.GetSelectedIndex()) = False Then
+                        If ApplicationUtilities.RecordExists(idSelSquadra, ssConfig.GetOperationId()) = False Then
                             For i = 1 To ssConfig.GetTabContainer().TabCount - 1
                                 Dim tab As TabControl = ssConfig.GetTabContainer()
                                 Dim codSqSqComp As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(tab.TabPages(i).Name)).CodSquadra
@@ -636,8 +636,8 @@ Public NotInheritable Class TeamsForm
                         End If
 
                         'aggiorna le textbox con il nome della squadra
-                        For i = 0 To ssConfig.GetInputBoxes().Count - 1
-                            Dim parOrDa As List(Of TextBox) = ssConfig.GetInputBoxes()
+                        For i = 0 To ssConfig.GetTeamNameBoxes().Count - 1
+                            Dim parOrDa As List(Of TextBox) = ssConfig.GetTeamNameBoxes()
                             Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(parOrDa(i).Name)).CodSquadra
                             If codSq = Me.idSelSquadraTemp Then
                                 parOrDa.Item(i).Text = Me.tbNomeSq.Text
@@ -649,7 +649,7 @@ Public NotInheritable Class TeamsForm
                             ' Only rename entries (code 8) are carried into the windows' operator
                             ' grids.
                             If Listasquadre.Item(i).GetIndex() = 8 Then
-                                Dim ListaDgvConfigSing As List(Of DataGridView) = ssConfig.GetGrids()
+                                Dim ListaDgvConfigSing As List(Of DataGridView) = ssConfig.GetOperatorGrids()
                                 For m As Integer = 0 To ListaDgvConfigSing.Count - 1
                                     Dim codSq As Integer = DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(ListaDgvConfigSing.Item(m).Name)).CodSquadra
                                     If codSq = Me.idSelSquadraTemp Then

@@ -9,7 +9,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim dataAtt As DateTime
 
         Try
-            DataAccess.OperazioneQuery(StringResources.ResolveString(803214395) + DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate()) + StringResources.ResolveString(803214741) + CStr(GetSelectedIndex()))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803214395) + DateFormatHelper.FormatQuotedDate(DateFormatHelper.GetDefaultDate()) + StringResources.ResolveString(803214741) + CStr(GetOperationId()))
 
             ' Rows(0) on an empty result throws. The catch shows and logs the error, and the start
             ' date stays as it was.
@@ -17,10 +17,10 @@ Partial Public NotInheritable Class OperationsForm
             ' The start date is written only while it still equals the default date, so it is set
             ' on the first entry and never overwritten. Only then are the title and main-menu
             ' items updated.
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
-                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
+                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
 
-                Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
+                Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetOperationId()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
 
                 My.Forms.fMDIARF.GetAcquisizProprieSquadMenuItem().Enabled = False
                 My.Forms.fMDIARF.GetSchemiFormazMenuItem().Enabled = False
@@ -45,8 +45,8 @@ Partial Public NotInheritable Class OperationsForm
     Private Function FindTabIndex(ByVal prCodOperaz As Integer) As Integer
         Dim objI As Integer
 
-        For objI = 0 To GetGrids().Count - 1
-            If CInt(GetGrids()(objI).Name) = prCodOperaz Then
+        For objI = 0 To GetOperatorGrids().Count - 1
+            If CInt(GetOperatorGrids()(objI).Name) = prCodOperaz Then
                 Return objI
             End If
         Next objI
@@ -65,24 +65,24 @@ Partial Public NotInheritable Class OperationsForm
                 objCodOp = CInt(GetTabContainer().SelectedTab.Name)
                 objNomeOp = GetTabContainer().SelectedTab.Text
             Else
-                objCodOp = CInt(GetResultsGrid()(GetColumn30().Name, GetResultsGrid().CurrentRow.Index).Value)
-                objNomeOp = GetResultsGrid()(GetColumn27().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
+                objCodOp = CInt(GetResultsGrid()(GetTeamIdColumn().Name, GetResultsGrid().CurrentRow.Index).Value)
+                objNomeOp = GetResultsGrid()(GetTeamNameColumn().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
             End If
 
             objIndex = FindTabIndex(objCodOp)
-            If Not IsNotAcquired(objIndex) Then
-                _configDialog = New DeviceConfigForm(GetSelectedIndex(), objCodOp, objNomeOp, GetGrids()(objIndex), 0)
+            If Not IsTeamWithdrawn(objIndex) Then
+                _configDialog = New DeviceConfigForm(GetOperationId(), objCodOp, objNomeOp, GetOperatorGrids()(objIndex), 0)
                 _configDialog.ShowDialog()
                 ' The database and results grid change only when the dialog reports output
                 ' written.
                 If _configDialog.IsOutputWritten() Then
-                    DataAccess.OperazioneQuery(StringResources.ResolveString(803214615) + CStr(GetSelectedIndex()))
-                    _lastInsertedId = UpdateTabTimes(objIndex, CDate(DataAccess.GetQueryResult().Rows(0).Item(StringResources.ResolveString(803215657))), objCodOp, SaveMode.Edit)
+                    DataAccess.OperazioneQuery(StringResources.ResolveString(803214615) + CStr(GetOperationId()))
+                    _teamHitsTotal = UpdateTabTimes(objIndex, CDate(DataAccess.GetQueryResult().Rows(0).Item(StringResources.ResolveString(803215657))), objCodOp, SaveMode.Edit)
 
                     objNumOp = FindRowIndex(objCodOp)
                     ' Teams without a results row are skipped.
                     If objNumOp > -1 Then
-                        GetResultsGrid()(GetColumn28().Name, objNumOp).Value = _lastInsertedId
+                        GetResultsGrid()(GetTeamHitsConcededColumn().Name, objNumOp).Value = _teamHitsTotal
                         RecalculateScores(objNumOp)
                     End If
                 End If
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class OperationsForm
         Me.Dispose()
     End Sub
 
-    Private Sub FocusSelectedTab(ByVal e As System.Object, ByVal r As System.EventArgs)
+    Private Sub OpenEntryDialogForTab(ByVal e As System.Object, ByVal r As System.EventArgs)
         Dim objIndice As Integer
 
         Try
@@ -120,7 +120,7 @@ Partial Public NotInheritable Class OperationsForm
             objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
             ' SelectNextControl moves focus to the control after the grid in tab order, wrapping
             ' around.
-            Me.SelectNextControl(GetGrids()(objIndice), True, True, True, True)
+            Me.SelectNextControl(GetOperatorGrids()(objIndice), True, True, True, True)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
             ApplicationUtilities.AppendLog(StringResources.ResolveString(803214315) & ex.Message & StringResources.ResolveString(803253873) & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
@@ -138,7 +138,7 @@ Partial Public NotInheritable Class OperationsForm
             ' changes made by code. The database insert comes first because its id is stored in
             ' the new row.
             _isLoaded = False
-            With GetGrids()(objIndex)
+            With GetOperatorGrids()(objIndex)
                 .Rows.Add()
                 objCount = .Rows.Count
                 flagFormat = ApplicationUtilities.BuildZeroPadding(objCount)
@@ -166,7 +166,7 @@ Partial Public NotInheritable Class OperationsForm
 
         Try
             objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
-            With GetGrids()(objIndice)
+            With GetOperatorGrids()(objIndice)
                 ' A tab must keep at least one player, so its last row cannot be deleted.
                 If .Rows.Count = 1 Then
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNumMinOper, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -186,7 +186,7 @@ Partial Public NotInheritable Class OperationsForm
                     Next objI
                 End If
             End With
-            Me.SelectNextControl(GetGrids()(objIndice), True, True, True, True)
+            Me.SelectNextControl(GetOperatorGrids()(objIndice), True, True, True, True)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
             ApplicationUtilities.AppendLog(StringResources.ResolveString(803214285) & ex.Message & StringResources.ResolveString(803253873) & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
@@ -200,8 +200,8 @@ Partial Public NotInheritable Class OperationsForm
         Dim objI, objNumObiet As Integer
 
         Try
-            objCodSqOp = DataAccess.ckSSquadraOperazioniValtatro(GetSelectedIndex(), prCodSquad, 0, 0, 0, String.Empty, False, prTipo)
-            objCount = GetGrids().Count
+            objCodSqOp = DataAccess.ckSSquadraOperazioniValtatro(GetOperationId(), prCodSquad, 0, 0, 0, String.Empty, False, prTipo)
+            objCount = GetOperatorGrids().Count
             ' Only type 0 gets a row in the results grid. Other tabs have none, which is why
             ' FindRowIndex can return -1 for them.
             If prTipo = 0 Then
@@ -210,15 +210,15 @@ Partial Public NotInheritable Class OperationsForm
                 HasChanges = True
                 With GetResultsGrid()
                     .Rows.Add()
-                    .Item(GetColumn27().Name, .RowCount - 1).Value = DataAccess.GetSquadreValtatroTable().FindById(prCodSquad).Nome
-                    .Item(GetColumn30().Name, .RowCount - 1).Value = objCodSqOp
+                    .Item(GetTeamNameColumn().Name, .RowCount - 1).Value = DataAccess.GetSquadreValtatroTable().FindById(prCodSquad).Nome
+                    .Item(GetTeamIdColumn().Name, .RowCount - 1).Value = objCodSqOp
                     flagFormat = ApplicationUtilities.BuildZeroPadding(.RowCount)
                     For objI = 0 To .RowCount - 1
-                        .Item(GetColumn26().Name, objI).Value = (objI + 1).ToString(flagFormat)
+                        .Item(GetTeamRankColumn().Name, objI).Value = (objI + 1).ToString(flagFormat)
                     Next objI
                 End With
                 HasChanges = False
-                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName + StringResources.ResolveString(803219504))
+                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName + StringResources.ResolveString(803219504))
                 ' The insert position is the number of rows the filter matches, counted after the
                 ' new row was stored. Tab 0 holds the results grid.
                 GetTabContainer().TabPages.Insert(foundRows.Length, objCodSqOp.ToString(), prNome)
@@ -227,11 +227,11 @@ Partial Public NotInheritable Class OperationsForm
                 ' after the If relies on that.
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), False)
             Else
-                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex())).Length
+                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId())).Length
                 GetTabContainer().TabPages.Add(objCodSqOp.ToString(), SettingsAccessor.GetSettings().fOperazioneTabObiet + CStr(objNumObiet))
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), True)
             End If
-            GetInputBoxes()(objCount).Text = prNome
+            GetTeamNameBoxes()(objCount).Text = prNome
             ' On any failure the message is shown and logged, and the function returns 0, the
             ' Integer default.
             CreateTab = objCodSqOp
@@ -252,7 +252,7 @@ Partial Public NotInheritable Class OperationsForm
 
             AllRows2 = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803214207) & _
                                                                       DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & StringResources.ResolveString(803221099) & GetTabContainer().SelectedTab.Name & StringResources.ResolveString(803255872) & _
-                                                                      DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()))
+                                                                      DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()))
             ' If exactly one row matches this filter, deletion is blocked with a warning.
             If AllRows2.Length = 1 Then
                 MsgBox(SettingsAccessor.GetSettings().fOperazioneCancSqCecch, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -280,7 +280,7 @@ Partial Public NotInheritable Class OperationsForm
                 For Each objRow In .Rows
                     ' Only the first results row with this code is removed; the rest are then
                     ' renumbered from 1. HasChanges is raised meanwhile, as in CreateTab.
-                    If CInt(objRow.Cells(GetColumn30().Name).Value) = prNumSquad Then
+                    If CInt(objRow.Cells(GetTeamIdColumn().Name).Value) = prNumSquad Then
                         .Rows.Remove(objRow)
                         Exit For
                     End If
@@ -288,7 +288,7 @@ Partial Public NotInheritable Class OperationsForm
                 HasChanges = True
                 flagSquad = ApplicationUtilities.BuildZeroPadding(.RowCount)
                 For objI = 1 To .RowCount
-                    .Item(GetColumn26().Name, objI - 1).Value = objI.ToString(flagSquad)
+                    .Item(GetTeamRankColumn().Name, objI - 1).Value = objI.ToString(flagSquad)
                 Next
                 HasChanges = False
 
@@ -306,23 +306,23 @@ Partial Public NotInheritable Class OperationsForm
     End Sub
 
     ''' <summary>
-    ''' Every per-tab list has one entry per grid, at the same index as in GetGrids(). All nine
+    ''' Every per-tab list has one entry per grid, at the same index as in GetOperatorGrids(). All nine
     ''' lists must lose the same index together. The index is looked up first, while the grid is
-    ''' still in GetGrids().
+    ''' still in GetOperatorGrids().
     ''' </summary>
     Private Sub RemoveTabControls(ByVal prIndex As Integer)
         Dim objIndex As Integer
 
         objIndex = FindTabIndex(prIndex)
-        _headerLabels.RemoveAt(objIndex)
+        _startDateLabels.RemoveAt(objIndex)
         _endDateLabels.RemoveAt(objIndex)
         _durationLabels.RemoveAt(objIndex)
-        GetInputBoxes().RemoveAt(objIndex)
+        GetTeamNameBoxes().RemoveAt(objIndex)
         _notesBoxes.RemoveAt(objIndex)
         _confirmButtons.RemoveAt(objIndex)
         _cancelButtons.RemoveAt(objIndex)
-        GetGrids().RemoveAt(objIndex)
-        _flagCheckBoxes.RemoveAt(objIndex)
+        GetOperatorGrids().RemoveAt(objIndex)
+        _withdrawnCheckBoxes.RemoveAt(objIndex)
     End Sub
 
 #End Region
@@ -340,17 +340,17 @@ Partial Public NotInheritable Class OperationsForm
                 objCodSqOp = CInt(GetTabContainer().SelectedTab.Name)
                 objCodSquad = DataAccess.GetSquadreOperazioneTable().FindByKey(objCodSqOp).CodSquadra
                 objIndex = FindTabIndex(objCodSqOp)
-                nomeSq = GetInputBoxes()(objIndex).Text
+                nomeSq = GetTeamNameBoxes()(objIndex).Text
                 foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
 
-                ' Option Compare Text makes this comparison ignore case. _operatorNameText holds
+                ' Option Compare Text makes this comparison ignore case. _lastAcceptedTeamName holds
                 ' the last accepted name, which may match its own record. On a clash the box
                 ' reverts to that name.
-                If foundRows.Length > 0 And Not (nomeSq = _operatorNameText) Then
+                If foundRows.Length > 0 And Not (nomeSq = _lastAcceptedTeamName) Then
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
-                    GetInputBoxes()(objIndex).Text = _operatorNameText
+                    GetTeamNameBoxes()(objIndex).Text = _lastAcceptedTeamName
                 Else
-                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + _
+                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + _
                                                  DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
                     ' Raised so the text changes below do not re-enter this handler.
                     HasChanges = True
@@ -359,15 +359,15 @@ Partial Public NotInheritable Class OperationsForm
                     ' and result rows gets the new name.
                     If foundRows.Length = 1 Then
                         GetTabContainer().SelectedTab.Text = nomeSq
-                        GetResultsGrid()(GetColumn27().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
+                        GetResultsGrid()(GetTeamNameColumn().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
                     Else
                         For Each riga In foundRows
                             objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
                             objIndex = FindTabIndex(objCodSqOp)
-                            GetInputBoxes()(objIndex).Text = nomeSq
+                            GetTeamNameBoxes()(objIndex).Text = nomeSq
                             If FindRowIndex(objCodSqOp) > -1 Then
                                 GetTabContainer().TabPages(objCodSqOp.ToString()).Text = nomeSq
-                                GetResultsGrid()(GetColumn27().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
+                                GetResultsGrid()(GetTeamNameColumn().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
                             End If
                         Next
                     End If
@@ -377,7 +377,7 @@ Partial Public NotInheritable Class OperationsForm
                     ' becomes the accepted one for the next clash check.
                     DataAccess.ckUSquadraRef(objCodSquad, DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName, nomeSq)
 
-                    _operatorNameText = nomeSq
+                    _lastAcceptedTeamName = nomeSq
                 End If
             End If
 
@@ -412,7 +412,7 @@ Partial Public NotInheritable Class OperationsForm
             If _isLoaded Then
                 objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
 
-                If _flagCheckBoxes(objIndice).Checked Then
+                If _withdrawnCheckBoxes(objIndice).Checked Then
                     DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213472))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     ' Tabs with no results row get the flag stored but no colour.
@@ -440,7 +440,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim objI As Integer
 
         For objI = 0 To GetResultsGrid().RowCount - 1
-            If CInt(GetResultsGrid()(GetColumn30().Name, objI).Value) = prCodSqOp Then
+            If CInt(GetResultsGrid()(GetTeamIdColumn().Name, objI).Value) = prCodSqOp Then
                 Return objI
             End If
         Next objI
@@ -448,16 +448,16 @@ Partial Public NotInheritable Class OperationsForm
         Return -1
     End Function
 
-    Private Sub SelectAllRows(ByVal e As System.Object, ByVal r As System.EventArgs)
+    Private Sub MarkAllRowsNotAcquired(ByVal e As System.Object, ByVal r As System.EventArgs)
         Dim objIndice, objI As Integer
 
         Try
             objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
-            With GetGrids()(objIndice)
+            With GetOperatorGrids()(objIndice)
                 For objI = 0 To .RowCount - 1
                     ' Writes 1 to the check column of every row of the selected tab; an empty grid
                     ' is left unchanged.
-                    .Item(_selectColumn.Name, objI).Value = 1
+                    .Item(_notAcquireColumn.Name, objI).Value = 1
                 Next objI
             End With
         Catch ex As Exception
@@ -468,16 +468,16 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub FocusNextControl(ByVal e As System.Object, ByVal r As System.EventArgs)
         Dim objIndice As Integer = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
-        Me.SelectNextControl(GetGrids()(objIndice), True, True, True, True)
+        Me.SelectNextControl(GetOperatorGrids()(objIndice), True, True, True, True)
     End Sub
 
-    Private Sub ValidateOperationName(ByVal e As System.Object, ByVal r As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub ValidateOperatorName(ByVal e As System.Object, ByVal r As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
         If _isLoaded And GetTabContainer().SelectedIndex > 0 Then
             Dim objCodOper As Integer = CInt(GetTabContainer().SelectedTab.Name)
             Dim objIndex As Integer = FindTabIndex(objCodOper)
             Dim objI As Integer
 
-            With GetGrids()(objIndex)
+            With GetOperatorGrids()(objIndex)
                 If .Columns(r.ColumnIndex).Name = StringResources.ResolveString(803256638) Then
                     For objI = 0 To .Rows.Count - 1
                         ' Under Option Compare Text this equality ignores case, so two players

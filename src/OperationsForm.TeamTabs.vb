@@ -15,8 +15,8 @@ Partial Public NotInheritable Class OperationsForm
         End With
         ' The index must equal the current count of every per-tab list, because each list gets an
         ' Add and is then read at that index.
-        _headerLabels.Add(New Label)
-        With _headerLabels(index)
+        _startDateLabels.Add(New Label)
+        With _startDateLabels(index)
             .Name = tabName
             .Text = String.Empty
             .SetBounds(84, 6, 129, 18)
@@ -59,8 +59,8 @@ Partial Public NotInheritable Class OperationsForm
             .SetBounds(253, 6, 81, 13)
             .TabIndex = 6
         End With
-        GetInputBoxes().Add(New System.Windows.Forms.TextBox)
-        With GetInputBoxes()(index)
+        GetTeamNameBoxes().Add(New System.Windows.Forms.TextBox)
+        With GetTeamNameBoxes()(index)
             .Name = tabName
             .SetBounds(256, 20, 155, 20)
             ' Names are stored upper case, and keys typed in the grid's operator cells are
@@ -103,9 +103,9 @@ Partial Public NotInheritable Class OperationsForm
             .SetBounds(466, 336, 71, 21)
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Right, AnchorStyles)
             ' Confirm and cancel are disabled once the operation has a non-default start date.
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
             .TabIndex = 10
-            AddHandler .Click, AddressOf FocusSelectedTab
+            AddHandler .Click, AddressOf OpenEntryDialogForTab
         End With
         _cancelButtons.Add(New Button)
         With _cancelButtons(index)
@@ -117,12 +117,12 @@ Partial Public NotInheritable Class OperationsForm
             End If
             .SetBounds(553, 336, 71, 21)
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Right, AnchorStyles)
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
             .TabIndex = 11
             AddHandler .Click, AddressOf RemoveGridRow
         End With
-        _flagCheckBoxes.Add(New CheckBox)
-        With _flagCheckBoxes(index)
+        _withdrawnCheckBoxes.Add(New CheckBox)
+        With _withdrawnCheckBoxes(index)
             .Name = tabName
             .Text = SettingsAccessor.GetSettings().fOperazionecbSqRitirata
             .ForeColor = Color.Red
@@ -130,7 +130,7 @@ Partial Public NotInheritable Class OperationsForm
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Left, AnchorStyles)
             .TabIndex = 12
             ' The withdrawal checkbox is disabled once the operation has a non-default end date.
-            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataFine) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
+            If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataFine) <> DateFormatHelper.GetDefaultDate() Then .Enabled = False
             AddHandler .CheckedChanged, AddressOf ApplyRowHighlight
         End With
         Dim skipButton As New Button
@@ -140,19 +140,19 @@ Partial Public NotInheritable Class OperationsForm
             .SetBounds(130, 338, 105, 25)
             .Anchor = CType(AnchorStyles.Bottom Or AnchorStyles.Left, AnchorStyles)
             .TabIndex = 13
-            AddHandler .Click, AddressOf SelectAllRows
+            AddHandler .Click, AddressOf MarkAllRowsNotAcquired
         End With
         ' A column can belong to only one grid, so new column objects are made per tab. These
         ' fields keep only the last tab's columns.
-        _selectColumn = New DataGridViewCheckBoxColumn
-        With _selectColumn
+        _notAcquireColumn = New DataGridViewCheckBoxColumn
+        With _notAcquireColumn
             .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNonAcquisireSq
             .Name = "NonAcquire"
             .SortMode = DataGridViewColumnSortMode.Automatic
         End With
-        _resultCache = New CalendarColumn
+        _operatorStartDateColumn = New CalendarColumn
         _endDateColumn = New CalendarColumn
-        With _resultCache
+        With _operatorStartDateColumn
             .HeaderText = SettingsAccessor.GetSettings().fOperazioneColDataInizioSq
             .Name = "DataInizio"
             .DataPropertyName = "DataInizio"
@@ -162,9 +162,9 @@ Partial Public NotInheritable Class OperationsForm
             .Name = "DataFine"
             .DataPropertyName = "DataFine"
         End With
-        GetGrids().Add(New DataGridView)
+        GetOperatorGrids().Add(New DataGridView)
 
-        With GetGrids()(index)
+        With GetOperatorGrids()(index)
             .Columns.Clear()
             .TabIndex = 14
             .Name = tabName
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class OperationsForm
             .Columns.Add("Operatore", SettingsAccessor.GetSettings().fOperazioneColOperatoreSq)
             ' Column order: hidden IdOperatore, Operatore, the skip checkbox, start, end, hits,
             ' points, duration, notes, then hidden CodiceQuadruplo.
-            .Columns.AddRange(_selectColumn, _resultCache, _endDateColumn)
+            .Columns.AddRange(_notAcquireColumn, _operatorStartDateColumn, _endDateColumn)
             .Columns.Add("NumColpi", SettingsAccessor.GetSettings().fOperazioneColNumColpiSq)
             .Columns("NumColpi").DefaultCellStyle.Format = "N0"
             .Columns.Add("Punti", SettingsAccessor.GetSettings().fOperazioneColPuntiSq)
@@ -199,28 +199,28 @@ Partial Public NotInheritable Class OperationsForm
             .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
         End With
 
-        AddHandler GetGrids()(index).CellValueChanged, AddressOf SaveCellChange
-        AddHandler GetGrids()(index).CellClick, AddressOf EnableEditableCell
-        AddHandler GetGrids()(index).MouseLeave, AddressOf FocusNextControl
-        AddHandler GetGrids()(index).CellValidating, AddressOf ValidateOperationName
-        AddHandler GetGrids()(index).EditingControlShowing, AddressOf OnEditingControlShowing
+        AddHandler GetOperatorGrids()(index).CellValueChanged, AddressOf SaveCellChange
+        AddHandler GetOperatorGrids()(index).CellClick, AddressOf EnableEditableCell
+        AddHandler GetOperatorGrids()(index).MouseLeave, AddressOf FocusNextControl
+        AddHandler GetOperatorGrids()(index).CellValidating, AddressOf ValidateOperatorName
+        AddHandler GetOperatorGrids()(index).EditingControlShowing, AddressOf OnEditingControlShowing
 
         ' A tab page named tabName must already exist, or this lookup fails.
         With GetTabContainer().TabPages(tabName).Controls
             .Add(startLabel)
-            .Add(_headerLabels(index))
+            .Add(_startDateLabels(index))
             .Add(endLabel)
             .Add(_endDateLabels(index))
             .Add(durationLabel)
             .Add(_durationLabels(index))
             .Add(nameLabel)
-            .Add(GetInputBoxes()(index))
+            .Add(GetTeamNameBoxes()(index))
             .Add(notesLabel)
             .Add(_notesBoxes(index))
             .Add(_confirmButtons(index))
             .Add(_cancelButtons(index))
-            .Add(GetGrids()(index))
-            .Add(_flagCheckBoxes(index))
+            .Add(GetOperatorGrids()(index))
+            .Add(_withdrawnCheckBoxes(index))
             .Add(skipButton)
         End With
 
@@ -236,16 +236,16 @@ Partial Public NotInheritable Class OperationsForm
             If GetTabContainer().SelectedIndex > 0 Then
                 Dim tabId As Integer = CInt(GetTabContainer().SelectedTab.Name)
                 Dim gridIndex As Integer = FindTabIndex(tabId)
-                With GetGrids()(gridIndex)
+                With GetOperatorGrids()(gridIndex)
                     ' Only the operator column gets upper-case typing on team tabs. The results
-                    ' grid uses column 27.
+                    ' grid uses GetTeamNameColumn.
                     If .Columns(.CurrentCell.ColumnIndex).Name = "Operatore" Then
                         AddHandler e.Control.KeyPress, AddressOf OnKeyPressUpper
                     End If
                 End With
             Else
                 With GetResultsGrid()
-                    If .Columns(.CurrentCell.ColumnIndex).Name = GetColumn27().Name Then
+                    If .Columns(.CurrentCell.ColumnIndex).Name = GetTeamNameColumn().Name Then
                         AddHandler e.Control.KeyPress, AddressOf OnKeyPressUpper
                     End If
                 End With
@@ -263,7 +263,7 @@ Partial Public NotInheritable Class OperationsForm
 
     Public Sub OpenEntryDialog(ByVal entryMode As Boolean)
         Try
-            _entryDialog = New OperationEditForm(Me.GetSelectedIndex, 0, entryMode)
+            _entryDialog = New OperationEditForm(Me.GetOperationId, 0, entryMode)
             _entryDialog.ShowDialog()
             _entryDialog.Dispose()
             If Not _entryDialog.IsModified Then Me.RecalculateScores(-1) : RefreshAllTabs()
@@ -299,7 +299,7 @@ Partial Public NotInheritable Class OperationsForm
     Private Sub ApplyDate(tabId As Integer, ByVal gridIndex As Integer, ByVal moment As Date)
         Try
             ' The database rows are stamped before the tab's labels and grid are updated.
-            Me.NotifyPendingStart(gridIndex, moment)
+            Me.StampRowsEndDate(gridIndex, moment)
             Me.UpdateTabTimes(gridIndex, moment, tabId, SaveMode.Finish)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
@@ -310,8 +310,8 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Returns True, after showing a message, when the tab's withdrawal box is checked.
     ''' </summary>
-    Private Function IsNotAcquired(gridIndex As Integer) As Boolean
-        If _flagCheckBoxes(gridIndex).Checked Then
+    Private Function IsTeamWithdrawn(gridIndex As Integer) As Boolean
+        If _withdrawnCheckBoxes(gridIndex).Checked Then
             MsgBox(StringResources.ResolveString(803215322), MsgBoxStyle.Exclamation, _messageTitle)
             Return True
         End If
@@ -320,41 +320,41 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub FinalizeDay(moment As Date)
         ' The end of the operation (DataFine) is stored as the culture-formatted string of the moment.
-        DataAccess.ckUOperazione(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
+        DataAccess.ckUOperazione(Me.GetOperationId, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
         Me.Text = Me.Text & moment.ToString
 
         ' Once the day is finalized, the main form's start, config, stop, report and edit items
-        ' are disabled, along with this form's open and close items.
+        ' are disabled, along with this form's show-notes and hide-notes items.
         My.Forms.fMDIARF.GetStartMenuItem().Enabled = False
         My.Forms.fMDIARF.GetConfigMenuItem().Enabled = False
         My.Forms.fMDIARF.GetStopMenuItem().Enabled = False
         My.Forms.fMDIARF.GetReportMenuItem().Enabled = False
         My.Forms.fMDIARF.GetEditMenuItem().Enabled = False
-        GetOpenMenuItem().Enabled = False
-        GetCloseMenuItem().Enabled = False
+        GetShowNotesMenuItem().Enabled = False
+        GetHideNotesMenuItem().Enabled = False
 
         ' Passing 0 disables the withdrawal checkbox on every tab.
-        Me.DisableAcquiredChecks(0)
+        Me.DisableWithdrawnChecks(0)
     End Sub
 
-    Private Sub DisableAcquiredChecks(gridIndex As Integer)
+    Private Sub DisableWithdrawnChecks(gridIndex As Integer)
         ' Index 0 means every tab, so the first tab's checkbox is never disabled on its own.
         If gridIndex > 0 Then
-            _flagCheckBoxes(gridIndex).Enabled = False
+            _withdrawnCheckBoxes(gridIndex).Enabled = False
         Else
             ' The flag and button lists grow together in CreateTabPageControls, so their counts
             ' match.
             For i As Integer = 0 To Me._confirmButtons.Count - 1
-                Me._flagCheckBoxes(i).Enabled = False
+                Me._withdrawnCheckBoxes(i).Enabled = False
             Next
         End If
     End Sub
 
-    Private Sub NotifyPendingStart(gridIndex As Integer, ByVal moment As Date)
+    Private Sub StampRowsEndDate(gridIndex As Integer, ByVal moment As Date)
         Try
 
 
-            With GetGrids()(gridIndex)
+            With GetOperatorGrids()(gridIndex)
 
                 For Each row As DataGridViewRow In .Rows
                     ' Only rows that are not skipped and already have a start get DataFine
@@ -378,19 +378,19 @@ Partial Public NotInheritable Class OperationsForm
     Private Function UpdateTabTimes(gridIndex As Integer, ByVal moment As Date, ByVal tabId As Integer, ByVal mode As SaveMode) As Integer
         Try
             ' A withdrawn tab shows a message and nothing is updated. The return value is then 0.
-            If Me.IsNotAcquired(gridIndex) Then Exit Function
+            If Me.IsTeamWithdrawn(gridIndex) Then Exit Function
             If mode = SaveMode.Finish Then
 
                 ' A finish without a recorded start changes nothing and returns 0.
-                If _headerLabels(gridIndex).Text = String.Empty Then Exit Function
+                If _startDateLabels(gridIndex).Text = String.Empty Then Exit Function
                 ' The default date means the end is cleared, not set.
                 If moment <> DateFormatHelper.GetDefaultDate Then
                     _endDateLabels(gridIndex).Text = moment.ToString
                     ' Duration is the end moment minus the start shown in the header label. That
                     ' text was written with Date.ToString, so CDate parses it back in the same
                     ' culture. For example, a 10:00 start and an 11:30 end give 1:30.
-                    _durationLabels(gridIndex).Text = DateFormatHelper.FormatDuration(moment - CDate(_headerLabels(gridIndex).Text))
-                    DisableAcquiredChecks(gridIndex)
+                    _durationLabels(gridIndex).Text = DateFormatHelper.FormatDuration(moment - CDate(_startDateLabels(gridIndex).Text))
+                    DisableWithdrawnChecks(gridIndex)
                 Else
                     _endDateLabels(gridIndex).Text = String.Empty
                     _durationLabels(gridIndex).Text = String.Empty
@@ -401,9 +401,9 @@ Partial Public NotInheritable Class OperationsForm
 
                 ' The default date clears the start label instead of showing it.
                 If moment = DateFormatHelper.GetDefaultDate Then
-                    _headerLabels(gridIndex).Text = String.Empty
+                    _startDateLabels(gridIndex).Text = String.Empty
                 Else
-                    _headerLabels(gridIndex).Text = moment.ToString
+                    _startDateLabels(gridIndex).Text = moment.ToString
                 End If
 
                 ' Once a start is recorded, confirm and cancel are disabled, matching the check
@@ -426,7 +426,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The team's operator rows come newest Id first.
             Dim rows() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & " = " & tabId, DataAccess.GetOperatoriOperazioneTable().IdColumn.ColumnName & " DESC")
-            Dim parts() As String = DataAccess.GetOperazioniTable().FindById(Me.GetSelectedIndex()).DurataTeorica.Split(";")
+            Dim parts() As String = DataAccess.GetOperazioniTable().FindById(Me.GetOperationId()).DurataTeorica.Split(";")
             ' DurataTeorica is read as "days;hours;minutes" and flattened to minutes. For example,
             ' "1;2;30" gives 1*1440 + 2*60 + 30 = 1590. Fewer than three fields, or a non-numeric
             ' field, throws, and the catch below handles it.
@@ -436,7 +436,7 @@ Partial Public NotInheritable Class OperationsForm
 
                 Me.RowIndex = 0
                 Dim totalHits As Integer = 0
-                With GetGrids()(gridIndex)
+                With GetOperatorGrids()(gridIndex)
                     ' DataRows are paired with grid rows by position: the n-th entry of rows fills
                     ' the n-th grid row after this sort. The grid needs at least as many rows as
                     ' rows has, or Item throws.
@@ -456,7 +456,7 @@ Partial Public NotInheritable Class OperationsForm
                             .Item("NumColpi", Me.RowIndex).Value = DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
                             ' Points are the operation's points per hit times this row's hits. For
                             ' example, 5 per hit and 3 hits give 15.
-                            .Item("Punti", Me.RowIndex).Value = DataAccess.GetOperazioniTable().FindById(Me.GetSelectedIndex()).PuntiOperColpito * DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
+                            .Item("Punti", Me.RowIndex).Value = DataAccess.GetOperazioniTable().FindById(Me.GetOperationId()).PuntiOperColpito * DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
                             Me.HighlightTimeViolation(gridIndex, Me.RowIndex, expectedMinutes)
                         End If
                         ' The cursor advances for every DataRow, including skipped ones, so the
@@ -478,7 +478,7 @@ Partial Public NotInheritable Class OperationsForm
                 Me.RowIndex = 0
                 Me._isLoaded = False
 
-                With GetGrids()(gridIndex)
+                With GetOperatorGrids()(gridIndex)
                     .Sort(.Columns("CodiceQuadruplo"), System.ComponentModel.ListSortDirection.Ascending)
                     For Each operatorRow As DataRow In rows
                         ' Start mode fills only rows that are not skipped and have no end yet, so
@@ -512,21 +512,21 @@ Partial Public NotInheritable Class OperationsForm
             Else
                 ' On the results tab, the team id and title come from the current row. With no
                 ' current row this throws and the catch handles it.
-                tabId = CInt(GetResultsGrid()(GetColumn30().Name, GetResultsGrid().CurrentRow.Index).Value)
-                tabTitle = GetResultsGrid()(GetColumn27().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
+                tabId = CInt(GetResultsGrid()(GetTeamIdColumn().Name, GetResultsGrid().CurrentRow.Index).Value)
+                tabTitle = GetResultsGrid()(GetTeamNameColumn().Name, GetResultsGrid().CurrentRow.Index).Value.ToString
             End If
             gridIndex = Me.FindTabIndex(tabId)
-            If Me.IsNotAcquired(gridIndex) Then Exit Sub
+            If Me.IsTeamWithdrawn(gridIndex) Then Exit Sub
             ' A tab that is already configured is reconfigured only if the user answers Yes.
-            If _configuredIndexes.Contains(tabId) AndAlso ApplicationUtilities.ShowQuestion(SettingsAccessor.GetSettings().fOperazioneSqConfigurata, False) = MsgBoxResult.No Then Exit Sub
-            _configDialog = New DeviceConfigForm(Me.GetSelectedIndex, tabId, tabTitle, Me.GetGrids()(gridIndex), 1)
+            If _configuredTeamIds.Contains(tabId) AndAlso ApplicationUtilities.ShowQuestion(SettingsAccessor.GetSettings().fOperazioneSqConfigurata, False) = MsgBoxResult.No Then Exit Sub
+            _configDialog = New DeviceConfigForm(Me.GetOperationId, tabId, tabTitle, Me.GetOperatorGrids()(gridIndex), 1)
             _configDialog.ShowDialog()
             ' The tab counts as configured, and stop and report are enabled, only when the dialog
             ' wrote output.
             If _configDialog.IsOutputWritten Then
                 ' The list holds team ids, not grid indexes. Reconfiguring can add the same id
                 ' again, and Contains still works with that.
-                _configuredIndexes.Add(tabId)
+                _configuredTeamIds.Add(tabId)
                 RefreshOperationState(gridIndex, tabId)
                 My.Forms.fMDIARF.GetStopMenuItem().Enabled = True
                 My.Forms.fMDIARF.GetReportMenuItem().Enabled = True
@@ -539,10 +539,10 @@ Partial Public NotInheritable Class OperationsForm
         End Try
     End Sub
 
-    Private Sub NotifyPendingEnd(ByVal gridIndex As Integer, ByVal moment As Date)
+    Private Sub StampRowsStartDate(ByVal gridIndex As Integer, ByVal moment As Date)
         Try
 
-            With GetGrids()(gridIndex)
+            With GetOperatorGrids()(gridIndex)
 
                 For Each row As DataGridViewRow In .Rows
                     ' Rows that are not skipped and still have no end get DataInizio stamped.

@@ -24,21 +24,21 @@ Partial Public NotInheritable Class OperationsForm
 
             'Riga di schieramento, serve solo come pretesto x capire quale funzione attivare
             If partType = 0 Or partType = 1 Or partType = 2 Then
-                playerDBKey = CInt(e.Cells(GetPageNumber()).Value)
-                kGiornataSquadra = CInt(e.Cells(GetErrorCount()).Value)
-                plKeySquadra = CInt(e.Cells(GetWarningCount()).Value)
+                playerDBKey = CInt(e.Cells(GetTeamIdColumnIndex()).Value)
+                kGiornataSquadra = CInt(e.Cells(GetOperatorCountColumnIndex()).Value)
+                plKeySquadra = CInt(e.Cells(GetTeamColumnIndex()).Value)
                 playerSquadra = DataAccess.GetSquadreValtatroTable().FindById(plKeySquadra).Nome
 
             ElseIf partType = 3 Or partType = 4 Or partType = 5 Then
                 'Valida il tipo ed il giocatore
-                sessionKPlayer = CInt(e.Cells(GetOffset()).Value)
-                sessionKeySquadra = CInt(e.Cells(GetPageSize()).Value)
-                ' Mode depends on whether the GetMaxRows cell is visible. Only Pattuglia reads
+                sessionKPlayer = CInt(e.Cells(GetObjectiveIdColumnIndex()).Value)
+                sessionKeySquadra = CInt(e.Cells(GetObjectivePointsColumnIndex()).Value)
+                ' Mode depends on whether the GetSniperCountColumnIndex cell is visible. Only Pattuglia reads
                 ' playerType and kGiornataOperazione; in Combat both stay 0.
-                If e.Cells(GetMaxRows()).Visible = True Then
+                If e.Cells(GetSniperCountColumnIndex()).Visible = True Then
                     _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()
-                    playerType = CInt(e.Cells(GetMaxRows()).Value)
-                    kGiornataOperazione = CInt(e.Cells(GetMinRows()).Value)
+                    playerType = CInt(e.Cells(GetSniperCountColumnIndex()).Value)
+                    kGiornataOperazione = CInt(e.Cells(GetSniperPointsColumnIndex()).Value)
                 Else
                     _currentMode = ApplicationUtilities.SquadType.Combat.ToString()
                 End If
@@ -74,8 +74,8 @@ Partial Public NotInheritable Class OperationsForm
                     End If
 
                     'need this to acces the last (new) entry
-                    Dim newgiocDataGridView As Integer = GetGrids().Count - 1
-                    Dim targetDataGridView As DataGridView = GetGrids()(newgiocDataGridView)
+                    Dim newgiocDataGridView As Integer = GetOperatorGrids().Count - 1
+                    Dim targetDataGridView As DataGridView = GetOperatorGrids()(newgiocDataGridView)
 
                     ' kGiornataSquadra comes from the row, not from operSquadraKeys. It must not
                     ' exceed the number of keys collected above, since row idx takes key idx.
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class OperationsForm
                                     Call AddGridRow(operSquadraKKeys, playerDBKey)
                                 Else
                                     'Squadra esiste sia in lista che su db, regolari Modifiche
-                                    targetDataGridView = GetGrids()(newgiocDataGridView)
+                                    targetDataGridView = GetOperatorGrids()(newgiocDataGridView)
                                     ' A For loop fixes its upper bound once, so the loop stops as
                                     ' soon as the row is found. In the removal branch, going on
                                     ' after RemoveAt would index past the last row.
@@ -143,7 +143,7 @@ Partial Public NotInheritable Class OperationsForm
                                 End If
                             ElseIf schierOperazioni.Length > 0 Then
                                 'Squadra non selezionata ma presente su db: va rimossa
-                                targetDataGridView = GetGrids()(newgiocDataGridView)
+                                targetDataGridView = GetOperatorGrids()(newgiocDataGridView)
                                 For physicalGridKey As Integer = 0 To targetDataGridView.RowCount - 1
                                     gridKey = CInt(targetDataGridView.Item(StringResources.ResolveString(803244974), physicalGridKey).Value)
                                     If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class OperationsForm
                     End If
 
                     ' Renumbering after adds and removes keeps the numbers consecutive.
-                    targetDataGridView = GetGrids()(newgiocDataGridView)
+                    targetDataGridView = GetOperatorGrids()(newgiocDataGridView)
                     Dim wantedFormat As String = ApplicationUtilities.BuildZeroPadding(targetDataGridView.RowCount)
 
                     For idx As Integer = 0 To targetDataGridView.RowCount - 1
@@ -186,7 +186,7 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetResultsGrid().Columns.Remove(StringResources.ResolveString(803216104) & sessionKPlayer.ToString())
 
                         Dim giocScudetto As Integer = 1
-                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
                         'Aggiorniamo le intestazioni delle colonne
                         For Each rigaObiettivo As DataRow In allpattRows
                             GetResultsGrid().Columns(rigaObiettivo(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237474) & giocScudetto
@@ -198,7 +198,7 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetTabContainer().TabPages.RemoveByKey(playerDBKey.ToString())
 
                         'Leggo le Pattuglie rimaste
-                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504))
+                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504))
 
                         'Loop per rinumerare i tabs
                         Dim newNumTab As Integer = 1 + allpattRows.Length
@@ -212,24 +212,24 @@ Partial Public NotInheritable Class OperationsForm
 
                 Case 3
                     'new Partita inserted
-                    DataAccess.ckSObiettivo(GetSelectedIndex(), sessionKeySquadra, kGiornataOperazione)
+                    DataAccess.ckSObiettivo(GetOperationId(), sessionKeySquadra, kGiornataOperazione)
 
-                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex()).Length
-                    _acquireColumn = New DataGridViewCheckBoxColumn
-                    With _acquireColumn
+                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId()).Length
+                    _objectiveColumn = New DataGridViewCheckBoxColumn
+                    With _objectiveColumn
                         .Name = sessionKPlayer.ToString()
                         .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                     End With
 
                     If _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString() Then
-                        _acquireColumn.HeaderText = StringResources.ResolveString(803237474) & lastNumColDgvGioc
+                        _objectiveColumn.HeaderText = StringResources.ResolveString(803237474) & lastNumColDgvGioc
                         ' Objective columns go before the extra columns and the last two columns.
                         ' Example: with 10 columns and 2 extras the checkbox goes in at 6, the
                         ' extras move to 7–8 and the last two to 9–10.
-                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _acquireColumn)
+                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _objectiveColumn)
 
-                        _checkTextColumn = New DataGridViewTextBoxColumn
-                        With _checkTextColumn
+                        _sniperColumn = New DataGridViewTextBoxColumn
+                        With _sniperColumn
                             .Name = StringResources.ResolveString(803216104) & sessionKPlayer
                             .HeaderText = StringResources.ResolveString(803237464) & lastNumColDgvGioc
                             .ReadOnly = True
@@ -238,10 +238,10 @@ Partial Public NotInheritable Class OperationsForm
 
                         ' ColumnCount has grown by one since the checkbox insert, so the same
                         ' formula now places the text column right after its checkbox.
-                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _checkTextColumn)
+                        Call GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - _extraColumnCount - 2, _sniperColumn)
 
                         ' The team key comes from the selected operation, not from the row.
-                        plKeySquadra = ApplicationUtilities.FindRecordId(GetSelectedIndex())
+                        plKeySquadra = ApplicationUtilities.FindRecordId(GetOperationId())
                         playerSquadra = DataAccess.GetSquadreValtatroTable().FindById(plKeySquadra).Nome
                         playerDBKey = CreateTab(plKeySquadra, sessionKPlayer, playerSquadra)
 
@@ -256,11 +256,11 @@ Partial Public NotInheritable Class OperationsForm
                             guestplKeySquadra(idxSquadra) = CInt(squadraGiocatoreRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
                         Next
 
-                        lngth = GetGrids().Count - 1
+                        lngth = GetOperatorGrids().Count - 1
                         Dim wantedFormat As String = ApplicationUtilities.BuildZeroPadding(playerType)
                         'Popolo con numero progressivo della maglia con i giocatori presenti
                         For idx As Integer = 0 To playerType - 1
-                            With GetGrids()(lngth)
+                            With GetOperatorGrids()(lngth)
                                 .Rows.Add()
                                 .Item(StringResources.ResolveString(803209281), idx).Value = (idx + 1).ToString(wantedFormat)
                                 .Item(StringResources.ResolveString(803256638), idx).Value = list.CheckedItems(idx)
@@ -294,7 +294,7 @@ Partial Public NotInheritable Class OperationsForm
                                     Call AddGridRow(giocPartavaDBKey, playerDBKey)
                                 Else
                                     'Squadra esiste sia in lista che su db, regolari Modifiche
-                                    targetgiocatoreRows = GetGrids()(lngth)
+                                    targetgiocatoreRows = GetOperatorGrids()(lngth)
                                     ' The grid row is found by assignment id, in the same way as
                                     ' in case 1.
                                     For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
@@ -308,7 +308,7 @@ Partial Public NotInheritable Class OperationsForm
                                 End If
                             ElseIf schierOperazioni.Length > 0 Then
                                 'Non selezionato ma presente su db: va rimosso
-                                targetgiocatoreRows = GetGrids()(lngth)
+                                targetgiocatoreRows = GetOperatorGrids()(lngth)
                                 For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
                                     gridKey = CInt(targetgiocatoreRows.Item(StringResources.ResolveString(803244974), fisicalgiocIdx).Value)
                                     If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
@@ -322,7 +322,7 @@ Partial Public NotInheritable Class OperationsForm
                         Next
                     End If
 
-                    targetgiocatoreRows = GetGrids()(lngth)
+                    targetgiocatoreRows = GetOperatorGrids()(lngth)
                     Dim wantedFormat As String = ApplicationUtilities.BuildZeroPadding(targetgiocatoreRows.RowCount)
 
                     For idx As Integer = 0 To targetgiocatoreRows.RowCount - 1
@@ -350,12 +350,12 @@ Partial Public NotInheritable Class OperationsForm
     Private Sub RecalculateScores(ByVal e As Integer)
         Try
             'Legge i coefficienti dell'operazione corrente
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
             _altroPunteggio = _currentOperation.AltroPunteggio
             _puntiRicon = _currentOperation.PuntiRicon
-            ' _columnIndex holds PuntiPenalty and is both the penalty multiplier and the switch
+            ' _puntiPenalty holds PuntiPenalty and is both the penalty multiplier and the switch
             ' for the penalty column.
-            _columnIndex = _currentOperation.PuntiPenalty
+            _puntiPenalty = _currentOperation.PuntiPenalty
             ' This must run before any row is scored, so that every optional column read below is
             ' present.
             UpdateScoreColumns()
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The objective rows are stored for RecalculateRowScore, which walks them in
             ' ObiettivoId sort order.
-            _operationRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+            _objectiveRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
 
             ' A row index scores one row, and any negative value scores every row.
             If e > -1 Then
@@ -384,11 +384,11 @@ Partial Public NotInheritable Class OperationsForm
         Dim playerScore As Integer
         Dim playerOper As DataRow
         Dim targetPattugliagiocatoreRows As DataGridView = GetResultsGrid()
-        ' Base score is the value in the GetColumn28 cell times PuntiOperColpito. Example: 2 × 10
+        ' Base score is the value in the GetTeamHitsConcededColumn cell times PuntiOperColpito. Example: 2 × 10
         ' = 20. A checked objective worth 5, with 2 in its extra cell and PuntiExtra 3, adds 5 + 2
         ' × 3 = 11, for 31 in total.
-        playerScore = CInt(targetPattugliagiocatoreRows(GetColumn28().Name, e).Value) * _puntiOperColpito
-        For Each playerOper In _operationRows
+        playerScore = CInt(targetPattugliagiocatoreRows(GetTeamHitsConcededColumn().Name, e).Value) * _puntiOperColpito
+        For Each playerOper In _objectiveRows
             ' Objectives count only in Pattuglia mode, and the Combat branch adds nothing.
             ' _currentMode is set by ApplyCheckedItems for types 3–5, so it keeps the last value
             ' set there.
@@ -411,8 +411,8 @@ Partial Public NotInheritable Class OperationsForm
         If _altroPunteggio <> 0 Then
             playerScore = playerScore + CInt(targetPattugliagiocatoreRows(StringResources.ResolveString(803249003), e).Value) * _altroPunteggio
         End If
-        If _columnIndex <> 0 Then
-            playerScore = playerScore + CInt(targetPattugliagiocatoreRows(StringResources.ResolveString(803248979), e).Value) * _columnIndex
+        If _puntiPenalty <> 0 Then
+            playerScore = playerScore + CInt(targetPattugliagiocatoreRows(StringResources.ResolveString(803248979), e).Value) * _puntiPenalty
         End If
         ' HasChanges is True only for the duration of the score write and is back to False
         ' afterwards.
@@ -424,9 +424,9 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub UpdateScoreColumns()
         'Gestisce la visualizzazione delle Colonne aggiuntive specifiche delle Operazioni
-        If _puntiRicon <> 0 And _columnThreeCache Is Nothing Then
-            _columnThreeCache = New DataGridViewTextBoxColumn
-            With _columnThreeCache
+        If _puntiRicon <> 0 And _puntiRiconColumn Is Nothing Then
+            _puntiRiconColumn = New DataGridViewTextBoxColumn
+            With _puntiRiconColumn
                 .Name = StringResources.ResolveString(803249018)
                 .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumRicon
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
@@ -434,13 +434,13 @@ Partial Public NotInheritable Class OperationsForm
             End With
             ' Inserting at ColumnCount - 2 keeps the last two grid columns at the end. Every extra
             ' column sits just before them, and _extraColumnCount records how many there are.
-            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnThreeCache)
-            ' _extraColumnCount must equal the number of non-Nothing column caches, because
+            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiRiconColumn)
+            ' _extraColumnCount must equal the number of non-Nothing score-column fields, because
             ' objective inserts subtract it to find their position.
             _extraColumnCount = _extraColumnCount + 1
-        ElseIf _puntiRicon = 0 And Not _columnThreeCache Is Nothing Then
-            GetResultsGrid().Columns.Remove(_columnThreeCache.Name)
-            _columnThreeCache = Nothing
+        ElseIf _puntiRicon = 0 And Not _puntiRiconColumn Is Nothing Then
+            GetResultsGrid().Columns.Remove(_puntiRiconColumn.Name)
+            _puntiRiconColumn = Nothing
             _extraColumnCount = _extraColumnCount - 1
         End If
         If _altroPunteggio <> 0 And _altroPunteggioColumn Is Nothing Then
@@ -458,19 +458,19 @@ Partial Public NotInheritable Class OperationsForm
             _altroPunteggioColumn = Nothing
             _extraColumnCount = _extraColumnCount - 1
         End If
-        If _columnIndex <> 0 And _columnFourCache Is Nothing Then
-            _columnFourCache = New DataGridViewTextBoxColumn
-            With _columnFourCache
+        If _puntiPenalty <> 0 And _puntiPenaltyColumn Is Nothing Then
+            _puntiPenaltyColumn = New DataGridViewTextBoxColumn
+            With _puntiPenaltyColumn
                 .Name = StringResources.ResolveString(803248979)
                 .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumPenalty
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                 .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
             End With
-            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnFourCache)
+            GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiPenaltyColumn)
             _extraColumnCount = _extraColumnCount + 1
-        ElseIf _columnIndex = 0 And Not _columnFourCache Is Nothing Then
-            GetResultsGrid().Columns.Remove(_columnFourCache.Name)
-            _columnFourCache = Nothing
+        ElseIf _puntiPenalty = 0 And Not _puntiPenaltyColumn Is Nothing Then
+            GetResultsGrid().Columns.Remove(_puntiPenaltyColumn.Name)
+            _puntiPenaltyColumn = Nothing
             _extraColumnCount = _extraColumnCount - 1
         End If
     End Sub

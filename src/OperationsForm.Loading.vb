@@ -13,12 +13,12 @@ Partial Public NotInheritable Class OperationsForm
     ''' <summary>
     ''' Runs each time the form gets focus and reloads the operation, so the menu always matches its
     ''' current start and end dates. Items 1 to 4 and 11 start enabled and items 5 to 10 start
-    ''' disabled; the checks below only turn items on, or turn off the form's own open and close
+    ''' disabled; the checks below only turn items on, or turn off the form's own show-notes and hide-notes
     ''' items.
     ''' </summary>
     Private Sub UpdateButtonStates(sender As Object, e As EventArgs) Handles Me.Enter
         Try
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
 
             My.Forms.fMDIARF.GetConfiguraToolStripMenuItem().Enabled = True
             My.Forms.fMDIARF.GetConfiguraToolStripButton().Enabled = True
@@ -31,14 +31,14 @@ Partial Public NotInheritable Class OperationsForm
             My.Forms.fMDIARF.GetAcquisisciDatiToolStripMenuItem().Enabled = False
             My.Forms.fMDIARF.GetAcquisisciToolStripButton().Enabled = False
             My.Forms.fMDIARF.GetFineOperazioneToolStripMenuItem().Enabled = True
-            GetOpenMenuItem().Enabled = True
-            GetCloseMenuItem().Enabled = True
+            GetShowNotesMenuItem().Enabled = True
+            GetHideNotesMenuItem().Enabled = True
 
-            ' An operation with an end date keeps items 5 to 10 disabled and also disables open
-            ' and close.
+            ' An operation with an end date keeps items 5 to 10 disabled and also disables show-notes
+            ' and hide-notes.
             If DateFormatHelper.ToSafeDate(_currentOperation.DataFine) <> DateFormatHelper.GetDefaultDate() Then
-                GetOpenMenuItem().Enabled = False
-                GetCloseMenuItem().Enabled = False
+                GetShowNotesMenuItem().Enabled = False
+                GetHideNotesMenuItem().Enabled = False
             Else
                 ' With a start date but no end date, items 7 to 11 are enabled; with neither date,
                 ' items 5 to 8 are enabled instead.
@@ -85,12 +85,12 @@ Partial Public NotInheritable Class OperationsForm
             InitializeLists()
 
             ' A missing date is detected by comparing ToSafeDate against GetDefaultDate. Without a
-            ' date, _endDateText and _notesText stay Nothing and add nothing to the caption.
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            ' date, _endDateText and _startDateText stay Nothing and add nothing to the caption.
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
 
             If DateFormatHelper.ToSafeDate(_currentOperation.DataFine) <> DateFormatHelper.GetDefaultDate() Then _endDateText = _currentOperation.DataFine.ToString()
-            If DateFormatHelper.ToSafeDate(_currentOperation.DataInizio) <> DateFormatHelper.GetDefaultDate() Then _notesText = _currentOperation.DataInizio.ToString()
-            Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz & StringResources.ResolveString(803253080) & _currentOperation.NomeOperazione & StringResources.ResolveString(803254071) & SettingsAccessor.GetSettings().fOperazioneDataInizio & StringResources.ResolveString(803253080) & _notesText & StringResources.ResolveString(803253032) & SettingsAccessor.GetSettings().fOperazioneDataFine & StringResources.ResolveString(803253080) & _endDateText
+            If DateFormatHelper.ToSafeDate(_currentOperation.DataInizio) <> DateFormatHelper.GetDefaultDate() Then _startDateText = _currentOperation.DataInizio.ToString()
+            Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz & StringResources.ResolveString(803253080) & _currentOperation.NomeOperazione & StringResources.ResolveString(803254071) & SettingsAccessor.GetSettings().fOperazioneDataInizio & StringResources.ResolveString(803253080) & _startDateText & StringResources.ResolveString(803253032) & SettingsAccessor.GetSettings().fOperazioneDataFine & StringResources.ResolveString(803253080) & _endDateText
             ' Option Compare Text makes the mode checks against SquadType names case-insensitive.
             _currentMode = _currentOperation.TipoOperazione
 
@@ -101,55 +101,55 @@ Partial Public NotInheritable Class OperationsForm
 
 
             'creazione colonna datagrid degli obiettivi
-            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()), DataAccess.GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219531))
+            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()), DataAccess.GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219531))
             ' Each objective adds a check column named by its Id and a read-only sniper column
             ' named with a prefix plus the same Id. The row fill below finds both cells by these
             ' names, so the two naming schemes must stay in step.
             For i = 0 To objRows.Length - 1
-                _acquireColumn = New DataGridViewCheckBoxColumn()
-                _acquireColumn.AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
+                _objectiveColumn = New DataGridViewCheckBoxColumn()
+                _objectiveColumn.AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                 'verifica se stai lavorando su operazione pattuglia
                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                     'aggiungi colonna obiettivo per operazione pattuglia
-                    _acquireColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
-                    _acquireColumn.HeaderText = SettingsAccessor.GetSettings().fOperazioneColObiet & CStr(i + 1)
+                    _objectiveColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
+                    _objectiveColumn.HeaderText = SettingsAccessor.GetSettings().fOperazioneColObiet & CStr(i + 1)
 
                     ' Inserting at ColumnCount - 2 keeps the last two designer columns at the
                     ' right end. Dynamic columns appear in insertion order: objectives, then
                     ' ricon, other score and penalty.
-                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _acquireColumn)
+                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _objectiveColumn)
 
                     'aggiungi colonna cecchino obiettivo data
-                    _checkTextColumn = New DataGridViewTextBoxColumn()
-                    With _checkTextColumn
+                    _sniperColumn = New DataGridViewTextBoxColumn()
+                    With _sniperColumn
                         .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                         .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
                         .HeaderText = SettingsAccessor.GetSettings().fOperazioneColCecch & CStr(i + 1)
                         .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                         .ReadOnly = True
                     End With
-                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _checkTextColumn)
+                    GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _sniperColumn)
                 ElseIf (_currentMode = ApplicationUtilities.SquadType.Combat.ToString()) Then
 
                 End If
             Next
-            ' _columnIndex holds the operation's penalty points.
+            ' _puntiPenalty holds the operation's penalty points.
             _altroPunteggio = _currentOperation.AltroPunteggio
             _puntiRicon = _currentOperation.PuntiRicon
-            _columnIndex = _currentOperation.PuntiPenalty
+            _puntiPenalty = _currentOperation.PuntiPenalty
             ' An Integer compared with Nothing is compared with 0, so a score type worth zero
             ' points gets no column. The same tests guard the cell writes further down, which
             ' would fail if a column were missing.
             If _puntiRicon <> Nothing Then
                 'agggiunta colonna punteggio ricon
-                _columnThreeCache = New DataGridViewTextBoxColumn()
-                With _columnThreeCache
+                _puntiRiconColumn = New DataGridViewTextBoxColumn()
+                With _puntiRiconColumn
                     .Name = StringResources.ResolveString(803249018)
                     .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumRicon
                     .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                     .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                 End With
-                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnThreeCache)
+                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiRiconColumn)
 
                 ' _extraColumnCount ends between 0 and 3, one for each optional score column
                 ' added.
@@ -168,16 +168,16 @@ Partial Public NotInheritable Class OperationsForm
 
                 _extraColumnCount += 1
             End If
-            If _columnIndex <> Nothing Then
+            If _puntiPenalty <> Nothing Then
                 'agggiunta colonna punteggio penalità
-                _columnFourCache = New DataGridViewTextBoxColumn()
-                With _columnFourCache
+                _puntiPenaltyColumn = New DataGridViewTextBoxColumn()
+                With _puntiPenaltyColumn
                     .Name = StringResources.ResolveString(803248979)
                     .HeaderText = SettingsAccessor.GetSettings().fOperazioneColNumPenalty
                     .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                     .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                 End With
-                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _columnFourCache)
+                GetResultsGrid().Columns.Insert(GetResultsGrid().ColumnCount - 2, _puntiPenaltyColumn)
 
                 _extraColumnCount += 1
             End If
@@ -186,7 +186,7 @@ Partial Public NotInheritable Class OperationsForm
             GetOperationNotesTextBox().Text = DateFormatHelper.ToSafeString(_currentOperation.Note)
 
             'query select delle squadre dell'operazione
-            DataAccess.OperazioneQuery(StringResources.ResolveString(803216089) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803216312))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803216089) & CStr(GetOperationId()) & StringResources.ResolveString(803216312))
 
             _currentRowIndex = 0
             ' The rank padding width comes from the number of teams returned.
@@ -204,11 +204,11 @@ Partial Public NotInheritable Class OperationsForm
                     End If
                     .Rows.Add()
                     'inserimento posizione in classifica
-                    .Item(GetColumn26().Name, _currentRowIndex).Value = (_currentRowIndex + 1).ToString(numForm)
+                    .Item(GetTeamRankColumn().Name, _currentRowIndex).Value = (_currentRowIndex + 1).ToString(numForm)
                     'inserimento nome squadra
-                    .Item(GetColumn27().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName)
+                    .Item(GetTeamNameColumn().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName)
                     'inserimento colpi da squadra
-                    .Item(GetColumn28().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
+                    .Item(GetTeamHitsConcededColumn().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
 
                     'selezione righe con obiettivi specifici da operaz
                     StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().OperationIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName & StringResources.ResolveString(803219531))
@@ -242,16 +242,16 @@ Partial Public NotInheritable Class OperationsForm
 
                     'scrittura punteggi aggiuntivi
                     If _puntiRicon <> Nothing Then
-                        .Item(_columnThreeCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetThirdColumn.ColumnName))
+                        .Item(_puntiRiconColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetThirdColumn.ColumnName))
                     End If
                     If _altroPunteggio <> Nothing Then
                         .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFourthColumn.ColumnName))
                     End If
-                    If _columnIndex <> Nothing Then
-                        .Item(_columnFourCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
+                    If _puntiPenalty <> Nothing Then
+                        .Item(_puntiPenaltyColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
                     End If
                     'inserimento identificativo riga
-                    .Item(GetColumn30().Name, _currentRowIndex).Value = fSqId
+                    .Item(GetTeamIdColumn().Name, _currentRowIndex).Value = fSqId
 
                     ' Teams whose flag is set get a red row.
                     If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
@@ -285,32 +285,32 @@ Partial Public NotInheritable Class OperationsForm
 
     Public Sub ApplyLocalizedText()
         With SettingsAccessor.GetSettings()
-            GetHintLabel().Text = .fOperazionelNoteSq
-            GetOptionsGroupBox().Text = .fOperazionegbNoteOperazione
-            GetSecondTabPage().Text = .fOperazionetpRisultati
-            GetColumn27().HeaderText = .fOperazioneColNomeSquadra
-            GetColumn28().HeaderText = .fOperazioneColNumColpiSubitiSq
+            GetOperationNotesLabel().Text = .fOperazionelNoteSq
+            GetOperationNotesGroupBox().Text = .fOperazionegbNoteOperazione
+            GetResultsTabPage().Text = .fOperazionetpRisultati
+            GetTeamNameColumn().HeaderText = .fOperazioneColNomeSquadra
+            GetTeamHitsConcededColumn().HeaderText = .fOperazioneColNumColpiSubitiSq
             GetTotalPointsColumn().HeaderText = .fOperazioneColPuntiTotSquadra
         End With
     End Sub
     Private Sub InitializeLists()
-        _headerLabels = New List(Of Label)
+        _startDateLabels = New List(Of Label)
         _endDateLabels = New List(Of Label)
         _durationLabels = New List(Of Label)
-        SetInputBoxes(New List(Of TextBox))
+        SetTeamNameBoxes(New List(Of TextBox))
         _confirmButtons = New List(Of Button)
         _cancelButtons = New List(Of Button)
-        SetGrids(New List(Of DataGridView))
+        SetOperatorGrids(New List(Of DataGridView))
         _notesBoxes = New List(Of TextBox)
-        _flagCheckBoxes = New List(Of CheckBox)
-        _configuredIndexes = New List(Of Integer)
+        _withdrawnCheckBoxes = New List(Of CheckBox)
+        _configuredTeamIds = New List(Of Integer)
     End Sub
 
 #End Region
 
     ''' <summary>
     ''' Adds one tab per team (operazPatt False) or per objective (True), each with its own operator
-    ''' grid. _pendingDeletes is the shared index into the per-tab control lists. It rises by one
+    ''' grid. _builtTabCount is the shared index into the per-tab control lists. It rises by one
     ''' per tab and is never reset here, so the second call continues after the first.
     ''' </summary>
     Private Sub BuildTabs(operazPatt As Boolean)
@@ -343,7 +343,7 @@ Partial Public NotInheritable Class OperationsForm
                 strObiett = StringResources.ResolveString(803215584)
             End If
 
-            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetSelectedIndex())
+            _currentOperation = DataAccess.GetOperazioniTable().FindById(GetOperationId())
 
             ' DurataTeorica must hold at least three numbers separated by ";" as
             ' days;hours;minutes; anything else raises an error that is caught below. For example
@@ -352,7 +352,7 @@ Partial Public NotInheritable Class OperationsForm
             'corrispondenze minuti
             timeDurStartObj = CLng(arrTimeDurStartObj(0)) * 24 * 60 + CLng(arrTimeDurStartObj(1)) * 60 + CLng(arrTimeDurStartObj(2))
 
-            DataAccess.OperazioneQuery(StringResources.ResolveString(803215552) & CStr(GetSelectedIndex()) & StringResources.ResolveString(803255872) & strObiett & StringResources.ResolveString(803215791))
+            DataAccess.OperazioneQuery(StringResources.ResolveString(803215552) & CStr(GetOperationId()) & StringResources.ResolveString(803255872) & strObiett & StringResources.ResolveString(803215791))
 
             'scorro tutte le obiettivi rows
             For Each StartRow In DataAccess.GetQueryResult().Rows
@@ -382,28 +382,28 @@ Partial Public NotInheritable Class OperationsForm
                 GetTabContainer().TabPages.Add(fkStartObiettStartParte.ToString(), tabText)
 
                 'creazione controlli generici
-                CreateTabPageControls(_pendingDeletes, fkStartObiettStartParte.ToString(), False)
+                CreateTabPageControls(_builtTabCount, fkStartObiettStartParte.ToString(), False)
 
                 'orario di inizio del primo operatore
                 objRows = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803215689) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fkStartObiettStartParte), DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803219531))
                 ' The header label shows the StartDate of the first row in ascending start order,
                 ' and stays unchanged when no rows match.
-                If objRows.Length > 0 Then _headerLabels(_pendingDeletes).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
-                _endDateLabels(_pendingDeletes).Text = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(StartRow(StringResources.ResolveString(803215657))))
+                If objRows.Length > 0 Then _startDateLabels(_builtTabCount).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
+                _endDateLabels(_builtTabCount).Text = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(StartRow(StringResources.ResolveString(803215657))))
                 ' Duration is computed only when both labels have text. CDate parses the label
                 ' text back, so FormatDate output must be readable by CDate in the current
                 ' culture.
-                If _endDateLabels(_pendingDeletes).Text <> String.Empty And _headerLabels(_pendingDeletes).Text <> String.Empty Then
+                If _endDateLabels(_builtTabCount).Text <> String.Empty And _startDateLabels(_builtTabCount).Text <> String.Empty Then
                     'calcolo differenza tra data fine e data inizio
-                    _durationLabels(_pendingDeletes).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_pendingDeletes).Text) - CDate(_headerLabels(_pendingDeletes).Text))
-                    DisableAcquiredChecks(0)
+                    _durationLabels(_builtTabCount).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_builtTabCount).Text) - CDate(_startDateLabels(_builtTabCount).Text))
+                    DisableWithdrawnChecks(0)
                 End If
 
                 'inserimento nome squadra
-                GetInputBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
+                GetTeamNameBoxes()(_builtTabCount).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
 
-                _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
-                _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
+                _notesBoxes(_builtTabCount).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
+                _withdrawnCheckBoxes(_builtTabCount).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
 
 
                 'selezione operatori della squadra
@@ -412,7 +412,7 @@ Partial Public NotInheritable Class OperationsForm
                 isCellJustCompleted = False
                 ' The padding width comes from how many operators the team has.
                 numForm = ApplicationUtilities.BuildZeroPadding(objRows2.Length)
-                With GetGrids()(_pendingDeletes)
+                With GetOperatorGrids()(_builtTabCount)
                     For Each objRow2 In objRows2
                         'se raggiungi il numero massimo di partenze allora salta
                         If _isDemoMode AndAlso .Rows.Count = 1 Then
@@ -430,10 +430,10 @@ Partial Public NotInheritable Class OperationsForm
                         .Item(StringResources.ResolveString(803244956), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
 
                         'punti
-                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).PuntiOperColpito
+                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetOperationId()).PuntiOperColpito
 
                         'calcolo differenza tra data fine e data inizio
-                        HighlightTimeViolation(_pendingDeletes, RowIndex, timeDurStartObj)
+                        HighlightTimeViolation(_builtTabCount, RowIndex, timeDurStartObj)
 
                         'inserimento dgvNote
                         .Item(StringResources.ResolveString(803255505), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().NoteColumn.ColumnName)
@@ -453,7 +453,7 @@ Partial Public NotInheritable Class OperationsForm
                     Next
                 End With
                 _currentRowIndex += 1
-                _pendingDeletes += 1
+                _builtTabCount += 1
             Next
 
         Catch ex As Exception
@@ -472,7 +472,7 @@ Partial Public NotInheritable Class OperationsForm
 
         Try
             'è presente un orario in ingresso da partenza?
-            With GetGrids()(tabPosition)
+            With GetOperatorGrids()(tabPosition)
                 oraStrFine = .Item(StringResources.ResolveString(803255549), rowIdx).Value
                 oraStrInizio = .Item(StringResources.ResolveString(803256078), rowIdx).Value
 

@@ -18,7 +18,7 @@ Partial Public NotInheritable Class OperationsForm
                 Dim tabIndex As Integer = FindTabIndex(tabCode)
                 Dim rowIndex As Integer = e.RowIndex
                 Dim colIndex As Integer = e.ColumnIndex
-                With GetGrids(tabIndex)
+                With GetOperatorGrids(tabIndex)
                     Dim newValue As String = DateFormatHelper.ToSafeString(.Item(colIndex, rowIndex).Value)
                     Dim code As Integer = CType(.Item(StringResources.ResolveString(803244974), rowIndex).Value, Integer)
                     Dim sName As String = .Columns(colIndex).Name
@@ -49,7 +49,7 @@ Partial Public NotInheritable Class OperationsForm
         Dim tabIndex As Integer = FindTabIndex(tabCode)
         Dim rowIndex As Integer = e.RowIndex
         Dim colIndex As Integer = e.ColumnIndex
-        With GetGrids(tabIndex)
+        With GetOperatorGrids(tabIndex)
             If colIndex > -1 AndAlso rowIndex > -1 Then
                 ' The cell becomes editable only once the row already has a value in the related
                 ' column.
@@ -67,7 +67,7 @@ Partial Public NotInheritable Class OperationsForm
                 Dim colIndex As Integer = e.ColumnIndex
                 Dim FormattedValue As Object = e.FormattedValue
                 With GetResultsGrid()
-                    If .Columns(colIndex).Name = GetColumn27().Name Then
+                    If .Columns(colIndex).Name = GetTeamNameColumn().Name Then
                         ' Any matching row in the teams table means the typed name is already
                         ' taken.
                         Dim row() As System.Data.DataRow = DataAccess.GetSquadreValtatroTable.Select(DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803255872) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803213314) & DateFormatHelper.QuoteText(.Item(colIndex, rowIndex).Value.ToString))
@@ -122,14 +122,14 @@ Partial Public NotInheritable Class OperationsForm
             If _isLoaded And rowIndex > -1 And Not HasChanges And GetTabContainer().SelectedIndex = 0 Then
                 HasChanges = True
                 With GetResultsGrid()
-                    Dim cod As Integer = .Item(GetColumn30().Name, rowIndex).Value
+                    Dim cod As Integer = .Item(GetTeamIdColumn().Name, rowIndex).Value
                     Dim cellValue = .Item(colIndex, rowIndex).Value
-                    If .Columns(colIndex).Name = GetColumn27().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
+                    If .Columns(colIndex).Name = GetTeamNameColumn().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
                         DataAccess.ckUSquadraRef(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
                         ' Tab pages are named by the team code. Renaming the team also updates
                         ' that tab's input box and caption so they stay in step with the grid.
                         Dim num As Integer = FindTabIndex(cod)
-                        GetInputBoxes(num).Text = DateFormatHelper.ToSafeString(cellValue)
+                        GetTeamNameBoxes(num).Text = DateFormatHelper.ToSafeString(cellValue)
                         GetTabContainer().TabPages(cod.ToString).Text = DateFormatHelper.ToSafeString(cellValue)
                     Else
                         Dim tmpnCecchino As Integer
@@ -192,28 +192,28 @@ Partial Public NotInheritable Class OperationsForm
         End Try
     End Sub
 
-    Private Sub ToggleDetailsPanel(ByVal sender As Object, ByVal e As EventArgs) Handles _resetTeamMenuItem.Click, _resetOperatorMenuItem.Click
+    Private Sub ToggleDetailsPanel(ByVal sender As Object, ByVal e As EventArgs) Handles _showNotesMenuItem.Click, _hideNotesMenuItem.Click
         If Not _isDetailsExpanded Then
             ' Expanding adds 136 px to the form (459 to 595) and moves the tabs down 134 px (25 to
-            ' 159) to make room for the options group.
+            ' 159) to make room for the operation-notes group.
             Me.Height = 595
             GetTabContainer().Top = 159
-            GetOptionsGroupBox().Visible = True
+            GetOperationNotesGroupBox().Visible = True
             _isDetailsExpanded = True
         Else
             Me.Height = 459
-            GetOptionsGroupBox().Visible = False
+            GetOperationNotesGroupBox().Visible = False
             GetTabContainer().Top = 25
             _isDetailsExpanded = False
         End If
     End Sub
 
-    Private Sub SaveSquadName(ByVal sender As Object, ByVal e As EventArgs) Handles _textBoxOne.TextChanged
+    Private Sub SaveSquadName(ByVal sender As Object, ByVal e As EventArgs) Handles _teamNameBox.TextChanged
         If _isLoaded Then
             Try
                 ' The name is written to the database on every text change, but only once the form
                 ' has loaded.
-                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetNameTextBox().Text)
+                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetTeamNameTextBox().Text)
             Catch eX As Exception
                 MsgBox(eX.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803237534) & eX.Message & StringResources.ResolveString(803253873) & CStr(New StackTrace(eX, True).GetFrame(New StackTrace(eX, True).FrameCount - 1).GetFileLineNumber))
