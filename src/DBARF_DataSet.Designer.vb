@@ -187,59 +187,59 @@ Partial Public NotInheritable Class DBARF_DataSet
         AddHandler Me.GetRelationCollection().CollectionChanged, schemaChangedHandler
     End Sub
     
-    Public Function GetTableOne() As CampionatiDataTable
+    Public Function GetCampionatiTable() As CampionatiDataTable
         Return Me._tableOne
     End Function
     
-    Public Function GetTableTwo() As CodiciCaschettiDataTable
+    Public Function GetCodiciCaschettiTable() As CodiciCaschettiDataTable
         Return Me._tableTwo
     End Function
     
-    Public Function GetTableThree() As ComuniDataTable
+    Public Function GetComuniTable() As ComuniDataTable
         Return Me._comuniTable
     End Function
     
-    Public Function GetTableFour() As FrazioniPaesiDataTable
+    Public Function GetFrazioniPaesiTable() As FrazioniPaesiDataTable
         Return Me._tableFour
     End Function
     
-    Public Function GetTableFive() As ObietSquadraDataTable
+    Public Function GetObietSquadraTable() As ObietSquadraDataTable
         Return Me._tableFive
     End Function
     
-    Public Function GetTableSix() As ObiettiviDataTable
+    Public Function GetObiettiviTable() As ObiettiviDataTable
         Return Me._tableSix
     End Function
     
-    Public Function GetTableSeven() As OperatoriVALTATRODataTable
+    Public Function GetOperatoriVALTATROTable() As OperatoriVALTATRODataTable
         Return Me._tableSeven
     End Function
     
-    Public Function GetTableEight() As OperatoriOperazioneDataTable
+    Public Function GetOperatoriOperazioneTable() As OperatoriOperazioneDataTable
         Return Me._tableEight
     End Function
     
-    Public Function GetTableNine() As OperazioniDataTable
+    Public Function GetOperazioniTable() As OperazioniDataTable
         Return Me._tableNine
     End Function
     
-    Public Function GetTableTen() As ProvinceDataTable
+    Public Function GetProvinceTable() As ProvinceDataTable
         Return Me._tableTen
     End Function
     
-    Public Function GetTableEleven() As SquadreValtatroDataTable
+    Public Function GetSquadreValtatroTable() As SquadreValtatroDataTable
         Return Me._tableEleven
     End Function
     
-    Public Function GetTableTwelve() As SquadreOperazioneDataTable
+    Public Function GetSquadreOperazioneTable() As SquadreOperazioneDataTable
         Return Me._tableTwelve
     End Function
     
-    Public Function GetTableThirteen() As TableThirteen
+    Public Function GetToponimiTable() As TableThirteen
         Return Me._tableThirteen
     End Function
     
-    Public Function GetTableFourteen() As TableFourteen
+    Public Function GetVieTable() As TableFourteen
         Return Me._tableFourteen
     End Function
     

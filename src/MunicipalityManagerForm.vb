@@ -42,7 +42,7 @@ Public NotInheritable Class MunicipalityManagerForm
     Private Sub MunicipalityManagerForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' ProvinceBindingSource shows only the rows with sigla FC or RA, sorted by name.
-            Me.ProvinceAdapter.Fill(Me.DataSet.GetTableTen())
+            Me.ProvinceAdapter.Fill(Me.DataSet.GetProvinceTable())
 
             ' Reached only when the fill succeeds, so the edit handlers stay idle after a failed
             ' load.

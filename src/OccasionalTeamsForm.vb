@@ -73,8 +73,8 @@ Public Class OccasionalTeamsForm
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             RefreshLabels()
-            SquadreValtatroTA.FillSquadreValtatro(DBARF_DataSet_Valtatro.GetTableEleven())
-            SquadreSempliciTA.Fill(DBARF_DataSet.GetTableEleven())
+            SquadreValtatroTA.FillSquadreValtatro(DBARF_DataSet_Valtatro.GetSquadreValtatroTable())
+            SquadreSempliciTA.Fill(DBARF_DataSet.GetSquadreValtatroTable())
 
             Dim RowsOperatori As ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow()
 
@@ -285,7 +285,7 @@ Public Class OccasionalTeamsForm
 
             If Not OpInOperazione Then
                 DataAccess.ckDSquadraRef(CodSq)
-                SquadreSempliciTA.Fill(DBARF_DataSet.GetTableEleven())
+                SquadreSempliciTA.Fill(DBARF_DataSet.GetSquadreValtatroTable())
                 lbSquadre.SelectedIndex = -1
                 PulisciCampi()
                 gbDatiSq.Enabled = False
@@ -452,7 +452,7 @@ Public Class OccasionalTeamsForm
 
             End If
 
-            SquadreSempliciTA.Fill(DBARF_DataSet.GetTableEleven())
+            SquadreSempliciTA.Fill(DBARF_DataSet.GetSquadreValtatroTable())
             gbDatiSq.Enabled = False
             DatiModificati = False
             Return True

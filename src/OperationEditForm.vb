@@ -627,7 +627,7 @@ Public NotInheritable Class OperationEditForm
             Handles cbTipoOperazione.SelectedIndexChanged
         Try
             If Me.cbTipoOperazione.SelectedItem.ToString = ApplicationUtilities.SquadType.Combat.ToString Then
-                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
                 ' Lowering Maximum to 0 also drags Minimum (5 after a Pattuglia choice) down to 0
                 ' and clamps Value. Switching to Combat therefore does not throw.
                 Me.NumericUpDownNumObiet.Maximum = 0
@@ -639,7 +639,7 @@ Public NotInheritable Class OperationEditForm
                 Me.bOK.Enabled = True
             ElseIf Me.cbTipoOperazione.SelectedItem.ToString = ApplicationUtilities.SquadType.Pattuglia.ToString Then
 
-                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
                 Me.lObietBand.Text = StringResources.ResolveString(803219449)
                 If _IsDemoVersionOrOldDB Then
                     Me.NumericUpDownNumObiet.Maximum = 2
@@ -1175,9 +1175,9 @@ Public NotInheritable Class OperationEditForm
         Dim rw As DataGridViewRow
         Try
             If Me.cbSqOccasionali.Checked = True Then
-                Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetSquadreValtatroTable())
             Else
-                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
             End If
             For Each rw In dgvSqOp.Rows
                 iSq = CInt(rw.Cells(Me.ColNome.Name).Value)
@@ -1196,13 +1196,13 @@ Public NotInheritable Class OperationEditForm
     Private Sub cbSqOccasionali_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles cbSqOccasionali.CheckedChanged
         If (Me.cbSqOccasionali.Checked = True) Then
-            Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetSquadreValtatroTable())
             ' Changing the squad source sets the count to 0, which clears the grid, so no row
             ' keeps a squad from the other list.
             Me.NumericUpDown_NSq.Value = 0
 
         Else
-            Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
             Me.NumericUpDown_NSq.Value = 0
         End If
     End Sub

@@ -28,11 +28,11 @@ Public NotInheritable Class OperationsForm2
             ' A positive number is a championship: it loads only that championship's operations and
             ' shows the standings button. The default of 0 lists every operation.
             If NumOperazione > 0 Then
-                Me.OperazioniTA.FillBySingleOperazione(Me.DBARF_DataSet.GetTableNine(), NumOperazione)
+                Me.OperazioniTA.FillBySingleOperazione(Me.DBARF_DataSet.GetOperazioniTable(), NumOperazione)
 
                 Me.bClassifica.Visible = True
             Else
-                Me.OperazioniTA.Fill(Me.DBARF_DataSet.GetTableNine())
+                Me.OperazioniTA.Fill(Me.DBARF_DataSet.GetOperazioniTable())
             End If
 
             AsttaNumeriRighe()

@@ -113,10 +113,10 @@ Public NotInheritable Class TeamsForm
             'imposta i testi del form
             LoadFormText()
 
-            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
 
             If SquadraDemo Then
-                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetTableEleven()
+                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetSquadreValtatroTable()
                 ' In demo mode with more than one team, only the first row is bound. AcceptChanges
                 ' leaves the imported row Unchanged in the separate table.
                 If dt.Rows.Count > 1 Then
@@ -488,7 +488,7 @@ Public NotInheritable Class TeamsForm
                 If bcancella = False Then
                     DataAccess.ckDSquadraRef(idSq) 'comando che cancella la squadra dal database
                     'aggiorna l'elenco delle squadre e svuota il form
-                    Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetTableEleven())
+                    Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
                     Me.lbSquadreValtatro.SelectedIndex = -1
                     Call Me.SvuotaModificaSq()
                     Me.gbDatiSq.Enabled = False
@@ -671,9 +671,9 @@ Public NotInheritable Class TeamsForm
             End If
             ' The list is refilled after every save. In demo mode only the first team is bound
             ' again.
-            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
             If SquadraDemo Then
-                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetTableEleven()
+                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetSquadreValtatroTable()
                 Dim dtEstrazione As New ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable
                 dtEstrazione.ImportRow(dt.Rows(0))
                 dtEstrazione.AcceptChanges()

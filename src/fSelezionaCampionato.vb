@@ -72,7 +72,7 @@ Public Class fSelezionaCampionato
             ' IsLoaded is False here because binding raises CellValueChanged while the grid fills.
             ' Without it, every loaded value would be written back. ClearBeforeFill makes a reload
             ' replace the rows rather than append to them.
-            Me.CampionatiTA.Fill(Me.DBARF_DataSet.GetTableOne())
+            Me.CampionatiTA.Fill(Me.DBARF_DataSet.GetCampionatiTable())
 
             'Aggiorna il contatore dei campionati
             If DataAccess.GetCampionatiTable().Rows.Count > 0 Then

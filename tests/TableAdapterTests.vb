@@ -209,7 +209,7 @@ Public Class TableAdapterTests
         WindowJobsTests.OnUiThread(Sub()
                                        Using f As New OperationsForm2(2)
                                            f.Show()
-                                           Assert.Equal({1, 3}, Ids(f.DBARF_DataSet.GetTableNine()))
+                                           Assert.Equal({1, 3}, Ids(f.DBARF_DataSet.GetOperazioniTable()))
                                        End Using
                                    End Sub)
     End Sub
