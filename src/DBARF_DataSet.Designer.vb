@@ -13,33 +13,33 @@ Option Explicit On
 Partial Public NotInheritable Class DBARF_DataSet
     Inherits Global.System.Data.DataSet
     
-    Private _tableOne As CampionatiDataTable
+    Private _campionatiTable As CampionatiDataTable
     
-    Private _tableTwo As CodiciCaschettiDataTable
+    Private _codiciCaschettiTable As CodiciCaschettiDataTable
     
     Private _comuniTable As ComuniDataTable
     
-    Private _tableFour As FrazioniPaesiDataTable
+    Private _frazioniPaesiTable As FrazioniPaesiDataTable
     
-    Private _tableFive As ObietSquadraDataTable
+    Private _obietSquadraTable As ObietSquadraDataTable
     
-    Private _tableSix As ObiettiviDataTable
+    Private _obiettiviTable As ObiettiviDataTable
     
-    Private _tableSeven As OperatoriVALTATRODataTable
+    Private _operatoriVALTATROTable As OperatoriVALTATRODataTable
     
-    Private _tableEight As OperatoriOperazioneDataTable
+    Private _operatoriOperazioneTable As OperatoriOperazioneDataTable
     
-    Private _tableNine As OperazioniDataTable
+    Private _operazioniTable As OperazioniDataTable
     
-    Private _tableTen As ProvinceDataTable
+    Private _provinceTable As ProvinceDataTable
     
-    Private _tableEleven As SquadreValtatroDataTable
+    Private _squadreValtatroTable As SquadreValtatroDataTable
     
-    Private _tableTwelve As SquadreOperazioneDataTable
+    Private _squadreOperazioneTable As SquadreOperazioneDataTable
     
-    Private _tableThirteen As TableThirteen
+    Private _toponimiTable As TableThirteen
     
-    Private _tableFourteen As TableFourteen
+    Private _vieTable As TableFourteen
     
     Private _relationOne As Global.System.Data.DataRelation
     
@@ -188,11 +188,11 @@ Partial Public NotInheritable Class DBARF_DataSet
     End Sub
     
     Public Function GetCampionatiTable() As CampionatiDataTable
-        Return Me._tableOne
+        Return Me._campionatiTable
     End Function
     
     Public Function GetCodiciCaschettiTable() As CodiciCaschettiDataTable
-        Return Me._tableTwo
+        Return Me._codiciCaschettiTable
     End Function
     
     Public Function GetComuniTable() As ComuniDataTable
@@ -200,47 +200,47 @@ Partial Public NotInheritable Class DBARF_DataSet
     End Function
     
     Public Function GetFrazioniPaesiTable() As FrazioniPaesiDataTable
-        Return Me._tableFour
+        Return Me._frazioniPaesiTable
     End Function
     
     Public Function GetObietSquadraTable() As ObietSquadraDataTable
-        Return Me._tableFive
+        Return Me._obietSquadraTable
     End Function
     
     Public Function GetObiettiviTable() As ObiettiviDataTable
-        Return Me._tableSix
+        Return Me._obiettiviTable
     End Function
     
     Public Function GetOperatoriVALTATROTable() As OperatoriVALTATRODataTable
-        Return Me._tableSeven
+        Return Me._operatoriVALTATROTable
     End Function
     
     Public Function GetOperatoriOperazioneTable() As OperatoriOperazioneDataTable
-        Return Me._tableEight
+        Return Me._operatoriOperazioneTable
     End Function
     
     Public Function GetOperazioniTable() As OperazioniDataTable
-        Return Me._tableNine
+        Return Me._operazioniTable
     End Function
     
     Public Function GetProvinceTable() As ProvinceDataTable
-        Return Me._tableTen
+        Return Me._provinceTable
     End Function
     
     Public Function GetSquadreValtatroTable() As SquadreValtatroDataTable
-        Return Me._tableEleven
+        Return Me._squadreValtatroTable
     End Function
     
     Public Function GetSquadreOperazioneTable() As SquadreOperazioneDataTable
-        Return Me._tableTwelve
+        Return Me._squadreOperazioneTable
     End Function
     
     Public Function GetToponimiTable() As TableThirteen
-        Return Me._tableThirteen
+        Return Me._toponimiTable
     End Function
     
     Public Function GetVieTable() As TableFourteen
-        Return Me._tableFourteen
+        Return Me._vieTable
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -374,16 +374,16 @@ Partial Public NotInheritable Class DBARF_DataSet
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Friend Sub BindTables(ByVal initTable As Boolean)
-        Me._tableOne = CType(MyBase.Tables(StringResources.ResolveString(803256107)),CampionatiDataTable)
+        Me._campionatiTable = CType(MyBase.Tables(StringResources.ResolveString(803256107)),CampionatiDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableOne) Is Nothing) Then
-                Me._tableOne.InitVars
+            If (Not (Me._campionatiTable) Is Nothing) Then
+                Me._campionatiTable.InitVars
             End If
         End If
-        Me._tableTwo = CType(MyBase.Tables(StringResources.ResolveString(803254909)),CodiciCaschettiDataTable)
+        Me._codiciCaschettiTable = CType(MyBase.Tables(StringResources.ResolveString(803254909)),CodiciCaschettiDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableTwo) Is Nothing) Then
-                Me._tableTwo.InitVars
+            If (Not (Me._codiciCaschettiTable) Is Nothing) Then
+                Me._codiciCaschettiTable.InitVars
             End If
         End If
         Me._comuniTable = CType(MyBase.Tables(StringResources.ResolveString(803254516)),ComuniDataTable)
@@ -392,70 +392,70 @@ Partial Public NotInheritable Class DBARF_DataSet
                 Me._comuniTable.InitVars
             End If
         End If
-        Me._tableFour = CType(MyBase.Tables(StringResources.ResolveString(803254639)),FrazioniPaesiDataTable)
+        Me._frazioniPaesiTable = CType(MyBase.Tables(StringResources.ResolveString(803254639)),FrazioniPaesiDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableFour) Is Nothing) Then
-                Me._tableFour.InitVars
+            If (Not (Me._frazioniPaesiTable) Is Nothing) Then
+                Me._frazioniPaesiTable.InitVars
             End If
         End If
-        Me._tableFive = CType(MyBase.Tables(StringResources.ResolveString(803245683)),ObietSquadraDataTable)
+        Me._obietSquadraTable = CType(MyBase.Tables(StringResources.ResolveString(803245683)),ObietSquadraDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableFive) Is Nothing) Then
-                Me._tableFive.InitVars
+            If (Not (Me._obietSquadraTable) Is Nothing) Then
+                Me._obietSquadraTable.InitVars
             End If
         End If
-        Me._tableSix = CType(MyBase.Tables(StringResources.ResolveString(803245275)),ObiettiviDataTable)
+        Me._obiettiviTable = CType(MyBase.Tables(StringResources.ResolveString(803245275)),ObiettiviDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableSix) Is Nothing) Then
-                Me._tableSix.InitVars
+            If (Not (Me._obiettiviTable) Is Nothing) Then
+                Me._obiettiviTable.InitVars
             End If
         End If
-        Me._tableSeven = CType(MyBase.Tables(StringResources.ResolveString(803245381)),OperatoriVALTATRODataTable)
+        Me._operatoriVALTATROTable = CType(MyBase.Tables(StringResources.ResolveString(803245381)),OperatoriVALTATRODataTable)
         If (initTable = true) Then
-            If (Not (Me._tableSeven) Is Nothing) Then
-                Me._tableSeven.InitVars
+            If (Not (Me._operatoriVALTATROTable) Is Nothing) Then
+                Me._operatoriVALTATROTable.InitVars
             End If
         End If
-        Me._tableEight = CType(MyBase.Tables(StringResources.ResolveString(803244992)),OperatoriOperazioneDataTable)
+        Me._operatoriOperazioneTable = CType(MyBase.Tables(StringResources.ResolveString(803244992)),OperatoriOperazioneDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableEight) Is Nothing) Then
-                Me._tableEight.InitVars
+            If (Not (Me._operatoriOperazioneTable) Is Nothing) Then
+                Me._operatoriOperazioneTable.InitVars
             End If
         End If
-        Me._tableNine = CType(MyBase.Tables(StringResources.ResolveString(803244330)),OperazioniDataTable)
+        Me._operazioniTable = CType(MyBase.Tables(StringResources.ResolveString(803244330)),OperazioniDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableNine) Is Nothing) Then
-                Me._tableNine.InitVars
+            If (Not (Me._operazioniTable) Is Nothing) Then
+                Me._operazioniTable.InitVars
             End If
         End If
-        Me._tableTen = CType(MyBase.Tables(StringResources.ResolveString(803242055)),ProvinceDataTable)
+        Me._provinceTable = CType(MyBase.Tables(StringResources.ResolveString(803242055)),ProvinceDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableTen) Is Nothing) Then
-                Me._tableTen.InitProvinceColumns
+            If (Not (Me._provinceTable) Is Nothing) Then
+                Me._provinceTable.InitProvinceColumns
             End If
         End If
-        Me._tableEleven = CType(MyBase.Tables(StringResources.ResolveString(803242477)),SquadreValtatroDataTable)
+        Me._squadreValtatroTable = CType(MyBase.Tables(StringResources.ResolveString(803242477)),SquadreValtatroDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableEleven) Is Nothing) Then
-                Me._tableEleven.InitializeColumns
+            If (Not (Me._squadreValtatroTable) Is Nothing) Then
+                Me._squadreValtatroTable.InitializeColumns
             End If
         End If
-        Me._tableTwelve = CType(MyBase.Tables(StringResources.ResolveString(803249042)),SquadreOperazioneDataTable)
+        Me._squadreOperazioneTable = CType(MyBase.Tables(StringResources.ResolveString(803249042)),SquadreOperazioneDataTable)
         If (initTable = true) Then
-            If (Not (Me._tableTwelve) Is Nothing) Then
-                Me._tableTwelve.InitVars
+            If (Not (Me._squadreOperazioneTable) Is Nothing) Then
+                Me._squadreOperazioneTable.InitVars
             End If
         End If
-        Me._tableThirteen = CType(MyBase.Tables(StringResources.ResolveString(803247706)),TableThirteen)
+        Me._toponimiTable = CType(MyBase.Tables(StringResources.ResolveString(803247706)),TableThirteen)
         If (initTable = true) Then
-            If (Not (Me._tableThirteen) Is Nothing) Then
-                Me._tableThirteen.InitColumns
+            If (Not (Me._toponimiTable) Is Nothing) Then
+                Me._toponimiTable.InitColumns
             End If
         End If
-        Me._tableFourteen = CType(MyBase.Tables(StringResources.ResolveString(803248082)),TableFourteen)
+        Me._vieTable = CType(MyBase.Tables(StringResources.ResolveString(803248082)),TableFourteen)
         If (initTable = true) Then
-            If (Not (Me._tableFourteen) Is Nothing) Then
-                Me._tableFourteen.InitVieColumns
+            If (Not (Me._vieTable) Is Nothing) Then
+                Me._vieTable.InitVieColumns
             End If
         End If
         Me._relationOne = Me.GetRelationCollection()(StringResources.ResolveString(803242076))
