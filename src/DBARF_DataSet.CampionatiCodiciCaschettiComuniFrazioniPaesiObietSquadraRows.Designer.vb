@@ -8,10 +8,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDCampionato() As Integer
             Get
-                Return CType(Me(Me._campionatiTable.IdColumn),Integer)
+                Return CType(Me(Me._campionatiTable.IDCampionatoColumn),Integer)
             End Get
             Set
-                Me(Me._campionatiTable.IdColumn) = value
+                Me(Me._campionatiTable.IDCampionatoColumn) = value
             End Set
         End Property
         
@@ -20,13 +20,13 @@ Partial Public Class DBARF_DataSet
         Public Property DataCreazione() As Date
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.StartDateColumn),Date)
+                    Return CType(Me(Me._campionatiTable.DataCreazioneColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'DataCreazione' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.StartDateColumn) = value
+                Me(Me._campionatiTable.DataCreazioneColumn) = value
             End Set
         End Property
         
@@ -35,13 +35,13 @@ Partial Public Class DBARF_DataSet
         Public Property DataInizio() As Date
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.EndDateColumn),Date)
+                    Return CType(Me(Me._campionatiTable.DataInizioColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'DataInizio' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.EndDateColumn) = value
+                Me(Me._campionatiTable.DataInizioColumn) = value
             End Set
         End Property
         
@@ -50,13 +50,13 @@ Partial Public Class DBARF_DataSet
         Public Property DataFine() As Date
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.RegistrationDateColumn),Date)
+                    Return CType(Me(Me._campionatiTable.DataFineColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'DataFine' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.RegistrationDateColumn) = value
+                Me(Me._campionatiTable.DataFineColumn) = value
             End Set
         End Property
         
@@ -65,13 +65,13 @@ Partial Public Class DBARF_DataSet
         Public Property NomeCampionato() As String
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.NameColumn),String)
+                    Return CType(Me(Me._campionatiTable.NomeCampionatoColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'NomeCampionato' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.NameColumn) = value
+                Me(Me._campionatiTable.NomeCampionatoColumn) = value
             End Set
         End Property
         
@@ -80,74 +80,74 @@ Partial Public Class DBARF_DataSet
         Public Property Note() As String
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.DescriptionColumn),String)
+                    Return CType(Me(Me._campionatiTable.NoteColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Note' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.DescriptionColumn) = value
+                Me(Me._campionatiTable.NoteColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataCreazioneNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.StartDateColumn)
+            Return Me.IsNull(Me._campionatiTable.DataCreazioneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataCreazioneNull()
-            Me(Me._campionatiTable.StartDateColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.DataCreazioneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataInizioNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.EndDateColumn)
+            Return Me.IsNull(Me._campionatiTable.DataInizioColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataInizioNull()
-            Me(Me._campionatiTable.EndDateColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.DataInizioColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataFineNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.RegistrationDateColumn)
+            Return Me.IsNull(Me._campionatiTable.DataFineColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataFineNull()
-            Me(Me._campionatiTable.RegistrationDateColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.DataFineColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeCampionatoNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.NameColumn)
+            Return Me.IsNull(Me._campionatiTable.NomeCampionatoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeCampionatoNull()
-            Me(Me._campionatiTable.NameColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.NomeCampionatoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNoteNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.DescriptionColumn)
+            Return Me.IsNull(Me._campionatiTable.NoteColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNoteNull()
-            Me(Me._campionatiTable.DescriptionColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.NoteColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

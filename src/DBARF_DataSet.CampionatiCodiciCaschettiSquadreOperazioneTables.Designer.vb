@@ -16,11 +16,11 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(Global.StringResources.ResolveString(803252050))
-            Me._dateOneColumn = MyBase.Columns(Global.StringResources.ResolveString(803256090))
-            Me._dateTwoColumn = MyBase.Columns(Global.StringResources.ResolveString(803256078))
-            Me._dateThreeColumn = MyBase.Columns(Global.StringResources.ResolveString(803255549))
+            Me._dataCreazioneColumn = MyBase.Columns(Global.StringResources.ResolveString(803256090))
+            Me._dataInizioColumn = MyBase.Columns(Global.StringResources.ResolveString(803256078))
+            Me._dataFineColumn = MyBase.Columns(Global.StringResources.ResolveString(803255549))
             Me._nameColumn = MyBase.Columns(Global.StringResources.ResolveString(803255534))
-            Me._descriptionColumn = MyBase.Columns(Global.StringResources.ResolveString(803255505))
+            Me._noteColumn = MyBase.Columns(Global.StringResources.ResolveString(803255505))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -28,21 +28,21 @@ Partial Public Class DBARF_DataSet
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803252050), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._dateOneColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256090), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._dateOneColumn)
-            Me._dateTwoColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256078), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._dateTwoColumn)
-            Me._dateThreeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._dateThreeColumn)
+            Me._dataCreazioneColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256090), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataCreazioneColumn)
+            Me._dataInizioColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256078), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataInizioColumn)
+            Me._dataFineColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataFineColumn)
             Me._nameColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255534), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._nameColumn)
-            Me._descriptionColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._descriptionColumn)
+            Me._noteColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._noteColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
             Me._nameColumn.MaxLength = 255
-            Me._descriptionColumn.MaxLength = 536870910
+            Me._noteColumn.MaxLength = 536870910
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -144,7 +144,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationTwentyFive)
         Me._relationTwentySix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245706), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetRankColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentySix)
-        Me._relationTwentySeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254928), New Global.System.Data.DataColumn() {Me._campionatiTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.CampionatiIdColumn()}, False)
+        Me._relationTwentySeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254928), New Global.System.Data.DataColumn() {Me._campionatiTable.IDCampionatoColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.CampionatiIdColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentySeven)
     End Sub
     

@@ -554,15 +554,15 @@ Partial Public Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _dateOneColumn As Global.System.Data.DataColumn
+        Private _dataCreazioneColumn As Global.System.Data.DataColumn
         
-        Private _dateTwoColumn As Global.System.Data.DataColumn
+        Private _dataInizioColumn As Global.System.Data.DataColumn
         
-        Private _dateThreeColumn As Global.System.Data.DataColumn
+        Private _dataFineColumn As Global.System.Data.DataColumn
         
         Private _nameColumn As Global.System.Data.DataColumn
         
-        Private _descriptionColumn As Global.System.Data.DataColumn
+        Private _noteColumn As Global.System.Data.DataColumn
         
         Private _campionatiRowChanging As CampionatiRowChangeEventHandler
         
@@ -607,28 +607,28 @@ Partial Public Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function IDCampionatoColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function StartDateColumn() As Global.System.Data.DataColumn
-            Return Me._dateOneColumn
+        Public Function DataCreazioneColumn() As Global.System.Data.DataColumn
+            Return Me._dataCreazioneColumn
         End Function
         
-        Public Function EndDateColumn() As Global.System.Data.DataColumn
-            Return Me._dateTwoColumn
+        Public Function DataInizioColumn() As Global.System.Data.DataColumn
+            Return Me._dataInizioColumn
         End Function
         
-        Public Function RegistrationDateColumn() As Global.System.Data.DataColumn
-            Return Me._dateThreeColumn
+        Public Function DataFineColumn() As Global.System.Data.DataColumn
+            Return Me._dataFineColumn
         End Function
         
-        Public Function NameColumn() As Global.System.Data.DataColumn
+        Public Function NomeCampionatoColumn() As Global.System.Data.DataColumn
             Return Me._nameColumn
         End Function
         
-        Public Function DescriptionColumn() As Global.System.Data.DataColumn
-            Return Me._descriptionColumn
+        Public Function NoteColumn() As Global.System.Data.DataColumn
+            Return Me._noteColumn
         End Function
         
         Public Function RowCount() As Integer

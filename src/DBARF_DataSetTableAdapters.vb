@@ -182,7 +182,7 @@ Public Class CampionatiTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.CampionatiDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.StartDateColumn(), t.EndDateColumn(), t.RegistrationDateColumn(), t.NameColumn(), t.DescriptionColumn()}
+        Return New DataColumn() {t.IDCampionatoColumn(), t.DataCreazioneColumn(), t.DataInizioColumn(), t.DataFineColumn(), t.NomeCampionatoColumn(), t.NoteColumn()}
     End Function
 End Class
 

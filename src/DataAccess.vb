@@ -508,7 +508,7 @@ Module DataAccess
             'Creo una nuova riga della tabella campionati
             Dim NewRowCampionato As DBARF_DataSet.CampionatiRow = GetCampionatiTable().NewCampionatiRow()
             'Eseguo una query che mi restituisca il codice campionato da utilizzare
-            DrCampionato = GetCampionatiTable().Select(GetCampionatiTable().IdColumn.ColumnName & StringResources.ResolveString(803219808) & GetCampionatiTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+            DrCampionato = GetCampionatiTable().Select(GetCampionatiTable().IDCampionatoColumn.ColumnName & StringResources.ResolveString(803219808) & GetCampionatiTable().IDCampionatoColumn.ColumnName & StringResources.ResolveString(803256827))
 
             ' An empty result, whether from an empty table or a filter that matches nothing,
             ' starts numbering at 1.
@@ -517,7 +517,7 @@ Module DataAccess
                 NewRowCampionato.IDCampionato = 1
             Else
                 'aggiungo 1 ai codCampionato
-                NewRowCampionato.IDCampionato = CInt(DrCampionato(0).Item(GetCampionatiTable().IdColumn.ColumnName)) + 1
+                NewRowCampionato.IDCampionato = CInt(DrCampionato(0).Item(GetCampionatiTable().IDCampionatoColumn.ColumnName)) + 1
             End If
 
             'al codice Campionato aggiungo tutti gli altri dati scelti dall'utente

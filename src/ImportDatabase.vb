@@ -173,8 +173,8 @@ Public NotInheritable Class ImportDatabase
 
     Private Sub InsertCampionato(ByVal nRecord As String())
         With DataAccess.GetCampionatiTable
-            If IsMapped(mCampionati, Field(nRecord, .IdColumn)) Then Exit Sub
-            Add(mCampionati, Field(nRecord, .IdColumn), DataAccess.ckSCampionato(Text(nRecord, .NameColumn), DateField(nRecord, .StartDateColumn), DateField(nRecord, .EndDateColumn), DateField(nRecord, .RegistrationDateColumn), Text(nRecord, .DescriptionColumn)))
+            If IsMapped(mCampionati, Field(nRecord, .IDCampionatoColumn)) Then Exit Sub
+            Add(mCampionati, Field(nRecord, .IDCampionatoColumn), DataAccess.ckSCampionato(Text(nRecord, .NomeCampionatoColumn), DateField(nRecord, .DataCreazioneColumn), DateField(nRecord, .DataInizioColumn), DateField(nRecord, .DataFineColumn), Text(nRecord, .NoteColumn)))
         End With
     End Sub
 

@@ -246,7 +246,7 @@ Public Class fSelezionaCampionato
                         Select Case fsNomeColonna
 
                             Case ColDataInizio.Name
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().EndDateColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DataInizioColumn.ColumnName, fsNuovoValore)
 
                             Case ColDataFine.Name
 
@@ -256,13 +256,13 @@ Public Class fSelezionaCampionato
                                     fsNuovoValore = DateFormatHelper.GetDefaultDate().ToString
                                 End If
 
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().RegistrationDateColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DataFineColumn.ColumnName, fsNuovoValore)
 
                             Case ColNomeCampionato.Name
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NameColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NomeCampionatoColumn.ColumnName, fsNuovoValore)
 
                             Case ColNote.Name
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DescriptionColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NoteColumn.ColumnName, fsNuovoValore)
 
                         End Select
 
