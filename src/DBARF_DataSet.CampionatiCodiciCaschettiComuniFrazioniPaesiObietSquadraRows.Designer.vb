@@ -192,13 +192,13 @@ Partial Public Class DBARF_DataSet
         Public Property CodOperatore() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._codiciCaschettiTable.GetValueColumn()),Integer)
+                    Return CType(Me(Me._codiciCaschettiTable.GetCodOperatoreColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'CodOperatore' nella tabella 'CodiciCaschetti' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._codiciCaschettiTable.GetValueColumn()) = value
+                Me(Me._codiciCaschettiTable.GetCodOperatoreColumn()) = value
             End Set
         End Property
         
@@ -207,13 +207,13 @@ Partial Public Class DBARF_DataSet
         Public Property CodCaschetto() As String
             Get
                 Try 
-                    Return CType(Me(Me._codiciCaschettiTable.GetCodeColumn()),String)
+                    Return CType(Me(Me._codiciCaschettiTable.GetCodCaschettoColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'CodCaschetto' nella tabella 'CodiciCaschetti' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._codiciCaschettiTable.GetCodeColumn()) = value
+                Me(Me._codiciCaschettiTable.GetCodCaschettoColumn()) = value
             End Set
         End Property
         
@@ -222,13 +222,13 @@ Partial Public Class DBARF_DataSet
         Public Property Predefinito() As Boolean
             Get
                 Try 
-                    Return CType(Me(Me._codiciCaschettiTable.GetActiveColumn()),Boolean)
+                    Return CType(Me(Me._codiciCaschettiTable.GetPredefinitoColumn()),Boolean)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Predefinito' nella tabella 'CodiciCaschetti' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._codiciCaschettiTable.GetActiveColumn()) = value
+                Me(Me._codiciCaschettiTable.GetPredefinitoColumn()) = value
             End Set
         End Property
         
@@ -246,37 +246,37 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodOperatoreNull() As Boolean
-            Return Me.IsNull(Me._codiciCaschettiTable.GetValueColumn())
+            Return Me.IsNull(Me._codiciCaschettiTable.GetCodOperatoreColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodOperatoreNull()
-            Me(Me._codiciCaschettiTable.GetValueColumn()) = Global.System.Convert.DBNull
+            Me(Me._codiciCaschettiTable.GetCodOperatoreColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodCaschettoNull() As Boolean
-            Return Me.IsNull(Me._codiciCaschettiTable.GetCodeColumn())
+            Return Me.IsNull(Me._codiciCaschettiTable.GetCodCaschettoColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodCaschettoNull()
-            Me(Me._codiciCaschettiTable.GetCodeColumn()) = Global.System.Convert.DBNull
+            Me(Me._codiciCaschettiTable.GetCodCaschettoColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsPredefinitoNull() As Boolean
-            Return Me.IsNull(Me._codiciCaschettiTable.GetActiveColumn())
+            Return Me.IsNull(Me._codiciCaschettiTable.GetPredefinitoColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetPredefinitoNull()
-            Me(Me._codiciCaschettiTable.GetActiveColumn()) = Global.System.Convert.DBNull
+            Me(Me._codiciCaschettiTable.GetPredefinitoColumn()) = Global.System.Convert.DBNull
         End Sub
     End Class
     

@@ -171,11 +171,11 @@ Partial Public Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _valueColumn As Global.System.Data.DataColumn
+        Private _codOperatoreColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
+        Private _codCaschettoColumn As Global.System.Data.DataColumn
         
-        Private _activeColumn As Global.System.Data.DataColumn
+        Private _predefinitoColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -216,16 +216,16 @@ Partial Public Class DBARF_DataSet
             Return Me._idColumn
         End Function
         
-        Public Function GetValueColumn() As Global.System.Data.DataColumn
-            Return Me._valueColumn
+        Public Function GetCodOperatoreColumn() As Global.System.Data.DataColumn
+            Return Me._codOperatoreColumn
         End Function
         
-        Public Function GetCodeColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn
+        Public Function GetCodCaschettoColumn() As Global.System.Data.DataColumn
+            Return Me._codCaschettoColumn
         End Function
         
-        Public Function GetActiveColumn() As Global.System.Data.DataColumn
-            Return Me._activeColumn
+        Public Function GetPredefinitoColumn() As Global.System.Data.DataColumn
+            Return Me._predefinitoColumn
         End Function
         
         Public Function GetRowCount() As Integer
@@ -291,9 +291,9 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(Global.StringResources.ResolveString(803254887))
-            Me._valueColumn = MyBase.Columns(Global.StringResources.ResolveString(803250818))
-            Me._codeColumn = MyBase.Columns(Global.StringResources.ResolveString(803254878))
-            Me._activeColumn = MyBase.Columns(Global.StringResources.ResolveString(803254851))
+            Me._codOperatoreColumn = MyBase.Columns(Global.StringResources.ResolveString(803250818))
+            Me._codCaschettoColumn = MyBase.Columns(Global.StringResources.ResolveString(803254878))
+            Me._predefinitoColumn = MyBase.Columns(Global.StringResources.ResolveString(803254851))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -301,17 +301,17 @@ Partial Public Class DBARF_DataSet
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254887), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._valueColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803250818), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._valueColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254878), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
-            Me._activeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254851), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._activeColumn)
+            Me._codOperatoreColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803250818), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codOperatoreColumn)
+            Me._codCaschettoColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254878), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codCaschettoColumn)
+            Me._predefinitoColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254851), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._predefinitoColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AutoIncrement = true
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
-            Me._codeColumn.MaxLength = 50
+            Me._codCaschettoColumn.MaxLength = 50
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -42,7 +42,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me._vieTable = New TableFourteen()
         MyBase.Tables.Add(Me._vieTable)
         Dim fkc As Global.System.Data.ForeignKeyConstraint
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetValueColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()})
         Me._codiciCaschettiTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationTwo)
         Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetSecondColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThree)
-        Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetValueColumn()}, False)
+        Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFour)
         Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.ObjectiveIdColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFive)

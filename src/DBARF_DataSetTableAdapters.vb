@@ -347,6 +347,6 @@ Public Class CodiciCaschettiTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.CodiciCaschettiDataTable) As DataColumn()
-        Return New DataColumn() {t.GetIdColumn(), t.GetValueColumn(), t.GetCodeColumn(), t.GetActiveColumn()}
+        Return New DataColumn() {t.GetIdColumn(), t.GetCodOperatoreColumn(), t.GetCodCaschettoColumn(), t.GetPredefinitoColumn()}
     End Function
 End Class

@@ -92,7 +92,7 @@ Public Class DeviceConfigForm
                 Dim codici As New List(Of String)
                 With DataAccess.GetCodiciCaschettiTable()
                     For Each codice As DataRow In .Rows
-                        If codice.RowState <> DataRowState.Deleted AndAlso DateFormatHelper.ToSafeInteger(codice(.GetValueColumn)) = codOperatore Then codici.Add(DateFormatHelper.ToSafeString(codice(.GetCodeColumn)))
+                        If codice.RowState <> DataRowState.Deleted AndAlso DateFormatHelper.ToSafeInteger(codice(.GetCodOperatoreColumn)) = codOperatore Then codici.Add(DateFormatHelper.ToSafeString(codice(.GetCodCaschettoColumn)))
                     Next
                 End With
                 dgvCaschetti.Rows.Add(nome, String.Join(", ", codici.ToArray()), String.Empty, String.Empty, riga(.IdColumn))

@@ -227,7 +227,7 @@ Public NotInheritable Class ImportDatabase
     Private Sub InsertCaschetto(ByVal nRecord As String())
         With DataAccess.GetCodiciCaschettiTable
             If IsMapped(mCodiciCaschetti, Field(nRecord, .GetIdColumn)) Then Exit Sub
-            DataAccess.ckSCodiceCaschetto(NewId(mOperatoriValtatro, Field(nRecord, .GetValueColumn)), Text(nRecord, .GetCodeColumn), Bool(nRecord, .GetActiveColumn))
+            DataAccess.ckSCodiceCaschetto(NewId(mOperatoriValtatro, Field(nRecord, .GetCodOperatoreColumn)), Text(nRecord, .GetCodCaschettoColumn), Bool(nRecord, .GetPredefinitoColumn))
             ' The insert returns no id; the listing only keeps a repeated code from being added twice.
             Add(mCodiciCaschetti, Field(nRecord, .GetIdColumn), 0)
         End With

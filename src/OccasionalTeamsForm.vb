@@ -666,7 +666,7 @@ Public Class OccasionalTeamsForm
                     ' For picked rows this is the source team's code, which unticking that team
                     ' relies on to remove them. For loaded rows it is the occasional team's code.
                     .Item(ColCodSquadra.Index, .RowCount - 1).Value = CodSquadra
-                    .Item(ColCodCaschetto.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetCodiciCaschettiTable().GetCodeColumn.ColumnName).ToString
+                    .Item(ColCodCaschetto.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn.ColumnName).ToString
                 End With
             Next
         Catch ex As Exception

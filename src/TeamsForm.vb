@@ -291,13 +291,13 @@ Public NotInheritable Class TeamsForm
                         Else
                             dgvOperatori.Rows.Add()
                             dgvOperatori.Item(ColNome.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
-                            If row.Item(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName).ToString <> String.Empty Then
+                            If row.Item(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName).ToString <> String.Empty Then
                                 'se c'è il cod caschetto allora c'è la presenza Si
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascSi
                             Else
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascNo
                             End If
-                            dgvOperatori.Item(ColCodCaschetto.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName).ToString
+                            dgvOperatori.Item(ColCodCaschetto.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName).ToString
                             dgvOperatori.Item(ColCodOperatore.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName).ToString
                             'inserisce in tempNome il nome trovato così da evitare ripetizioni nella visualizzazione
                             tempNome = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
@@ -858,7 +858,7 @@ Public NotInheritable Class TeamsForm
                         End If
                     Next
                     'controlla se il codice è già presente nel database
-                    drCodici = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName & "=" & DateFormatHelper.QuoteText(fAcq.CodCaschetto))
+                    drCodici = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName & "=" & DateFormatHelper.QuoteText(fAcq.CodCaschetto))
                     If drCodici.Length > 0 Then
                         bPresente = True
                     End If
@@ -872,7 +872,7 @@ Public NotInheritable Class TeamsForm
                         ' queued here.
                         If Not bClickSqAgg Then
                             codOper = CInt(.Cells(Me.ColCodOperatore.Name).Value)
-                            drAbbinati = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetValueColumn().ColumnName & "=" & CStr(codOper) & " AND " & DataAccess.GetCodiciCaschettiTable().GetActiveColumn().ColumnName & StringResources.ResolveString(803240472))
+                            drAbbinati = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetCodOperatoreColumn().ColumnName & "=" & CStr(codOper) & " AND " & DataAccess.GetCodiciCaschettiTable().GetPredefinitoColumn().ColumnName & StringResources.ResolveString(803240472))
                             If drAbbinati.Length > 0 Then
                                 Listasquadre.Add(New RankedRow(riga, 11))
                             Else
