@@ -100,7 +100,7 @@ Friend Module ApplicationUtilities
             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                 target.Items.Add(StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512))
                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                    target.Items.Add(row(DataAccess.GetComuniTable().CodeColumn().ColumnName))
+                    target.Items.Add(row(DataAccess.GetComuniTable().DenominazioneColumn().ColumnName))
                 Next
                 target.Enabled = True
                 ' Index 0 is the prompt entry, so no real row is preselected.

@@ -299,10 +299,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDComune() As Integer
             Get
-                Return CType(Me(Me._comuniTable.IdColumn),Integer)
+                Return CType(Me(Me._comuniTable.IDComuneColumn),Integer)
             End Get
             Set
-                Me(Me._comuniTable.IdColumn) = value
+                Me(Me._comuniTable.IDComuneColumn) = value
             End Set
         End Property
         
@@ -311,13 +311,13 @@ Partial Public Class DBARF_DataSet
         Public Property codComune() As String
             Get
                 Try 
-                    Return CType(Me(Me._comuniTable.NameColumn),String)
+                    Return CType(Me(Me._comuniTable.codComuneColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'codComune' nella tabella 'Comuni' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._comuniTable.NameColumn) = value
+                Me(Me._comuniTable.codComuneColumn) = value
             End Set
         End Property
         
@@ -328,11 +328,11 @@ Partial Public Class DBARF_DataSet
                 If Me.IsDenominazioneNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me._comuniTable.CodeColumn),String)
+                    Return CType(Me(Me._comuniTable.DenominazioneColumn),String)
                 End If
             End Get
             Set
-                Me(Me._comuniTable.CodeColumn) = value
+                Me(Me._comuniTable.DenominazioneColumn) = value
             End Set
         End Property
         
@@ -341,13 +341,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDProvincia() As String
             Get
                 Try 
-                    Return CType(Me(Me._comuniTable.ProvinceIdColumn),String)
+                    Return CType(Me(Me._comuniTable.IDProvinciaColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDProvincia' nella tabella 'Comuni' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._comuniTable.ProvinceIdColumn) = value
+                Me(Me._comuniTable.IDProvinciaColumn) = value
             End Set
         End Property
         
@@ -365,37 +365,37 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IscodComuneNull() As Boolean
-            Return Me.IsNull(Me._comuniTable.NameColumn)
+            Return Me.IsNull(Me._comuniTable.codComuneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetcodComuneNull()
-            Me(Me._comuniTable.NameColumn) = Global.System.Convert.DBNull
+            Me(Me._comuniTable.codComuneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDenominazioneNull() As Boolean
-            Return Me.IsNull(Me._comuniTable.CodeColumn)
+            Return Me.IsNull(Me._comuniTable.DenominazioneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDenominazioneNull()
-            Me(Me._comuniTable.CodeColumn) = Global.System.Convert.DBNull
+            Me(Me._comuniTable.DenominazioneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDProvinciaNull() As Boolean
-            Return Me.IsNull(Me._comuniTable.ProvinceIdColumn)
+            Return Me.IsNull(Me._comuniTable.IDProvinciaColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDProvinciaNull()
-            Me(Me._comuniTable.ProvinceIdColumn) = Global.System.Convert.DBNull
+            Me(Me._comuniTable.IDProvinciaColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

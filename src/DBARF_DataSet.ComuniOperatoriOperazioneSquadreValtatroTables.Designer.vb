@@ -14,8 +14,8 @@ Partial Public Class DBARF_DataSet
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(Global.StringResources.ResolveString(803254503))
             Me._codeColumn = MyBase.Columns(Global.StringResources.ResolveString(803254480))
-            Me._codeColumn2 = MyBase.Columns(Global.StringResources.ResolveString(803254464))
-            Me._abbreviationColumn = MyBase.Columns(Global.StringResources.ResolveString(803254452))
+            Me._denominazioneColumn = MyBase.Columns(Global.StringResources.ResolveString(803254464))
+            Me._idProvinciaColumn = MyBase.Columns(Global.StringResources.ResolveString(803254452))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -25,16 +25,16 @@ Partial Public Class DBARF_DataSet
             MyBase.Columns.Add(Me._idColumn)
             Me._codeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254480), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._codeColumn)
-            Me._codeColumn2 = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254464), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn2)
-            Me._abbreviationColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._abbreviationColumn)
+            Me._denominazioneColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254464), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._denominazioneColumn)
+            Me._idProvinciaColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idProvinciaColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
             Me._codeColumn.MaxLength = 8
-            Me._codeColumn2.MaxLength = 40
-            Me._abbreviationColumn.MaxLength = 8
+            Me._denominazioneColumn.MaxLength = 40
+            Me._idProvinciaColumn.MaxLength = 8
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -112,11 +112,11 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationNine)
         Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.SquadraIdColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTen)
-        Me._relationEleven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254772), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._comuniTable.ProvinceIdColumn()}, False)
+        Me._relationEleven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254772), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._comuniTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEleven)
-        Me._relationTwelve = New Global.System.Data.DataRelation(StringResources.ResolveString(803254751), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetSequenceColumn()}, False)
+        Me._relationTwelve = New Global.System.Data.DataRelation(StringResources.ResolveString(803254751), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetSequenceColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwelve)
-        Me._relationThirteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254725), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.ComuniIdColumn()}, False)
+        Me._relationThirteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254725), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.ComuniIdColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThirteen)
         Me._relationFourteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245805), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.FrazioniPaesiIdColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFourteen)
@@ -124,9 +124,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationFifteen)
         Me._relationSixteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242088), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.VieIdColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSixteen)
-        Me._relationSeventeen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254702), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn4()}, False)
+        Me._relationSeventeen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254702), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn4()}, False)
         Me.GetRelationCollection().Add(Me._relationSeventeen)
-        Me._relationEighteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254679), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn12()}, False)
+        Me._relationEighteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254679), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn12()}, False)
         Me.GetRelationCollection().Add(Me._relationEighteen)
         Me._relationNineteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245775), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn5()}, False)
         Me.GetRelationCollection().Add(Me._relationNineteen)
@@ -140,7 +140,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationTwentyThree)
         Me._relationTwentyFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803249097), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn14()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyFour)
-        Me._relationTwentyFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803254655), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetCodeColumn()}, False)
+        Me._relationTwentyFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803254655), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetCodeColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyFive)
         Me._relationTwentySix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245706), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetRankColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentySix)
@@ -298,9 +298,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         
         Private _codeColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn2 As Global.System.Data.DataColumn
+        Private _denominazioneColumn As Global.System.Data.DataColumn
         
-        Private _abbreviationColumn As Global.System.Data.DataColumn
+        Private _idProvinciaColumn As Global.System.Data.DataColumn
         
         Private _comuniRowChangingHandler As ComuniRowChangeEventHandler
         
@@ -345,20 +345,20 @@ Partial Public NotInheritable Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function IDComuneColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function NameColumn() As Global.System.Data.DataColumn
+        Public Function codComuneColumn() As Global.System.Data.DataColumn
             Return Me._codeColumn
         End Function
         
-        Public Function CodeColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn2
+        Public Function DenominazioneColumn() As Global.System.Data.DataColumn
+            Return Me._denominazioneColumn
         End Function
         
-        Public Function ProvinceIdColumn() As Global.System.Data.DataColumn
-            Return Me._abbreviationColumn
+        Public Function IDProvinciaColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaColumn
         End Function
         
         Public Function GetRowCount() As Integer

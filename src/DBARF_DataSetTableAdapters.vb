@@ -311,7 +311,7 @@ Public Class ComuniTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ComuniDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.NameColumn(), t.CodeColumn(), t.ProvinceIdColumn()}
+        Return New DataColumn() {t.IDComuneColumn(), t.codComuneColumn(), t.DenominazioneColumn(), t.IDProvinciaColumn()}
     End Function
 End Class
 

@@ -749,8 +749,8 @@ Module DataAccess
                         ' The province filter reads DrProv through the Comuni table's province-id
                         ' column name. The Province table must therefore have a column with
                         ' exactly that name, or the lookup throws.
-                        DrComun = GetComuniTable().Select(GetComuniTable().CodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDComune) & StringResources.ResolveString(803255872) & GetComuniTable().ProvinceIdColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().ProvinceIdColumn.ColumnName).ToString)
-                        NewRowOperazione.IDComune = CInt(DrComun(0).Item(GetComuniTable().IdColumn.ColumnName))
+                        DrComun = GetComuniTable().Select(GetComuniTable().DenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDComune) & StringResources.ResolveString(803255872) & GetComuniTable().IDProvinciaColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().IDProvinciaColumn.ColumnName).ToString)
+                        NewRowOperazione.IDComune = CInt(DrComun(0).Item(GetComuniTable().IDComuneColumn.ColumnName))
 
                         Dim _nomeFrazione As String
                         ' In Visual Basic a String compares equal to Nothing when it is empty, so
@@ -1373,8 +1373,8 @@ Module DataAccess
 
                     If Not (Comune = StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512)) Then
                         Dim DrComun() As System.Data.DataRow
-                        DrComun = GetComuniTable().Select(GetComuniTable().CodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Comune) & StringResources.ResolveString(803255872) & GetComuniTable().ProvinceIdColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().ProvinceIdColumn.ColumnName).ToString)
-                        NewRowSqR.IDComuneRef = CInt(DrComun(0).Item(GetComuniTable().IdColumn.ColumnName))
+                        DrComun = GetComuniTable().Select(GetComuniTable().DenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Comune) & StringResources.ResolveString(803255872) & GetComuniTable().IDProvinciaColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().IDProvinciaColumn.ColumnName).ToString)
+                        NewRowSqR.IDComuneRef = CInt(DrComun(0).Item(GetComuniTable().IDComuneColumn.ColumnName))
 
                         'carico la frazione solo in caso selez sia nominativo 
                         Dim _nomeFrazione As String

@@ -69,15 +69,15 @@ Public NotInheritable Class MunicipalityManagerForm
 
         Dim _dr As DataRow()
 
-        _dr = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().ProvinceIdColumn.ColumnName & " = " & _idprov, DataAccess.GetComuniTable().CodeColumn.ColumnName & " ASC")
+        _dr = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IDProvinciaColumn.ColumnName & " = " & _idprov, DataAccess.GetComuniTable().DenominazioneColumn.ColumnName & " ASC")
 
         For Each dr As DataRow In _dr
 
             With MunicipalitiesGrid
 
                 .Rows.Add()
-                .Item(MunicipalityNameColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().CodeColumn.ColumnName)
-                .Item(MunicipalityIdColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().IdColumn.ColumnName)
+                .Item(MunicipalityNameColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().DenominazioneColumn.ColumnName)
+                .Item(MunicipalityIdColumn.Name, .RowCount - 1).Value = dr.Item(DataAccess.GetComuniTable().IDComuneColumn.ColumnName)
 
             End With
 

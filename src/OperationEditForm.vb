@@ -167,7 +167,7 @@ Public NotInheritable Class OperationEditForm
                 cbDisAutArma.Checked = LiOp.DisattAutomaticaArma
 
                 RwProv = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(LiOp.IDProvincia)))
-                RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
+                RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IDComuneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
                 RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetKeyColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
                 RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
 
@@ -175,7 +175,7 @@ Public NotInheritable Class OperationEditForm
                 ' guard is clear), and that handler fills the next combo. So the province must be
                 ' set before the comune, and the comune before the frazione and the street.
                 Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName)
-                Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().CodeColumn().ColumnName)
+                Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().DenominazioneColumn().ColumnName)
                 Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn().ColumnName)
                 ' Street items read "<TipoVia> <NomeVia>" with one space between them, for example
                 ' "Via Roma". The text must match an item exactly to be selected.
