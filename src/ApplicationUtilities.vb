@@ -133,7 +133,7 @@ Friend Module ApplicationUtilities
             target.Items.Clear()
             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                    target.Items.Add(row(DataAccess.GetFrazioniPaesiTable().GetNameColumn().ColumnName))
+                    target.Items.Add(row(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn().ColumnName))
                 Next
                 target.Enabled = True
                 ' Selector 1 gets no prompt entry, so index 0 selects the first real row.

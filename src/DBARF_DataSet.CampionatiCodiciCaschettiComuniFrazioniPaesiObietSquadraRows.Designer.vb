@@ -468,10 +468,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDFrazione() As Integer
             Get
-                Return CType(Me(Me._frazioniPaesiTable.GetKeyColumn()),Integer)
+                Return CType(Me(Me._frazioniPaesiTable.GetIDFrazioneColumn()),Integer)
             End Get
             Set
-                Me(Me._frazioniPaesiTable.GetKeyColumn()) = value
+                Me(Me._frazioniPaesiTable.GetIDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -482,11 +482,11 @@ Partial Public Class DBARF_DataSet
                 If Me.IsDenominazioneNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me._frazioniPaesiTable.GetNameColumn()),String)
+                    Return CType(Me(Me._frazioniPaesiTable.GetDenominazioneColumn()),String)
                 End If
             End Get
             Set
-                Me(Me._frazioniPaesiTable.GetNameColumn()) = value
+                Me(Me._frazioniPaesiTable.GetDenominazioneColumn()) = value
             End Set
         End Property
         
@@ -495,13 +495,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._frazioniPaesiTable.GetSequenceColumn()),Integer)
+                    Return CType(Me(Me._frazioniPaesiTable.GetIDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDComune' nella tabella 'FrazioniPaesi' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._frazioniPaesiTable.GetSequenceColumn()) = value
+                Me(Me._frazioniPaesiTable.GetIDComuneColumn()) = value
             End Set
         End Property
         
@@ -519,25 +519,25 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDenominazioneNull() As Boolean
-            Return Me.IsNull(Me._frazioniPaesiTable.GetNameColumn())
+            Return Me.IsNull(Me._frazioniPaesiTable.GetDenominazioneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDenominazioneNull()
-            Me(Me._frazioniPaesiTable.GetNameColumn()) = Global.System.Convert.DBNull
+            Me(Me._frazioniPaesiTable.GetDenominazioneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDComuneNull() As Boolean
-            Return Me.IsNull(Me._frazioniPaesiTable.GetSequenceColumn())
+            Return Me.IsNull(Me._frazioniPaesiTable.GetIDComuneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDComuneNull()
-            Me(Me._frazioniPaesiTable.GetSequenceColumn()) = Global.System.Convert.DBNull
+            Me(Me._frazioniPaesiTable.GetIDComuneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

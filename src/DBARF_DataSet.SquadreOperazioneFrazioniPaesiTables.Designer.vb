@@ -258,11 +258,11 @@ Partial Public NotInheritable Class DBARF_DataSet
     Public NotInheritable Class FrazioniPaesiDataTable
         Inherits Global.System.Data.TypedTableBase(Of FrazioniPaesiRow)
 
-        Private _keyColumn As Global.System.Data.DataColumn
+        Private _idFrazioneColumn As Global.System.Data.DataColumn
 
         Private _nameColumn As Global.System.Data.DataColumn
 
-        Private _sequenceColumn As Global.System.Data.DataColumn
+        Private _idComuneColumn As Global.System.Data.DataColumn
 
         Private _rowChangingHandler As FrazioniPaesiRowChangeEventHandler
 
@@ -307,16 +307,16 @@ Partial Public NotInheritable Class DBARF_DataSet
             Me.InitVars()
         End Sub
 
-        Public Function GetKeyColumn() As Global.System.Data.DataColumn
-            Return Me._keyColumn
+        Public Function GetIDFrazioneColumn() As Global.System.Data.DataColumn
+            Return Me._idFrazioneColumn
         End Function
 
-        Public Function GetNameColumn() As Global.System.Data.DataColumn
+        Public Function GetDenominazioneColumn() As Global.System.Data.DataColumn
             Return Me._nameColumn
         End Function
 
-        Public Function GetSequenceColumn() As Global.System.Data.DataColumn
-            Return Me._sequenceColumn
+        Public Function GetIDComuneColumn() As Global.System.Data.DataColumn
+            Return Me._idComuneColumn
         End Function
 
         Public Function RowCount() As Integer
@@ -417,23 +417,23 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Friend Sub InitVars()
-            Me._keyColumn = MyBase.Columns(StringResources.ResolveString(803257695))
+            Me._idFrazioneColumn = MyBase.Columns(StringResources.ResolveString(803257695))
             Me._nameColumn = MyBase.Columns(StringResources.ResolveString(803254464))
-            Me._sequenceColumn = MyBase.Columns(StringResources.ResolveString(803254503))
+            Me._idComuneColumn = MyBase.Columns(StringResources.ResolveString(803254503))
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Private Sub InitClass()
-            Me._keyColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._keyColumn)
+            Me._idFrazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idFrazioneColumn)
             Me._nameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254464), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._nameColumn)
-            Me._sequenceColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._sequenceColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._keyColumn}, True))
-            Me._keyColumn.AllowDBNull = False
-            Me._keyColumn.Unique = True
+            Me._idComuneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idComuneColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idFrazioneColumn}, True))
+            Me._idFrazioneColumn.AllowDBNull = False
+            Me._idFrazioneColumn.Unique = True
             Me._nameColumn.MaxLength = 255
         End Sub
 

@@ -323,7 +323,7 @@ Public Class FrazioniPaesiTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.FrazioniPaesiDataTable) As DataColumn()
-        Return New DataColumn() {t.GetKeyColumn(), t.GetNameColumn(), t.GetSequenceColumn()}
+        Return New DataColumn() {t.GetIDFrazioneColumn(), t.GetDenominazioneColumn(), t.GetIDComuneColumn()}
     End Function
 End Class
 

@@ -760,11 +760,11 @@ Module DataAccess
                             Dim DrFraz() As System.Data.DataRow
                             ' The frazione filter reads DrComun through the FrazioniPaesi sequence
                             ' column name, so the Comuni row must carry a column of that name.
-                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDFrazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetSequenceColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetSequenceColumn.ColumnName).ToString)
-                            NewRowOperazione.IDFrazione = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName))
+                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDFrazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName).ToString)
+                            NewRowOperazione.IDFrazione = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName))
                             ' _nomeFrazione takes the key column value, the same one just stored
                             ' as IDFrazione, and that is what the street filter below matches on.
-                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName).ToString
+                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName).ToString
                         Else
                             ' With no frazione chosen, the street filter uses this resource text
                             ' where a frazione key would go.
@@ -1380,9 +1380,9 @@ Module DataAccess
                         Dim _nomeFrazione As String
                         If Not (Frazione = Nothing) And Not (Frazione = (StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512))) Then
                             Dim DrFraz() As System.Data.DataRow
-                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Frazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetSequenceColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetSequenceColumn.ColumnName).ToString)
-                            NewRowSqR.IDFrazioneRef = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName))
-                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName).ToString
+                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Frazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName).ToString)
+                            NewRowSqR.IDFrazioneRef = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName))
+                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName).ToString
                         Else
                             _nomeFrazione = StringResources.ResolveString(803239174)
                         End If
@@ -1749,14 +1749,14 @@ Module DataAccess
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowFrazioni As DBARF_DataSet.FrazioniPaesiRow = GetFrazioniPaesiTable().NewFrazioniPaesiRow()
             ' Id scheme as in ckSCampionato, on the key column.
-            DrFrazioni = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetKeyColumn.ColumnName & StringResources.ResolveString(803241263) & GetFrazioniPaesiTable().GetKeyColumn.ColumnName & StringResources.ResolveString(803256827))
+            DrFrazioni = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803241263) & GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803256827))
 
             If DrFrazioni.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowFrazioni.IDFrazione = 1
             Else
                 'aggiungo 1 al codice
-                NewRowFrazioni.IDFrazione = CInt(DrFrazioni(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName)) + 1
+                NewRowFrazioni.IDFrazione = CInt(DrFrazioni(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName)) + 1
             End If
             'assegno i dati della nuova frazione
             NewRowFrazioni.Denominazione = DateFormatHelper.CleanText(_nome)

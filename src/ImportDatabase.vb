@@ -184,8 +184,8 @@ Public NotInheritable Class ImportDatabase
     ''' </summary>
     Private Sub InsertFrazione(ByVal nRecord As String())
         With DataAccess.GetFrazioniPaesiTable
-            If Field(nRecord, .GetKeyColumn) = 0 Or IsMapped(mFrazioni, Field(nRecord, .GetKeyColumn)) Then Exit Sub
-            Add(mFrazioni, Field(nRecord, .GetKeyColumn), DataAccess.ckSFrazioni(Text(nRecord, .GetNameColumn), Field(nRecord, .GetSequenceColumn)))
+            If Field(nRecord, .GetIDFrazioneColumn) = 0 Or IsMapped(mFrazioni, Field(nRecord, .GetIDFrazioneColumn)) Then Exit Sub
+            Add(mFrazioni, Field(nRecord, .GetIDFrazioneColumn), DataAccess.ckSFrazioni(Text(nRecord, .GetDenominazioneColumn), Field(nRecord, .GetIDComuneColumn)))
         End With
     End Sub
 

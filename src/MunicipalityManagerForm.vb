@@ -99,7 +99,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
             Dim _dr As DataRow()
 
-            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetSequenceColumn.ColumnName & " = " & _idcom, DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName & " ASC")
+            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName & " = " & _idcom, DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName & " ASC")
 
             ' Turns the edit handlers off while the grids are filled from code, so loading rows
             ' never writes to the database; it is set back to True at the end.
@@ -110,7 +110,7 @@ Public NotInheritable Class MunicipalityManagerForm
                 ' The street combo column offers only the hamlets of the chosen municipality.
                 HamletColumn.Items.Clear()
                 For Each dr As DataRow In _dr
-                    HamletColumn.Items.Add(dr.Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName))
+                    HamletColumn.Items.Add(dr.Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName))
                 Next
 
                 For Each dr As DataRow In _dr
@@ -126,8 +126,8 @@ Public NotInheritable Class MunicipalityManagerForm
                         .Rows.Add()
                         ' Rows.Add inserts above the empty new row the grid keeps at the bottom,
                         ' so the row just added sits at RowCount - 2, not RowCount - 1.
-                        .Item(HamletNameColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName)
-                        .Item(HamletIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetKeyColumn.ColumnName)
+                        .Item(HamletNameColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName)
+                        .Item(HamletIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName)
                     End With
                 Next
 
@@ -153,7 +153,7 @@ Public NotInheritable Class MunicipalityManagerForm
                         .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetNameColumn.ColumnName)
                         ' The view row carries the hamlet name under the hamlets table's name
                         ' column.
-                        .Item(HamletColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName)
+                        .Item(HamletColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName)
                         .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetIdColumn.ColumnName)
                     End With
                 Next
@@ -265,7 +265,7 @@ Public NotInheritable Class MunicipalityManagerForm
                             Dim _dr As DataRow()
                             ' The name is checked against every row of the hamlets table, not only
                             ' those of the selected municipality.
-                            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetNameColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_frazionevalue))
+                            _dr = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_frazionevalue))
 
                             If _dr.Length = 0 Then
                                 _frazione = _frazionevalue

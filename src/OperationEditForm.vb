@@ -168,7 +168,7 @@ Public NotInheritable Class OperationEditForm
 
                 RwProv = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(LiOp.IDProvincia)))
                 RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IDComuneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
-                RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetKeyColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
+                RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetIDFrazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
                 RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
 
                 ' Order matters here. Each selection fires its SelectedIndexChanged handler (the
@@ -176,7 +176,7 @@ Public NotInheritable Class OperationEditForm
                 ' set before the comune, and the comune before the frazione and the street.
                 Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName)
                 Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().DenominazioneColumn().ColumnName)
-                Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn().ColumnName)
+                Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn().ColumnName)
                 ' Street items read "<TipoVia> <NomeVia>" with one space between them, for example
                 ' "Via Roma". The text must match an item exactly to be selected.
                 Me.cbVie.SelectedItem = RwIndirizzo(0).Item(DataAccess.GetVieTable().GetTypeColumn().ColumnName).ToString & " " & RwIndirizzo(0).Item(DataAccess.GetVieTable().GetNameColumn().ColumnName).ToString
