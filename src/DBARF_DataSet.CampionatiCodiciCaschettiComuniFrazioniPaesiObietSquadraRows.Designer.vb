@@ -612,13 +612,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDObiettivoPreso() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obietSquadraTable.ObjectiveIdColumn),Integer)
+                    Return CType(Me(Me._obietSquadraTable.IDObiettivoPresoColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDObiettivoPreso' nella tabella 'ObietSquadra' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._obietSquadraTable.ObjectiveIdColumn) = value
+                Me(Me._obietSquadraTable.IDObiettivoPresoColumn) = value
             End Set
         End Property
         
@@ -627,13 +627,13 @@ Partial Public Class DBARF_DataSet
         Public Property NumCecColpiti() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obietSquadraTable.TeamIdColumn),Integer)
+                    Return CType(Me(Me._obietSquadraTable.NumCecColpitiColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'NumCecColpiti' nella tabella 'ObietSquadra' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._obietSquadraTable.TeamIdColumn) = value
+                Me(Me._obietSquadraTable.NumCecColpitiColumn) = value
             End Set
         End Property
         
@@ -642,13 +642,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDSquadra() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obietSquadraTable.OperationIdColumn),Integer)
+                    Return CType(Me(Me._obietSquadraTable.IDSquadraColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDSquadra' nella tabella 'ObietSquadra' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._obietSquadraTable.OperationIdColumn) = value
+                Me(Me._obietSquadraTable.IDSquadraColumn) = value
             End Set
         End Property
         

@@ -47,12 +47,12 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.ObjectiveIdColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()})
         Me._obietSquadraTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.OperationIdColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()})
         Me._obietSquadraTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -100,9 +100,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationThree)
         Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFour)
-        Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.ObjectiveIdColumn()}, False)
+        Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFive)
-        Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.OperationIdColumn()}, False)
+        Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSix)
         Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetOperazioniIdColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeven)

@@ -21,37 +21,37 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDObiettivoPresoNull() As Boolean
-            Return Me.IsNull(Me._obietSquadraTable.ObjectiveIdColumn)
+            Return Me.IsNull(Me._obietSquadraTable.IDObiettivoPresoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDObiettivoPresoNull()
-            Me(Me._obietSquadraTable.ObjectiveIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obietSquadraTable.IDObiettivoPresoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNumCecColpitiNull() As Boolean
-            Return Me.IsNull(Me._obietSquadraTable.TeamIdColumn)
+            Return Me.IsNull(Me._obietSquadraTable.NumCecColpitiColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNumCecColpitiNull()
-            Me(Me._obietSquadraTable.TeamIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obietSquadraTable.NumCecColpitiColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDSquadraNull() As Boolean
-            Return Me.IsNull(Me._obietSquadraTable.OperationIdColumn)
+            Return Me.IsNull(Me._obietSquadraTable.IDSquadraColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDSquadraNull()
-            Me(Me._obietSquadraTable.OperationIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obietSquadraTable.IDSquadraColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     

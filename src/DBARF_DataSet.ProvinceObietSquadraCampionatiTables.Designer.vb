@@ -90,9 +90,9 @@ Partial Public Class DBARF_DataSet
         
         Private _objectiveIdColumn As Global.System.Data.DataColumn
         
-        Private _teamIdColumn As Global.System.Data.DataColumn
+        Private _numCecColpitiColumn As Global.System.Data.DataColumn
         
-        Private _operationIdColumn As Global.System.Data.DataColumn
+        Private _idSquadraColumn As Global.System.Data.DataColumn
         
         Private _rowChangingHandler As TeamObjectiveRowChangeEventHandler
         
@@ -141,16 +141,16 @@ Partial Public Class DBARF_DataSet
             Return Me._idColumn
         End Function
         
-        Public Function ObjectiveIdColumn() As Global.System.Data.DataColumn
+        Public Function IDObiettivoPresoColumn() As Global.System.Data.DataColumn
             Return Me._objectiveIdColumn
         End Function
         
-        Public Function TeamIdColumn() As Global.System.Data.DataColumn
-            Return Me._teamIdColumn
+        Public Function NumCecColpitiColumn() As Global.System.Data.DataColumn
+            Return Me._numCecColpitiColumn
         End Function
         
-        Public Function OperationIdColumn() As Global.System.Data.DataColumn
-            Return Me._operationIdColumn
+        Public Function IDSquadraColumn() As Global.System.Data.DataColumn
+            Return Me._idSquadraColumn
         End Function
         
         Public Function RowCount() As Integer
@@ -256,8 +256,8 @@ Partial Public Class DBARF_DataSet
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns("idosquadra")
             Me._objectiveIdColumn = MyBase.Columns("idsquadra")
-            Me._teamIdColumn = MyBase.Columns("idobiettivo")
-            Me._operationIdColumn = MyBase.Columns("pidsquadra")
+            Me._numCecColpitiColumn = MyBase.Columns("idobiettivo")
+            Me._idSquadraColumn = MyBase.Columns("pidsquadra")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -267,10 +267,10 @@ Partial Public Class DBARF_DataSet
             MyBase.Columns.Add(Me._idColumn)
             Me._objectiveIdColumn = New Global.System.Data.DataColumn("idsquadra", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._objectiveIdColumn)
-            Me._teamIdColumn = New Global.System.Data.DataColumn("idobiettivo", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._teamIdColumn)
-            Me._operationIdColumn = New Global.System.Data.DataColumn("pidsquadra", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._operationIdColumn)
+            Me._numCecColpitiColumn = New Global.System.Data.DataColumn("idobiettivo", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numCecColpitiColumn)
+            Me._idSquadraColumn = New Global.System.Data.DataColumn("pidsquadra", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idSquadraColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("_PK_ObietSquadra", New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AutoIncrement = true
             Me._idColumn.AllowDBNull = false

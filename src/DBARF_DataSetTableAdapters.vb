@@ -287,7 +287,7 @@ Public Class ObietSquadraTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ObietSquadraDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.ObjectiveIdColumn(), t.TeamIdColumn(), t.OperationIdColumn()}
+        Return New DataColumn() {t.IdColumn(), t.IDObiettivoPresoColumn(), t.NumCecColpitiColumn(), t.IDSquadraColumn()}
     End Function
 End Class
 

@@ -264,7 +264,7 @@ Public NotInheritable Class ImportDatabase
 
     Private Sub InsertObiettivoSquadra(ByVal nRecord As String())
         With DataAccess.GetObietSquadraTable
-            DataAccess.ckSObiettsquadra(NewId(mSquadreOperazione, Field(nRecord, .OperationIdColumn)), NewId(mObiettivi, Field(nRecord, .ObjectiveIdColumn)), Field(nRecord, .TeamIdColumn))
+            DataAccess.ckSObiettsquadra(NewId(mSquadreOperazione, Field(nRecord, .IDSquadraColumn)), NewId(mObiettivi, Field(nRecord, .IDObiettivoPresoColumn)), Field(nRecord, .NumCecColpitiColumn))
             cRecord += 1
         End With
     End Sub

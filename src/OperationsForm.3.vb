@@ -211,7 +211,7 @@ Partial Public NotInheritable Class OperationsForm
                     .Item(GetColumn28().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
 
                     'selezione righe con obiettivi specifici da operaz
-                    StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().OperationIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName & StringResources.ResolveString(803219531))
+                    StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().IDSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName & StringResources.ResolveString(803219531))
 
                     'scorrimento obiettivi inseriti a bilancio
                     For Each objRow In objRows
@@ -223,15 +223,15 @@ Partial Public NotInheritable Class OperationsForm
                         ' by comparing Ids as integers.
                         For Each StartObiettSq In StartObiettSqs
                             'verifica se l'obiettivo di questo giro da database è gia stato registrato
-                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName)) Then
+                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName)) Then
                                 'verifica se stai lavorando su operazione pattuglia
                                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                                     'inserimento dati obiettivo già registrati
                                     'dati obiettivo
-                                    .Item(StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).Value = True
-                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = False
+                                    .Item(StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName).ToString(), _currentRowIndex).Value = True
+                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = False
                                     'dati cecchino
-                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(StartObiettSq(DataAccess.GetObietSquadraTable().TeamIdColumn.ColumnName))
+                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName).ToString(), _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(StartObiettSq(DataAccess.GetObietSquadraTable().NumCecColpitiColumn.ColumnName))
                                 ElseIf (_currentMode = ApplicationUtilities.SquadType.Combat.ToString()) Then
 
                                 End If
