@@ -47,7 +47,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()})
         Me._obietSquadraTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -57,7 +57,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetOperazioniIdColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()})
         Me._obiettiviTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -82,7 +82,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetNinthColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetNinthColumn()})
         Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -94,17 +94,17 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
         Me._relationOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetEighthColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationOne)
-        Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetNinthColumn()}, False)
+        Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetNinthColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwo)
         Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetSecondColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThree)
         Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFour)
-        Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()}, False)
+        Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFive)
         Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSix)
-        Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetOperazioniIdColumn()}, False)
+        Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeven)
         Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.SecondColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEight)

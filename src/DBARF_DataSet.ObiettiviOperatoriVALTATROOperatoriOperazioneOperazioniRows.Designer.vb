@@ -74,10 +74,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDObiettivo() As Integer
             Get
-                Return CType(Me(Me._obiettiviTable.GetIdColumn),Integer)
+                Return CType(Me(Me._obiettiviTable.GetIDObiettivoColumn),Integer)
             End Get
             Set
-                Me(Me._obiettiviTable.GetIdColumn) = value
+                Me(Me._obiettiviTable.GetIDObiettivoColumn) = value
             End Set
         End Property
         
@@ -86,13 +86,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property PuntiObiettivo() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obiettiviTable.GetSequenceColumn),Integer)
+                    Return CType(Me(Me._obiettiviTable.GetPuntiObiettivoColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803245183), e)
                 End Try
             End Get
             Set
-                Me(Me._obiettiviTable.GetSequenceColumn) = value
+                Me(Me._obiettiviTable.GetPuntiObiettivoColumn) = value
             End Set
         End Property
         
@@ -101,13 +101,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property PuntiCecchino() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obiettiviTable.GetPointsColumn),Integer)
+                    Return CType(Me(Me._obiettiviTable.GetPuntiCecchinoColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803245100), e)
                 End Try
             End Get
             Set
-                Me(Me._obiettiviTable.GetPointsColumn) = value
+                Me(Me._obiettiviTable.GetPuntiCecchinoColumn) = value
             End Set
         End Property
         
@@ -116,13 +116,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property IDOperazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obiettiviTable.GetOperazioniIdColumn),Integer)
+                    Return CType(Me(Me._obiettiviTable.GetIDOperazioneColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803245522), e)
                 End Try
             End Get
             Set
-                Me(Me._obiettiviTable.GetOperazioniIdColumn) = value
+                Me(Me._obiettiviTable.GetIDOperazioneColumn) = value
             End Set
         End Property
         
@@ -140,37 +140,37 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsPuntiObiettivoNull() As Boolean
-            Return Me.IsNull(Me._obiettiviTable.GetSequenceColumn)
+            Return Me.IsNull(Me._obiettiviTable.GetPuntiObiettivoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetPuntiObiettivoNull()
-            Me(Me._obiettiviTable.GetSequenceColumn) = Global.System.Convert.DBNull
+            Me(Me._obiettiviTable.GetPuntiObiettivoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsPuntiCecchinoNull() As Boolean
-            Return Me.IsNull(Me._obiettiviTable.GetPointsColumn)
+            Return Me.IsNull(Me._obiettiviTable.GetPuntiCecchinoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetPuntiCecchinoNull()
-            Me(Me._obiettiviTable.GetPointsColumn) = Global.System.Convert.DBNull
+            Me(Me._obiettiviTable.GetPuntiCecchinoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDOperazioneNull() As Boolean
-            Return Me.IsNull(Me._obiettiviTable.GetOperazioniIdColumn)
+            Return Me.IsNull(Me._obiettiviTable.GetIDOperazioneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDOperazioneNull()
-            Me(Me._obiettiviTable.GetOperazioniIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obiettiviTable.GetIDOperazioneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

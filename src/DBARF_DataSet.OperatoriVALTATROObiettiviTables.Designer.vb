@@ -268,9 +268,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _sequenceColumn As Global.System.Data.DataColumn
+        Private _puntiObiettivoColumn As Global.System.Data.DataColumn
         
-        Private _pointsColumn As Global.System.Data.DataColumn
+        Private _puntiCecchinoColumn As Global.System.Data.DataColumn
         
         Private _operazioniIdColumn As Global.System.Data.DataColumn
         
@@ -309,19 +309,19 @@ Partial Public NotInheritable Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function GetIdColumn() As Global.System.Data.DataColumn
+        Public Function GetIDObiettivoColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function GetSequenceColumn() As Global.System.Data.DataColumn
-            Return Me._sequenceColumn
+        Public Function GetPuntiObiettivoColumn() As Global.System.Data.DataColumn
+            Return Me._puntiObiettivoColumn
         End Function
         
-        Public Function GetPointsColumn() As Global.System.Data.DataColumn
-            Return Me._pointsColumn
+        Public Function GetPuntiCecchinoColumn() As Global.System.Data.DataColumn
+            Return Me._puntiCecchinoColumn
         End Function
         
-        Public Function GetOperazioniIdColumn() As Global.System.Data.DataColumn
+        Public Function GetIDOperazioneColumn() As Global.System.Data.DataColumn
             Return Me._operazioniIdColumn
         End Function
         
@@ -388,8 +388,8 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(StringResources.ResolveString(803245259))
-            Me._sequenceColumn = MyBase.Columns(StringResources.ResolveString(803245241))
-            Me._pointsColumn = MyBase.Columns(StringResources.ResolveString(803245228))
+            Me._puntiObiettivoColumn = MyBase.Columns(StringResources.ResolveString(803245241))
+            Me._puntiCecchinoColumn = MyBase.Columns(StringResources.ResolveString(803245228))
             Me._operazioniIdColumn = MyBase.Columns(StringResources.ResolveString(803252395))
         End Sub
         
@@ -398,10 +398,10 @@ Partial Public NotInheritable Class DBARF_DataSet
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245259), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._sequenceColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245241), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._sequenceColumn)
-            Me._pointsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245228), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._pointsColumn)
+            Me._puntiObiettivoColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245241), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._puntiObiettivoColumn)
+            Me._puntiCecchinoColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245228), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._puntiCecchinoColumn)
             Me._operazioniIdColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803252395), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._operazioniIdColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, True))

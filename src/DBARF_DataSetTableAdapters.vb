@@ -275,7 +275,7 @@ Public Class ObiettiviTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ObiettiviDataTable) As DataColumn()
-        Return New DataColumn() {t.GetIdColumn(), t.GetSequenceColumn(), t.GetPointsColumn(), t.GetOperazioniIdColumn()}
+        Return New DataColumn() {t.GetIDObiettivoColumn(), t.GetPuntiObiettivoColumn(), t.GetPuntiCecchinoColumn(), t.GetIDOperazioneColumn()}
     End Function
 End Class
 

@@ -1537,20 +1537,20 @@ Module DataAccess
     ''' <remarks></remarks>
     Public Function ckSObiettivo(ByVal IDOperazione As Integer, ByVal PuntiObiettivo As Integer, ByVal PuntiCecchino As Integer) As Integer
 
-        ' Id scheme as in ckSCampionato, on the column from GetIdColumn.
+        ' Id scheme as in ckSCampionato, on the column from GetIDObiettivoColumn.
         Try
 
             Dim drObiett() As System.Data.DataRow
 
             'richiedo la riga
             Dim NewRowObiettivo As DBARF_DataSet.ObiettiviRow = GetObiettiviTable().NewObiettiviRow()
-            drObiett = GetObiettiviTable().Select(GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219808) & GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803256827))
+            drObiett = GetObiettiviTable().Select(GetObiettiviTable().GetIDObiettivoColumn.ColumnName & StringResources.ResolveString(803219808) & GetObiettiviTable().GetIDObiettivoColumn.ColumnName & StringResources.ResolveString(803256827))
             If drObiett.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowObiettivo.IDObiettivo = 1
             Else
                 'aggiungo 1 al codice
-                NewRowObiettivo.IDObiettivo = CInt(drObiett(0).Item(GetObiettiviTable().GetIdColumn.ColumnName)) + 1
+                NewRowObiettivo.IDObiettivo = CInt(drObiett(0).Item(GetObiettiviTable().GetIDObiettivoColumn.ColumnName)) + 1
             End If
 
             'associo i dati

@@ -245,7 +245,7 @@ Public NotInheritable Class ImportDatabase
 
     Private Sub InsertObiettivo(ByVal nRecord As String())
         With DataAccess.GetObiettiviTable
-            Add(mObiettivi, Field(nRecord, .GetIdColumn), DataAccess.ckSObiettivo(NewId(mOperazioni, Field(nRecord, .GetOperazioniIdColumn)), Field(nRecord, .GetSequenceColumn), Field(nRecord, .GetPointsColumn)))
+            Add(mObiettivi, Field(nRecord, .GetIDObiettivoColumn), DataAccess.ckSObiettivo(NewId(mOperazioni, Field(nRecord, .GetIDOperazioneColumn)), Field(nRecord, .GetPuntiObiettivoColumn), Field(nRecord, .GetPuntiCecchinoColumn)))
         End With
     End Sub
 

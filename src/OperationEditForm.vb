@@ -221,7 +221,7 @@ Public NotInheritable Class OperationEditForm
                     Me.cbSqCecchini.SelectedValue = _IndiceSqLast
                     AggSqCec()
                     _AggSqIDobSq = New GridCheckFilter(dgvObiettivi, ColNumCecchini.Name, True, Nothing, _IDOperazione, _IndiceSqLast)
-                    RwSqFl = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+                    RwSqFl = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione), DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219531))
                     'aggiunge obiettivi da tabella obiettivi
                     For Each RwOb In RwSqFl
                         With Me.dgvObiettivi
@@ -231,14 +231,14 @@ Public NotInheritable Class OperationEditForm
                             End If
                             .Rows.Add()
                             .Item(ColObiettivo.Name, .Rows.Count - 1).Value = .Rows.Count.ToString(ApplicationUtilities.BuildZeroPadding(.Rows.Count))
-                            .Item(ColPuntiObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetSequenceColumn().ColumnName)
+                            .Item(ColPuntiObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPuntiObiettivoColumn().ColumnName)
                             ' One query runs per objective, and the first row's column gives the
                             ' sniper count in ColNumCecchini. An empty result throws here and ends
                             ' the load.
-                            DataAccess.OperazioneQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString)
+                            DataAccess.OperazioneQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString)
                             .Item(ColNumCecchini.Name, .Rows.Count - 1).Value = DataAccess.GetQueryResult().AsEnumerable().ElementAtOrDefault(0)(StringResources.ResolveString(803219826)).ToString
-                            .Item(ColPuntiCecchino.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPointsColumn().ColumnName)
-                            .Item(ColIDObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName)
+                            .Item(ColPuntiCecchino.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPuntiCecchinoColumn().ColumnName)
+                            .Item(ColIDObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName)
                         End With
                     Next
                     Me.NumericUpDownNumObiet.Value = RwSqFl.Length
@@ -281,11 +281,11 @@ Public NotInheritable Class OperationEditForm
 
             ' This seeds the temporary IDs given to new objective rows in the same way. It is 0
             ' when no objective row matches.
-            _RigheObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & ")")
+            _RigheObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & ")")
             If _RigheObiet.Length = 0 Then
                 _IDObi = 0
             Else
-                _IDObi = CInt(_RigheObiet(0).Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName))
+                _IDObi = CInt(_RigheObiet(0).Item(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName))
             End If
             ' This is set last. An exception above skips it, and every handler guarded by it then
             ' stays inactive for the rest of the form's life.

@@ -101,7 +101,7 @@ Partial Public NotInheritable Class OperationsForm
 
 
             'creazione colonna datagrid degli obiettivi
-            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()), DataAccess.GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219531))
+            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()), DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName & StringResources.ResolveString(803219531))
             ' Each objective adds a check column named by its Id and a read-only sniper column
             ' named with a prefix plus the same Id. The row fill below finds both cells by these
             ' names, so the two naming schemes must stay in step.
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class OperationsForm
                 'verifica se stai lavorando su operazione pattuglia
                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                     'aggiungi colonna obiettivo per operazione pattuglia
-                    _acquireColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
+                    _acquireColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString()
                     _acquireColumn.HeaderText = SettingsAccessor.GetSettings().fOperazioneColObiet & CStr(i + 1)
 
                     ' Inserting at ColumnCount - 2 keeps the last two designer columns at the
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class OperationsForm
                     _checkTextColumn = New DataGridViewTextBoxColumn()
                     With _checkTextColumn
                         .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
-                        .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
+                        .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString()
                         .HeaderText = SettingsAccessor.GetSettings().fOperazioneColCecch & CStr(i + 1)
                         .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                         .ReadOnly = True
@@ -216,14 +216,14 @@ Partial Public NotInheritable Class OperationsForm
                     'scorrimento obiettivi inseriti a bilancio
                     For Each objRow In objRows
                         'inserimento info obiettivi da db nella colonne obiettivi
-                        .Item(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString(), _currentRowIndex).Value = False
+                        .Item(objRow(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString(), _currentRowIndex).Value = False
                         'cella cecchino in sola lettura
-                        .Item(StringResources.ResolveString(803216104) & objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = True
+                        .Item(StringResources.ResolveString(803216104) & objRow(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = True
                         ' Each objective is matched against every recorded objective of the team
                         ' by comparing Ids as integers.
                         For Each StartObiettSq In StartObiettSqs
                             'verifica se l'obiettivo di questo giro da database è gia stato registrato
-                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName)) Then
+                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName)) Then
                                 'verifica se stai lavorando su operazione pattuglia
                                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                                     'inserimento dati obiettivo già registrati

@@ -227,7 +227,7 @@ Partial Public NotInheritable Class OperationsForm
                 ' after the If relies on that.
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), False)
             Else
-                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex())).Length
+                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex())).Length
                 GetTabContainer().TabPages.Add(objCodSqOp.ToString(), SettingsAccessor.GetSettings().fOperazioneTabObiet + CStr(objNumObiet))
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), True)
             End If

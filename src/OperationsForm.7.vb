@@ -186,11 +186,11 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetResultsGrid().Columns.Remove(StringResources.ResolveString(803216104) & sessionKPlayer.ToString())
 
                         Dim giocScudetto As Integer = 1
-                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219531))
                         'Aggiorniamo le intestazioni delle colonne
                         For Each rigaObiettivo As DataRow In allpattRows
-                            GetResultsGrid().Columns(rigaObiettivo(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237474) & giocScudetto
-                            GetResultsGrid().Columns(StringResources.ResolveString(803216104) & rigaObiettivo(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237464) & giocScudetto
+                            GetResultsGrid().Columns(rigaObiettivo(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237474) & giocScudetto
+                            GetResultsGrid().Columns(StringResources.ResolveString(803216104) & rigaObiettivo(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237464) & giocScudetto
                             giocScudetto += 1
                         Next
 
@@ -214,7 +214,7 @@ Partial Public NotInheritable Class OperationsForm
                     'new Partita inserted
                     DataAccess.ckSObiettivo(GetSelectedIndex(), sessionKeySquadra, kGiornataOperazione)
 
-                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex()).Length
+                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex()).Length
                     _acquireColumn = New DataGridViewCheckBoxColumn
                     With _acquireColumn
                         .Name = sessionKPlayer.ToString()
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The objective rows are stored for RecalculateRowScore, which walks them in
             ' ObiettivoId sort order.
-            _operationRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+            _operationRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803215647) & GetSelectedIndex(), DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219531))
 
             ' A row index scores one row, and any negative value scores every row.
             If e > -1 Then
@@ -394,9 +394,9 @@ Partial Public NotInheritable Class OperationsForm
             ' set there.
             If _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString() Then
                 'Cicla su tutti gli obiettivi della pattuglia
-                If CType(targetPattugliagiocatoreRows(playerOper(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString(), e).Value, Boolean) Then
-                    playerScore = playerScore + CInt(playerOper(DataAccess.GetObiettiviTable().GetSequenceColumn().ColumnName))
-                    playerScore = playerScore + DateFormatHelper.ToSafeInteger(targetPattugliagiocatoreRows(StringResources.ResolveString(803216104) & playerOper(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString(), e).Value) * CInt(playerOper(DataAccess.GetObiettiviTable().GetPointsColumn().ColumnName))
+                If CType(targetPattugliagiocatoreRows(playerOper(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString(), e).Value, Boolean) Then
+                    playerScore = playerScore + CInt(playerOper(DataAccess.GetObiettiviTable().GetPuntiObiettivoColumn().ColumnName))
+                    playerScore = playerScore + DateFormatHelper.ToSafeInteger(targetPattugliagiocatoreRows(StringResources.ResolveString(803216104) & playerOper(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString(), e).Value) * CInt(playerOper(DataAccess.GetObiettiviTable().GetPuntiCecchinoColumn().ColumnName))
                 End If
 
             ElseIf _currentMode = ApplicationUtilities.SquadType.Combat.ToString() Then
