@@ -180,7 +180,7 @@ Partial Public Class DBARF_DataSet
         
         Private _endDateColumn As Global.System.Data.DataColumn
         
-        Private _countColumn As Global.System.Data.DataColumn
+        Private _numColpiColumn As Global.System.Data.DataColumn
         
         Private _noteColumn As Global.System.Data.DataColumn
         
@@ -221,31 +221,31 @@ Partial Public Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function IDOperatoreColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function OperatoriValtatroIdColumn() As Global.System.Data.DataColumn
+        Public Function CodOperatoreColumn() As Global.System.Data.DataColumn
             Return Me._operatoriValtatroIdColumn
         End Function
         
-        Public Function StartDateColumn() As Global.System.Data.DataColumn
+        Public Function DataInizioColumn() As Global.System.Data.DataColumn
             Return Me._startDateColumn
         End Function
         
-        Public Function EndDateColumn() As Global.System.Data.DataColumn
+        Public Function DataFineColumn() As Global.System.Data.DataColumn
             Return Me._endDateColumn
         End Function
         
-        Public Function CountColumn() As Global.System.Data.DataColumn
-            Return Me._countColumn
+        Public Function NumColpiColumn() As Global.System.Data.DataColumn
+            Return Me._numColpiColumn
         End Function
         
         Public Function NoteColumn() As Global.System.Data.DataColumn
             Return Me._noteColumn
         End Function
         
-        Public Function SquadraIdColumn() As Global.System.Data.DataColumn
+        Public Function IDSquadraColumn() As Global.System.Data.DataColumn
             Return Me._squadraIdColumn
         End Function
         
@@ -318,7 +318,7 @@ Partial Public Class DBARF_DataSet
             Me._operatoriValtatroIdColumn = MyBase.Columns(Global.StringResources.ResolveString(803250818))
             Me._startDateColumn = MyBase.Columns(Global.StringResources.ResolveString(803256078))
             Me._endDateColumn = MyBase.Columns(Global.StringResources.ResolveString(803255549))
-            Me._countColumn = MyBase.Columns(Global.StringResources.ResolveString(803244956))
+            Me._numColpiColumn = MyBase.Columns(Global.StringResources.ResolveString(803244956))
             Me._noteColumn = MyBase.Columns(Global.StringResources.ResolveString(803255505))
             Me._squadraIdColumn = MyBase.Columns(Global.StringResources.ResolveString(803251053))
         End Sub
@@ -334,8 +334,8 @@ Partial Public Class DBARF_DataSet
             MyBase.Columns.Add(Me._startDateColumn)
             Me._endDateColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._endDateColumn)
-            Me._countColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803244956), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._countColumn)
+            Me._numColpiColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803244956), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numColpiColumn)
             Me._noteColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._noteColumn)
             Me._squadraIdColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803251053), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)

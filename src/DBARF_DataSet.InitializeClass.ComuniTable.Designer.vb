@@ -67,12 +67,12 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.OperatoriValtatroIdColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()})
         Me._operatoriOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.SquadraIdColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()})
         Me._operatoriOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -108,9 +108,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationSeven)
         Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.SecondColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEight)
-        Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.OperatoriValtatroIdColumn()}, False)
+        Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationNine)
-        Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.SquadraIdColumn()}, False)
+        Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTen)
         Me._relationEleven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254772), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._comuniTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEleven)

@@ -352,10 +352,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDOperatore() As Integer
             Get
-                Return CType(Me(Me._operatoriOperazioneTable.IdColumn),Integer)
+                Return CType(Me(Me._operatoriOperazioneTable.IDOperatoreColumn),Integer)
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.IdColumn) = value
+                Me(Me._operatoriOperazioneTable.IDOperatoreColumn) = value
             End Set
         End Property
         
@@ -364,13 +364,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property CodOperatore() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn),Integer)
+                    Return CType(Me(Me._operatoriOperazioneTable.CodOperatoreColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244898), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn) = value
+                Me(Me._operatoriOperazioneTable.CodOperatoreColumn) = value
             End Set
         End Property
         
@@ -379,13 +379,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataInizio() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.StartDateColumn),Date)
+                    Return CType(Me(Me._operatoriOperazioneTable.DataInizioColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244815), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.StartDateColumn) = value
+                Me(Me._operatoriOperazioneTable.DataInizioColumn) = value
             End Set
         End Property
         
@@ -394,13 +394,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataFine() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.EndDateColumn),Date)
+                    Return CType(Me(Me._operatoriOperazioneTable.DataFineColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244214), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.EndDateColumn) = value
+                Me(Me._operatoriOperazioneTable.DataFineColumn) = value
             End Set
         End Property
         
@@ -409,13 +409,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property NumColpi() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.CountColumn),Integer)
+                    Return CType(Me(Me._operatoriOperazioneTable.NumColpiColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244127), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.CountColumn) = value
+                Me(Me._operatoriOperazioneTable.NumColpiColumn) = value
             End Set
         End Property
         
@@ -439,13 +439,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property IDSquadra() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.SquadraIdColumn),Integer)
+                    Return CType(Me(Me._operatoriOperazioneTable.IDSquadraColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244469), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.SquadraIdColumn) = value
+                Me(Me._operatoriOperazioneTable.IDSquadraColumn) = value
             End Set
         End Property
         
@@ -474,49 +474,49 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodOperatoreNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.CodOperatoreColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodOperatoreNull()
-            Me(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.CodOperatoreColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataInizioNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.StartDateColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.DataInizioColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataInizioNull()
-            Me(Me._operatoriOperazioneTable.StartDateColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.DataInizioColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataFineNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.EndDateColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.DataFineColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataFineNull()
-            Me(Me._operatoriOperazioneTable.EndDateColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.DataFineColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNumColpiNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.CountColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.NumColpiColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNumColpiNull()
-            Me(Me._operatoriOperazioneTable.CountColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.NumColpiColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -534,13 +534,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDSquadraNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.SquadraIdColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.IDSquadraColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDSquadraNull()
-            Me(Me._operatoriOperazioneTable.SquadraIdColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.IDSquadraColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     

@@ -263,7 +263,7 @@ Public Class OperatoriOperazioneTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.OperatoriOperazioneDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.OperatoriValtatroIdColumn(), t.StartDateColumn(), t.EndDateColumn(), t.CountColumn(), t.NoteColumn(), t.SquadraIdColumn()}
+        Return New DataColumn() {t.IDOperatoreColumn(), t.CodOperatoreColumn(), t.DataInizioColumn(), t.DataFineColumn(), t.NumColpiColumn(), t.NoteColumn(), t.IDSquadraColumn()}
     End Function
 End Class
 

@@ -1437,13 +1437,13 @@ Module DataAccess
 
             'richiedo la riga
             Dim NewRowOpSq As DBARF_DataSet.OperatoriOperazioneRow = GetOperatoriOperazioneTable().NewOperatoriOperazioneRow()
-            drOpr = GetOperatoriOperazioneTable().Select(GetOperatoriOperazioneTable().IdColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperatoriOperazioneTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+            drOpr = GetOperatoriOperazioneTable().Select(GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOpr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowOpSq.IDOperatore = 1
             Else
                 'aggiungo 1 al codice
-                NewRowOpSq.IDOperatore = CInt(drOpr(0).Item(GetOperatoriOperazioneTable().IdColumn.ColumnName)) + 1
+                NewRowOpSq.IDOperatore = CInt(drOpr(0).Item(GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName)) + 1
             End If
 
             'associo i dati

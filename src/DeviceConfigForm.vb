@@ -84,18 +84,18 @@ Public Class DeviceConfigForm
     Private Sub LoadOperators(ByVal grid As DataGridView)
         With DataAccess.GetOperatoriOperazioneTable()
             For Each riga As DataRow In .Rows
-                If riga.RowState = DataRowState.Deleted OrElse DateFormatHelper.ToSafeInteger(riga(.SquadraIdColumn)) <> mIdSquadra Then Continue For
-                Dim codOperatore As Integer = DateFormatHelper.ToSafeInteger(riga(.OperatoriValtatroIdColumn))
+                If riga.RowState = DataRowState.Deleted OrElse DateFormatHelper.ToSafeInteger(riga(.IDSquadraColumn)) <> mIdSquadra Then Continue For
+                Dim codOperatore As Integer = DateFormatHelper.ToSafeInteger(riga(.CodOperatoreColumn))
                 Dim nome As String = DataAccess.GetOperatoriValtatroTable().FindById(codOperatore).Nome
                 If IsLeftOut(grid, nome) Then Continue For
-                If mModo = 0 AndAlso DateFormatHelper.ToSafeDate(riga(.StartDateColumn)) = DateFormatHelper.GetDefaultDate() Then Continue For
+                If mModo = 0 AndAlso DateFormatHelper.ToSafeDate(riga(.DataInizioColumn)) = DateFormatHelper.GetDefaultDate() Then Continue For
                 Dim codici As New List(Of String)
                 With DataAccess.GetCodiciCaschettiTable()
                     For Each codice As DataRow In .Rows
                         If codice.RowState <> DataRowState.Deleted AndAlso DateFormatHelper.ToSafeInteger(codice(.GetCodOperatoreColumn)) = codOperatore Then codici.Add(DateFormatHelper.ToSafeString(codice(.GetCodCaschettoColumn)))
                     Next
                 End With
-                dgvCaschetti.Rows.Add(nome, String.Join(", ", codici.ToArray()), String.Empty, String.Empty, riga(.IdColumn))
+                dgvCaschetti.Rows.Add(nome, String.Join(", ", codici.ToArray()), String.Empty, String.Empty, riga(.IDOperatoreColumn))
             Next
         End With
     End Sub
@@ -217,10 +217,10 @@ Public Class DeviceConfigForm
                 Dim idOperatore As Integer = CInt(riga.Cells(ColIdOperatore.Name).Value)
                 With DataAccess.GetOperatoriOperazioneTable()
                     If mModo = 1 Then
-                        DataAccess.ckUOperatoreVALTATROSq(idOperatore, .StartDateColumn.ColumnName, momento.ToString)
+                        DataAccess.ckUOperatoreVALTATROSq(idOperatore, .DataInizioColumn.ColumnName, momento.ToString)
                     Else
-                        DataAccess.ckUOperatoreVALTATROSq(idOperatore, .EndDateColumn.ColumnName, momento.ToString)
-                        DataAccess.ckUOperatoreVALTATROSq(idOperatore, .CountColumn.ColumnName, colpi.ToString)
+                        DataAccess.ckUOperatoreVALTATROSq(idOperatore, .DataFineColumn.ColumnName, momento.ToString)
+                        DataAccess.ckUOperatoreVALTATROSq(idOperatore, .NumColpiColumn.ColumnName, colpi.ToString)
                         riga.Cells(ColColpi.Name).Value = colpi
                     End If
                 End With

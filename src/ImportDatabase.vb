@@ -257,7 +257,7 @@ Public NotInheritable Class ImportDatabase
 
     Private Sub InsertOperatoreOperazione(ByVal nRecord As String())
         With DataAccess.GetOperatoriOperazioneTable
-            DataAccess.ckSOperatoreVALTATROSq(NewId(mOperatoriValtatro, Field(nRecord, .OperatoriValtatroIdColumn)), NewId(mSquadreOperazione, Field(nRecord, .SquadraIdColumn)), DateField(nRecord, .StartDateColumn), DateField(nRecord, .EndDateColumn), Field(nRecord, .CountColumn), Text(nRecord, .NoteColumn))
+            DataAccess.ckSOperatoreVALTATROSq(NewId(mOperatoriValtatro, Field(nRecord, .CodOperatoreColumn)), NewId(mSquadreOperazione, Field(nRecord, .IDSquadraColumn)), DateField(nRecord, .DataInizioColumn), DateField(nRecord, .DataFineColumn), Field(nRecord, .NumColpiColumn), Text(nRecord, .NoteColumn))
             cRecord += 1
         End With
     End Sub

@@ -545,7 +545,7 @@ Public Class OccasionalTeamsForm
                 key = CInt(e.Cells(ColCodSquadra.Name).Value)
                 key2 = CInt(e.Cells(ColCodOpOccasionale.Name).Value)
 
-                RowsOperatore = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn.ColumnName & " = " & CStr(key2))
+                RowsOperatore = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn.ColumnName & " = " & CStr(key2))
                 If RowsOperatore.Length > 0 And Not My.Settings.CancOperatori Then
                     MsgBox(My.Settings.fSquadraValtatroOperInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                     Return False

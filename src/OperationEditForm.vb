@@ -203,7 +203,7 @@ Public NotInheritable Class OperationEditForm
                         End If
                         .Rows.Add()
                         .Item(ColSquadra.Name, .Rows.Count - 1).Value = .Rows.Count.ToString(ApplicationUtilities.BuildZeroPadding(RwOpe.Length))
-                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))).Length
+                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))).Length
                         .Item(ColNome.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName)
                         .Item(ColIDSquadra.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)
                     End With

@@ -385,10 +385,10 @@ Partial Public NotInheritable Class OperationsForm
                 CreateTabPageControls(_pendingDeletes, fkStartObiettStartParte.ToString(), False)
 
                 'orario di inizio del primo operatore
-                objRows = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803215689) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fkStartObiettStartParte), DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803219531))
+                objRows = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName & StringResources.ResolveString(803215689) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fkStartObiettStartParte), DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName & StringResources.ResolveString(803219531))
                 ' The header label shows the StartDate of the first row in ascending start order,
                 ' and stays unchanged when no rows match.
-                If objRows.Length > 0 Then _headerLabels(_pendingDeletes).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
+                If objRows.Length > 0 Then _headerLabels(_pendingDeletes).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName).ToString()
                 _endDateLabels(_pendingDeletes).Text = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(StartRow(StringResources.ResolveString(803215657))))
                 ' Duration is computed only when both labels have text. CDate parses the label
                 ' text back, so FormatDate output must be readable by CDate in the current
@@ -407,7 +407,7 @@ Partial Public NotInheritable Class OperationsForm
 
 
                 'selezione operatori della squadra
-                objRows2 = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803215647) & CStr(fkStartObiettStartParte))
+                objRows2 = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn.ColumnName & StringResources.ResolveString(803215647) & CStr(fkStartObiettStartParte))
                 RowIndex = 0
                 isCellJustCompleted = False
                 ' The padding width comes from how many operators the team has.
@@ -421,16 +421,16 @@ Partial Public NotInheritable Class OperationsForm
                         End If
                         .Rows.Add()
                         'nome operatore
-                        .Item(StringResources.ResolveString(803256638), RowIndex).Value = DataAccess.GetOperatoriValtatroTable().FindById(DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn.ColumnName))).Nome
+                        .Item(StringResources.ResolveString(803256638), RowIndex).Value = DataAccess.GetOperatoriValtatroTable().FindById(DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn.ColumnName))).Nome
                         'ora inizio
-                        .Item(StringResources.ResolveString(803256078), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName)))
+                        .Item(StringResources.ResolveString(803256078), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName)))
                         'ora fine
-                        .Item(StringResources.ResolveString(803255549), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().EndDateColumn.ColumnName)))
+                        .Item(StringResources.ResolveString(803255549), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().DataFineColumn.ColumnName)))
                         'colpi
-                        .Item(StringResources.ResolveString(803244956), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
+                        .Item(StringResources.ResolveString(803244956), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().NumColpiColumn.ColumnName))
 
                         'punti
-                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).PuntiOperColpito
+                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().NumColpiColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).PuntiOperColpito
 
                         'calcolo differenza tra data fine e data inizio
                         HighlightTimeViolation(_pendingDeletes, RowIndex, timeDurStartObj)
@@ -439,7 +439,7 @@ Partial Public NotInheritable Class OperationsForm
                         .Item(StringResources.ResolveString(803255505), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().NoteColumn.ColumnName)
 
                         'inserimento id riga
-                        .Item(StringResources.ResolveString(803244974), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().IdColumn.ColumnName)
+                        .Item(StringResources.ResolveString(803244974), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName)
 
                         RowIndex += 1
                     Next

@@ -425,7 +425,7 @@ Partial Public NotInheritable Class OperationsForm
         Try
 
             ' The team's operator rows come newest Id first.
-            Dim rows() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & " = " & tabId, DataAccess.GetOperatoriOperazioneTable().IdColumn.ColumnName & " DESC")
+            Dim rows() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn.ColumnName & " = " & tabId, DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName & " DESC")
             Dim parts() As String = DataAccess.GetOperazioniTable().FindById(Me.GetSelectedIndex()).DurataTeorica.Split(";")
             ' DurataTeorica is read as "days;hours;minutes" and flattened to minutes. For example,
             ' "1;2;30" gives 1*1440 + 2*60 + 30 = 1590. Fewer than three fields, or a non-numeric
@@ -447,16 +447,16 @@ Partial Public NotInheritable Class OperationsForm
                     For Each operatorRow As DataRow In rows
                         ' Finish mode touches only rows that are not skipped and have a start.
                         If Not CBool(.Item("NonAcquire", Me.RowIndex).Value) And DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(.Item("DataInizio", Me.RowIndex).Value)) <> String.Empty Then
-                            If DateFormatHelper.ToSafeDate(operatorRow(DataAccess.GetOperatoriOperazioneTable().EndDateColumn.ColumnName)) <> DateFormatHelper.GetDefaultDate Then
+                            If DateFormatHelper.ToSafeDate(operatorRow(DataAccess.GetOperatoriOperazioneTable().DataFineColumn.ColumnName)) <> DateFormatHelper.GetDefaultDate Then
                                 ' An end date is copied only when the data row holds a non-default
                                 ' one, so an empty DataFine never overwrites the cell.
-                                .Item("DataFine", Me.RowIndex).Value = (DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(operatorRow(DataAccess.GetOperatoriOperazioneTable().EndDateColumn.ColumnName))))
+                                .Item("DataFine", Me.RowIndex).Value = (DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(operatorRow(DataAccess.GetOperatoriOperazioneTable().DataFineColumn.ColumnName))))
                             End If
-                            totalHits += DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
-                            .Item("NumColpi", Me.RowIndex).Value = DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
+                            totalHits += DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().NumColpiColumn.ColumnName))
+                            .Item("NumColpi", Me.RowIndex).Value = DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().NumColpiColumn.ColumnName))
                             ' Points are the operation's points per hit times this row's hits. For
                             ' example, 5 per hit and 3 hits give 15.
-                            .Item("Punti", Me.RowIndex).Value = DataAccess.GetOperazioniTable().FindById(Me.GetSelectedIndex()).PuntiOperColpito * DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
+                            .Item("Punti", Me.RowIndex).Value = DataAccess.GetOperazioniTable().FindById(Me.GetSelectedIndex()).PuntiOperColpito * DateFormatHelper.ToSafeInteger(operatorRow(DataAccess.GetOperatoriOperazioneTable().NumColpiColumn.ColumnName))
                             Me.HighlightTimeViolation(gridIndex, Me.RowIndex, expectedMinutes)
                         End If
                         ' The cursor advances for every DataRow, including skipped ones, so the
@@ -484,7 +484,7 @@ Partial Public NotInheritable Class OperationsForm
                         ' Start mode fills only rows that are not skipped and have no end yet, so
                         ' a finished row keeps its start.
                         If Not CBool(.Item("NonAcquire", Me.RowIndex).Value) And DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(.Item("DataFine", Me.RowIndex).Value)) = String.Empty Then
-                            .Item("DataInizio", Me.RowIndex).Value = (DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(operatorRow(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName))))
+                            .Item("DataInizio", Me.RowIndex).Value = (DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(operatorRow(DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName))))
                             Me.HighlightTimeViolation(gridIndex, Me.RowIndex, expectedMinutes)
                         End If
                         Me.RowIndex += 1

@@ -23,10 +23,10 @@ Partial Public NotInheritable Class OperationsForm
                     Dim code As Integer = CType(.Item(StringResources.ResolveString(803244974), rowIndex).Value, Integer)
                     Dim sName As String = .Columns(colIndex).Name
                     If sName = StringResources.ResolveString(803256638) Then
-                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.IdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
+                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.IDOperatoreColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
                         ' Uses the first matching operator row, so the row's id is expected to
                         ' exist in the table; its operator code is the one renamed.
-                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.OperatoriValtatroIdColumn.ColumnName), Integer)
+                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.CodOperatoreColumn.ColumnName), Integer)
                         DataAccess.ckUOperatoreValtatro(iCodSquadraSocieta, newValue)
                     ElseIf sName = StringResources.ResolveString(803255505) Then
                         DataAccess.ckUOperatoreVALTATROSq(code, .Columns(colIndex).Name, newValue)

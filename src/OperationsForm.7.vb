@@ -118,7 +118,7 @@ Partial Public NotInheritable Class OperationsForm
                             nomeGiocatore = list.Items(idxSquadra).ToString()
                             operatoreRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
                             operSquadraKKeys = CInt(operatoreRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
-                            schierOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & StringResources.ResolveString(803221099) & operSquadraKKeys & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
+                            schierOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & StringResources.ResolveString(803221099) & operSquadraKKeys & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
 
                             If list.GetItemChecked(idxSquadra) Then
                                 If schierOperazioni.Length = 0 Then
@@ -134,7 +134,7 @@ Partial Public NotInheritable Class OperationsForm
                                         ' written into this column when the row was inserted, not
                                         ' by position.
                                         gridKey = CInt(targetDataGridView.Item(StringResources.ResolveString(803244974), physicalGridKey).Value)
-                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                             targetDataGridView.Item(StringResources.ResolveString(803256638), physicalGridKey).Value = nomeGiocatore
                                             Exit For
                                         End If
@@ -146,7 +146,7 @@ Partial Public NotInheritable Class OperationsForm
                                 targetDataGridView = GetGrids()(newgiocDataGridView)
                                 For physicalGridKey As Integer = 0 To targetDataGridView.RowCount - 1
                                     gridKey = CInt(targetDataGridView.Item(StringResources.ResolveString(803244974), physicalGridKey).Value)
-                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                         ' The stored assignment is deleted before its grid row,
                                         ' while gridKey still holds its id.
                                         DataAccess.ckDOperatoreVALTATROSq(gridKey)
@@ -287,7 +287,7 @@ Partial Public NotInheritable Class OperationsForm
                             Dim giocatoreDizionarioRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
                             Dim giocPartavaDBKey As Integer = CInt(giocatoreDizionarioRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
 
-                            Dim schierOperazioni() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & StringResources.ResolveString(803221099) & giocPartavaDBKey & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
+                            Dim schierOperazioni() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & StringResources.ResolveString(803221099) & giocPartavaDBKey & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
 
                             If list.GetItemChecked(idxSquadra) Then
                                 If schierOperazioni.Length = 0 Then
@@ -299,7 +299,7 @@ Partial Public NotInheritable Class OperationsForm
                                     ' in case 1.
                                     For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
                                         gridKey = CInt(targetgiocatoreRows.Item(StringResources.ResolveString(803244974), fisicalgiocIdx).Value)
-                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                             targetgiocatoreRows.Item(StringResources.ResolveString(803256638), fisicalgiocIdx).Value = nomeGiocatore
                                             Exit For
                                         End If
@@ -311,7 +311,7 @@ Partial Public NotInheritable Class OperationsForm
                                 targetgiocatoreRows = GetGrids()(lngth)
                                 For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
                                     gridKey = CInt(targetgiocatoreRows.Item(StringResources.ResolveString(803244974), fisicalgiocIdx).Value)
-                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                         DataAccess.ckDOperatoreVALTATROSq(gridKey)
                                         targetgiocatoreRows.Rows.RemoveAt(fisicalgiocIdx)
                                         Exit For

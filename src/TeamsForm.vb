@@ -956,7 +956,7 @@ Public NotInheritable Class TeamsForm
                 codOper = CInt(riga.Cells(Me.ColCodOperatore.Name).Value)
                 drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & "=" & CStr(codOper))
                 drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
-                drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & "=" & CStr(codOper))
+                drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                 ' Stored operators are checked against operations and open windows. A row added in
                 ' this session is queued and removed without those checks.
                 If drOperatori.Length > 0 Then
@@ -1015,7 +1015,7 @@ Public NotInheritable Class TeamsForm
                         If .Item(Me.ColCodCaschetto.Name, .CurrentRow.Index).Value.ToString <> String.Empty Then
                             idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                             codOper = CInt(.Item(Me.ColCodOperatore.Name, .CurrentRow.Index).Value)
-                            drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & "=" & CStr(codOper))
+                            drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                             If drOperazioni.Length > 0 And Not My.Settings.CancCaschetti Then
                                 MsgBox(My.Settings.fSquadraValtatroCodInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 Exit Sub
