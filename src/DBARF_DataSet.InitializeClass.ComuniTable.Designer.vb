@@ -42,7 +42,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me._vieTable = New TableFourteen()
         MyBase.Tables.Add(Me._vieTable)
         Dim fkc As Global.System.Data.ForeignKeyConstraint
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()})
         Me._codiciCaschettiTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -62,12 +62,12 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.SecondColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()})
         Me._operatoriVALTATROTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()})
         Me._operatoriOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationTwo)
         Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetSecondColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThree)
-        Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
+        Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFour)
         Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFive)
@@ -106,9 +106,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationSix)
         Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeven)
-        Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.SecondColumn()}, False)
+        Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEight)
-        Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()}, False)
+        Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationNine)
         Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTen)

@@ -213,10 +213,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property CodOperatore() As Integer
             Get
-                Return CType(Me(Me.tableOperatoriVALTATRO.IdColumn),Integer)
+                Return CType(Me(Me.tableOperatoriVALTATRO.CodOperatoreColumn),Integer)
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.IdColumn) = value
+                Me(Me.tableOperatoriVALTATRO.CodOperatoreColumn) = value
             End Set
         End Property
         
@@ -225,13 +225,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property Nome() As String
             Get
                 Try 
-                    Return CType(Me(Me.tableOperatoriVALTATRO.FirstColumn),String)
+                    Return CType(Me(Me.tableOperatoriVALTATRO.NomeColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244792), e)
                 End Try
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.FirstColumn) = value
+                Me(Me.tableOperatoriVALTATRO.NomeColumn) = value
             End Set
         End Property
         
@@ -240,13 +240,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property CodSquadra() As Integer
             Get
                 Try 
-                    Return CType(Me(Me.tableOperatoriVALTATRO.SecondColumn),Integer)
+                    Return CType(Me(Me.tableOperatoriVALTATRO.CodSquadraColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244724), e)
                 End Try
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.SecondColumn) = value
+                Me(Me.tableOperatoriVALTATRO.CodSquadraColumn) = value
             End Set
         End Property
         
@@ -255,13 +255,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property CodOperatoreValtatro() As Integer
             Get
                 Try 
-                    Return CType(Me(Me.tableOperatoriVALTATRO.ThirdColumn),Integer)
+                    Return CType(Me(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244634), e)
                 End Try
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.ThirdColumn) = value
+                Me(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn) = value
             End Set
         End Property
         
@@ -279,37 +279,37 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeNull() As Boolean
-            Return Me.IsNull(Me.tableOperatoriVALTATRO.FirstColumn)
+            Return Me.IsNull(Me.tableOperatoriVALTATRO.NomeColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeNull()
-            Me(Me.tableOperatoriVALTATRO.FirstColumn) = Global.System.Convert.DBNull
+            Me(Me.tableOperatoriVALTATRO.NomeColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodSquadraNull() As Boolean
-            Return Me.IsNull(Me.tableOperatoriVALTATRO.SecondColumn)
+            Return Me.IsNull(Me.tableOperatoriVALTATRO.CodSquadraColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodSquadraNull()
-            Me(Me.tableOperatoriVALTATRO.SecondColumn) = Global.System.Convert.DBNull
+            Me(Me.tableOperatoriVALTATRO.CodSquadraColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodOperatoreValtatroNull() As Boolean
-            Return Me.IsNull(Me.tableOperatoriVALTATRO.ThirdColumn)
+            Return Me.IsNull(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodOperatoreValtatroNull()
-            Me(Me.tableOperatoriVALTATRO.ThirdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -61,9 +61,9 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(StringResources.ResolveString(803250818))
-            Me._firstColumn = MyBase.Columns(StringResources.ResolveString(803256638))
-            Me._secondColumn = MyBase.Columns(StringResources.ResolveString(803257600))
-            Me._rankColumn = MyBase.Columns(StringResources.ResolveString(803245354))
+            Me._nomeColumn = MyBase.Columns(StringResources.ResolveString(803256638))
+            Me._codSquadraColumn = MyBase.Columns(StringResources.ResolveString(803257600))
+            Me._codOperatoreValtatroColumn = MyBase.Columns(StringResources.ResolveString(803245354))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
@@ -71,16 +71,16 @@ Partial Public NotInheritable Class DBARF_DataSet
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803250818), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._firstColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256638), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstColumn)
-            Me._secondColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257600), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._secondColumn)
-            Me._rankColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245354), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._rankColumn)
+            Me._nomeColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256638), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._nomeColumn)
+            Me._codSquadraColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257600), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codSquadraColumn)
+            Me._codOperatoreValtatroColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245354), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codOperatoreValtatroColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, True))
             Me._idColumn.AllowDBNull = False
             Me._idColumn.Unique = True
-            Me._firstColumn.MaxLength = 50
+            Me._nomeColumn.MaxLength = 50
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _

@@ -526,11 +526,11 @@ Partial Public NotInheritable Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _firstColumn As Global.System.Data.DataColumn
+        Private _nomeColumn As Global.System.Data.DataColumn
         
-        Private _secondColumn As Global.System.Data.DataColumn
+        Private _codSquadraColumn As Global.System.Data.DataColumn
         
-        Private _rankColumn As Global.System.Data.DataColumn
+        Private _codOperatoreValtatroColumn As Global.System.Data.DataColumn
         
         Private _rowChangingHandler As OperatoriVALTATRORowChangeEventHandler
         
@@ -575,20 +575,20 @@ Partial Public NotInheritable Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function CodOperatoreColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function FirstColumn() As Global.System.Data.DataColumn
-            Return Me._firstColumn
+        Public Function NomeColumn() As Global.System.Data.DataColumn
+            Return Me._nomeColumn
         End Function
         
-        Public Function SecondColumn() As Global.System.Data.DataColumn
-            Return Me._secondColumn
+        Public Function CodSquadraColumn() As Global.System.Data.DataColumn
+            Return Me._codSquadraColumn
         End Function
         
-        Public Function ThirdColumn() As Global.System.Data.DataColumn
-            Return Me._rankColumn
+        Public Function CodOperatoreValtatroColumn() As Global.System.Data.DataColumn
+            Return Me._codOperatoreValtatroColumn
         End Function
         
         Public Function Count() As Integer

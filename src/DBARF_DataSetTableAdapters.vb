@@ -251,7 +251,7 @@ Public Class OperatoriValtatroTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.OperatoriVALTATRODataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.FirstColumn(), t.SecondColumn(), t.ThirdColumn()}
+        Return New DataColumn() {t.CodOperatoreColumn(), t.NomeColumn(), t.CodSquadraColumn(), t.CodOperatoreValtatroColumn()}
     End Function
 End Class
 

@@ -967,12 +967,12 @@ Module DataAccess
 
                                 _strID_Operatore = _selIndiceChk.ToString
 
-                                ' Each checked item's text is matched on FirstColumn together with
-                                ' the team code on SecondColumn. An item with no match makes
+                                ' Each checked item's text is matched on NomeColumn together with
+                                ' the team code on CodSquadraColumn. An item with no match makes
                                 ' _DrOper(0) throw and stops the whole loop.
-                                _DrOper = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().FirstColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_strID_Operatore) & StringResources.ResolveString(803255872) & GetOperatoriValtatroTable().SecondColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
+                                _DrOper = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().NomeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_strID_Operatore) & StringResources.ResolveString(803255872) & GetOperatoriValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
 
-                                _IDoper = CInt(_DrOper(0).Item(GetOperatoriValtatroTable().IdColumn.ColumnName))
+                                _IDoper = CInt(_DrOper(0).Item(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName))
                                 'aggiungo l'operatore alla squadra dell'operazione
                                 ckSOperatoreVALTATROSq(_IDoper, _IDSqOpe)
                             Next
@@ -982,12 +982,12 @@ Module DataAccess
 
                     Next
                 Else
-                    ' Selects every cached operator whose SecondColumn equals the team code.
-                    _DrOperSq = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().SecondColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
+                    ' Selects every cached operator whose CodSquadraColumn equals the team code.
+                    _DrOperSq = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
 
                     For Each _rowOper In _DrOperSq
                         'aggiungo l'operatore alla squadra dell'operazione
-                        ckSOperatoreVALTATROSq(CInt(_rowOper.Item(GetOperatoriValtatroTable().IdColumn.ColumnName)), _IDSqOpe)
+                        ckSOperatoreVALTATROSq(CInt(_rowOper.Item(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName)), _IDSqOpe)
                     Next
                 End If
             Next
@@ -2039,11 +2039,11 @@ Module DataAccess
             If CodOperatore = 0 Then
                 ' Only a CodOperatore of 0 is replaced by the next code from the cached table. Any
                 ' other value is used exactly as given.
-                DrOpr = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803241263) & GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+                DrOpr = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803241263) & GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803256827))
                 If DrOpr.Length = 0 Then
                     CodOperatore = 1
                 Else
-                    CodOperatore = CInt(DrOpr(0).Item(GetOperatoriValtatroTable().IdColumn.ColumnName)) + 1
+                    CodOperatore = CInt(DrOpr(0).Item(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName)) + 1
                 End If
             End If
 

@@ -219,8 +219,8 @@ Public NotInheritable Class ImportDatabase
     ''' </summary>
     Private Sub InsertOperatore(ByVal nRecord As String())
         With DataAccess.GetOperatoriValtatroTable
-            If IsMapped(mOperatoriValtatro, Field(nRecord, .IdColumn)) Then Exit Sub
-            Add(mOperatoriValtatro, Field(nRecord, .IdColumn), DataAccess.ckSOperatoreValtatro(Text(nRecord, .FirstColumn), NewId(mSquadreValtatro, Field(nRecord, .SecondColumn)), 0, NewId(mOperatoriValtatro, Field(nRecord, .ThirdColumn))))
+            If IsMapped(mOperatoriValtatro, Field(nRecord, .CodOperatoreColumn)) Then Exit Sub
+            Add(mOperatoriValtatro, Field(nRecord, .CodOperatoreColumn), DataAccess.ckSOperatoreValtatro(Text(nRecord, .NomeColumn), NewId(mSquadreValtatro, Field(nRecord, .CodSquadraColumn)), 0, NewId(mOperatoriValtatro, Field(nRecord, .CodOperatoreValtatroColumn))))
         End With
     End Sub
 

@@ -80,7 +80,7 @@ Public Class OccasionalTeamsForm
 
             ' The filter text comes from string resources, and only the first returned row is used
             ' to seed tmpIdMax.
-            RowsOperatori = CType(DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803241263) & DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803256827)), ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow())
+            RowsOperatori = CType(DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803241263) & DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803256827)), ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow())
 
             ' If no row matches, tmpIdMax stays 0 and provisional operator codes start at 1.
             If RowsOperatori.Length > 0 Then
@@ -382,7 +382,7 @@ Public Class OccasionalTeamsForm
                     ' The row's occasional-operator code decides the action: ticked with no
                     ' existing operator adds it, unticked with an existing one removes its link.
                     ' For picked rows this code is the provisional value taken from tmpIdMax.
-                    rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
+                    rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
                     If CBool(dgvOperatoriValtatro.Item(Me.ColSelezionaOp.Name, I).Value) = True Then
                         If rowsEsistenti.Length = 0 Then
                             keyAss = DataAccess.ckSOperatoreValtatro(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
@@ -648,19 +648,19 @@ Public Class OccasionalTeamsForm
                     ' False until the user ticks them. Stored operators of the team being edited
                     ' load already ticked.
                     If Nuova Then
-                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().FirstColumn.ColumnName).ToString & " con " & NomeSquadra
+                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().NomeColumn.ColumnName).ToString & " con " & NomeSquadra
                         ' Provisional codes continue from tmpIdMax and are never reset while the
                         ' form is open. For example, with tmpIdMax at 120 and three operators
                         ' picked, the rows get 121, 122 and 123, and re-ticking the team gives
                         ' fresh codes.
                         tmpIdMax = tmpIdMax + 1
                         .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = tmpIdMax
-                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName).ToString
+                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName).ToString
                     Else
                         .Item(ColSelezionaOp.Index, .RowCount - 1).Value = True
-                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().FirstColumn.ColumnName).ToString
-                        .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName).ToString
-                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().ThirdColumn.ColumnName).ToString
+                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().NomeColumn.ColumnName).ToString
+                        .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName).ToString
+                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreValtatroColumn.ColumnName).ToString
                     End If
 
                     ' For picked rows this is the source team's code, which unticking that team

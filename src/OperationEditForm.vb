@@ -1009,12 +1009,12 @@ Public NotInheritable Class OperationEditForm
                                     If .Name = ApplicationUtilities.LookupKey.ObjectId.ToString & CStr(idObiett) Then
                                         For Each nome In .CheckedItems
                                             db = nome.ToString
-                                            rwOperlet = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(db) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(idsqcech))
+                                            rwOperlet = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(db) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(idsqcech))
                                             ' The checked name must match an operator of the
                                             ' sniper squad. An empty result throws here and ends
                                             ' the save in the Catch below, and rows inserted
                                             ' before that point stay written.
-                                            idOper = CInt(rwOperlet(0).Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                                            idOper = CInt(rwOperlet(0).Item(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                                             DataAccess.ckSOperatoreVALTATROSq(idOper, idSqOp, Date.MinValue, Date.MinValue, 0, String.Empty)
                                         Next
                                     End If

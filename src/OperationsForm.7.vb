@@ -58,18 +58,18 @@ Partial Public NotInheritable Class OperationsForm
                     If list Is Nothing Then
                         'Senza lista tutti i partecipanti nella Squadra devono essere evidenziati
                         Dim operSquadraRows() As DataRow
-                        operSquadraRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                        operSquadraRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
                         operSquadraKeys = New Integer(operSquadraRows.Length - 1) {}
 
                         For idxSquadra As Integer = 0 To operSquadraRows.Length - 1
-                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(idxSquadra)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(idxSquadra)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                         Next
                     Else
                         operSquadraKeys = New Integer(list.CheckedItems.Count - 1) {}
                         For idxSquadra As Integer = 0 To list.CheckedItems.Count - 1
                             Dim nomeGiocatore As String = list.CheckedItems(idxSquadra).ToString()
-                            Dim operSquadraRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            Dim operSquadraRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                         Next
                     End If
 
@@ -116,8 +116,8 @@ Partial Public NotInheritable Class OperationsForm
                         ' name refreshed, and stored but unchecked is removed.
                         For idxSquadra As Integer = 0 To list.Items.Count - 1
                             nomeGiocatore = list.Items(idxSquadra).ToString()
-                            operatoreRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            operSquadraKKeys = CInt(operatoreRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            operatoreRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            operSquadraKKeys = CInt(operatoreRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                             schierOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & StringResources.ResolveString(803221099) & operSquadraKKeys & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
 
                             If list.GetItemChecked(idxSquadra) Then
@@ -252,8 +252,8 @@ Partial Public NotInheritable Class OperationsForm
 
                         For idxSquadra As Integer = 0 To list.CheckedItems.Count - 1
                             Dim nomeGiocatore As String = list.CheckedItems(idxSquadra).ToString()
-                            Dim squadraGiocatoreRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            guestplKeySquadra(idxSquadra) = CInt(squadraGiocatoreRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            Dim squadraGiocatoreRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            guestplKeySquadra(idxSquadra) = CInt(squadraGiocatoreRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                         Next
 
                         lngth = GetGrids().Count - 1
@@ -284,8 +284,8 @@ Partial Public NotInheritable Class OperationsForm
                     If Not list Is Nothing Then
                         For idxSquadra As Integer = 0 To list.Items.Count - 1
                             nomeGiocatore = list.Items(idxSquadra).ToString()
-                            Dim giocatoreDizionarioRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            Dim giocPartavaDBKey As Integer = CInt(giocatoreDizionarioRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            Dim giocatoreDizionarioRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            Dim giocPartavaDBKey As Integer = CInt(giocatoreDizionarioRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
 
                             Dim schierOperazioni() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & StringResources.ResolveString(803221099) & giocPartavaDBKey & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
 

@@ -283,14 +283,14 @@ Public NotInheritable Class TeamsForm
                 ' The query can return several rows for one operator. Only rows next to each other
                 ' with the same name are merged, so rows for one operator must come grouped.
                 For Each row As System.Data.DataRow In DataAccess.GetQueryResult().Rows
-                    If tempNome <> row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString Then
+                    If tempNome <> row.Item(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName).ToString Then
                         'se il nome non è lo stesso di quello precedentemente trovato
                         If SquadraDemo AndAlso dgvOperatori.Rows.Count = 2 Then
                             MsgBox(My.Settings.fSquadreValtatroDemoOperatori, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                             Exit For
                         Else
                             dgvOperatori.Rows.Add()
-                            dgvOperatori.Item(ColNome.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
+                            dgvOperatori.Item(ColNome.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName).ToString
                             If row.Item(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName).ToString <> String.Empty Then
                                 'se c'è il cod caschetto allora c'è la presenza Si
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascSi
@@ -298,9 +298,9 @@ Public NotInheritable Class TeamsForm
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascNo
                             End If
                             dgvOperatori.Item(ColCodCaschetto.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName).ToString
-                            dgvOperatori.Item(ColCodOperatore.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName).ToString
+                            dgvOperatori.Item(ColCodOperatore.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName).ToString
                             'inserisce in tempNome il nome trovato così da evitare ripetizioni nella visualizzazione
-                            tempNome = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
+                            tempNome = row.Item(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName).ToString
                         End If
                     End If
                 Next
@@ -310,7 +310,7 @@ Public NotInheritable Class TeamsForm
                 ValTemp = dgvOperatori.RowCount
 
                 'seleziona il cod operatore max
-                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & ")")
+                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & ")")
                 CodOperatoreTemp = drOperatori(0).CodOperatore
                 bClickSqAgg = False
                 bClickStatoSq = True
@@ -355,7 +355,7 @@ Public NotInheritable Class TeamsForm
             Me.lbSquadreValtatro.SelectedIndex = -1
             Call Me.SvuotaModificaSq()
 
-            drOperatore = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & ")")
+            drOperatore = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & ")")
 
             'calcola il codice operatore da inserire nella datagridview
             If drOperatore.Length > 0 Then
@@ -593,7 +593,7 @@ Public NotInheritable Class TeamsForm
                             DataAccess.OperazioneQuery("SELECT CodOperatore FROM OperatoriVALTATRO WHERE CodOperatoreValtatro = ?", codOper) 'carica gli abbinamenti
                             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                                    DataAccess.ckSCodiceCaschetto(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName)), codCasch, True)
+                                    DataAccess.ckSCodiceCaschetto(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName)), codCasch, True)
                                 Next
                             End If
                         Case 11
@@ -954,7 +954,7 @@ Public NotInheritable Class TeamsForm
             If Not bClickSqAgg AndAlso ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
                 idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                 codOper = CInt(riga.Cells(Me.ColCodOperatore.Name).Value)
-                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & "=" & CStr(codOper))
+                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                 drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
                 drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                 ' Stored operators are checked against operations and open windows. A row added in
