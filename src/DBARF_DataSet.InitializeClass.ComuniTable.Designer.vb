@@ -57,7 +57,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()})
         Me._obiettiviTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -77,7 +77,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetEighthColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetEighthColumn()})
         Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -92,7 +92,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        Me._relationOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetEighthColumn()}, False)
+        Me._relationOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetEighthColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationOne)
         Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetNinthColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwo)
@@ -104,7 +104,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationFive)
         Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSix)
-        Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()}, False)
+        Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeven)
         Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEight)
@@ -116,13 +116,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationEleven)
         Me._relationTwelve = New Global.System.Data.DataRelation(StringResources.ResolveString(803254751), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDComuneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwelve)
-        Me._relationThirteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254725), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.ComuniIdColumn()}, False)
+        Me._relationThirteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254725), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDComuneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThirteen)
-        Me._relationFourteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245805), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.FrazioniPaesiIdColumn()}, False)
+        Me._relationFourteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245805), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDFrazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFourteen)
-        Me._relationFifteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242113), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.ProvinceIdColumn()}, False)
+        Me._relationFifteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242113), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFifteen)
-        Me._relationSixteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242088), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.VieIdColumn()}, False)
+        Me._relationSixteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242088), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDViaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSixteen)
         Me._relationSeventeen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254702), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn4()}, False)
         Me.GetRelationCollection().Add(Me._relationSeventeen)
@@ -144,7 +144,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationTwentyFive)
         Me._relationTwentySix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245706), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetRankColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentySix)
-        Me._relationTwentySeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254928), New Global.System.Data.DataColumn() {Me._campionatiTable.IDCampionatoColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.CampionatiIdColumn()}, False)
+        Me._relationTwentySeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254928), New Global.System.Data.DataColumn() {Me._campionatiTable.IDCampionatoColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDCampionatoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentySeven)
     End Sub
     

@@ -563,10 +563,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDOperazione() As Integer
             Get
-                Return CType(Me(Me._operazioniTable.IdColumn),Integer)
+                Return CType(Me(Me._operazioniTable.IDOperazioneColumn),Integer)
             End Get
             Set
-                Me(Me._operazioniTable.IdColumn) = value
+                Me(Me._operazioniTable.IDOperazioneColumn) = value
             End Set
         End Property
         
@@ -575,13 +575,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataCreazione() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.StartDateColumn),Date)
+                    Return CType(Me(Me._operazioniTable.DataCreazioneColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243591), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.StartDateColumn) = value
+                Me(Me._operazioniTable.DataCreazioneColumn) = value
             End Set
         End Property
         
@@ -590,13 +590,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataInizio() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.EndDateColumn),Date)
+                    Return CType(Me(Me._operazioniTable.DataInizioColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244020), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.EndDateColumn) = value
+                Me(Me._operazioniTable.DataInizioColumn) = value
             End Set
         End Property
         
@@ -605,13 +605,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataFine() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.DeadlineColumn),Date)
+                    Return CType(Me(Me._operazioniTable.DataFineColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243940), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.DeadlineColumn) = value
+                Me(Me._operazioniTable.DataFineColumn) = value
             End Set
         End Property
         
@@ -620,13 +620,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property TipoOperazione() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.TitleColumn),String)
+                    Return CType(Me(Me._operazioniTable.TipoOperazioneColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243862), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.TitleColumn) = value
+                Me(Me._operazioniTable.TipoOperazioneColumn) = value
             End Set
         End Property
         
@@ -635,13 +635,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property NomeOperazione() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.DescriptionColumn),String)
+                    Return CType(Me(Me._operazioniTable.NomeOperazioneColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243258), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.DescriptionColumn) = value
+                Me(Me._operazioniTable.NomeOperazioneColumn) = value
             End Set
         End Property
         

@@ -208,13 +208,13 @@ Partial Public Class DBARF_DataSet
         Public Property DurataTeorica() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.TypeColumn()),String)
+                    Return CType(Me(Me._operazioniTable.DurataTeoricaColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.TypeColumn()) = value
+                Me(Me._operazioniTable.DurataTeoricaColumn()) = value
             End Set
         End Property
         
@@ -223,13 +223,13 @@ Partial Public Class DBARF_DataSet
         Public Property DisattAutomatica() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.NumberColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.DisattAutomaticaColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.NumberColumn()) = value
+                Me(Me._operazioniTable.DisattAutomaticaColumn()) = value
             End Set
         End Property
         
@@ -238,13 +238,13 @@ Partial Public Class DBARF_DataSet
         Public Property DisattAutomaticaArma() As Boolean
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.EnabledColumn()),Boolean)
+                    Return CType(Me(Me._operazioniTable.DisattAutomaticaArmaColumn()),Boolean)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.EnabledColumn()) = value
+                Me(Me._operazioniTable.DisattAutomaticaArmaColumn()) = value
             End Set
         End Property
         
@@ -253,13 +253,13 @@ Partial Public Class DBARF_DataSet
         Public Property PuntiOperColpito() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ScoreColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.PuntiOperColpitoColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ScoreColumn()) = value
+                Me(Me._operazioniTable.PuntiOperColpitoColumn()) = value
             End Set
         End Property
         
@@ -268,13 +268,13 @@ Partial Public Class DBARF_DataSet
         Public Property PuntiRicon() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.FirstValueColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.PuntiRiconColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.FirstValueColumn()) = value
+                Me(Me._operazioniTable.PuntiRiconColumn()) = value
             End Set
         End Property
         
@@ -283,13 +283,13 @@ Partial Public Class DBARF_DataSet
         Public Property AltroPunteggio() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.SecondValueColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.AltroPunteggioColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.SecondValueColumn()) = value
+                Me(Me._operazioniTable.AltroPunteggioColumn()) = value
             End Set
         End Property
         
@@ -298,13 +298,13 @@ Partial Public Class DBARF_DataSet
         Public Property PuntiPenalty() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ThirdValueColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.PuntiPenaltyColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ThirdValueColumn()) = value
+                Me(Me._operazioniTable.PuntiPenaltyColumn()) = value
             End Set
         End Property
         
@@ -328,13 +328,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDProvincia() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ProvinceIdColumn()),String)
+                    Return CType(Me(Me._operazioniTable.IDProvinciaColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ProvinceIdColumn()) = value
+                Me(Me._operazioniTable.IDProvinciaColumn()) = value
             End Set
         End Property
         
@@ -343,13 +343,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ComuniIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ComuniIdColumn()) = value
+                Me(Me._operazioniTable.IDComuneColumn()) = value
             End Set
         End Property
         
@@ -358,13 +358,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.FrazioniPaesiIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDFrazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.FrazioniPaesiIdColumn()) = value
+                Me(Me._operazioniTable.IDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -373,13 +373,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDVia() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.VieIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDViaColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.VieIdColumn()) = value
+                Me(Me._operazioniTable.IDViaColumn()) = value
             End Set
         End Property
         
@@ -388,13 +388,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDCampionato() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.CampionatiIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDCampionatoColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.CampionatiIdColumn()) = value
+                Me(Me._operazioniTable.IDCampionatoColumn()) = value
             End Set
         End Property
     End Class

@@ -425,39 +425,39 @@ Partial Public Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _startDateColumn As Global.System.Data.DataColumn
+        Private _dataCreazioneColumn As Global.System.Data.DataColumn
         
-        Private _endDateColumn As Global.System.Data.DataColumn
+        Private _dataInizioColumn As Global.System.Data.DataColumn
         
-        Private _deadlineColumn As Global.System.Data.DataColumn
+        Private _dataFineColumn As Global.System.Data.DataColumn
         
-        Private _firstTextColumn As Global.System.Data.DataColumn
+        Private _tipoOperazioneColumn As Global.System.Data.DataColumn
         
-        Private _descriptionColumn As Global.System.Data.DataColumn
+        Private _nomeOperazioneColumn As Global.System.Data.DataColumn
         
-        Private _thirdTextColumn As Global.System.Data.DataColumn
+        Private _durataTeoricaColumn As Global.System.Data.DataColumn
         
-        Private _firstIntColumn As Global.System.Data.DataColumn
+        Private _disattAutomaticaColumn As Global.System.Data.DataColumn
         
-        Private _enabledColumn As Global.System.Data.DataColumn
+        Private _disattAutomaticaArmaColumn As Global.System.Data.DataColumn
         
-        Private _scoreColumn As Global.System.Data.DataColumn
+        Private _puntiOperColpitoColumn As Global.System.Data.DataColumn
         
-        Private _firstValueColumn As Global.System.Data.DataColumn
+        Private _puntiRiconColumn As Global.System.Data.DataColumn
         
-        Private _fourthIntColumn As Global.System.Data.DataColumn
+        Private _altroPunteggioColumn As Global.System.Data.DataColumn
         
-        Private _fifthIntColumn As Global.System.Data.DataColumn
+        Private _puntiPenaltyColumn As Global.System.Data.DataColumn
         
         Private _noteColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
+        Private _idProvinciaColumn As Global.System.Data.DataColumn
         
         Private _comuniIdColumn As Global.System.Data.DataColumn
         
         Private _frazioniPaesiIdColumn As Global.System.Data.DataColumn
         
-        Private _eighthIntColumn As Global.System.Data.DataColumn
+        Private _idViaColumn As Global.System.Data.DataColumn
         
         Private _campionatiIdColumn As Global.System.Data.DataColumn
         
@@ -504,79 +504,79 @@ Partial Public Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function IDOperazioneColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function StartDateColumn() As Global.System.Data.DataColumn
-            Return Me._startDateColumn
+        Public Function DataCreazioneColumn() As Global.System.Data.DataColumn
+            Return Me._dataCreazioneColumn
         End Function
         
-        Public Function EndDateColumn() As Global.System.Data.DataColumn
-            Return Me._endDateColumn
+        Public Function DataInizioColumn() As Global.System.Data.DataColumn
+            Return Me._dataInizioColumn
         End Function
         
-        Public Function DeadlineColumn() As Global.System.Data.DataColumn
-            Return Me._deadlineColumn
+        Public Function DataFineColumn() As Global.System.Data.DataColumn
+            Return Me._dataFineColumn
         End Function
         
-        Public Function TitleColumn() As Global.System.Data.DataColumn
-            Return Me._firstTextColumn
+        Public Function TipoOperazioneColumn() As Global.System.Data.DataColumn
+            Return Me._tipoOperazioneColumn
         End Function
         
-        Public Function DescriptionColumn() As Global.System.Data.DataColumn
-            Return Me._descriptionColumn
+        Public Function NomeOperazioneColumn() As Global.System.Data.DataColumn
+            Return Me._nomeOperazioneColumn
         End Function
         
-        Public Function TypeColumn() As Global.System.Data.DataColumn
-            Return Me._thirdTextColumn
+        Public Function DurataTeoricaColumn() As Global.System.Data.DataColumn
+            Return Me._durataTeoricaColumn
         End Function
         
-        Public Function NumberColumn() As Global.System.Data.DataColumn
-            Return Me._firstIntColumn
+        Public Function DisattAutomaticaColumn() As Global.System.Data.DataColumn
+            Return Me._disattAutomaticaColumn
         End Function
         
-        Public Function EnabledColumn() As Global.System.Data.DataColumn
-            Return Me._enabledColumn
+        Public Function DisattAutomaticaArmaColumn() As Global.System.Data.DataColumn
+            Return Me._disattAutomaticaArmaColumn
         End Function
         
-        Public Function ScoreColumn() As Global.System.Data.DataColumn
-            Return Me._scoreColumn
+        Public Function PuntiOperColpitoColumn() As Global.System.Data.DataColumn
+            Return Me._puntiOperColpitoColumn
         End Function
         
-        Public Function FirstValueColumn() As Global.System.Data.DataColumn
-            Return Me._firstValueColumn
+        Public Function PuntiRiconColumn() As Global.System.Data.DataColumn
+            Return Me._puntiRiconColumn
         End Function
         
-        Public Function SecondValueColumn() As Global.System.Data.DataColumn
-            Return Me._fourthIntColumn
+        Public Function AltroPunteggioColumn() As Global.System.Data.DataColumn
+            Return Me._altroPunteggioColumn
         End Function
         
-        Public Function ThirdValueColumn() As Global.System.Data.DataColumn
-            Return Me._fifthIntColumn
+        Public Function PuntiPenaltyColumn() As Global.System.Data.DataColumn
+            Return Me._puntiPenaltyColumn
         End Function
         
         Public Function NoteColumn() As Global.System.Data.DataColumn
             Return Me._noteColumn
         End Function
         
-        Public Function ProvinceIdColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn
+        Public Function IDProvinciaColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaColumn
         End Function
         
-        Public Function ComuniIdColumn() As Global.System.Data.DataColumn
+        Public Function IDComuneColumn() As Global.System.Data.DataColumn
             Return Me._comuniIdColumn
         End Function
         
-        Public Function FrazioniPaesiIdColumn() As Global.System.Data.DataColumn
+        Public Function IDFrazioneColumn() As Global.System.Data.DataColumn
             Return Me._frazioniPaesiIdColumn
         End Function
         
-        Public Function VieIdColumn() As Global.System.Data.DataColumn
-            Return Me._eighthIntColumn
+        Public Function IDViaColumn() As Global.System.Data.DataColumn
+            Return Me._idViaColumn
         End Function
         
-        Public Function CampionatiIdColumn() As Global.System.Data.DataColumn
+        Public Function IDCampionatoColumn() As Global.System.Data.DataColumn
             Return Me._campionatiIdColumn
         End Function
         

@@ -194,7 +194,7 @@ Public Class OperationsTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.OperazioniDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.StartDateColumn(), t.EndDateColumn(), t.DeadlineColumn(), t.TitleColumn(), t.DescriptionColumn(), t.TypeColumn(), t.NumberColumn(), t.EnabledColumn(), t.ScoreColumn(), t.FirstValueColumn(), t.SecondValueColumn(), t.ThirdValueColumn(), t.NoteColumn(), t.ProvinceIdColumn(), t.ComuniIdColumn(), t.FrazioniPaesiIdColumn(), t.VieIdColumn(), t.CampionatiIdColumn()}
+        Return New DataColumn() {t.IDOperazioneColumn(), t.DataCreazioneColumn(), t.DataInizioColumn(), t.DataFineColumn(), t.TipoOperazioneColumn(), t.NomeOperazioneColumn(), t.DurataTeoricaColumn(), t.DisattAutomaticaColumn(), t.DisattAutomaticaArmaColumn(), t.PuntiOperColpitoColumn(), t.PuntiRiconColumn(), t.AltroPunteggioColumn(), t.PuntiPenaltyColumn(), t.NoteColumn(), t.IDProvinciaColumn(), t.IDComuneColumn(), t.IDFrazioneColumn(), t.IDViaColumn(), t.IDCampionatoColumn()}
     End Function
 
     ''' <summary>

@@ -636,13 +636,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowOperazione As DBARF_DataSet.OperazioniRow = GetOperazioniTable().NewOperazioniRow()
-            drOpe = GetOperazioniTable().Select(GetOperazioniTable().IdColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperazioniTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+            drOpe = GetOperazioniTable().Select(GetOperazioniTable().IDOperazioneColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperazioniTable().IDOperazioneColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOpe.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowOperazione.IDOperazione = 1
             Else
                 'aggiungo 1 al codice
-                NewRowOperazione.IDOperazione = CInt(drOpe(0).Item(GetOperazioniTable().IdColumn.ColumnName)) + 1
+                NewRowOperazione.IDOperazione = CInt(drOpe(0).Item(GetOperazioniTable().IDOperazioneColumn.ColumnName)) + 1
             End If
 
             'assegno i dati

@@ -320,7 +320,7 @@ Partial Public NotInheritable Class OperationsForm
 
     Private Sub FinalizeDay(moment As Date)
         ' The end of the operation (DataFine) is stored as the culture-formatted string of the moment.
-        DataAccess.ckUOperazione(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DeadlineColumn.ColumnName, moment.ToString)
+        DataAccess.ckUOperazione(Me.GetSelectedIndex, DataAccess.GetOperazioniTable().DataFineColumn.ColumnName, moment.ToString)
         Me.Text = Me.Text & moment.ToString
 
         ' Once the day is finalized, the main form's start, config, stop, report and edit items

@@ -18,7 +18,7 @@ Partial Public NotInheritable Class OperationsForm
             ' on the first entry and never overwritten. Only then are the title and main-menu
             ' items updated.
             If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
-                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
+                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable().DataInizioColumn().ColumnName, dataAtt.ToString)
 
                 Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetSelectedIndex()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
 

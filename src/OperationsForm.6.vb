@@ -213,7 +213,7 @@ Partial Public NotInheritable Class OperationsForm
             Try
                 ' The name is written to the database on every text change, but only once the form
                 ' has loaded.
-                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetNameTextBox().Text)
+                DataAccess.ckUOperazione(GetSelectedIndex(), DataAccess.GetOperazioniTable.NomeOperazioneColumn.ColumnName, GetNameTextBox().Text)
             Catch eX As Exception
                 MsgBox(eX.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803237534) & eX.Message & StringResources.ResolveString(803253873) & CStr(New StackTrace(eX, True).GetFrame(New StackTrace(eX, True).FrameCount - 1).GetFileLineNumber))

@@ -229,7 +229,7 @@ Public NotInheritable Class OperationsForm2
                 Dim nc = dgv.Columns(e.ColumnIndex).Name
                 Select Case nc
                     Case Me.ColNomeOperazione.Name
-                        DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
+                        DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.NomeOperazioneColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                     Case Me.ColNote.Name
                         DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.NoteColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                 End Select

@@ -270,8 +270,8 @@ Public Class fMDIARF
             fOperazione = New OperationEditForm(0, idCamp, VersionDemo)
             fOperazione.ShowDialog()
             If Not fOperazione.IsModified() Then
-                Dim dRow As DataRow() = DataAccess.GetOperazioniTable().Select(DataAccess.GetOperazioniTable().IDColumn.ColumnName + "=MAX(" + DataAccess.GetOperazioniTable().IDColumn.ColumnName + ")")
-                fArray.Add(New OperationsForm(CInt(dRow(0).Item(DataAccess.GetOperazioniTable().IDColumn.ColumnName)), VersionDemo))
+                Dim dRow As DataRow() = DataAccess.GetOperazioniTable().Select(DataAccess.GetOperazioniTable().IDOperazioneColumn.ColumnName + "=MAX(" + DataAccess.GetOperazioniTable().IDOperazioneColumn.ColumnName + ")")
+                fArray.Add(New OperationsForm(CInt(dRow(0).Item(DataAccess.GetOperazioniTable().IDOperazioneColumn.ColumnName)), VersionDemo))
                 fArray(fArray.Count - 1).MdiParent = Me
                 fArray(fArray.Count - 1).Show()
             End If
