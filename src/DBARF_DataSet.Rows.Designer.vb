@@ -496,13 +496,13 @@ Partial Public Class DBARF_DataSet
         Public Property Denominazione() As String
             Get
                 Try 
-                    Return CType(Me(Me._provinceTable.GetCodeColumn()),String)
+                    Return CType(Me(Me._provinceTable.GetDenominazioneColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._provinceTable.GetCodeColumn()) = value
+                Me(Me._provinceTable.GetDenominazioneColumn()) = value
             End Set
         End Property
     End Class

@@ -378,7 +378,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         
         Private _nameColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
+        Private _denominazioneColumn As Global.System.Data.DataColumn
         
         Private _rowChangingHandler As ProvinceRowChangeEventHandler
         
@@ -427,8 +427,8 @@ Partial Public NotInheritable Class DBARF_DataSet
             Return Me._nameColumn
         End Function
         
-        Public Function GetCodeColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn
+        Public Function GetDenominazioneColumn() As Global.System.Data.DataColumn
+            Return Me._denominazioneColumn
         End Function
         
         Public Function GetRowCount() As Integer
@@ -527,7 +527,7 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitProvinceColumns()
             Me._nameColumn = MyBase.Columns(StringResources.ResolveString(803254452))
-            Me._codeColumn = MyBase.Columns(StringResources.ResolveString(803254464))
+            Me._denominazioneColumn = MyBase.Columns(StringResources.ResolveString(803254464))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -535,13 +535,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Private Sub CreateProvinceColumns()
             Me._nameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._nameColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254464), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
+            Me._denominazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254464), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._denominazioneColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._nameColumn}, true))
             Me._nameColumn.AllowDBNull = false
             Me._nameColumn.Unique = true
             Me._nameColumn.MaxLength = 50
-            Me._codeColumn.MaxLength = 40
+            Me._denominazioneColumn.MaxLength = 40
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -299,7 +299,7 @@ Public Class ProvinceTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ProvinceDataTable) As DataColumn()
-        Return New DataColumn() {t.GetNameColumn(), t.GetCodeColumn()}
+        Return New DataColumn() {t.GetNameColumn(), t.GetDenominazioneColumn()}
     End Function
 End Class
 

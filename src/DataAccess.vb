@@ -739,8 +739,8 @@ Module DataAccess
                     ' Each lookup takes the first matching row. A text with no match in the cached
                     ' table makes DrProv(0) throw, so the values must come from rows already
                     ' loaded by RefreshAllTables.
-                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDProvincia))
-                    ' The row is matched on the column from GetCodeColumn, and the value stored is
+                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDProvincia))
+                    ' The row is matched on the column from GetDenominazioneColumn, and the value stored is
                     ' the one from GetNameColumn.
                     NewRowOperazione.IDProvincia = DrProv(0).Item(GetProvinceTable().GetNameColumn.ColumnName).ToString
 
@@ -1368,7 +1368,7 @@ Module DataAccess
                 If Not (Provincia = (StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512))) Then
                     'carico la provincia solo in caso selez sia nominativo 
                     Dim DrProv() As System.Data.DataRow
-                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Provincia))
+                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Provincia))
                     NewRowSqR.IDProvinciaRef = DrProv(0).Item(GetProvinceTable().GetNameColumn.ColumnName).ToString
 
                     If Not (Comune = StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512)) Then

@@ -128,12 +128,12 @@ Public NotInheritable Class OperationEditForm
             ' Load, so the values set below do not trigger them.
             _InLoadForm = False
             'Carica combo province
-            a = DataAccess.GetProvinceTable().Select(String.Empty, DataAccess.GetProvinceTable().GetCodeColumn().ColumnName & StringResources.ResolveString(803219531))
+            a = DataAccess.GetProvinceTable().Select(String.Empty, DataAccess.GetProvinceTable().GetDenominazioneColumn().ColumnName & StringResources.ResolveString(803219531))
             cbProvince.Items.Add(String.Format("{0}{1}{2}", "[", SettingsAccessor.GetSettings().fConfigOperazioneSelezionare, "]"))
             ' The loop starts at 1, so a(0) is not added. Index 0 of the combo is the bracketed
             ' prompt, for example "[Select]" for a setting of "Select".
             For C = 1 To a.Length - 1
-                cbProvince.Items.Add(a(C).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName))
+                cbProvince.Items.Add(a(C).Item(DataAccess.GetProvinceTable().GetDenominazioneColumn().ColumnName))
             Next
             ' This guard keeps cbProvince_SelectedIndexChanged from loading comuni, frazioni and
             ' streets for the prompt item.
@@ -174,7 +174,7 @@ Public NotInheritable Class OperationEditForm
                 ' Order matters here. Each selection fires its SelectedIndexChanged handler (the
                 ' guard is clear), and that handler fills the next combo. So the province must be
                 ' set before the comune, and the comune before the frazione and the street.
-                Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName)
+                Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetDenominazioneColumn().ColumnName)
                 Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().DenominazioneColumn().ColumnName)
                 Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn().ColumnName)
                 ' Street items read "<TipoVia> <NomeVia>" with one space between them, for example

@@ -129,7 +129,7 @@ Public NotInheritable Class TeamsForm
                 dt = Nothing
             End If
             'popola il comboBox delle province
-            drProvince = ag_Province.Select(String.Empty, ag_Province.GetCodeColumn().ColumnName & " ASC")
+            drProvince = ag_Province.Select(String.Empty, ag_Province.GetDenominazioneColumn().ColumnName & " ASC")
             ' Index 0 is the prompt item and means no province. SvuotaModificaSq returns to it.
             cbProvinceRef.Items.Add("<" & My.Settings.fConfigOperazioneSelezionare & ">")
             ' Province names are added in the ascending order of the Select sort column. Sorted =
