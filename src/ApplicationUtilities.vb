@@ -239,9 +239,9 @@ Friend Module ApplicationUtilities
     Public Function FindRecordId(ByVal value As Integer) As Integer
         Dim table As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreOperazioneDataTable = DataAccess.GetSquadreOperazioneTable()
         Dim rows As DataRow()
-        rows = table.Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803214207) & DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(value))
+        rows = table.Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803214207) & DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(value))
         If rows.Length > 4 Then
-            Return CInt(rows(0)(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName))
+            Return CInt(rows(0)(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName))
         End If
         Return -1
     End Function
@@ -249,7 +249,7 @@ Friend Module ApplicationUtilities
     Public Function RecordExists(ByVal firstValue As Integer, ByVal secondValue As Integer) As Boolean
         Dim table As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreOperazioneDataTable = DataAccess.GetSquadreOperazioneTable()
         Dim rows As DataRow()
-        rows = table.Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803214207) & DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(firstValue) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(secondValue))
+        rows = table.Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803214207) & DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(firstValue) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(secondValue))
         ' Only exactly one matching row counts as existing. No rows or several rows both give
         ' False.
         If rows.Length = 1 Then

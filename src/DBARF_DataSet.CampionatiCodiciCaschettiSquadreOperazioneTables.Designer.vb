@@ -463,23 +463,23 @@ Partial Public Class DBARF_DataSet
     Partial Public Class SquadreOperazioneDataTable
         Inherits Global.System.Data.TypedTableBase(Of SquadreOperazioneRow)
         
-        Private _firstColumn As Global.System.Data.DataColumn
+        Private _idSquadraColumn As Global.System.Data.DataColumn
         
-        Private _secondColumn As Global.System.Data.DataColumn
+        Private _codSquadraColumn As Global.System.Data.DataColumn
         
-        Private _firstIdColumn As Global.System.Data.DataColumn
+        Private _numRiconColumn As Global.System.Data.DataColumn
         
-        Private _fourthColumn As Global.System.Data.DataColumn
+        Private _numAltroPunteggioColumn As Global.System.Data.DataColumn
         
-        Private _fifthColumn As Global.System.Data.DataColumn
+        Private _numPenaltyColumn As Global.System.Data.DataColumn
         
         Private _noteColumn As Global.System.Data.DataColumn
         
-        Private _flagColumn As Global.System.Data.DataColumn
+        Private _ritirataColumn As Global.System.Data.DataColumn
         
-        Private _eighthColumn As Global.System.Data.DataColumn
+        Private _idOperazioneColumn As Global.System.Data.DataColumn
         
-        Private _fifthIdColumn As Global.System.Data.DataColumn
+        Private _idObiettivoColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -516,40 +516,40 @@ Partial Public Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function GetFirstColumn() As Global.System.Data.DataColumn
-            Return Me._firstColumn
+        Public Function GetIDSquadraColumn() As Global.System.Data.DataColumn
+            Return Me._idSquadraColumn
         End Function
         
-        Public Function GetSecondColumn() As Global.System.Data.DataColumn
-            Return Me._secondColumn
+        Public Function GetCodSquadraColumn() As Global.System.Data.DataColumn
+            Return Me._codSquadraColumn
         End Function
         
-        Public Function GetThirdColumn() As Global.System.Data.DataColumn
-            Return Me._firstIdColumn
+        Public Function GetNumRiconColumn() As Global.System.Data.DataColumn
+            Return Me._numRiconColumn
         End Function
         
-        Public Function GetFourthColumn() As Global.System.Data.DataColumn
-            Return Me._fourthColumn
+        Public Function GetNumAltroPunteggioColumn() As Global.System.Data.DataColumn
+            Return Me._numAltroPunteggioColumn
         End Function
         
-        Public Function GetFifthColumn() As Global.System.Data.DataColumn
-            Return Me._fifthColumn
+        Public Function GetNumPenaltyColumn() As Global.System.Data.DataColumn
+            Return Me._numPenaltyColumn
         End Function
         
-        Public Function GetSixthColumn() As Global.System.Data.DataColumn
+        Public Function GetNoteColumn() As Global.System.Data.DataColumn
             Return Me._noteColumn
         End Function
         
-        Public Function GetSeventhColumn() As Global.System.Data.DataColumn
-            Return Me._flagColumn
+        Public Function GetRitirataColumn() As Global.System.Data.DataColumn
+            Return Me._ritirataColumn
         End Function
         
-        Public Function GetEighthColumn() As Global.System.Data.DataColumn
-            Return Me._eighthColumn
+        Public Function GetIDOperazioneColumn() As Global.System.Data.DataColumn
+            Return Me._idOperazioneColumn
         End Function
         
-        Public Function GetNinthColumn() As Global.System.Data.DataColumn
-            Return Me._fifthIdColumn
+        Public Function GetIDObiettivoColumn() As Global.System.Data.DataColumn
+            Return Me._idObiettivoColumn
         End Function
         
         Public Function GetRowCount() As Integer

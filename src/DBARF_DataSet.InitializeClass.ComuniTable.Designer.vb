@@ -52,7 +52,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()})
         Me._obietSquadraTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -72,37 +72,37 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()})
         Me._operatoriOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetEighthColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDOperazioneColumn()})
         Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetNinthColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDObiettivoColumn()})
         Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetSecondColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()})
         Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        Me._relationOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetEighthColumn()}, False)
+        Me._relationOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationOne)
-        Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetNinthColumn()}, False)
+        Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDObiettivoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwo)
-        Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetSecondColumn()}, False)
+        Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThree)
         Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFour)
         Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFive)
-        Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()}, False)
+        Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSix)
         Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeven)
@@ -110,7 +110,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationEight)
         Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationNine)
-        Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()}, False)
+        Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTen)
         Me._relationEleven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254772), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._comuniTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEleven)

@@ -405,13 +405,13 @@ Partial Public Class DBARF_DataSet
         Public Property NumPenalty() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetFifthColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetNumPenaltyColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetFifthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetNumPenaltyColumn()) = value
             End Set
         End Property
         
@@ -420,13 +420,13 @@ Partial Public Class DBARF_DataSet
         Public Property Note() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetSixthColumn()),String)
+                    Return CType(Me(Me._squadreOperazioneTable.GetNoteColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetSixthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetNoteColumn()) = value
             End Set
         End Property
         
@@ -435,13 +435,13 @@ Partial Public Class DBARF_DataSet
         Public Property Ritirata() As Boolean
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetSeventhColumn()),Boolean)
+                    Return CType(Me(Me._squadreOperazioneTable.GetRitirataColumn()),Boolean)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetSeventhColumn()) = value
+                Me(Me._squadreOperazioneTable.GetRitirataColumn()) = value
             End Set
         End Property
         
@@ -450,13 +450,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDOperazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetEighthColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetIDOperazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetEighthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetIDOperazioneColumn()) = value
             End Set
         End Property
         
@@ -465,13 +465,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDObiettivo() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetNinthColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetIDObiettivoColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetNinthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetIDObiettivoColumn()) = value
             End Set
         End Property
     End Class

@@ -88,41 +88,41 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Friend Sub InitVars()
-            Me._firstColumn = MyBase.Columns(StringResources.ResolveString(803251053))
-            Me._secondColumn = MyBase.Columns(StringResources.ResolveString(803257600))
-            Me._firstIdColumn = MyBase.Columns(StringResources.ResolveString(803249018))
-            Me._fourthColumn = MyBase.Columns(StringResources.ResolveString(803249003))
-            Me._fifthColumn = MyBase.Columns(StringResources.ResolveString(803248979))
+            Me._idSquadraColumn = MyBase.Columns(StringResources.ResolveString(803251053))
+            Me._codSquadraColumn = MyBase.Columns(StringResources.ResolveString(803257600))
+            Me._numRiconColumn = MyBase.Columns(StringResources.ResolveString(803249018))
+            Me._numAltroPunteggioColumn = MyBase.Columns(StringResources.ResolveString(803249003))
+            Me._numPenaltyColumn = MyBase.Columns(StringResources.ResolveString(803248979))
             Me._noteColumn = MyBase.Columns(StringResources.ResolveString(803255505))
-            Me._flagColumn = MyBase.Columns(StringResources.ResolveString(803248962))
-            Me._eighthColumn = MyBase.Columns(StringResources.ResolveString(803252395))
-            Me._fifthIdColumn = MyBase.Columns(StringResources.ResolveString(803245259))
+            Me._ritirataColumn = MyBase.Columns(StringResources.ResolveString(803248962))
+            Me._idOperazioneColumn = MyBase.Columns(StringResources.ResolveString(803252395))
+            Me._idObiettivoColumn = MyBase.Columns(StringResources.ResolveString(803245259))
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Private Sub InitClass()
-            Me._firstColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803251053), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstColumn)
-            Me._secondColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257600), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._secondColumn)
-            Me._firstIdColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803249018), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstIdColumn)
-            Me._fourthColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803249003), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fourthColumn)
-            Me._fifthColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803248979), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fifthColumn)
+            Me._idSquadraColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803251053), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idSquadraColumn)
+            Me._codSquadraColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257600), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codSquadraColumn)
+            Me._numRiconColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803249018), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numRiconColumn)
+            Me._numAltroPunteggioColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803249003), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numAltroPunteggioColumn)
+            Me._numPenaltyColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803248979), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numPenaltyColumn)
             Me._noteColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._noteColumn)
-            Me._flagColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803248962), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._flagColumn)
-            Me._eighthColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803252395), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._eighthColumn)
-            Me._fifthIdColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245259), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fifthIdColumn)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._firstColumn}, True))
-            Me._firstColumn.AllowDBNull = False
-            Me._firstColumn.Unique = True
+            Me._ritirataColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803248962), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._ritirataColumn)
+            Me._idOperazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803252395), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idOperazioneColumn)
+            Me._idObiettivoColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803245259), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idObiettivoColumn)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idSquadraColumn}, True))
+            Me._idSquadraColumn.AllowDBNull = False
+            Me._idSquadraColumn.Unique = True
             Me._noteColumn.MaxLength = 536870910
         End Sub
 

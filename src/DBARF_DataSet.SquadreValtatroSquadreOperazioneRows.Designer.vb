@@ -580,10 +580,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDSquadra() As Integer
             Get
-                Return CType(Me(Me._squadreOperazioneTable.GetFirstColumn()),Integer)
+                Return CType(Me(Me._squadreOperazioneTable.GetIDSquadraColumn()),Integer)
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetFirstColumn()) = value
+                Me(Me._squadreOperazioneTable.GetIDSquadraColumn()) = value
             End Set
         End Property
         
@@ -592,13 +592,13 @@ Partial Public Class DBARF_DataSet
         Public Property CodSquadra() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetSecondColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetCodSquadraColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248914), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetSecondColumn()) = value
+                Me(Me._squadreOperazioneTable.GetCodSquadraColumn()) = value
             End Set
         End Property
         
@@ -607,13 +607,13 @@ Partial Public Class DBARF_DataSet
         Public Property NumRicon() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetThirdColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetNumRiconColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248315), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetThirdColumn()) = value
+                Me(Me._squadreOperazioneTable.GetNumRiconColumn()) = value
             End Set
         End Property
         
@@ -622,13 +622,13 @@ Partial Public Class DBARF_DataSet
         Public Property NumAltroPunteggio() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetFourthColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetNumAltroPunteggioColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248238), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetFourthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetNumAltroPunteggioColumn()) = value
             End Set
         End Property
         

@@ -239,7 +239,7 @@ Public Class SquadreOperazioneTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.SquadreOperazioneDataTable) As DataColumn()
-        Return New DataColumn() {t.GetFirstColumn(), t.GetSecondColumn(), t.GetThirdColumn(), t.GetFourthColumn(), t.GetFifthColumn(), t.GetSixthColumn(), t.GetSeventhColumn(), t.GetEighthColumn(), t.GetNinthColumn()}
+        Return New DataColumn() {t.GetIDSquadraColumn(), t.GetCodSquadraColumn(), t.GetNumRiconColumn(), t.GetNumAltroPunteggioColumn(), t.GetNumPenaltyColumn(), t.GetNoteColumn(), t.GetRitirataColumn(), t.GetIDOperazioneColumn(), t.GetIDObiettivoColumn()}
     End Function
 End Class
 

@@ -1014,7 +1014,7 @@ Module DataAccess
     ''' <remarks></remarks>
     Public Function ckSSquadraOperazioniValtatro(ByVal IDOperazione As Integer, ByVal CodSquadra As Integer, Optional ByVal NumRicon As Integer = Nothing, Optional ByVal NumAltroPunteggio As Integer = Nothing, Optional ByVal NumPenalty As Integer = Nothing, Optional ByVal Note As String = "", Optional ByVal Ritirata As Boolean = Nothing, Optional ByVal IDObiettivo As Integer = Nothing) As Integer
 
-        ' Id scheme as in ckSCampionato, on the column from GetFirstColumn. The id returned is
+        ' Id scheme as in ckSCampionato, on the column from GetIDSquadraColumn. The id returned is
         ' what callers pass as IDSqOpe when adding operators.
         Try
 
@@ -1022,13 +1022,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowSqOper As DBARF_DataSet.SquadreOperazioneRow = GetSquadreOperazioneTable().NewSquadreOperazioneRow()
-            drOptr = GetSquadreOperazioneTable().Select(GetSquadreOperazioneTable().GetFirstColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreOperazioneTable().GetFirstColumn.ColumnName & StringResources.ResolveString(803256827))
+            drOptr = GetSquadreOperazioneTable().Select(GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOptr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowSqOper.IDSquadra = 1
             Else
                 'aggiungo 1 al codice
-                NewRowSqOper.IDSquadra = CInt(drOptr(0).Item(GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) + 1
+                NewRowSqOper.IDSquadra = CInt(drOptr(0).Item(GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName)) + 1
             End If
 
             'assegno i dati

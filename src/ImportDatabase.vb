@@ -251,7 +251,7 @@ Public NotInheritable Class ImportDatabase
 
     Private Sub InsertSquadraOperazione(ByVal nRecord As String())
         With DataAccess.GetSquadreOperazioneTable
-            Add(mSquadreOperazione, Field(nRecord, .GetFirstColumn), DataAccess.ckSSquadraOperazioniValtatro(NewId(mOperazioni, Field(nRecord, .GetEighthColumn)), NewId(mSquadreValtatro, Field(nRecord, .GetSecondColumn)), Field(nRecord, .GetThirdColumn), Field(nRecord, .GetFourthColumn), Field(nRecord, .GetFifthColumn), Text(nRecord, .GetSixthColumn), Bool(nRecord, .GetSeventhColumn), NewId(mObiettivi, Field(nRecord, .GetNinthColumn))))
+            Add(mSquadreOperazione, Field(nRecord, .GetIDSquadraColumn), DataAccess.ckSSquadraOperazioniValtatro(NewId(mOperazioni, Field(nRecord, .GetIDOperazioneColumn)), NewId(mSquadreValtatro, Field(nRecord, .GetCodSquadraColumn)), Field(nRecord, .GetNumRiconColumn), Field(nRecord, .GetNumAltroPunteggioColumn), Field(nRecord, .GetNumPenaltyColumn), Text(nRecord, .GetNoteColumn), Bool(nRecord, .GetRitirataColumn), NewId(mObiettivi, Field(nRecord, .GetIDObiettivoColumn))))
         End With
     End Sub
 

@@ -250,7 +250,7 @@ Public Class OccasionalTeamsForm
             Dim RowsLetti As DataRow()
             ' A team that appears in operation teams cannot be deleted unless the CancSquadre
             ' setting allows it.
-            RowsLetti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn.ColumnName & " = " & CStr(CodSq))
+            RowsLetti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn.ColumnName & " = " & CStr(CodSq))
             If RowsLetti.Length > 0 And Not My.Settings.CancSquadre Then
                 MsgBox(My.Settings.fSquadraValtatroSqInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                 Exit Sub
@@ -273,7 +273,7 @@ Public Class OccasionalTeamsForm
                 ElseIf TypeOf Finestra Is OperationsForm Then
                     With CType(Finestra, OperationsForm)
                         For Iy As Integer = 1 To .GetTabContainer.TabCount - 1 Step 1
-                            If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsLetti(Iy)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) Then
+                            If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsLetti(Iy)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName)) Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 OpInOperazione = True
                                 Exit For
@@ -567,7 +567,7 @@ Public Class OccasionalTeamsForm
                         With CType(myFormEsaminato, OperationsForm)
                             For Iy As Integer = 1 To .GetTabContainer.TabCount - 1 Step 1
 
-                                If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsOperatore(Iy)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) Then
+                                If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsOperatore(Iy)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName)) Then
                                     MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                     Return False
                                 End If

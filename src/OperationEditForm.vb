@@ -185,8 +185,8 @@ Public NotInheritable Class OperationEditForm
                 Me.NumericUpDownAltroPunt.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).AltroPunteggio
                 Me.NumericUpDownPuntPenalty.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiPenalty
 
-                RwOpe = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504), _
-                                    DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803219531))
+                RwOpe = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219504), _
+                                    DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803219531))
                 RwSq = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(RwOpe(0).Item(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName))))
                 ' This is set before any squad row is added. Its handler refills the squad list
                 ' with occasional squads and sets the squad count to 0, which clears the grid.
@@ -203,9 +203,9 @@ Public NotInheritable Class OperationEditForm
                         End If
                         .Rows.Add()
                         .Item(ColSquadra.Name, .Rows.Count - 1).Value = .Rows.Count.ToString(ApplicationUtilities.BuildZeroPadding(RwOpe.Length))
-                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))).Length
-                        .Item(ColNome.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName)
-                        .Item(ColIDSquadra.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)
+                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)))).Length
+                        .Item(ColNome.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName)
+                        .Item(ColIDSquadra.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)
                     End With
                     ' _InLoadForm is still False, so the ValueChanged handler adds no rows of its
                     ' own here. It only advances _NRigheAnte, keeping it equal to the rows added
@@ -272,11 +272,11 @@ Public NotInheritable Class OperationEditForm
             End If
             ' This seeds the temporary IDs given to new squad rows, which start at _IDsq + 1. It
             ' is 0 when the filter matches nothing.
-            _RigheSq = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & ")")
+            _RigheSq = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName & ")")
             If _RigheSq.Length = 0 Then
                 _IDsq = 0
             Else
-                _IDsq = CInt(_RigheSq(0).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                _IDsq = CInt(_RigheSq(0).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
             End If
 
             ' This seeds the temporary IDs given to new objective rows in the same way. It is 0
@@ -518,8 +518,8 @@ Public NotInheritable Class OperationEditForm
                     If Not _InLoadDgvSquadre Then
                         'cerca se nel primo inserimento
                         _IDSQLast = CInt(dgvObj.Item(ColNome.Name, e.RowIndex).Value)
-                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
-                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
+                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
+                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
                         ' The replaced squad is not saved with this operation. Instead of
                         ' recording a removal, the first pending entry whose ColNome holds it is
                         ' dropped.
@@ -557,8 +557,8 @@ Public NotInheritable Class OperationEditForm
                 If dggv.Columns(e.ColumnIndex).Name = ColNome.Name Then
                     If Not _InLoadDgvSquadre Then
                         'cerca se nel primo inserimento
-                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
-                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
+                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
+                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
                         ' The replaced squad is saved with this operation. Its removal is recorded
                         ' as code 2 through a detached row, and the new choice as code 0.
                         If RowsO.Length > 0 Then
@@ -568,7 +568,7 @@ Public NotInheritable Class OperationEditForm
                             ' carries the replaced squad in ColNome and its saved row ID in
                             ' ColIDSquadra. Reordering the columns in the designer shifts these
                             ' values.
-                            rw.CreateCells(dgvSqOp, 0, 0, _IDSQLast, CInt(RowsO(0).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))
+                            rw.CreateCells(dgvSqOp, 0, 0, _IDSQLast, CInt(RowsO(0).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)))
                             _ListRowObietDel.Add(New RankedRow(rw, 2))
                         End If
                         _ListRowObietDel.Add(New RankedRow(dggv.Rows(e.RowIndex), 0))

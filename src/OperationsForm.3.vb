@@ -194,7 +194,7 @@ Partial Public NotInheritable Class OperationsForm
 
             For Each listSquadr In DataAccess.GetQueryResult().Rows
 
-                fSqId = CInt(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName))
+                fSqId = CInt(listSquadr(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName))
 
                 With GetResultsGrid()
                     'se è in stato demo verifica che il numero di righe sia uguale a 1
@@ -242,19 +242,19 @@ Partial Public NotInheritable Class OperationsForm
 
                     'scrittura punteggi aggiuntivi
                     If _puntiRicon <> Nothing Then
-                        .Item(_columnThreeCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetThirdColumn.ColumnName))
+                        .Item(_columnThreeCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetNumRiconColumn.ColumnName))
                     End If
                     If _altroPunteggio <> Nothing Then
-                        .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFourthColumn.ColumnName))
+                        .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetNumAltroPunteggioColumn.ColumnName))
                     End If
                     If _columnIndex <> Nothing Then
-                        .Item(_columnFourCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
+                        .Item(_columnFourCache.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetNumPenaltyColumn.ColumnName))
                     End If
                     'inserimento identificativo riga
                     .Item(GetColumn30().Name, _currentRowIndex).Value = fSqId
 
                     ' Teams whose flag is set get a red row.
-                    If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
+                    If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().GetRitirataColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
                 End With
 
                 ' Totals are recalculated once all of the row's cells are filled, and before the
@@ -376,7 +376,7 @@ Partial Public NotInheritable Class OperationsForm
                 End If
 
                 'id squadra
-                fkStartObiettStartParte = CInt(StartRow(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName))
+                fkStartObiettStartParte = CInt(StartRow(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName))
 
                 ' The tab key is the team Id as text.
                 GetTabContainer().TabPages.Add(fkStartObiettStartParte.ToString(), tabText)
@@ -402,8 +402,8 @@ Partial Public NotInheritable Class OperationsForm
                 'inserimento nome squadra
                 GetInputBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
 
-                _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
-                _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
+                _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetNoteColumn.ColumnName).ToString()
+                _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetRitirataColumn.ColumnName))
 
 
                 'selezione operatori della squadra

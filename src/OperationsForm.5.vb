@@ -218,7 +218,7 @@ Partial Public NotInheritable Class OperationsForm
                     Next objI
                 End With
                 HasChanges = False
-                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName + StringResources.ResolveString(803219504))
+                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName + StringResources.ResolveString(803219504))
                 ' The insert position is the number of rows the filter matches, counted after the
                 ' new row was stored. Tab 0 holds the results grid.
                 GetTabContainer().TabPages.Insert(foundRows.Length, objCodSqOp.ToString(), prNome)
@@ -250,9 +250,9 @@ Partial Public NotInheritable Class OperationsForm
                 Exit Sub
             End If
 
-            AllRows2 = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803214207) & _
-                                                                      DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & StringResources.ResolveString(803221099) & GetTabContainer().SelectedTab.Name & StringResources.ResolveString(803255872) & _
-                                                                      DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()))
+            AllRows2 = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803214207) & _
+                                                                      DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & GetTabContainer().SelectedTab.Name & StringResources.ResolveString(803255872) & _
+                                                                      DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetSelectedIndex()))
             ' If exactly one row matches this filter, deletion is blocked with a warning.
             If AllRows2.Length = 1 Then
                 MsgBox(SettingsAccessor.GetSettings().fOperazioneCancSqCecch, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -350,8 +350,8 @@ Partial Public NotInheritable Class OperationsForm
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
                     GetInputBoxes()(objIndex).Text = _operatorNameText
                 Else
-                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + _
-                                                 DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
+                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetSelectedIndex()) + StringResources.ResolveString(803255872) + _
+                                                 DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
                     ' Raised so the text changes below do not re-enter this handler.
                     HasChanges = True
                     ' One row means the team is on only this tab of the operation. More rows mean
@@ -362,7 +362,7 @@ Partial Public NotInheritable Class OperationsForm
                         GetResultsGrid()(GetColumn27().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
                     Else
                         For Each riga In foundRows
-                            objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                            objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
                             objIndex = FindTabIndex(objCodSqOp)
                             GetInputBoxes()(objIndex).Text = nomeSq
                             If FindRowIndex(objCodSqOp) > -1 Then
@@ -395,7 +395,7 @@ Partial Public NotInheritable Class OperationsForm
         If _isLoaded Then
             Dim objIndice As Integer = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
             Try
-                DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSixthColumn().ColumnName, _notesBoxes(objIndice).Text)
+                DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetNoteColumn().ColumnName, _notesBoxes(objIndice).Text)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803213521) & ex.Message & StringResources.ResolveString(803253873) & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
@@ -413,14 +413,14 @@ Partial Public NotInheritable Class OperationsForm
                 objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
 
                 If _flagCheckBoxes(objIndice).Checked Then
-                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213472))
+                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetRitirataColumn().ColumnName, StringResources.ResolveString(803213472))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     ' Tabs with no results row get the flag stored but no colour.
                     If objIndice > -1 Then
                         GetResultsGrid().Rows.Item(objIndice).DefaultCellStyle.BackColor = Color.Red
                     End If
                 Else
-                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213469))
+                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetRitirataColumn().ColumnName, StringResources.ResolveString(803213469))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     If objIndice > -1 Then
                         GetResultsGrid().Rows.Item(objIndice).DefaultCellStyle.BackColor = Color.White

@@ -168,13 +168,13 @@ Partial Public NotInheritable Class OperationsForm
                                 ' grid shows exactly the stored value.
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249018) Then
-                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetThirdColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetNumRiconColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249003) Then
-                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetFourthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetNumAltroPunteggioColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803248979) Then
-                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetFifthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetNumPenaltyColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             End If
                         End If

@@ -172,10 +172,10 @@ Partial Public NotInheritable Class OperationsForm
                 Case 5
                     'Rimuove la Pattuglia selezionata
                     If _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString() Then
-                        Dim schierRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803221099) & sessionKPlayer)
+                        Dim schierRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803221099) & sessionKPlayer)
                         ' The tab key is read from this row before the delete call, so it is still
                         ' at hand for removing the tab controls and the TabPage.
-                        playerDBKey = CInt(schierRows(0)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                        playerDBKey = CInt(schierRows(0)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
 
                         'Cancelliamo la vecchia Pattuglia
                         DataAccess.ckDObiettivo(sessionKPlayer)
@@ -198,7 +198,7 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetTabContainer().TabPages.RemoveByKey(playerDBKey.ToString())
 
                         'Leggo le Pattuglie rimaste
-                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504))
+                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & GetSelectedIndex() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219504))
 
                         'Loop per rinumerare i tabs
                         Dim newNumTab As Integer = 1 + allpattRows.Length
@@ -272,9 +272,9 @@ Partial Public NotInheritable Class OperationsForm
 
                     'PlayerEdit
                 Case 4
-                    Dim squadraDataRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803215647) & sessionKPlayer)
-                    plKeySquadra = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName))
-                    playerDBKey = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                    Dim squadraDataRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803215647) & sessionKPlayer)
+                    plKeySquadra = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName))
+                    playerDBKey = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
                     Dim lngth As Integer = FindTabIndex(playerDBKey)
 
                     Dim nomeGiocatore As String

@@ -444,7 +444,7 @@ Public NotInheritable Class TeamsForm
             'chiede all'utente se vuole effettivamente cancellare la squadra
             If ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
                 Dim idSq As Integer = CInt(Me.lbSquadreValtatro.SelectedValue)
-                Dim drAbbinamenti() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
+                Dim drAbbinamenti() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & "=" & CStr(idSq))
 
                 ' A team linked to operations is kept unless the CancSquadre setting allows the
                 ' deletion.
@@ -476,7 +476,7 @@ Public NotInheritable Class TeamsForm
                         ssop = CType(f, OperationsForm)
                         ' Tab page 0 is skipped. The other page names hold numeric ids.
                         For i = 1 To ssop.GetTabContainer().TabCount - 1
-                            If CInt(ssop.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)) Then
+                            If CInt(ssop.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)) Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 bcancella = True
                                 Exit For
@@ -955,7 +955,7 @@ Public NotInheritable Class TeamsForm
                 idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                 codOper = CInt(riga.Cells(Me.ColCodOperatore.Name).Value)
                 drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
-                drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
+                drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & "=" & CStr(idSq))
                 drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                 ' Stored operators are checked against operations and open windows. A row added in
                 ' this session is queued and removed without those checks.
@@ -979,7 +979,7 @@ Public NotInheritable Class TeamsForm
                         ElseIf TypeOf f Is OperationsForm Then
                             Dim fOper As OperationsForm = CType(f, OperationsForm)
                             For i = 1 To fOper.GetTabContainer().TabCount - 1
-                                If CInt(fOper.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)) Then
+                                If CInt(fOper.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)) Then
                                     MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                     Return False
                                 End If
