@@ -513,37 +513,37 @@ Partial Public Class DBARF_DataSet
         
         Private _nameColumn As Global.System.Data.DataColumn
         
-        Private _shortNameColumn As Global.System.Data.DataColumn
+        Private _idProvinciaColumn As Global.System.Data.DataColumn
         
-        Private _rankColumn As Global.System.Data.DataColumn
+        Private _idComuneColumn As Global.System.Data.DataColumn
         
-        Private _pointsColumn As Global.System.Data.DataColumn
+        Private _idFrazioneColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn6 As Global.System.Data.DataColumn
+        Private _idViaColumn As Global.System.Data.DataColumn
         
-        Private _firstCityColumn As Global.System.Data.DataColumn
+        Private _telefonoColumn As Global.System.Data.DataColumn
         
-        Private _secondCityColumn As Global.System.Data.DataColumn
+        Private _cellulareColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn9 As Global.System.Data.DataColumn
+        Private _emailColumn As Global.System.Data.DataColumn
         
-        Private _fourthCityColumn As Global.System.Data.DataColumn
+        Private _nomeRefColumn As Global.System.Data.DataColumn
         
-        Private _fifthCityColumn As Global.System.Data.DataColumn
+        Private _idProvinciaRefColumn As Global.System.Data.DataColumn
         
-        Private _drawsColumn As Global.System.Data.DataColumn
+        Private _idComuneRefColumn As Global.System.Data.DataColumn
         
-        Private _lossesColumn As Global.System.Data.DataColumn
+        Private _idFrazioneRefColumn As Global.System.Data.DataColumn
         
-        Private _goalsColumn As Global.System.Data.DataColumn
+        Private _idViaRefColumn As Global.System.Data.DataColumn
         
-        Private _coachColumn As Global.System.Data.DataColumn
+        Private _telRefColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn16 As Global.System.Data.DataColumn
+        Private _cellRefColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn17 As Global.System.Data.DataColumn
+        Private _emailRefColumn As Global.System.Data.DataColumn
         
-        Private _descriptionColumn As Global.System.Data.DataColumn
+        Private _noteColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -580,72 +580,72 @@ Partial Public Class DBARF_DataSet
             Me.InitializeColumns
         End Sub
         
-        Public Function SquadraValtatroColumn1() As Global.System.Data.DataColumn
+        Public Function CodSquadraColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function SquadraValtatroColumn2() As Global.System.Data.DataColumn
+        Public Function NomeColumn() As Global.System.Data.DataColumn
             Return Me._nameColumn
         End Function
         
-        Public Function SquadraValtatroColumn3() As Global.System.Data.DataColumn
-            Return Me._shortNameColumn
+        Public Function IDProvinciaColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaColumn
         End Function
         
-        Public Function SquadraValtatroColumn4() As Global.System.Data.DataColumn
-            Return Me._rankColumn
+        Public Function IDComuneColumn() As Global.System.Data.DataColumn
+            Return Me._idComuneColumn
         End Function
         
-        Public Function SquadraValtatroColumn5() As Global.System.Data.DataColumn
-            Return Me._pointsColumn
+        Public Function IDFrazioneColumn() As Global.System.Data.DataColumn
+            Return Me._idFrazioneColumn
         End Function
         
-        Public Function SquadraValtatroColumn6() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn6
+        Public Function IDViaColumn() As Global.System.Data.DataColumn
+            Return Me._idViaColumn
         End Function
         
-        Public Function SquadraValtatroColumn7() As Global.System.Data.DataColumn
-            Return Me._firstCityColumn
+        Public Function TelefonoColumn() As Global.System.Data.DataColumn
+            Return Me._telefonoColumn
         End Function
         
-        Public Function SquadraValtatroColumn8() As Global.System.Data.DataColumn
-            Return Me._secondCityColumn
+        Public Function CellulareColumn() As Global.System.Data.DataColumn
+            Return Me._cellulareColumn
         End Function
         
-        Public Function SquadraValtatroColumn9() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn9
+        Public Function EmailColumn() As Global.System.Data.DataColumn
+            Return Me._emailColumn
         End Function
         
-        Public Function SquadraValtatroColumn10() As Global.System.Data.DataColumn
-            Return Me._fourthCityColumn
+        Public Function NomeRefColumn() As Global.System.Data.DataColumn
+            Return Me._nomeRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn11() As Global.System.Data.DataColumn
-            Return Me._fifthCityColumn
+        Public Function IDProvinciaRefColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn12() As Global.System.Data.DataColumn
-            Return Me._drawsColumn
+        Public Function IDComuneRefColumn() As Global.System.Data.DataColumn
+            Return Me._idComuneRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn13() As Global.System.Data.DataColumn
-            Return Me._lossesColumn
+        Public Function IDFrazioneRefColumn() As Global.System.Data.DataColumn
+            Return Me._idFrazioneRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn14() As Global.System.Data.DataColumn
-            Return Me._goalsColumn
+        Public Function IDViaRefColumn() As Global.System.Data.DataColumn
+            Return Me._idViaRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn15() As Global.System.Data.DataColumn
-            Return Me._coachColumn
+        Public Function TelRefColumn() As Global.System.Data.DataColumn
+            Return Me._telRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn16() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn16
+        Public Function CellRefColumn() As Global.System.Data.DataColumn
+            Return Me._cellRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn17() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn17
+        Public Function EmailRefColumn() As Global.System.Data.DataColumn
+            Return Me._emailRefColumn
         End Function
         
     End Class

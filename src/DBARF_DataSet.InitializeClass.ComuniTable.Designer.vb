@@ -62,7 +62,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()})
         Me._operatoriVALTATROTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -87,7 +87,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()})
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()})
         Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
@@ -96,7 +96,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationOne)
         Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDObiettivoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwo)
-        Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()}, False)
+        Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThree)
         Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFour)
@@ -106,7 +106,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationSix)
         Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeven)
-        Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()}, False)
+        Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEight)
         Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationNine)
@@ -124,21 +124,21 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.GetRelationCollection().Add(Me._relationFifteen)
         Me._relationSixteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242088), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDViaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSixteen)
-        Me._relationSeventeen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254702), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn4()}, False)
+        Me._relationSeventeen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254702), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDComuneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeventeen)
-        Me._relationEighteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254679), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn12()}, False)
+        Me._relationEighteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254679), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDComuneRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEighteen)
-        Me._relationNineteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245775), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn5()}, False)
+        Me._relationNineteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245775), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDFrazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationNineteen)
-        Me._relationTwenty = New Global.System.Data.DataRelation(StringResources.ResolveString(803245737), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn13()}, False)
+        Me._relationTwenty = New Global.System.Data.DataRelation(StringResources.ResolveString(803245737), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDFrazioneRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwenty)
-        Me._relationTwentyOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242008), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn3()}, False)
+        Me._relationTwentyOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242008), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyOne)
-        Me._relationTwentyTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803241991), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn11()}, False)
+        Me._relationTwentyTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803241991), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDProvinciaRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyTwo)
-        Me._relationTwentyThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249125), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn6()}, False)
+        Me._relationTwentyThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249125), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDViaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyThree)
-        Me._relationTwentyFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803249097), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.SquadraValtatroColumn14()}, False)
+        Me._relationTwentyFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803249097), New Global.System.Data.DataColumn() {Me._vieTable.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDViaRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyFour)
         Me._relationTwentyFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803254655), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetCodeColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyFive)

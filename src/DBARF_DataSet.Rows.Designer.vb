@@ -179,10 +179,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property CodSquadra() As Integer
             Get
-                Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn1()),Integer)
+                Return CType(Me(Me._squadreValtatroColumns.CodSquadraColumn()),Integer)
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn1()) = value
+                Me(Me._squadreValtatroColumns.CodSquadraColumn()) = value
             End Set
         End Property
         
@@ -191,13 +191,13 @@ Partial Public Class DBARF_DataSet
         Public Property Nome() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.NomeColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()) = value
+                Me(Me._squadreValtatroColumns.NomeColumn()) = value
             End Set
         End Property
     End Class

@@ -16,8 +16,8 @@ Partial Public Class DBARF_DataSet
         
         Private _rowDeletedHandler As SquadreValtatroRowChangeEventHandler
         
-        Public Function DescriptionColumn() As Global.System.Data.DataColumn
-            Return Me._descriptionColumn
+        Public Function NoteColumn() As Global.System.Data.DataColumn
+            Return Me._noteColumn
         End Function
         
         Public Function RowCount() As Integer
@@ -159,22 +159,22 @@ Partial Public Class DBARF_DataSet
         Friend Sub InitializeColumns()
             Me._idColumn = MyBase.Columns(StringResources.ResolveString(803257600))
             Me._nameColumn = MyBase.Columns(StringResources.ResolveString(803256638))
-            Me._shortNameColumn = MyBase.Columns(StringResources.ResolveString(803254452))
-            Me._rankColumn = MyBase.Columns(StringResources.ResolveString(803254503))
-            Me._pointsColumn = MyBase.Columns(StringResources.ResolveString(803257695))
-            Me._squadraValtatroColumn6 = MyBase.Columns(StringResources.ResolveString(803257626))
-            Me._firstCityColumn = MyBase.Columns(StringResources.ResolveString(803242460))
-            Me._secondCityColumn = MyBase.Columns(StringResources.ResolveString(803242445))
-            Me._squadraValtatroColumn9 = MyBase.Columns(StringResources.ResolveString(803242429))
-            Me._fourthCityColumn = MyBase.Columns(StringResources.ResolveString(803242409))
-            Me._fifthCityColumn = MyBase.Columns(StringResources.ResolveString(803242395))
-            Me._drawsColumn = MyBase.Columns(StringResources.ResolveString(803242382))
-            Me._lossesColumn = MyBase.Columns(StringResources.ResolveString(803242364))
-            Me._goalsColumn = MyBase.Columns(StringResources.ResolveString(803242336))
-            Me._coachColumn = MyBase.Columns(StringResources.ResolveString(803242321))
-            Me._squadraValtatroColumn16 = MyBase.Columns(StringResources.ResolveString(803242316))
-            Me._squadraValtatroColumn17 = MyBase.Columns(StringResources.ResolveString(803242302))
-            Me._descriptionColumn = MyBase.Columns(StringResources.ResolveString(803255505))
+            Me._idProvinciaColumn = MyBase.Columns(StringResources.ResolveString(803254452))
+            Me._idComuneColumn = MyBase.Columns(StringResources.ResolveString(803254503))
+            Me._idFrazioneColumn = MyBase.Columns(StringResources.ResolveString(803257695))
+            Me._idViaColumn = MyBase.Columns(StringResources.ResolveString(803257626))
+            Me._telefonoColumn = MyBase.Columns(StringResources.ResolveString(803242460))
+            Me._cellulareColumn = MyBase.Columns(StringResources.ResolveString(803242445))
+            Me._emailColumn = MyBase.Columns(StringResources.ResolveString(803242429))
+            Me._nomeRefColumn = MyBase.Columns(StringResources.ResolveString(803242409))
+            Me._idProvinciaRefColumn = MyBase.Columns(StringResources.ResolveString(803242395))
+            Me._idComuneRefColumn = MyBase.Columns(StringResources.ResolveString(803242382))
+            Me._idFrazioneRefColumn = MyBase.Columns(StringResources.ResolveString(803242364))
+            Me._idViaRefColumn = MyBase.Columns(StringResources.ResolveString(803242336))
+            Me._telRefColumn = MyBase.Columns(StringResources.ResolveString(803242321))
+            Me._cellRefColumn = MyBase.Columns(StringResources.ResolveString(803242316))
+            Me._emailRefColumn = MyBase.Columns(StringResources.ResolveString(803242302))
+            Me._noteColumn = MyBase.Columns(StringResources.ResolveString(803255505))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -184,52 +184,52 @@ Partial Public Class DBARF_DataSet
             MyBase.Columns.Add(Me._idColumn)
             Me._nameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256638), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._nameColumn)
-            Me._shortNameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._shortNameColumn)
-            Me._rankColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._rankColumn)
-            Me._pointsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._pointsColumn)
-            Me._squadraValtatroColumn6 = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn6)
-            Me._firstCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242460), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstCityColumn)
-            Me._secondCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242445), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._secondCityColumn)
-            Me._squadraValtatroColumn9 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242429), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn9)
-            Me._fourthCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242409), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fourthCityColumn)
-            Me._fifthCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242395), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fifthCityColumn)
-            Me._drawsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242382), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._drawsColumn)
-            Me._lossesColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242364), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._lossesColumn)
-            Me._goalsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242336), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._goalsColumn)
-            Me._coachColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242321), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._coachColumn)
-            Me._squadraValtatroColumn16 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242316), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn16)
-            Me._squadraValtatroColumn17 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242302), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn17)
-            Me._descriptionColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._descriptionColumn)
+            Me._idProvinciaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idProvinciaColumn)
+            Me._idComuneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idComuneColumn)
+            Me._idFrazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idFrazioneColumn)
+            Me._idViaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idViaColumn)
+            Me._telefonoColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242460), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._telefonoColumn)
+            Me._cellulareColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242445), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._cellulareColumn)
+            Me._emailColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242429), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._emailColumn)
+            Me._nomeRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242409), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._nomeRefColumn)
+            Me._idProvinciaRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242395), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idProvinciaRefColumn)
+            Me._idComuneRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242382), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idComuneRefColumn)
+            Me._idFrazioneRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242364), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idFrazioneRefColumn)
+            Me._idViaRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242336), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idViaRefColumn)
+            Me._telRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242321), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._telRefColumn)
+            Me._cellRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242316), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._cellRefColumn)
+            Me._emailRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242302), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._emailRefColumn)
+            Me._noteColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._noteColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
             Me._nameColumn.MaxLength = 50
-            Me._shortNameColumn.MaxLength = 50
-            Me._firstCityColumn.MaxLength = 50
-            Me._secondCityColumn.MaxLength = 50
-            Me._squadraValtatroColumn9.MaxLength = 50
-            Me._fourthCityColumn.MaxLength = 50
-            Me._fifthCityColumn.MaxLength = 50
-            Me._coachColumn.MaxLength = 50
-            Me._squadraValtatroColumn16.MaxLength = 50
-            Me._squadraValtatroColumn17.MaxLength = 50
-            Me._descriptionColumn.MaxLength = 536870910
+            Me._idProvinciaColumn.MaxLength = 50
+            Me._telefonoColumn.MaxLength = 50
+            Me._cellulareColumn.MaxLength = 50
+            Me._emailColumn.MaxLength = 50
+            Me._nomeRefColumn.MaxLength = 50
+            Me._idProvinciaRefColumn.MaxLength = 50
+            Me._telRefColumn.MaxLength = 50
+            Me._cellRefColumn.MaxLength = 50
+            Me._emailRefColumn.MaxLength = 50
+            Me._noteColumn.MaxLength = 536870910
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

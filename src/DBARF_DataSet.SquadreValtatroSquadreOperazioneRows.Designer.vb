@@ -13,13 +13,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDProvincia() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn3()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.IDProvinciaColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249859), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn3()) = value
+                Me(Me._squadreValtatroColumns.IDProvinciaColumn()) = value
             End Set
         End Property
         
@@ -28,13 +28,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn4()),Integer)
+                    Return CType(Me(Me._squadreValtatroColumns.IDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249778), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn4()) = value
+                Me(Me._squadreValtatroColumns.IDComuneColumn()) = value
             End Set
         End Property
         
@@ -43,13 +43,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn5()),Integer)
+                    Return CType(Me(Me._squadreValtatroColumns.IDFrazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249708), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn5()) = value
+                Me(Me._squadreValtatroColumns.IDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -58,13 +58,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDVia() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn6()),Integer)
+                    Return CType(Me(Me._squadreValtatroColumns.IDViaColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803250140), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn6()) = value
+                Me(Me._squadreValtatroColumns.IDViaColumn()) = value
             End Set
         End Property
         
@@ -73,13 +73,13 @@ Partial Public Class DBARF_DataSet
         Public Property Telefono() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn7()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.TelefonoColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803250057), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn7()) = value
+                Me(Me._squadreValtatroColumns.TelefonoColumn()) = value
             End Set
         End Property
         
@@ -88,13 +88,13 @@ Partial Public Class DBARF_DataSet
         Public Property Cellulare() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn8()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.CellulareColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249979), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn8()) = value
+                Me(Me._squadreValtatroColumns.CellulareColumn()) = value
             End Set
         End Property
         
@@ -103,13 +103,13 @@ Partial Public Class DBARF_DataSet
         Public Property Email() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn9()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.EmailColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249396), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn9()) = value
+                Me(Me._squadreValtatroColumns.EmailColumn()) = value
             End Set
         End Property
         
@@ -118,13 +118,13 @@ Partial Public Class DBARF_DataSet
         Public Property NomeRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn10()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.NomeRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249313), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn10()) = value
+                Me(Me._squadreValtatroColumns.NomeRefColumn()) = value
             End Set
         End Property
         
@@ -133,13 +133,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDProvinciaRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn11()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.IDProvinciaRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249244), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn11()) = value
+                Me(Me._squadreValtatroColumns.IDProvinciaRefColumn()) = value
             End Set
         End Property
         
@@ -148,13 +148,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComuneRef() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn12()),Integer)
+                    Return CType(Me(Me._squadreValtatroColumns.IDComuneRefColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249152), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn12()) = value
+                Me(Me._squadreValtatroColumns.IDComuneRefColumn()) = value
             End Set
         End Property
         
@@ -163,13 +163,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazioneRef() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn13()),Integer)
+                    Return CType(Me(Me._squadreValtatroColumns.IDFrazioneRefColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249591), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn13()) = value
+                Me(Me._squadreValtatroColumns.IDFrazioneRefColumn()) = value
             End Set
         End Property
         
@@ -178,13 +178,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDViaRef() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn14()),Integer)
+                    Return CType(Me(Me._squadreValtatroColumns.IDViaRefColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249508), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn14()) = value
+                Me(Me._squadreValtatroColumns.IDViaRefColumn()) = value
             End Set
         End Property
         
@@ -193,13 +193,13 @@ Partial Public Class DBARF_DataSet
         Public Property TelRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn15()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.TelRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249430), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn15()) = value
+                Me(Me._squadreValtatroColumns.TelRefColumn()) = value
             End Set
         End Property
         
@@ -208,13 +208,13 @@ Partial Public Class DBARF_DataSet
         Public Property CellRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn16()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.CellRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248834), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn16()) = value
+                Me(Me._squadreValtatroColumns.CellRefColumn()) = value
             End Set
         End Property
         
@@ -223,13 +223,13 @@ Partial Public Class DBARF_DataSet
         Public Property EmailRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn17()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.EmailRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248765), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn17()) = value
+                Me(Me._squadreValtatroColumns.EmailRefColumn()) = value
             End Set
         End Property
         
@@ -238,13 +238,13 @@ Partial Public Class DBARF_DataSet
         Public Property Note() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.DescriptionColumn()),String)
+                    Return CType(Me(Me._squadreValtatroColumns.NoteColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248687), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.DescriptionColumn()) = value
+                Me(Me._squadreValtatroColumns.NoteColumn()) = value
             End Set
         End Property
         
@@ -339,205 +339,205 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn2())
+            Return Me.IsNull(Me._squadreValtatroColumns.NomeColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.NomeColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDProvinciaNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn3())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDProvinciaColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDProvinciaNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn3()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDProvinciaColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDComuneNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn4())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDComuneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDComuneNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn4()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDComuneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDFrazioneNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn5())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDFrazioneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDFrazioneNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn5()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDFrazioneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDViaNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn6())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDViaColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDViaNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn6()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDViaColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsTelefonoNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn7())
+            Return Me.IsNull(Me._squadreValtatroColumns.TelefonoColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetTelefonoNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn7()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.TelefonoColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCellulareNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn8())
+            Return Me.IsNull(Me._squadreValtatroColumns.CellulareColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCellulareNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn8()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.CellulareColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsEmailNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn9())
+            Return Me.IsNull(Me._squadreValtatroColumns.EmailColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetEmailNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn9()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.EmailColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn10())
+            Return Me.IsNull(Me._squadreValtatroColumns.NomeRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn10()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.NomeRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDProvinciaRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn11())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDProvinciaRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDProvinciaRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn11()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDProvinciaRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDComuneRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn12())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDComuneRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDComuneRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn12()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDComuneRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDFrazioneRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn13())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDFrazioneRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDFrazioneRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn13()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDFrazioneRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDViaRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn14())
+            Return Me.IsNull(Me._squadreValtatroColumns.IDViaRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDViaRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn14()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.IDViaRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsTelRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn15())
+            Return Me.IsNull(Me._squadreValtatroColumns.TelRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetTelRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn15()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.TelRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCellRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn16())
+            Return Me.IsNull(Me._squadreValtatroColumns.CellRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCellRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn16()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.CellRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsEmailRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.SquadraValtatroColumn17())
+            Return Me.IsNull(Me._squadreValtatroColumns.EmailRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetEmailRefNull()
-            Me(Me._squadreValtatroColumns.SquadraValtatroColumn17()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.EmailRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNoteNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.DescriptionColumn())
+            Return Me.IsNull(Me._squadreValtatroColumns.NoteColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNoteNull()
-            Me(Me._squadreValtatroColumns.DescriptionColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroColumns.NoteColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

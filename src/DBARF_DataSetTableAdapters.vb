@@ -213,7 +213,7 @@ Public Class SquadreValtatroTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.SquadreValtatroDataTable) As DataColumn()
-        Return New DataColumn() {t.SquadraValtatroColumn1(), t.SquadraValtatroColumn2(), t.SquadraValtatroColumn3(), t.SquadraValtatroColumn4(), t.SquadraValtatroColumn5(), t.SquadraValtatroColumn6(), t.SquadraValtatroColumn7(), t.SquadraValtatroColumn8(), t.SquadraValtatroColumn9(), t.SquadraValtatroColumn10(), t.SquadraValtatroColumn11(), t.SquadraValtatroColumn12(), t.SquadraValtatroColumn13(), t.SquadraValtatroColumn14(), t.SquadraValtatroColumn15(), t.SquadraValtatroColumn16(), t.SquadraValtatroColumn17(), t.DescriptionColumn()}
+        Return New DataColumn() {t.CodSquadraColumn(), t.NomeColumn(), t.IDProvinciaColumn(), t.IDComuneColumn(), t.IDFrazioneColumn(), t.IDViaColumn(), t.TelefonoColumn(), t.CellulareColumn(), t.EmailColumn(), t.NomeRefColumn(), t.IDProvinciaRefColumn(), t.IDComuneRefColumn(), t.IDFrazioneRefColumn(), t.IDViaRefColumn(), t.TelRefColumn(), t.CellRefColumn(), t.EmailRefColumn(), t.NoteColumn()}
     End Function
 
     ''' <summary>

@@ -1136,7 +1136,7 @@ Module DataAccess
     ''' <remarks></remarks>
     Public Function ckSSquadraRef(ByVal Nome As String, ByVal NomeRef As String, ByVal Provincia As String, ByVal Comune As String, ByVal Frazione As String, ByVal Via As String, ByVal TelRef As String, ByVal CellRef As String, ByVal EmailRef As String, ByVal Note As String) As Integer
 
-        ' Team codes follow the same id scheme on SquadraValtatroColumn1. Only Nome passes through
+        ' Team codes follow the same id scheme on CodSquadraColumn. Only Nome passes through
         ' CleanText, while referent, contacts and note are stored as given.
         Try
 
@@ -1144,13 +1144,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowSqR As DBARF_DataSet.SquadreValtatroRow = GetSquadreValtatroTable().NewSquadreValtatroRow()
-            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803256827))
+            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOptr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowSqR.CodSquadra = 1
             Else
                 'aggiungo 1 al codice
-                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName)) + 1
+                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().CodSquadraColumn.ColumnName)) + 1
             End If
 
             'assegno i dati
@@ -1199,13 +1199,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowSqR As DBARF_DataSet.SquadreValtatroRow = GetSquadreValtatroTable().NewSquadreValtatroRow()
-            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803256827))
+            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOptr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowSqR.CodSquadra = 1
             Else
                 'aggiungo 1 al codice
-                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName)) + 1
+                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().CodSquadraColumn.ColumnName)) + 1
             End If
 
             'assegno i dati

@@ -203,13 +203,13 @@ Public NotInheritable Class ImportDatabase
     Private Sub InsertSquadra(ByVal nRecord As String())
         Dim mId As Integer
         With DataAccess.GetSquadreValtatroTable
-            If IsMapped(mSquadreValtatro, Field(nRecord, .SquadraValtatroColumn1)) Then Exit Sub
-            If Text(nRecord, .SquadraValtatroColumn11) = String.Empty Then
-                mId = DataAccess.ckSSquadraRef(Text(nRecord, .SquadraValtatroColumn2), Text(nRecord, .SquadraValtatroColumn10), Text(nRecord, .DescriptionColumn))
+            If IsMapped(mSquadreValtatro, Field(nRecord, .CodSquadraColumn)) Then Exit Sub
+            If Text(nRecord, .IDProvinciaRefColumn) = String.Empty Then
+                mId = DataAccess.ckSSquadraRef(Text(nRecord, .NomeColumn), Text(nRecord, .NomeRefColumn), Text(nRecord, .NoteColumn))
             Else
-                mId = DataAccess.ckSSquadraRef(Text(nRecord, .SquadraValtatroColumn2), Text(nRecord, .SquadraValtatroColumn10), Text(nRecord, .SquadraValtatroColumn11), CStr(Field(nRecord, .SquadraValtatroColumn12)), CStr(NewId(mFrazioni, Field(nRecord, .SquadraValtatroColumn13))), CStr(NewId(mVie, Field(nRecord, .SquadraValtatroColumn14))), Text(nRecord, .SquadraValtatroColumn15), Text(nRecord, .SquadraValtatroColumn16), Text(nRecord, .SquadraValtatroColumn17), Text(nRecord, .DescriptionColumn))
+                mId = DataAccess.ckSSquadraRef(Text(nRecord, .NomeColumn), Text(nRecord, .NomeRefColumn), Text(nRecord, .IDProvinciaRefColumn), CStr(Field(nRecord, .IDComuneRefColumn)), CStr(NewId(mFrazioni, Field(nRecord, .IDFrazioneRefColumn))), CStr(NewId(mVie, Field(nRecord, .IDViaRefColumn))), Text(nRecord, .TelRefColumn), Text(nRecord, .CellRefColumn), Text(nRecord, .EmailRefColumn), Text(nRecord, .NoteColumn))
             End If
-            Add(mSquadreValtatro, Field(nRecord, .SquadraValtatroColumn1), mId)
+            Add(mSquadreValtatro, Field(nRecord, .CodSquadraColumn), mId)
         End With
     End Sub
 

@@ -494,8 +494,8 @@ Public Class OccasionalTeamsForm
         If DatiModificati Then
             ' The same name is refused for any other team, and the selected team is excluded by
             ' its code. With no selection, CInt of the value gives 0.
-            Dim righeEsistenti As DataRow() = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName & " = " & DateFormatHelper.QuoteText(tbNomeSq.Text) & " and " & _
-                                                                       DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & " <> " & CStr(CInt(lbSquadre.SelectedValue)))
+            Dim righeEsistenti As DataRow() = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName & " = " & DateFormatHelper.QuoteText(tbNomeSq.Text) & " and " & _
+                                                                       DataAccess.GetSquadreValtatroTable().CodSquadraColumn.ColumnName & " <> " & CStr(CInt(lbSquadre.SelectedValue)))
 
             If righeEsistenti.Length > 0 Then
                 MsgBox(My.Settings.fSquadraValtatroSqEsistente, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)

@@ -187,11 +187,11 @@ Public NotInheritable Class OperationEditForm
 
                 RwOpe = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219504), _
                                     DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803219531))
-                RwSq = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(RwOpe(0).Item(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName))))
+                RwSq = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(RwOpe(0).Item(DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName))))
                 ' This is set before any squad row is added. Its handler refills the squad list
                 ' with occasional squads and sets the squad count to 0, which clears the grid.
                 ' Doing this after the loop would wipe the loaded rows.
-                If ApplicationUtilities.SquadSource.SquadreOccasionali.ToString = RwSq(0).Item(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn10().ColumnName).ToString Then
+                If ApplicationUtilities.SquadSource.SquadreOccasionali.ToString = RwSq(0).Item(DataAccess.GetSquadreValtatroTable().NomeRefColumn().ColumnName).ToString Then
                     Me.cbSqOccasionali.Checked = True
                 End If
 
@@ -389,7 +389,7 @@ Public NotInheritable Class OperationEditForm
             If IDsq.Length = 0 Then
                 Righe = DataAccess.GetSquadreValtatroTable().Select()
             Else
-                Righe = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & " NOT IN (" & IDsq.Substring(0, IDsq.Length - 1) & ")")
+                Righe = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName & " NOT IN (" & IDsq.Substring(0, IDsq.Length - 1) & ")")
             End If
 
             ' Replacing DataSource raises SelectedValueChanged, and _InLoadcbComuni stops that

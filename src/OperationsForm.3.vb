@@ -206,7 +206,7 @@ Partial Public NotInheritable Class OperationsForm
                     'inserimento posizione in classifica
                     .Item(GetColumn26().Name, _currentRowIndex).Value = (_currentRowIndex + 1).ToString(numForm)
                     'inserimento nome squadra
-                    .Item(GetColumn27().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName)
+                    .Item(GetColumn27().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName)
                     'inserimento colpi da squadra
                     .Item(GetColumn28().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
 
@@ -372,7 +372,7 @@ Partial Public NotInheritable Class OperationsForm
                     tabText = SettingsAccessor.GetSettings().fOperazioneTabObiet & StringResources.ResolveString(803253032) & CStr(_currentRowIndex + 1)
                 Else
                     'se è combat la chiave è il nome della squadra
-                    tabText = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
+                    tabText = StartRow(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName).ToString()
                 End If
 
                 'id squadra
@@ -400,7 +400,7 @@ Partial Public NotInheritable Class OperationsForm
                 End If
 
                 'inserimento nome squadra
-                GetInputBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
+                GetInputBoxes()(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName).ToString()
 
                 _notesBoxes(_pendingDeletes).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetNoteColumn.ColumnName).ToString()
                 _flagCheckBoxes(_pendingDeletes).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetRitirataColumn.ColumnName))

@@ -341,7 +341,7 @@ Partial Public NotInheritable Class OperationsForm
                 objCodSquad = DataAccess.GetSquadreOperazioneTable().FindByKey(objCodSqOp).CodSquadra
                 objIndex = FindTabIndex(objCodSqOp)
                 nomeSq = GetInputBoxes()(objIndex).Text
-                foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
+                foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().NomeColumn().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
 
                 ' Option Compare Text makes this comparison ignore case. _operatorNameText holds
                 ' the last accepted name, which may match its own record. On a clash the box
@@ -375,7 +375,7 @@ Partial Public NotInheritable Class OperationsForm
 
                     ' The master team record is renamed after the tabs are updated. The name then
                     ' becomes the accepted one for the next clash check.
-                    DataAccess.ckUSquadraRef(objCodSquad, DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName, nomeSq)
+                    DataAccess.ckUSquadraRef(objCodSquad, DataAccess.GetSquadreValtatroTable().NomeColumn().ColumnName, nomeSq)
 
                     _operatorNameText = nomeSq
                 End If

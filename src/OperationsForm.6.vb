@@ -70,7 +70,7 @@ Partial Public NotInheritable Class OperationsForm
                     If .Columns(colIndex).Name = GetColumn27().Name Then
                         ' Any matching row in the teams table means the typed name is already
                         ' taken.
-                        Dim row() As System.Data.DataRow = DataAccess.GetSquadreValtatroTable.Select(DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803255872) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803213314) & DateFormatHelper.QuoteText(.Item(colIndex, rowIndex).Value.ToString))
+                        Dim row() As System.Data.DataRow = DataAccess.GetSquadreValtatroTable.Select(DataAccess.GetSquadreValtatroTable.NomeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803255872) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803213314) & DateFormatHelper.QuoteText(.Item(colIndex, rowIndex).Value.ToString))
                         If row.Length > 0 Then
                             MsgBox(SettingsAccessor.GetSettings.fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings.msgAttenzione)
                             ' Cancelling the validation keeps the focus in the cell, so the user
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class OperationsForm
                     Dim cod As Integer = .Item(GetColumn30().Name, rowIndex).Value
                     Dim cellValue = .Item(colIndex, rowIndex).Value
                     If .Columns(colIndex).Name = GetColumn27().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
-                        DataAccess.ckUSquadraRef(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
+                        DataAccess.ckUSquadraRef(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.NomeColumn.ColumnName, DateFormatHelper.ToSafeString(cellValue))
                         ' Tab pages are named by the team code. Renaming the team also updates
                         ' that tab's input box and caption so they stay in step with the grid.
                         Dim num As Integer = FindTabIndex(cod)

@@ -786,7 +786,7 @@ Public NotInheritable Class TeamsForm
         ' selected.
         If bMemorizzato Then
             Dim dtSquadre As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = DataAccess.GetSquadreValtatroTable()
-            Dim drSquadre() As DataRow = dtSquadre.Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName & "=" & DateFormatHelper.QuoteText(tbNomeSq.Text) & " AND " & DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & StringResources.ResolveString(803213314) & CStr(CInt(Me.lbSquadreValtatro.SelectedValue)))
+            Dim drSquadre() As DataRow = dtSquadre.Select(DataAccess.GetSquadreValtatroTable().NomeColumn().ColumnName & "=" & DateFormatHelper.QuoteText(tbNomeSq.Text) & " AND " & DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803213314) & CStr(CInt(Me.lbSquadreValtatro.SelectedValue)))
             If drSquadre.Length > 0 Then
                 MsgBox(My.Settings.fSquadraValtatroSqEsistente, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                 e.Cancel = True

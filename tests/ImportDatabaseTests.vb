@@ -20,8 +20,8 @@ Public Class ImportDatabaseTests
             Assert.Equal(4, sezioni.Single().Key)
             Dim record As String() = sezioni.Single().Value.Single()
             Assert.Equal(squadre.Columns.Count, record.Length)
-            Assert.Equal("7", record(squadre.Columns.IndexOf(squadre.SquadraValtatroColumn1())))
-            Assert.Equal("LUPI", record(squadre.Columns.IndexOf(squadre.SquadraValtatroColumn2())))
+            Assert.Equal("7", record(squadre.Columns.IndexOf(squadre.CodSquadraColumn())))
+            Assert.Equal("LUPI", record(squadre.Columns.IndexOf(squadre.NomeColumn())))
         Finally
             squadre.Rows.Remove(riga)
         End Try
