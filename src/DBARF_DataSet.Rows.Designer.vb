@@ -172,17 +172,17 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._squadreValtatroColumns = CType(Me.Table,SquadreValtatroDataTable)
+            Me._squadreValtatroTable = CType(Me.Table,SquadreValtatroDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property CodSquadra() As Integer
             Get
-                Return CType(Me(Me._squadreValtatroColumns.CodSquadraColumn()),Integer)
+                Return CType(Me(Me._squadreValtatroTable.CodSquadraColumn()),Integer)
             End Get
             Set
-                Me(Me._squadreValtatroColumns.CodSquadraColumn()) = value
+                Me(Me._squadreValtatroTable.CodSquadraColumn()) = value
             End Set
         End Property
         
@@ -191,13 +191,13 @@ Partial Public Class DBARF_DataSet
         Public Property Nome() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.NomeColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.NomeColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.NomeColumn()) = value
+                Me(Me._squadreValtatroTable.NomeColumn()) = value
             End Set
         End Property
     End Class

@@ -6,20 +6,20 @@ Partial Public Class DBARF_DataSet
     Partial Public Class SquadreValtatroRow
         Inherits Global.System.Data.DataRow
         
-        Private _squadreValtatroColumns As SquadreValtatroDataTable
+        Private _squadreValtatroTable As SquadreValtatroDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDProvincia() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDProvinciaColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.IDProvinciaColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249859), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDProvinciaColumn()) = value
+                Me(Me._squadreValtatroTable.IDProvinciaColumn()) = value
             End Set
         End Property
         
@@ -28,13 +28,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDComuneColumn()),Integer)
+                    Return CType(Me(Me._squadreValtatroTable.IDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249778), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDComuneColumn()) = value
+                Me(Me._squadreValtatroTable.IDComuneColumn()) = value
             End Set
         End Property
         
@@ -43,13 +43,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDFrazioneColumn()),Integer)
+                    Return CType(Me(Me._squadreValtatroTable.IDFrazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249708), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDFrazioneColumn()) = value
+                Me(Me._squadreValtatroTable.IDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -58,13 +58,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDVia() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDViaColumn()),Integer)
+                    Return CType(Me(Me._squadreValtatroTable.IDViaColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803250140), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDViaColumn()) = value
+                Me(Me._squadreValtatroTable.IDViaColumn()) = value
             End Set
         End Property
         
@@ -73,13 +73,13 @@ Partial Public Class DBARF_DataSet
         Public Property Telefono() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.TelefonoColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.TelefonoColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803250057), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.TelefonoColumn()) = value
+                Me(Me._squadreValtatroTable.TelefonoColumn()) = value
             End Set
         End Property
         
@@ -88,13 +88,13 @@ Partial Public Class DBARF_DataSet
         Public Property Cellulare() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.CellulareColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.CellulareColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249979), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.CellulareColumn()) = value
+                Me(Me._squadreValtatroTable.CellulareColumn()) = value
             End Set
         End Property
         
@@ -103,13 +103,13 @@ Partial Public Class DBARF_DataSet
         Public Property Email() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.EmailColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.EmailColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249396), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.EmailColumn()) = value
+                Me(Me._squadreValtatroTable.EmailColumn()) = value
             End Set
         End Property
         
@@ -118,13 +118,13 @@ Partial Public Class DBARF_DataSet
         Public Property NomeRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.NomeRefColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.NomeRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249313), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.NomeRefColumn()) = value
+                Me(Me._squadreValtatroTable.NomeRefColumn()) = value
             End Set
         End Property
         
@@ -133,13 +133,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDProvinciaRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDProvinciaRefColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.IDProvinciaRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249244), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDProvinciaRefColumn()) = value
+                Me(Me._squadreValtatroTable.IDProvinciaRefColumn()) = value
             End Set
         End Property
         
@@ -148,13 +148,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComuneRef() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDComuneRefColumn()),Integer)
+                    Return CType(Me(Me._squadreValtatroTable.IDComuneRefColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249152), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDComuneRefColumn()) = value
+                Me(Me._squadreValtatroTable.IDComuneRefColumn()) = value
             End Set
         End Property
         
@@ -163,13 +163,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazioneRef() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDFrazioneRefColumn()),Integer)
+                    Return CType(Me(Me._squadreValtatroTable.IDFrazioneRefColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249591), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDFrazioneRefColumn()) = value
+                Me(Me._squadreValtatroTable.IDFrazioneRefColumn()) = value
             End Set
         End Property
         
@@ -178,13 +178,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDViaRef() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.IDViaRefColumn()),Integer)
+                    Return CType(Me(Me._squadreValtatroTable.IDViaRefColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249508), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.IDViaRefColumn()) = value
+                Me(Me._squadreValtatroTable.IDViaRefColumn()) = value
             End Set
         End Property
         
@@ -193,13 +193,13 @@ Partial Public Class DBARF_DataSet
         Public Property TelRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.TelRefColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.TelRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803249430), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.TelRefColumn()) = value
+                Me(Me._squadreValtatroTable.TelRefColumn()) = value
             End Set
         End Property
         
@@ -208,13 +208,13 @@ Partial Public Class DBARF_DataSet
         Public Property CellRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.CellRefColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.CellRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248834), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.CellRefColumn()) = value
+                Me(Me._squadreValtatroTable.CellRefColumn()) = value
             End Set
         End Property
         
@@ -223,13 +223,13 @@ Partial Public Class DBARF_DataSet
         Public Property EmailRef() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.EmailRefColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.EmailRefColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248765), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.EmailRefColumn()) = value
+                Me(Me._squadreValtatroTable.EmailRefColumn()) = value
             End Set
         End Property
         
@@ -238,13 +238,13 @@ Partial Public Class DBARF_DataSet
         Public Property Note() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.NoteColumn()),String)
+                    Return CType(Me(Me._squadreValtatroTable.NoteColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(Global.StringResources.ResolveString(803248687), e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.NoteColumn()) = value
+                Me(Me._squadreValtatroTable.NoteColumn()) = value
             End Set
         End Property
         
@@ -339,205 +339,205 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.NomeColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.NomeColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeNull()
-            Me(Me._squadreValtatroColumns.NomeColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.NomeColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDProvinciaNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDProvinciaColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDProvinciaColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDProvinciaNull()
-            Me(Me._squadreValtatroColumns.IDProvinciaColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDProvinciaColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDComuneNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDComuneColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDComuneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDComuneNull()
-            Me(Me._squadreValtatroColumns.IDComuneColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDComuneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDFrazioneNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDFrazioneColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDFrazioneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDFrazioneNull()
-            Me(Me._squadreValtatroColumns.IDFrazioneColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDFrazioneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDViaNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDViaColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDViaColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDViaNull()
-            Me(Me._squadreValtatroColumns.IDViaColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDViaColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsTelefonoNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.TelefonoColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.TelefonoColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetTelefonoNull()
-            Me(Me._squadreValtatroColumns.TelefonoColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.TelefonoColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCellulareNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.CellulareColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.CellulareColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCellulareNull()
-            Me(Me._squadreValtatroColumns.CellulareColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.CellulareColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsEmailNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.EmailColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.EmailColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetEmailNull()
-            Me(Me._squadreValtatroColumns.EmailColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.EmailColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.NomeRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.NomeRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeRefNull()
-            Me(Me._squadreValtatroColumns.NomeRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.NomeRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDProvinciaRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDProvinciaRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDProvinciaRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDProvinciaRefNull()
-            Me(Me._squadreValtatroColumns.IDProvinciaRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDProvinciaRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDComuneRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDComuneRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDComuneRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDComuneRefNull()
-            Me(Me._squadreValtatroColumns.IDComuneRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDComuneRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDFrazioneRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDFrazioneRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDFrazioneRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDFrazioneRefNull()
-            Me(Me._squadreValtatroColumns.IDFrazioneRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDFrazioneRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDViaRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.IDViaRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.IDViaRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDViaRefNull()
-            Me(Me._squadreValtatroColumns.IDViaRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.IDViaRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsTelRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.TelRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.TelRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetTelRefNull()
-            Me(Me._squadreValtatroColumns.TelRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.TelRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCellRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.CellRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.CellRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCellRefNull()
-            Me(Me._squadreValtatroColumns.CellRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.CellRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsEmailRefNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.EmailRefColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.EmailRefColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetEmailRefNull()
-            Me(Me._squadreValtatroColumns.EmailRefColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.EmailRefColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNoteNull() As Boolean
-            Return Me.IsNull(Me._squadreValtatroColumns.NoteColumn())
+            Return Me.IsNull(Me._squadreValtatroTable.NoteColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNoteNull()
-            Me(Me._squadreValtatroColumns.NoteColumn()) = Global.System.Convert.DBNull
+            Me(Me._squadreValtatroTable.NoteColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
