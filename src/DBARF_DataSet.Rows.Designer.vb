@@ -542,10 +542,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDVia() As Integer
             Get
-                Return CType(Me(Me._vieTable.GetIdColumn()),Integer)
+                Return CType(Me(Me._vieTable.GetIDViaColumn()),Integer)
             End Get
             Set
-                Me(Me._vieTable.GetIdColumn()) = value
+                Me(Me._vieTable.GetIDViaColumn()) = value
             End Set
         End Property
         
@@ -554,13 +554,13 @@ Partial Public Class DBARF_DataSet
         Public Property Toponimo() As String
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetTypeColumn()),String)
+                    Return CType(Me(Me._vieTable.GetToponimoColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetTypeColumn()) = value
+                Me(Me._vieTable.GetToponimoColumn()) = value
             End Set
         End Property
         
@@ -569,13 +569,13 @@ Partial Public Class DBARF_DataSet
         Public Property Descrizione() As String
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetNameColumn()),String)
+                    Return CType(Me(Me._vieTable.GetDescrizioneColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetNameColumn()) = value
+                Me(Me._vieTable.GetDescrizioneColumn()) = value
             End Set
         End Property
         
@@ -584,13 +584,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetRankColumn()),Integer)
+                    Return CType(Me(Me._vieTable.GetIDFrazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetRankColumn()) = value
+                Me(Me._vieTable.GetIDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -599,13 +599,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetCodeColumn()),Integer)
+                    Return CType(Me(Me._vieTable.GetIDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetCodeColumn()) = value
+                Me(Me._vieTable.GetIDComuneColumn()) = value
             End Set
         End Property
     End Class

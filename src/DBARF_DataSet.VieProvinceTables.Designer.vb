@@ -10,13 +10,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _nameColumn As Global.System.Data.DataColumn
+        Private _descrizioneColumn As Global.System.Data.DataColumn
         
-        Private _typeColumn As Global.System.Data.DataColumn
+        Private _toponimoColumn As Global.System.Data.DataColumn
         
-        Private _rankColumn As Global.System.Data.DataColumn
+        Private _idFrazioneColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
+        Private _idComuneColumn As Global.System.Data.DataColumn
         
         Private _rowChangingHandler As VieRowChangeEventHandler
         
@@ -61,24 +61,24 @@ Partial Public NotInheritable Class DBARF_DataSet
             Me.InitVieColumns
         End Sub
         
-        Public Function GetIdColumn() As Global.System.Data.DataColumn
+        Public Function GetIDViaColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function GetNameColumn() As Global.System.Data.DataColumn
-            Return Me._nameColumn
+        Public Function GetDescrizioneColumn() As Global.System.Data.DataColumn
+            Return Me._descrizioneColumn
         End Function
         
-        Public Function GetTypeColumn() As Global.System.Data.DataColumn
-            Return Me._typeColumn
+        Public Function GetToponimoColumn() As Global.System.Data.DataColumn
+            Return Me._toponimoColumn
         End Function
         
-        Public Function GetRankColumn() As Global.System.Data.DataColumn
-            Return Me._rankColumn
+        Public Function GetIDFrazioneColumn() As Global.System.Data.DataColumn
+            Return Me._idFrazioneColumn
         End Function
         
-        Public Function GetCodeColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn
+        Public Function GetIDComuneColumn() As Global.System.Data.DataColumn
+            Return Me._idComuneColumn
         End Function
         
         Public Function GetRowCount() As Integer
@@ -183,10 +183,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVieColumns()
             Me._idColumn = MyBase.Columns(StringResources.ResolveString(803257626))
-            Me._nameColumn = MyBase.Columns(StringResources.ResolveString(803248072))
-            Me._typeColumn = MyBase.Columns(StringResources.ResolveString(803247691))
-            Me._rankColumn = MyBase.Columns(StringResources.ResolveString(803257695))
-            Me._codeColumn = MyBase.Columns(StringResources.ResolveString(803254503))
+            Me._descrizioneColumn = MyBase.Columns(StringResources.ResolveString(803248072))
+            Me._toponimoColumn = MyBase.Columns(StringResources.ResolveString(803247691))
+            Me._idFrazioneColumn = MyBase.Columns(StringResources.ResolveString(803257695))
+            Me._idComuneColumn = MyBase.Columns(StringResources.ResolveString(803254503))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -194,19 +194,19 @@ Partial Public NotInheritable Class DBARF_DataSet
         Private Sub CreateVieColumns()
             Me._idColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._nameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803248072), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._nameColumn)
-            Me._typeColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803247691), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._typeColumn)
-            Me._rankColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._rankColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
+            Me._descrizioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803248072), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._descrizioneColumn)
+            Me._toponimoColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803247691), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._toponimoColumn)
+            Me._idFrazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idFrazioneColumn)
+            Me._idComuneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idComuneColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
-            Me._nameColumn.MaxLength = 255
-            Me._typeColumn.MaxLength = 255
+            Me._descrizioneColumn.MaxLength = 255
+            Me._toponimoColumn.MaxLength = 255
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -335,7 +335,7 @@ Public Class VieTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.TableFourteen) As DataColumn()
-        Return New DataColumn() {t.GetIdColumn(), t.GetTypeColumn(), t.GetNameColumn(), t.GetRankColumn(), t.GetCodeColumn()}
+        Return New DataColumn() {t.GetIDViaColumn(), t.GetToponimoColumn(), t.GetDescrizioneColumn(), t.GetIDFrazioneColumn(), t.GetIDComuneColumn()}
     End Function
 End Class
 

@@ -782,13 +782,13 @@ Module DataAccess
                             Dim _Nomevia As String = IDVia.Substring(IDVia.IndexOf(StringResources.ResolveString(803253032)) + 1)
 
                             Dim DrVia() As System.Data.DataRow
-                            ' _Toponimo is matched on the column from GetNameColumn and _Nomevia
-                            ' on the one from GetTypeColumn. _nomeFrazione goes into the filter
+                            ' _Toponimo is matched on the column from GetDescrizioneColumn and _Nomevia
+                            ' on the one from GetToponimoColumn. _nomeFrazione goes into the filter
                             ' unquoted. The comune code is read from DrComun by the Vie table's
-                            ' code column name, so the Comuni row must carry a column of that same
+                            ' IDComune column name, so the Comuni row must carry a column of that same
                             ' name.
-                            DrVia = GetVieTable().Select(GetVieTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetTypeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetRankColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetCodeColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
-                            NewRowOperazione.IDVia = CInt(DrVia(0).Item(GetVieTable().GetIdColumn.ColumnName))
+                            DrVia = GetVieTable().Select(GetVieTable().GetDescrizioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetToponimoColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetIDComuneColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
+                            NewRowOperazione.IDVia = CInt(DrVia(0).Item(GetVieTable().GetIDViaColumn.ColumnName))
                         End If
 
                     End If
@@ -1394,8 +1394,8 @@ Module DataAccess
                             Dim _Nomevia As String = Via.Substring(Via.IndexOf(StringResources.ResolveString(803253032)) + 1)
 
                             Dim DrVia() As System.Data.DataRow
-                            DrVia = GetVieTable().Select(GetVieTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetTypeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetRankColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetCodeColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
-                            NewRowSqR.IDViaRef = CInt(DrVia(0).Item(GetVieTable().GetIdColumn.ColumnName))
+                            DrVia = GetVieTable().Select(GetVieTable().GetDescrizioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetToponimoColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetIDComuneColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
+                            NewRowSqR.IDViaRef = CInt(DrVia(0).Item(GetVieTable().GetIDViaColumn.ColumnName))
                         End If
 
                     End If
@@ -1850,14 +1850,14 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowVie As DBARF_DataSet.VieRow = GetVieTable().NewVieRow()
-            ' Id scheme as in ckSCampionato, on the column from GetIdColumn.
-            DrVie = GetVieTable().Select(GetVieTable().GetIdColumn.ColumnName & StringResources.ResolveString(803241263) & GetVieTable().GetIdColumn.ColumnName & StringResources.ResolveString(803256827))
+            ' Id scheme as in ckSCampionato, on the column from GetIDViaColumn.
+            DrVie = GetVieTable().Select(GetVieTable().GetIDViaColumn.ColumnName & StringResources.ResolveString(803241263) & GetVieTable().GetIDViaColumn.ColumnName & StringResources.ResolveString(803256827))
             If DrVie.Length = 0 Then
                 'creo il nuovo codVia sequenziale
                 NewRowVie.IDVia = 1
             Else
                 'aggiungo 1 ai codVia
-                NewRowVie.IDVia = CInt(DrVie(0).Item(GetVieTable().GetIdColumn.ColumnName)) + 1
+                NewRowVie.IDVia = CInt(DrVie(0).Item(GetVieTable().GetIDViaColumn.ColumnName)) + 1
             End If
             'assegno i dati della nuova via
             NewRowVie.Toponimo = DateFormatHelper.CleanText(_toponimo)

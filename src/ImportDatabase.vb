@@ -191,8 +191,8 @@ Public NotInheritable Class ImportDatabase
 
     Private Sub InsertVia(ByVal nRecord As String())
         With DataAccess.GetVieTable
-            If Field(nRecord, .GetIdColumn) = 0 Or IsMapped(mVie, Field(nRecord, .GetIdColumn)) Then Exit Sub
-            Add(mVie, Field(nRecord, .GetIdColumn), DataAccess.ckSVie(Text(nRecord, .GetTypeColumn), Text(nRecord, .GetNameColumn), Field(nRecord, .GetCodeColumn), NewId(mFrazioni, Field(nRecord, .GetRankColumn))))
+            If Field(nRecord, .GetIDViaColumn) = 0 Or IsMapped(mVie, Field(nRecord, .GetIDViaColumn)) Then Exit Sub
+            Add(mVie, Field(nRecord, .GetIDViaColumn), DataAccess.ckSVie(Text(nRecord, .GetToponimoColumn), Text(nRecord, .GetDescrizioneColumn), Field(nRecord, .GetIDComuneColumn), NewId(mFrazioni, Field(nRecord, .GetIDFrazioneColumn))))
         End With
     End Sub
 

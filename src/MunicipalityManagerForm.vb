@@ -149,12 +149,12 @@ Public NotInheritable Class MunicipalityManagerForm
                             End If
                         End If
                         .Rows.Add()
-                        .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetTypeColumn.ColumnName)
-                        .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetNameColumn.ColumnName)
+                        .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetToponimoColumn.ColumnName)
+                        .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetDescrizioneColumn.ColumnName)
                         ' The view row carries the hamlet name under the hamlets table's name
                         ' column.
                         .Item(HamletColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName)
-                        .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetIdColumn.ColumnName)
+                        .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetIDViaColumn.ColumnName)
                     End With
                 Next
             End If
@@ -195,7 +195,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
                 Dim _dr As DataRow()
 
-                _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetRankColumn.ColumnName & " = " & _idfraz, DataAccess.GetVieTable().GetTypeColumn.ColumnName & " ASC")
+                _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIDFrazioneColumn.ColumnName & " = " & _idfraz, DataAccess.GetVieTable().GetToponimoColumn.ColumnName & " ASC")
 
                 If _dr.Length > 0 Then
                     _initdgvProvider = False
@@ -208,12 +208,12 @@ Public NotInheritable Class MunicipalityManagerForm
                                 End If
                             End If
                             .Rows.Add()
-                            .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetTypeColumn.ColumnName)
-                            .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetNameColumn.ColumnName)
+                            .Item(StreetColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetToponimoColumn.ColumnName)
+                            .Item(DescriptionColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetDescrizioneColumn.ColumnName)
                             ' Every street listed here belongs to the double-clicked hamlet, so
                             ' its name fills the hamlet cell.
                             .Item(HamletColumn.Name, .RowCount - 2).Value = HamletsGrid(HamletNameColumn.Name, e.RowIndex).Value
-                            .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetIdColumn.ColumnName)
+                            .Item(StreetIdColumn.Name, .RowCount - 2).Value = dr.Item(DataAccess.GetVieTable().GetIDViaColumn.ColumnName)
                         End With
                     Next
                     _initdgvProvider = True
@@ -377,7 +377,7 @@ Public NotInheritable Class MunicipalityManagerForm
                             End If
 
                             Dim _dr As DataRow()
-                            _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetNameColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_viastr))
+                            _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetDescrizioneColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_viastr))
 
                             If _dr.Length = 0 Then
                                 _descrizione = _viastr
@@ -410,7 +410,7 @@ Public NotInheritable Class MunicipalityManagerForm
 
                         Else
                             If MsgBox("Modificare la descrizione della via?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
-                                DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetNameColumn.ColumnName, _viastr)
+                                DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetDescrizioneColumn.ColumnName, _viastr)
                             Else
                                 .Item(DescriptionColumn.Name, e.RowIndex).Value = _descrizione
                             End If
@@ -430,7 +430,7 @@ Public NotInheritable Class MunicipalityManagerForm
                     If _provinciastr <> _toponimo Then
                         If Not _updatenew Then
                             If MsgBox("Modificare il toponimo della via?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
-                                DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetTypeColumn.ColumnName, _provinciastr)
+                                DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetToponimoColumn.ColumnName, _provinciastr)
                             Else
                                 .Item(StreetColumn.Name, e.RowIndex).Value = _toponimo
                             End If
@@ -444,7 +444,7 @@ Public NotInheritable Class MunicipalityManagerForm
                                     If HamletsGrid.Item(HamletNameColumn.Name, i).Value.ToString = _comunestr Then
                                         ' The hamlet is matched by name, and its id is passed as
                                         ' text.
-                                        DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetRankColumn.ColumnName, HamletsGrid.Item(HamletIdColumn.Name, i).Value.ToString)
+                                        DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetIDFrazioneColumn.ColumnName, HamletsGrid.Item(HamletIdColumn.Name, i).Value.ToString)
                                         Exit For
                                     End If
                                 Next

@@ -169,7 +169,7 @@ Public NotInheritable Class OperationEditForm
                 RwProv = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(LiOp.IDProvincia)))
                 RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IDComuneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
                 RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetIDFrazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
-                RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
+                RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIDViaColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
 
                 ' Order matters here. Each selection fires its SelectedIndexChanged handler (the
                 ' guard is clear), and that handler fills the next combo. So the province must be
@@ -179,7 +179,7 @@ Public NotInheritable Class OperationEditForm
                 Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn().ColumnName)
                 ' Street items read "<TipoVia> <NomeVia>" with one space between them, for example
                 ' "Via Roma". The text must match an item exactly to be selected.
-                Me.cbVie.SelectedItem = RwIndirizzo(0).Item(DataAccess.GetVieTable().GetTypeColumn().ColumnName).ToString & " " & RwIndirizzo(0).Item(DataAccess.GetVieTable().GetNameColumn().ColumnName).ToString
+                Me.cbVie.SelectedItem = RwIndirizzo(0).Item(DataAccess.GetVieTable().GetToponimoColumn().ColumnName).ToString & " " & RwIndirizzo(0).Item(DataAccess.GetVieTable().GetDescrizioneColumn().ColumnName).ToString
                 Me.NumericUpDownPuntOp.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiOperColpito
                 Me.NumericUpDownPuntRicon.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiRicon
                 Me.NumericUpDownAltroPunt.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).AltroPunteggio

@@ -264,7 +264,7 @@ Public NotInheritable Class TeamsForm
                 drProvince = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & "=" & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(drSquadra.IDProvinciaRef)))
                 drComuni = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IDComuneColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDComuneRef))) 'seleziona la riga corrispondente al comune della squadra selezionata
                 drFrazioni = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetIDFrazioneColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDFrazioneRef))) 'seleziona la riga corrispondente alla frazione della squadra selezionata
-                drVie = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDViaRef))) 'seleziona la riga corrispondente alla via della squadra selezionata
+                drVie = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIDViaColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDViaRef))) 'seleziona la riga corrispondente alla via della squadra selezionata
                 ' The order matters. Selecting a province runs its handler, which fills the comuni
                 ' list. Selecting the comune fills frazioni and vie, so each item exists before it
                 ' is selected.
