@@ -172,17 +172,17 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._squadreValtatroColumns = CType(Me.Table,SquadreValtatroDataTable)
+            Me._squadreValtatroTable = CType(Me.Table,SquadreValtatroDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property CodSquadra() As Integer
             Get
-                Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn1()),Integer)
+                Return CType(Me(Me._squadreValtatroTable.CodSquadraColumn()),Integer)
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn1()) = value
+                Me(Me._squadreValtatroTable.CodSquadraColumn()) = value
             End Set
         End Property
         
@@ -191,13 +191,13 @@ Partial Public Class DBARF_DataSet
         Public Property Nome() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()),String)
+                    Return CType(Me(Me._squadreValtatroTable.NomeColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreValtatroColumns.SquadraValtatroColumn2()) = value
+                Me(Me._squadreValtatroTable.NomeColumn()) = value
             End Set
         End Property
     End Class
@@ -208,13 +208,13 @@ Partial Public Class DBARF_DataSet
         Public Property DurataTeorica() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.TypeColumn()),String)
+                    Return CType(Me(Me._operazioniTable.DurataTeoricaColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.TypeColumn()) = value
+                Me(Me._operazioniTable.DurataTeoricaColumn()) = value
             End Set
         End Property
         
@@ -223,13 +223,13 @@ Partial Public Class DBARF_DataSet
         Public Property DisattAutomatica() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.NumberColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.DisattAutomaticaColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.NumberColumn()) = value
+                Me(Me._operazioniTable.DisattAutomaticaColumn()) = value
             End Set
         End Property
         
@@ -238,13 +238,13 @@ Partial Public Class DBARF_DataSet
         Public Property DisattAutomaticaArma() As Boolean
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.EnabledColumn()),Boolean)
+                    Return CType(Me(Me._operazioniTable.DisattAutomaticaArmaColumn()),Boolean)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.EnabledColumn()) = value
+                Me(Me._operazioniTable.DisattAutomaticaArmaColumn()) = value
             End Set
         End Property
         
@@ -253,13 +253,13 @@ Partial Public Class DBARF_DataSet
         Public Property PuntiOperColpito() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ScoreColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.PuntiOperColpitoColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ScoreColumn()) = value
+                Me(Me._operazioniTable.PuntiOperColpitoColumn()) = value
             End Set
         End Property
         
@@ -268,13 +268,13 @@ Partial Public Class DBARF_DataSet
         Public Property PuntiRicon() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.FirstValueColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.PuntiRiconColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.FirstValueColumn()) = value
+                Me(Me._operazioniTable.PuntiRiconColumn()) = value
             End Set
         End Property
         
@@ -283,13 +283,13 @@ Partial Public Class DBARF_DataSet
         Public Property AltroPunteggio() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.SecondValueColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.AltroPunteggioColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.SecondValueColumn()) = value
+                Me(Me._operazioniTable.AltroPunteggioColumn()) = value
             End Set
         End Property
         
@@ -298,13 +298,13 @@ Partial Public Class DBARF_DataSet
         Public Property PuntiPenalty() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ThirdValueColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.PuntiPenaltyColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ThirdValueColumn()) = value
+                Me(Me._operazioniTable.PuntiPenaltyColumn()) = value
             End Set
         End Property
         
@@ -328,13 +328,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDProvincia() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ProvinceIdColumn()),String)
+                    Return CType(Me(Me._operazioniTable.IDProvinciaColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ProvinceIdColumn()) = value
+                Me(Me._operazioniTable.IDProvinciaColumn()) = value
             End Set
         End Property
         
@@ -343,13 +343,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.ComuniIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.ComuniIdColumn()) = value
+                Me(Me._operazioniTable.IDComuneColumn()) = value
             End Set
         End Property
         
@@ -358,13 +358,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.FrazioniPaesiIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDFrazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.FrazioniPaesiIdColumn()) = value
+                Me(Me._operazioniTable.IDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -373,13 +373,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDVia() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.VieIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDViaColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.VieIdColumn()) = value
+                Me(Me._operazioniTable.IDViaColumn()) = value
             End Set
         End Property
         
@@ -388,13 +388,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDCampionato() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.CampionatiIdColumn()),Integer)
+                    Return CType(Me(Me._operazioniTable.IDCampionatoColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.CampionatiIdColumn()) = value
+                Me(Me._operazioniTable.IDCampionatoColumn()) = value
             End Set
         End Property
     End Class
@@ -405,13 +405,13 @@ Partial Public Class DBARF_DataSet
         Public Property NumPenalty() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetFifthColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetNumPenaltyColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetFifthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetNumPenaltyColumn()) = value
             End Set
         End Property
         
@@ -420,13 +420,13 @@ Partial Public Class DBARF_DataSet
         Public Property Note() As String
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetSixthColumn()),String)
+                    Return CType(Me(Me._squadreOperazioneTable.GetNoteColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetSixthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetNoteColumn()) = value
             End Set
         End Property
         
@@ -435,13 +435,13 @@ Partial Public Class DBARF_DataSet
         Public Property Ritirata() As Boolean
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetSeventhColumn()),Boolean)
+                    Return CType(Me(Me._squadreOperazioneTable.GetRitirataColumn()),Boolean)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetSeventhColumn()) = value
+                Me(Me._squadreOperazioneTable.GetRitirataColumn()) = value
             End Set
         End Property
         
@@ -450,13 +450,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDOperazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetEighthColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetIDOperazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetEighthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetIDOperazioneColumn()) = value
             End Set
         End Property
         
@@ -465,13 +465,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDObiettivo() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._squadreOperazioneTable.GetNinthColumn()),Integer)
+                    Return CType(Me(Me._squadreOperazioneTable.GetIDObiettivoColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._squadreOperazioneTable.GetNinthColumn()) = value
+                Me(Me._squadreOperazioneTable.GetIDObiettivoColumn()) = value
             End Set
         End Property
     End Class
@@ -496,13 +496,13 @@ Partial Public Class DBARF_DataSet
         Public Property Denominazione() As String
             Get
                 Try 
-                    Return CType(Me(Me._provinceTable.GetCodeColumn()),String)
+                    Return CType(Me(Me._provinceTable.GetDenominazioneColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._provinceTable.GetCodeColumn()) = value
+                Me(Me._provinceTable.GetDenominazioneColumn()) = value
             End Set
         End Property
     End Class
@@ -542,10 +542,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDVia() As Integer
             Get
-                Return CType(Me(Me._vieTable.GetIdColumn()),Integer)
+                Return CType(Me(Me._vieTable.GetIDViaColumn()),Integer)
             End Get
             Set
-                Me(Me._vieTable.GetIdColumn()) = value
+                Me(Me._vieTable.GetIDViaColumn()) = value
             End Set
         End Property
         
@@ -554,13 +554,13 @@ Partial Public Class DBARF_DataSet
         Public Property Toponimo() As String
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetTypeColumn()),String)
+                    Return CType(Me(Me._vieTable.GetToponimoColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetTypeColumn()) = value
+                Me(Me._vieTable.GetToponimoColumn()) = value
             End Set
         End Property
         
@@ -569,13 +569,13 @@ Partial Public Class DBARF_DataSet
         Public Property Descrizione() As String
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetNameColumn()),String)
+                    Return CType(Me(Me._vieTable.GetDescrizioneColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetNameColumn()) = value
+                Me(Me._vieTable.GetDescrizioneColumn()) = value
             End Set
         End Property
         
@@ -584,13 +584,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDFrazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetRankColumn()),Integer)
+                    Return CType(Me(Me._vieTable.GetIDFrazioneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetRankColumn()) = value
+                Me(Me._vieTable.GetIDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -599,13 +599,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._vieTable.GetCodeColumn()),Integer)
+                    Return CType(Me(Me._vieTable.GetIDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(e.Message, e)
                 End Try
             End Get
             Set
-                Me(Me._vieTable.GetCodeColumn()) = value
+                Me(Me._vieTable.GetIDComuneColumn()) = value
             End Set
         End Property
     End Class

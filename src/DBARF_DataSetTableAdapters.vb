@@ -182,7 +182,7 @@ Public Class CampionatiTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.CampionatiDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.StartDateColumn(), t.EndDateColumn(), t.RegistrationDateColumn(), t.NameColumn(), t.DescriptionColumn()}
+        Return New DataColumn() {t.IDCampionatoColumn(), t.DataCreazioneColumn(), t.DataInizioColumn(), t.DataFineColumn(), t.NomeCampionatoColumn(), t.NoteColumn()}
     End Function
 End Class
 
@@ -194,7 +194,7 @@ Public Class OperationsTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.OperazioniDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.StartDateColumn(), t.EndDateColumn(), t.DeadlineColumn(), t.TitleColumn(), t.DescriptionColumn(), t.TypeColumn(), t.NumberColumn(), t.EnabledColumn(), t.ScoreColumn(), t.FirstValueColumn(), t.SecondValueColumn(), t.ThirdValueColumn(), t.NoteColumn(), t.ProvinceIdColumn(), t.ComuniIdColumn(), t.FrazioniPaesiIdColumn(), t.VieIdColumn(), t.CampionatiIdColumn()}
+        Return New DataColumn() {t.IDOperazioneColumn(), t.DataCreazioneColumn(), t.DataInizioColumn(), t.DataFineColumn(), t.TipoOperazioneColumn(), t.NomeOperazioneColumn(), t.DurataTeoricaColumn(), t.DisattAutomaticaColumn(), t.DisattAutomaticaArmaColumn(), t.PuntiOperColpitoColumn(), t.PuntiRiconColumn(), t.AltroPunteggioColumn(), t.PuntiPenaltyColumn(), t.NoteColumn(), t.IDProvinciaColumn(), t.IDComuneColumn(), t.IDFrazioneColumn(), t.IDViaColumn(), t.IDCampionatoColumn()}
     End Function
 
     ''' <summary>
@@ -213,7 +213,7 @@ Public Class SquadreValtatroTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.SquadreValtatroDataTable) As DataColumn()
-        Return New DataColumn() {t.SquadraValtatroColumn1(), t.SquadraValtatroColumn2(), t.SquadraValtatroColumn3(), t.SquadraValtatroColumn4(), t.SquadraValtatroColumn5(), t.SquadraValtatroColumn6(), t.SquadraValtatroColumn7(), t.SquadraValtatroColumn8(), t.SquadraValtatroColumn9(), t.SquadraValtatroColumn10(), t.SquadraValtatroColumn11(), t.SquadraValtatroColumn12(), t.SquadraValtatroColumn13(), t.SquadraValtatroColumn14(), t.SquadraValtatroColumn15(), t.SquadraValtatroColumn16(), t.SquadraValtatroColumn17(), t.DescriptionColumn()}
+        Return New DataColumn() {t.CodSquadraColumn(), t.NomeColumn(), t.IDProvinciaColumn(), t.IDComuneColumn(), t.IDFrazioneColumn(), t.IDViaColumn(), t.TelefonoColumn(), t.CellulareColumn(), t.EmailColumn(), t.NomeRefColumn(), t.IDProvinciaRefColumn(), t.IDComuneRefColumn(), t.IDFrazioneRefColumn(), t.IDViaRefColumn(), t.TelRefColumn(), t.CellRefColumn(), t.EmailRefColumn(), t.NoteColumn()}
     End Function
 
     ''' <summary>
@@ -239,7 +239,7 @@ Public Class SquadreOperazioneTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.SquadreOperazioneDataTable) As DataColumn()
-        Return New DataColumn() {t.GetFirstColumn(), t.GetSecondColumn(), t.GetThirdColumn(), t.GetFourthColumn(), t.GetFifthColumn(), t.GetSixthColumn(), t.GetSeventhColumn(), t.GetEighthColumn(), t.GetNinthColumn()}
+        Return New DataColumn() {t.GetIDSquadraColumn(), t.GetCodSquadraColumn(), t.GetNumRiconColumn(), t.GetNumAltroPunteggioColumn(), t.GetNumPenaltyColumn(), t.GetNoteColumn(), t.GetRitirataColumn(), t.GetIDOperazioneColumn(), t.GetIDObiettivoColumn()}
     End Function
 End Class
 
@@ -251,7 +251,7 @@ Public Class OperatoriValtatroTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.OperatoriVALTATRODataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.FirstColumn(), t.SecondColumn(), t.ThirdColumn()}
+        Return New DataColumn() {t.CodOperatoreColumn(), t.NomeColumn(), t.CodSquadraColumn(), t.CodOperatoreValtatroColumn()}
     End Function
 End Class
 
@@ -263,7 +263,7 @@ Public Class OperatoriOperazioneTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.OperatoriOperazioneDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.OperatoriValtatroIdColumn(), t.StartDateColumn(), t.EndDateColumn(), t.CountColumn(), t.NoteColumn(), t.SquadraIdColumn()}
+        Return New DataColumn() {t.IDOperatoreColumn(), t.CodOperatoreColumn(), t.DataInizioColumn(), t.DataFineColumn(), t.NumColpiColumn(), t.NoteColumn(), t.IDSquadraColumn()}
     End Function
 End Class
 
@@ -275,7 +275,7 @@ Public Class ObiettiviTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ObiettiviDataTable) As DataColumn()
-        Return New DataColumn() {t.GetIdColumn(), t.GetSequenceColumn(), t.GetPointsColumn(), t.GetOperazioniIdColumn()}
+        Return New DataColumn() {t.GetIDObiettivoColumn(), t.GetPuntiObiettivoColumn(), t.GetPuntiCecchinoColumn(), t.GetIDOperazioneColumn()}
     End Function
 End Class
 
@@ -287,7 +287,7 @@ Public Class ObietSquadraTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ObietSquadraDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.ObjectiveIdColumn(), t.TeamIdColumn(), t.OperationIdColumn()}
+        Return New DataColumn() {t.IdColumn(), t.IDObiettivoPresoColumn(), t.NumCecColpitiColumn(), t.IDSquadraColumn()}
     End Function
 End Class
 
@@ -299,7 +299,7 @@ Public Class ProvinceTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ProvinceDataTable) As DataColumn()
-        Return New DataColumn() {t.GetNameColumn(), t.GetCodeColumn()}
+        Return New DataColumn() {t.GetNameColumn(), t.GetDenominazioneColumn()}
     End Function
 End Class
 
@@ -311,7 +311,7 @@ Public Class ComuniTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.ComuniDataTable) As DataColumn()
-        Return New DataColumn() {t.IdColumn(), t.NameColumn(), t.CodeColumn(), t.ProvinceIdColumn()}
+        Return New DataColumn() {t.IDComuneColumn(), t.codComuneColumn(), t.DenominazioneColumn(), t.IDProvinciaColumn()}
     End Function
 End Class
 
@@ -323,7 +323,7 @@ Public Class FrazioniPaesiTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.FrazioniPaesiDataTable) As DataColumn()
-        Return New DataColumn() {t.GetKeyColumn(), t.GetNameColumn(), t.GetSequenceColumn()}
+        Return New DataColumn() {t.GetIDFrazioneColumn(), t.GetDenominazioneColumn(), t.GetIDComuneColumn()}
     End Function
 End Class
 
@@ -335,7 +335,7 @@ Public Class VieTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.TableFourteen) As DataColumn()
-        Return New DataColumn() {t.GetIdColumn(), t.GetTypeColumn(), t.GetNameColumn(), t.GetRankColumn(), t.GetCodeColumn()}
+        Return New DataColumn() {t.GetIDViaColumn(), t.GetToponimoColumn(), t.GetDescrizioneColumn(), t.GetIDFrazioneColumn(), t.GetIDComuneColumn()}
     End Function
 End Class
 
@@ -347,6 +347,6 @@ Public Class CodiciCaschettiTableAdapter
     End Sub
 
     Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.CodiciCaschettiDataTable) As DataColumn()
-        Return New DataColumn() {t.GetIdColumn(), t.GetValueColumn(), t.GetCodeColumn(), t.GetActiveColumn()}
+        Return New DataColumn() {t.GetIdColumn(), t.GetCodOperatoreColumn(), t.GetCodCaschettoColumn(), t.GetPredefinitoColumn()}
     End Function
 End Class

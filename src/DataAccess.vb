@@ -508,7 +508,7 @@ Module DataAccess
             'Creo una nuova riga della tabella campionati
             Dim NewRowCampionato As DBARF_DataSet.CampionatiRow = GetCampionatiTable().NewCampionatiRow()
             'Eseguo una query che mi restituisca il codice campionato da utilizzare
-            DrCampionato = GetCampionatiTable().Select(GetCampionatiTable().IdColumn.ColumnName & StringResources.ResolveString(803219808) & GetCampionatiTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+            DrCampionato = GetCampionatiTable().Select(GetCampionatiTable().IDCampionatoColumn.ColumnName & StringResources.ResolveString(803219808) & GetCampionatiTable().IDCampionatoColumn.ColumnName & StringResources.ResolveString(803256827))
 
             ' An empty result, whether from an empty table or a filter that matches nothing,
             ' starts numbering at 1.
@@ -517,7 +517,7 @@ Module DataAccess
                 NewRowCampionato.IDCampionato = 1
             Else
                 'aggiungo 1 ai codCampionato
-                NewRowCampionato.IDCampionato = CInt(DrCampionato(0).Item(GetCampionatiTable().IdColumn.ColumnName)) + 1
+                NewRowCampionato.IDCampionato = CInt(DrCampionato(0).Item(GetCampionatiTable().IDCampionatoColumn.ColumnName)) + 1
             End If
 
             'al codice Campionato aggiungo tutti gli altri dati scelti dall'utente
@@ -636,13 +636,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowOperazione As DBARF_DataSet.OperazioniRow = GetOperazioniTable().NewOperazioniRow()
-            drOpe = GetOperazioniTable().Select(GetOperazioniTable().IdColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperazioniTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+            drOpe = GetOperazioniTable().Select(GetOperazioniTable().IDOperazioneColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperazioniTable().IDOperazioneColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOpe.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowOperazione.IDOperazione = 1
             Else
                 'aggiungo 1 al codice
-                NewRowOperazione.IDOperazione = CInt(drOpe(0).Item(GetOperazioniTable().IdColumn.ColumnName)) + 1
+                NewRowOperazione.IDOperazione = CInt(drOpe(0).Item(GetOperazioniTable().IDOperazioneColumn.ColumnName)) + 1
             End If
 
             'assegno i dati
@@ -739,8 +739,8 @@ Module DataAccess
                     ' Each lookup takes the first matching row. A text with no match in the cached
                     ' table makes DrProv(0) throw, so the values must come from rows already
                     ' loaded by RefreshAllTables.
-                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDProvincia))
-                    ' The row is matched on the column from GetCodeColumn, and the value stored is
+                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDProvincia))
+                    ' The row is matched on the column from GetDenominazioneColumn, and the value stored is
                     ' the one from GetNameColumn.
                     NewRowOperazione.IDProvincia = DrProv(0).Item(GetProvinceTable().GetNameColumn.ColumnName).ToString
 
@@ -749,8 +749,8 @@ Module DataAccess
                         ' The province filter reads DrProv through the Comuni table's province-id
                         ' column name. The Province table must therefore have a column with
                         ' exactly that name, or the lookup throws.
-                        DrComun = GetComuniTable().Select(GetComuniTable().CodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDComune) & StringResources.ResolveString(803255872) & GetComuniTable().ProvinceIdColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().ProvinceIdColumn.ColumnName).ToString)
-                        NewRowOperazione.IDComune = CInt(DrComun(0).Item(GetComuniTable().IdColumn.ColumnName))
+                        DrComun = GetComuniTable().Select(GetComuniTable().DenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDComune) & StringResources.ResolveString(803255872) & GetComuniTable().IDProvinciaColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().IDProvinciaColumn.ColumnName).ToString)
+                        NewRowOperazione.IDComune = CInt(DrComun(0).Item(GetComuniTable().IDComuneColumn.ColumnName))
 
                         Dim _nomeFrazione As String
                         ' In Visual Basic a String compares equal to Nothing when it is empty, so
@@ -760,11 +760,11 @@ Module DataAccess
                             Dim DrFraz() As System.Data.DataRow
                             ' The frazione filter reads DrComun through the FrazioniPaesi sequence
                             ' column name, so the Comuni row must carry a column of that name.
-                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDFrazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetSequenceColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetSequenceColumn.ColumnName).ToString)
-                            NewRowOperazione.IDFrazione = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName))
+                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(IDFrazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName).ToString)
+                            NewRowOperazione.IDFrazione = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName))
                             ' _nomeFrazione takes the key column value, the same one just stored
                             ' as IDFrazione, and that is what the street filter below matches on.
-                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName).ToString
+                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName).ToString
                         Else
                             ' With no frazione chosen, the street filter uses this resource text
                             ' where a frazione key would go.
@@ -782,13 +782,13 @@ Module DataAccess
                             Dim _Nomevia As String = IDVia.Substring(IDVia.IndexOf(StringResources.ResolveString(803253032)) + 1)
 
                             Dim DrVia() As System.Data.DataRow
-                            ' _Toponimo is matched on the column from GetNameColumn and _Nomevia
-                            ' on the one from GetTypeColumn. _nomeFrazione goes into the filter
+                            ' _Toponimo is matched on the column from GetDescrizioneColumn and _Nomevia
+                            ' on the one from GetToponimoColumn. _nomeFrazione goes into the filter
                             ' unquoted. The comune code is read from DrComun by the Vie table's
-                            ' code column name, so the Comuni row must carry a column of that same
+                            ' IDComune column name, so the Comuni row must carry a column of that same
                             ' name.
-                            DrVia = GetVieTable().Select(GetVieTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetTypeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetRankColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetCodeColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
-                            NewRowOperazione.IDVia = CInt(DrVia(0).Item(GetVieTable().GetIdColumn.ColumnName))
+                            DrVia = GetVieTable().Select(GetVieTable().GetDescrizioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetToponimoColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetIDComuneColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
+                            NewRowOperazione.IDVia = CInt(DrVia(0).Item(GetVieTable().GetIDViaColumn.ColumnName))
                         End If
 
                     End If
@@ -967,12 +967,12 @@ Module DataAccess
 
                                 _strID_Operatore = _selIndiceChk.ToString
 
-                                ' Each checked item's text is matched on FirstColumn together with
-                                ' the team code on SecondColumn. An item with no match makes
+                                ' Each checked item's text is matched on NomeColumn together with
+                                ' the team code on CodSquadraColumn. An item with no match makes
                                 ' _DrOper(0) throw and stops the whole loop.
-                                _DrOper = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().FirstColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_strID_Operatore) & StringResources.ResolveString(803255872) & GetOperatoriValtatroTable().SecondColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
+                                _DrOper = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().NomeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_strID_Operatore) & StringResources.ResolveString(803255872) & GetOperatoriValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
 
-                                _IDoper = CInt(_DrOper(0).Item(GetOperatoriValtatroTable().IdColumn.ColumnName))
+                                _IDoper = CInt(_DrOper(0).Item(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName))
                                 'aggiungo l'operatore alla squadra dell'operazione
                                 ckSOperatoreVALTATROSq(_IDoper, _IDSqOpe)
                             Next
@@ -982,12 +982,12 @@ Module DataAccess
 
                     Next
                 Else
-                    ' Selects every cached operator whose SecondColumn equals the team code.
-                    _DrOperSq = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().SecondColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
+                    ' Selects every cached operator whose CodSquadraColumn equals the team code.
+                    _DrOperSq = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & _codSq)
 
                     For Each _rowOper In _DrOperSq
                         'aggiungo l'operatore alla squadra dell'operazione
-                        ckSOperatoreVALTATROSq(CInt(_rowOper.Item(GetOperatoriValtatroTable().IdColumn.ColumnName)), _IDSqOpe)
+                        ckSOperatoreVALTATROSq(CInt(_rowOper.Item(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName)), _IDSqOpe)
                     Next
                 End If
             Next
@@ -1014,7 +1014,7 @@ Module DataAccess
     ''' <remarks></remarks>
     Public Function ckSSquadraOperazioniValtatro(ByVal IDOperazione As Integer, ByVal CodSquadra As Integer, Optional ByVal NumRicon As Integer = Nothing, Optional ByVal NumAltroPunteggio As Integer = Nothing, Optional ByVal NumPenalty As Integer = Nothing, Optional ByVal Note As String = "", Optional ByVal Ritirata As Boolean = Nothing, Optional ByVal IDObiettivo As Integer = Nothing) As Integer
 
-        ' Id scheme as in ckSCampionato, on the column from GetFirstColumn. The id returned is
+        ' Id scheme as in ckSCampionato, on the column from GetIDSquadraColumn. The id returned is
         ' what callers pass as IDSqOpe when adding operators.
         Try
 
@@ -1022,13 +1022,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowSqOper As DBARF_DataSet.SquadreOperazioneRow = GetSquadreOperazioneTable().NewSquadreOperazioneRow()
-            drOptr = GetSquadreOperazioneTable().Select(GetSquadreOperazioneTable().GetFirstColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreOperazioneTable().GetFirstColumn.ColumnName & StringResources.ResolveString(803256827))
+            drOptr = GetSquadreOperazioneTable().Select(GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOptr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowSqOper.IDSquadra = 1
             Else
                 'aggiungo 1 al codice
-                NewRowSqOper.IDSquadra = CInt(drOptr(0).Item(GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) + 1
+                NewRowSqOper.IDSquadra = CInt(drOptr(0).Item(GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName)) + 1
             End If
 
             'assegno i dati
@@ -1136,7 +1136,7 @@ Module DataAccess
     ''' <remarks></remarks>
     Public Function ckSSquadraRef(ByVal Nome As String, ByVal NomeRef As String, ByVal Provincia As String, ByVal Comune As String, ByVal Frazione As String, ByVal Via As String, ByVal TelRef As String, ByVal CellRef As String, ByVal EmailRef As String, ByVal Note As String) As Integer
 
-        ' Team codes follow the same id scheme on SquadraValtatroColumn1. Only Nome passes through
+        ' Team codes follow the same id scheme on CodSquadraColumn. Only Nome passes through
         ' CleanText, while referent, contacts and note are stored as given.
         Try
 
@@ -1144,13 +1144,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowSqR As DBARF_DataSet.SquadreValtatroRow = GetSquadreValtatroTable().NewSquadreValtatroRow()
-            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803256827))
+            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOptr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowSqR.CodSquadra = 1
             Else
                 'aggiungo 1 al codice
-                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName)) + 1
+                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().CodSquadraColumn.ColumnName)) + 1
             End If
 
             'assegno i dati
@@ -1199,13 +1199,13 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowSqR As DBARF_DataSet.SquadreValtatroRow = GetSquadreValtatroTable().NewSquadreValtatroRow()
-            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & StringResources.ResolveString(803256827))
+            drOptr = GetSquadreValtatroTable().Select(GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803219808) & GetSquadreValtatroTable().CodSquadraColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOptr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowSqR.CodSquadra = 1
             Else
                 'aggiungo 1 al codice
-                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName)) + 1
+                NewRowSqR.CodSquadra = CInt(drOptr(0).Item(GetSquadreValtatroTable().CodSquadraColumn.ColumnName)) + 1
             End If
 
             'assegno i dati
@@ -1368,21 +1368,21 @@ Module DataAccess
                 If Not (Provincia = (StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512))) Then
                     'carico la provincia solo in caso selez sia nominativo 
                     Dim DrProv() As System.Data.DataRow
-                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Provincia))
+                    DrProv = GetProvinceTable().Select(GetProvinceTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Provincia))
                     NewRowSqR.IDProvinciaRef = DrProv(0).Item(GetProvinceTable().GetNameColumn.ColumnName).ToString
 
                     If Not (Comune = StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512)) Then
                         Dim DrComun() As System.Data.DataRow
-                        DrComun = GetComuniTable().Select(GetComuniTable().CodeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Comune) & StringResources.ResolveString(803255872) & GetComuniTable().ProvinceIdColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().ProvinceIdColumn.ColumnName).ToString)
-                        NewRowSqR.IDComuneRef = CInt(DrComun(0).Item(GetComuniTable().IdColumn.ColumnName))
+                        DrComun = GetComuniTable().Select(GetComuniTable().DenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Comune) & StringResources.ResolveString(803255872) & GetComuniTable().IDProvinciaColumn.ColumnName & StringResources.ResolveString(803221099) & DrProv(0).Item(GetComuniTable().IDProvinciaColumn.ColumnName).ToString)
+                        NewRowSqR.IDComuneRef = CInt(DrComun(0).Item(GetComuniTable().IDComuneColumn.ColumnName))
 
                         'carico la frazione solo in caso selez sia nominativo 
                         Dim _nomeFrazione As String
                         If Not (Frazione = Nothing) And Not (Frazione = (StringResources.ResolveString(803219520) & SettingsAccessor.GetSettings().fConfigOperazioneSelezionare & StringResources.ResolveString(803219512))) Then
                             Dim DrFraz() As System.Data.DataRow
-                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Frazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetSequenceColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetSequenceColumn.ColumnName).ToString)
-                            NewRowSqR.IDFrazioneRef = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName))
-                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName).ToString
+                            DrFraz = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetDenominazioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(Frazione) & StringResources.ResolveString(803255872) & GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetFrazioniPaesiTable().GetIDComuneColumn.ColumnName).ToString)
+                            NewRowSqR.IDFrazioneRef = CInt(DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName))
+                            _nomeFrazione = DrFraz(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName).ToString
                         Else
                             _nomeFrazione = StringResources.ResolveString(803239174)
                         End If
@@ -1394,8 +1394,8 @@ Module DataAccess
                             Dim _Nomevia As String = Via.Substring(Via.IndexOf(StringResources.ResolveString(803253032)) + 1)
 
                             Dim DrVia() As System.Data.DataRow
-                            DrVia = GetVieTable().Select(GetVieTable().GetNameColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetTypeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetRankColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetCodeColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetCodeColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
-                            NewRowSqR.IDViaRef = CInt(DrVia(0).Item(GetVieTable().GetIdColumn.ColumnName))
+                            DrVia = GetVieTable().Select(GetVieTable().GetDescrizioneColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Toponimo) & StringResources.ResolveString(803255872) & GetVieTable().GetToponimoColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(_Nomevia) & StringResources.ResolveString(803238643) & GetVieTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803221099) & _nomeFrazione & StringResources.ResolveString(803238638) & GetVieTable().GetIDComuneColumn.ColumnName & StringResources.ResolveString(803221099) & DrComun(0).Item(GetVieTable().GetIDComuneColumn.ColumnName).ToString & StringResources.ResolveString(803256827))
+                            NewRowSqR.IDViaRef = CInt(DrVia(0).Item(GetVieTable().GetIDViaColumn.ColumnName))
                         End If
 
                     End If
@@ -1437,13 +1437,13 @@ Module DataAccess
 
             'richiedo la riga
             Dim NewRowOpSq As DBARF_DataSet.OperatoriOperazioneRow = GetOperatoriOperazioneTable().NewOperatoriOperazioneRow()
-            drOpr = GetOperatoriOperazioneTable().Select(GetOperatoriOperazioneTable().IdColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperatoriOperazioneTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+            drOpr = GetOperatoriOperazioneTable().Select(GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName & StringResources.ResolveString(803219808) & GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName & StringResources.ResolveString(803256827))
             If drOpr.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowOpSq.IDOperatore = 1
             Else
                 'aggiungo 1 al codice
-                NewRowOpSq.IDOperatore = CInt(drOpr(0).Item(GetOperatoriOperazioneTable().IdColumn.ColumnName)) + 1
+                NewRowOpSq.IDOperatore = CInt(drOpr(0).Item(GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName)) + 1
             End If
 
             'associo i dati
@@ -1537,20 +1537,20 @@ Module DataAccess
     ''' <remarks></remarks>
     Public Function ckSObiettivo(ByVal IDOperazione As Integer, ByVal PuntiObiettivo As Integer, ByVal PuntiCecchino As Integer) As Integer
 
-        ' Id scheme as in ckSCampionato, on the column from GetIdColumn.
+        ' Id scheme as in ckSCampionato, on the column from GetIDObiettivoColumn.
         Try
 
             Dim drObiett() As System.Data.DataRow
 
             'richiedo la riga
             Dim NewRowObiettivo As DBARF_DataSet.ObiettiviRow = GetObiettiviTable().NewObiettiviRow()
-            drObiett = GetObiettiviTable().Select(GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219808) & GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803256827))
+            drObiett = GetObiettiviTable().Select(GetObiettiviTable().GetIDObiettivoColumn.ColumnName & StringResources.ResolveString(803219808) & GetObiettiviTable().GetIDObiettivoColumn.ColumnName & StringResources.ResolveString(803256827))
             If drObiett.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowObiettivo.IDObiettivo = 1
             Else
                 'aggiungo 1 al codice
-                NewRowObiettivo.IDObiettivo = CInt(drObiett(0).Item(GetObiettiviTable().GetIdColumn.ColumnName)) + 1
+                NewRowObiettivo.IDObiettivo = CInt(drObiett(0).Item(GetObiettiviTable().GetIDObiettivoColumn.ColumnName)) + 1
             End If
 
             'associo i dati
@@ -1749,14 +1749,14 @@ Module DataAccess
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowFrazioni As DBARF_DataSet.FrazioniPaesiRow = GetFrazioniPaesiTable().NewFrazioniPaesiRow()
             ' Id scheme as in ckSCampionato, on the key column.
-            DrFrazioni = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetKeyColumn.ColumnName & StringResources.ResolveString(803241263) & GetFrazioniPaesiTable().GetKeyColumn.ColumnName & StringResources.ResolveString(803256827))
+            DrFrazioni = GetFrazioniPaesiTable().Select(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803241263) & GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName & StringResources.ResolveString(803256827))
 
             If DrFrazioni.Length = 0 Then
                 'creo il nuovo codice sequenziale
                 NewRowFrazioni.IDFrazione = 1
             Else
                 'aggiungo 1 al codice
-                NewRowFrazioni.IDFrazione = CInt(DrFrazioni(0).Item(GetFrazioniPaesiTable().GetKeyColumn.ColumnName)) + 1
+                NewRowFrazioni.IDFrazione = CInt(DrFrazioni(0).Item(GetFrazioniPaesiTable().GetIDFrazioneColumn.ColumnName)) + 1
             End If
             'assegno i dati della nuova frazione
             NewRowFrazioni.Denominazione = DateFormatHelper.CleanText(_nome)
@@ -1850,14 +1850,14 @@ Module DataAccess
 
             'Richiedo una nuova riga per soddisfare la query di aggiunta
             Dim NewRowVie As DBARF_DataSet.VieRow = GetVieTable().NewVieRow()
-            ' Id scheme as in ckSCampionato, on the column from GetIdColumn.
-            DrVie = GetVieTable().Select(GetVieTable().GetIdColumn.ColumnName & StringResources.ResolveString(803241263) & GetVieTable().GetIdColumn.ColumnName & StringResources.ResolveString(803256827))
+            ' Id scheme as in ckSCampionato, on the column from GetIDViaColumn.
+            DrVie = GetVieTable().Select(GetVieTable().GetIDViaColumn.ColumnName & StringResources.ResolveString(803241263) & GetVieTable().GetIDViaColumn.ColumnName & StringResources.ResolveString(803256827))
             If DrVie.Length = 0 Then
                 'creo il nuovo codVia sequenziale
                 NewRowVie.IDVia = 1
             Else
                 'aggiungo 1 ai codVia
-                NewRowVie.IDVia = CInt(DrVie(0).Item(GetVieTable().GetIdColumn.ColumnName)) + 1
+                NewRowVie.IDVia = CInt(DrVie(0).Item(GetVieTable().GetIDViaColumn.ColumnName)) + 1
             End If
             'assegno i dati della nuova via
             NewRowVie.Toponimo = DateFormatHelper.CleanText(_toponimo)
@@ -2039,11 +2039,11 @@ Module DataAccess
             If CodOperatore = 0 Then
                 ' Only a CodOperatore of 0 is replaced by the next code from the cached table. Any
                 ' other value is used exactly as given.
-                DrOpr = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803241263) & GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803256827))
+                DrOpr = GetOperatoriValtatroTable().Select(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803241263) & GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803256827))
                 If DrOpr.Length = 0 Then
                     CodOperatore = 1
                 Else
-                    CodOperatore = CInt(DrOpr(0).Item(GetOperatoriValtatroTable().IdColumn.ColumnName)) + 1
+                    CodOperatore = CInt(DrOpr(0).Item(GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName)) + 1
                 End If
             End If
 

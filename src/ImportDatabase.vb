@@ -173,8 +173,8 @@ Public NotInheritable Class ImportDatabase
 
     Private Sub InsertCampionato(ByVal nRecord As String())
         With DataAccess.GetCampionatiTable
-            If IsMapped(mCampionati, Field(nRecord, .IdColumn)) Then Exit Sub
-            Add(mCampionati, Field(nRecord, .IdColumn), DataAccess.ckSCampionato(Text(nRecord, .NameColumn), DateField(nRecord, .StartDateColumn), DateField(nRecord, .EndDateColumn), DateField(nRecord, .RegistrationDateColumn), Text(nRecord, .DescriptionColumn)))
+            If IsMapped(mCampionati, Field(nRecord, .IDCampionatoColumn)) Then Exit Sub
+            Add(mCampionati, Field(nRecord, .IDCampionatoColumn), DataAccess.ckSCampionato(Text(nRecord, .NomeCampionatoColumn), DateField(nRecord, .DataCreazioneColumn), DateField(nRecord, .DataInizioColumn), DateField(nRecord, .DataFineColumn), Text(nRecord, .NoteColumn)))
         End With
     End Sub
 
@@ -184,15 +184,15 @@ Public NotInheritable Class ImportDatabase
     ''' </summary>
     Private Sub InsertFrazione(ByVal nRecord As String())
         With DataAccess.GetFrazioniPaesiTable
-            If Field(nRecord, .GetKeyColumn) = 0 Or IsMapped(mFrazioni, Field(nRecord, .GetKeyColumn)) Then Exit Sub
-            Add(mFrazioni, Field(nRecord, .GetKeyColumn), DataAccess.ckSFrazioni(Text(nRecord, .GetNameColumn), Field(nRecord, .GetSequenceColumn)))
+            If Field(nRecord, .GetIDFrazioneColumn) = 0 Or IsMapped(mFrazioni, Field(nRecord, .GetIDFrazioneColumn)) Then Exit Sub
+            Add(mFrazioni, Field(nRecord, .GetIDFrazioneColumn), DataAccess.ckSFrazioni(Text(nRecord, .GetDenominazioneColumn), Field(nRecord, .GetIDComuneColumn)))
         End With
     End Sub
 
     Private Sub InsertVia(ByVal nRecord As String())
         With DataAccess.GetVieTable
-            If Field(nRecord, .GetIdColumn) = 0 Or IsMapped(mVie, Field(nRecord, .GetIdColumn)) Then Exit Sub
-            Add(mVie, Field(nRecord, .GetIdColumn), DataAccess.ckSVie(Text(nRecord, .GetTypeColumn), Text(nRecord, .GetNameColumn), Field(nRecord, .GetCodeColumn), NewId(mFrazioni, Field(nRecord, .GetRankColumn))))
+            If Field(nRecord, .GetIDViaColumn) = 0 Or IsMapped(mVie, Field(nRecord, .GetIDViaColumn)) Then Exit Sub
+            Add(mVie, Field(nRecord, .GetIDViaColumn), DataAccess.ckSVie(Text(nRecord, .GetToponimoColumn), Text(nRecord, .GetDescrizioneColumn), Field(nRecord, .GetIDComuneColumn), NewId(mFrazioni, Field(nRecord, .GetIDFrazioneColumn))))
         End With
     End Sub
 
@@ -203,13 +203,13 @@ Public NotInheritable Class ImportDatabase
     Private Sub InsertSquadra(ByVal nRecord As String())
         Dim mId As Integer
         With DataAccess.GetSquadreValtatroTable
-            If IsMapped(mSquadreValtatro, Field(nRecord, .SquadraValtatroColumn1)) Then Exit Sub
-            If Text(nRecord, .SquadraValtatroColumn11) = String.Empty Then
-                mId = DataAccess.ckSSquadraRef(Text(nRecord, .SquadraValtatroColumn2), Text(nRecord, .SquadraValtatroColumn10), Text(nRecord, .DescriptionColumn))
+            If IsMapped(mSquadreValtatro, Field(nRecord, .CodSquadraColumn)) Then Exit Sub
+            If Text(nRecord, .IDProvinciaRefColumn) = String.Empty Then
+                mId = DataAccess.ckSSquadraRef(Text(nRecord, .NomeColumn), Text(nRecord, .NomeRefColumn), Text(nRecord, .NoteColumn))
             Else
-                mId = DataAccess.ckSSquadraRef(Text(nRecord, .SquadraValtatroColumn2), Text(nRecord, .SquadraValtatroColumn10), Text(nRecord, .SquadraValtatroColumn11), CStr(Field(nRecord, .SquadraValtatroColumn12)), CStr(NewId(mFrazioni, Field(nRecord, .SquadraValtatroColumn13))), CStr(NewId(mVie, Field(nRecord, .SquadraValtatroColumn14))), Text(nRecord, .SquadraValtatroColumn15), Text(nRecord, .SquadraValtatroColumn16), Text(nRecord, .SquadraValtatroColumn17), Text(nRecord, .DescriptionColumn))
+                mId = DataAccess.ckSSquadraRef(Text(nRecord, .NomeColumn), Text(nRecord, .NomeRefColumn), Text(nRecord, .IDProvinciaRefColumn), CStr(Field(nRecord, .IDComuneRefColumn)), CStr(NewId(mFrazioni, Field(nRecord, .IDFrazioneRefColumn))), CStr(NewId(mVie, Field(nRecord, .IDViaRefColumn))), Text(nRecord, .TelRefColumn), Text(nRecord, .CellRefColumn), Text(nRecord, .EmailRefColumn), Text(nRecord, .NoteColumn))
             End If
-            Add(mSquadreValtatro, Field(nRecord, .SquadraValtatroColumn1), mId)
+            Add(mSquadreValtatro, Field(nRecord, .CodSquadraColumn), mId)
         End With
     End Sub
 
@@ -219,15 +219,15 @@ Public NotInheritable Class ImportDatabase
     ''' </summary>
     Private Sub InsertOperatore(ByVal nRecord As String())
         With DataAccess.GetOperatoriValtatroTable
-            If IsMapped(mOperatoriValtatro, Field(nRecord, .IdColumn)) Then Exit Sub
-            Add(mOperatoriValtatro, Field(nRecord, .IdColumn), DataAccess.ckSOperatoreValtatro(Text(nRecord, .FirstColumn), NewId(mSquadreValtatro, Field(nRecord, .SecondColumn)), 0, NewId(mOperatoriValtatro, Field(nRecord, .ThirdColumn))))
+            If IsMapped(mOperatoriValtatro, Field(nRecord, .CodOperatoreColumn)) Then Exit Sub
+            Add(mOperatoriValtatro, Field(nRecord, .CodOperatoreColumn), DataAccess.ckSOperatoreValtatro(Text(nRecord, .NomeColumn), NewId(mSquadreValtatro, Field(nRecord, .CodSquadraColumn)), 0, NewId(mOperatoriValtatro, Field(nRecord, .CodOperatoreValtatroColumn))))
         End With
     End Sub
 
     Private Sub InsertCaschetto(ByVal nRecord As String())
         With DataAccess.GetCodiciCaschettiTable
             If IsMapped(mCodiciCaschetti, Field(nRecord, .GetIdColumn)) Then Exit Sub
-            DataAccess.ckSCodiceCaschetto(NewId(mOperatoriValtatro, Field(nRecord, .GetValueColumn)), Text(nRecord, .GetCodeColumn), Bool(nRecord, .GetActiveColumn))
+            DataAccess.ckSCodiceCaschetto(NewId(mOperatoriValtatro, Field(nRecord, .GetCodOperatoreColumn)), Text(nRecord, .GetCodCaschettoColumn), Bool(nRecord, .GetPredefinitoColumn))
             ' The insert returns no id; the listing only keeps a repeated code from being added twice.
             Add(mCodiciCaschetti, Field(nRecord, .GetIdColumn), 0)
         End With
@@ -239,32 +239,32 @@ Public NotInheritable Class ImportDatabase
     ''' </summary>
     Private Sub InsertOperazione(ByVal nRecord As String())
         With DataAccess.GetOperazioniTable
-            Add(mOperazioni, Field(nRecord, .IdColumn), DataAccess.ckSOperazione(Text(nRecord, .TitleColumn), Text(nRecord, .DescriptionColumn), DateField(nRecord, .StartDateColumn), Text(nRecord, .TypeColumn), Field(nRecord, .NumberColumn), Bool(nRecord, .EnabledColumn), Field(nRecord, .ScoreColumn), Field(nRecord, .FirstValueColumn), Field(nRecord, .SecondValueColumn), Field(nRecord, .ThirdValueColumn), Text(nRecord, .ProvinceIdColumn), CStr(Field(nRecord, .ComuniIdColumn)), CStr(NewId(mFrazioni, Field(nRecord, .FrazioniPaesiIdColumn))), CStr(NewId(mVie, Field(nRecord, .VieIdColumn))), DateField(nRecord, .EndDateColumn), DateField(nRecord, .DeadlineColumn), Text(nRecord, .NoteColumn), NewId(mCampionati, Field(nRecord, .CampionatiIdColumn))))
+            Add(mOperazioni, Field(nRecord, .IDOperazioneColumn), DataAccess.ckSOperazione(Text(nRecord, .TipoOperazioneColumn), Text(nRecord, .NomeOperazioneColumn), DateField(nRecord, .DataCreazioneColumn), Text(nRecord, .DurataTeoricaColumn), Field(nRecord, .DisattAutomaticaColumn), Bool(nRecord, .DisattAutomaticaArmaColumn), Field(nRecord, .PuntiOperColpitoColumn), Field(nRecord, .PuntiRiconColumn), Field(nRecord, .AltroPunteggioColumn), Field(nRecord, .PuntiPenaltyColumn), Text(nRecord, .IDProvinciaColumn), CStr(Field(nRecord, .IDComuneColumn)), CStr(NewId(mFrazioni, Field(nRecord, .IDFrazioneColumn))), CStr(NewId(mVie, Field(nRecord, .IDViaColumn))), DateField(nRecord, .DataInizioColumn), DateField(nRecord, .DataFineColumn), Text(nRecord, .NoteColumn), NewId(mCampionati, Field(nRecord, .IDCampionatoColumn))))
         End With
     End Sub
 
     Private Sub InsertObiettivo(ByVal nRecord As String())
         With DataAccess.GetObiettiviTable
-            Add(mObiettivi, Field(nRecord, .GetIdColumn), DataAccess.ckSObiettivo(NewId(mOperazioni, Field(nRecord, .GetOperazioniIdColumn)), Field(nRecord, .GetSequenceColumn), Field(nRecord, .GetPointsColumn)))
+            Add(mObiettivi, Field(nRecord, .GetIDObiettivoColumn), DataAccess.ckSObiettivo(NewId(mOperazioni, Field(nRecord, .GetIDOperazioneColumn)), Field(nRecord, .GetPuntiObiettivoColumn), Field(nRecord, .GetPuntiCecchinoColumn)))
         End With
     End Sub
 
     Private Sub InsertSquadraOperazione(ByVal nRecord As String())
         With DataAccess.GetSquadreOperazioneTable
-            Add(mSquadreOperazione, Field(nRecord, .GetFirstColumn), DataAccess.ckSSquadraOperazioniValtatro(NewId(mOperazioni, Field(nRecord, .GetEighthColumn)), NewId(mSquadreValtatro, Field(nRecord, .GetSecondColumn)), Field(nRecord, .GetThirdColumn), Field(nRecord, .GetFourthColumn), Field(nRecord, .GetFifthColumn), Text(nRecord, .GetSixthColumn), Bool(nRecord, .GetSeventhColumn), NewId(mObiettivi, Field(nRecord, .GetNinthColumn))))
+            Add(mSquadreOperazione, Field(nRecord, .GetIDSquadraColumn), DataAccess.ckSSquadraOperazioniValtatro(NewId(mOperazioni, Field(nRecord, .GetIDOperazioneColumn)), NewId(mSquadreValtatro, Field(nRecord, .GetCodSquadraColumn)), Field(nRecord, .GetNumRiconColumn), Field(nRecord, .GetNumAltroPunteggioColumn), Field(nRecord, .GetNumPenaltyColumn), Text(nRecord, .GetNoteColumn), Bool(nRecord, .GetRitirataColumn), NewId(mObiettivi, Field(nRecord, .GetIDObiettivoColumn))))
         End With
     End Sub
 
     Private Sub InsertOperatoreOperazione(ByVal nRecord As String())
         With DataAccess.GetOperatoriOperazioneTable
-            DataAccess.ckSOperatoreVALTATROSq(NewId(mOperatoriValtatro, Field(nRecord, .OperatoriValtatroIdColumn)), NewId(mSquadreOperazione, Field(nRecord, .SquadraIdColumn)), DateField(nRecord, .StartDateColumn), DateField(nRecord, .EndDateColumn), Field(nRecord, .CountColumn), Text(nRecord, .NoteColumn))
+            DataAccess.ckSOperatoreVALTATROSq(NewId(mOperatoriValtatro, Field(nRecord, .CodOperatoreColumn)), NewId(mSquadreOperazione, Field(nRecord, .IDSquadraColumn)), DateField(nRecord, .DataInizioColumn), DateField(nRecord, .DataFineColumn), Field(nRecord, .NumColpiColumn), Text(nRecord, .NoteColumn))
             cRecord += 1
         End With
     End Sub
 
     Private Sub InsertObiettivoSquadra(ByVal nRecord As String())
         With DataAccess.GetObietSquadraTable
-            DataAccess.ckSObiettsquadra(NewId(mSquadreOperazione, Field(nRecord, .OperationIdColumn)), NewId(mObiettivi, Field(nRecord, .ObjectiveIdColumn)), Field(nRecord, .TeamIdColumn))
+            DataAccess.ckSObiettsquadra(NewId(mSquadreOperazione, Field(nRecord, .IDSquadraColumn)), NewId(mObiettivi, Field(nRecord, .IDObiettivoPresoColumn)), Field(nRecord, .NumCecColpitiColumn))
             cRecord += 1
         End With
     End Sub

@@ -73,14 +73,14 @@ Public Class OccasionalTeamsForm
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             RefreshLabels()
-            SquadreValtatroTA.FillSquadreValtatro(DBARF_DataSet_Valtatro.GetTableEleven())
-            SquadreSempliciTA.Fill(DBARF_DataSet.GetTableEleven())
+            SquadreValtatroTA.FillSquadreValtatro(DBARF_DataSet_Valtatro.GetSquadreValtatroTable())
+            SquadreSempliciTA.Fill(DBARF_DataSet.GetSquadreValtatroTable())
 
             Dim RowsOperatori As ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow()
 
             ' The filter text comes from string resources, and only the first returned row is used
             ' to seed tmpIdMax.
-            RowsOperatori = CType(DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803241263) & DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & StringResources.ResolveString(803256827)), ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow())
+            RowsOperatori = CType(DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803241263) & DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & StringResources.ResolveString(803256827)), ApplicationVALTATROChampionsLeague.DBARF_DataSet.OperatoriVALTATRORow())
 
             ' If no row matches, tmpIdMax stays 0 and provisional operator codes start at 1.
             If RowsOperatori.Length > 0 Then
@@ -250,7 +250,7 @@ Public Class OccasionalTeamsForm
             Dim RowsLetti As DataRow()
             ' A team that appears in operation teams cannot be deleted unless the CancSquadre
             ' setting allows it.
-            RowsLetti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn.ColumnName & " = " & CStr(CodSq))
+            RowsLetti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn.ColumnName & " = " & CStr(CodSq))
             If RowsLetti.Length > 0 And Not My.Settings.CancSquadre Then
                 MsgBox(My.Settings.fSquadraValtatroSqInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                 Exit Sub
@@ -273,7 +273,7 @@ Public Class OccasionalTeamsForm
                 ElseIf TypeOf Finestra Is OperationsForm Then
                     With CType(Finestra, OperationsForm)
                         For Iy As Integer = 1 To .GetTabContainer.TabCount - 1 Step 1
-                            If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsLetti(Iy)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) Then
+                            If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsLetti(Iy)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName)) Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 OpInOperazione = True
                                 Exit For
@@ -285,7 +285,7 @@ Public Class OccasionalTeamsForm
 
             If Not OpInOperazione Then
                 DataAccess.ckDSquadraRef(CodSq)
-                SquadreSempliciTA.Fill(DBARF_DataSet.GetTableEleven())
+                SquadreSempliciTA.Fill(DBARF_DataSet.GetSquadreValtatroTable())
                 lbSquadre.SelectedIndex = -1
                 PulisciCampi()
                 gbDatiSq.Enabled = False
@@ -382,7 +382,7 @@ Public Class OccasionalTeamsForm
                     ' The row's occasional-operator code decides the action: ticked with no
                     ' existing operator adds it, unticked with an existing one removes its link.
                     ' For picked rows this code is the provisional value taken from tmpIdMax.
-                    rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
+                    rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
                     If CBool(dgvOperatoriValtatro.Item(Me.ColSelezionaOp.Name, I).Value) = True Then
                         If rowsEsistenti.Length = 0 Then
                             keyAss = DataAccess.ckSOperatoreValtatro(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
@@ -452,7 +452,7 @@ Public Class OccasionalTeamsForm
 
             End If
 
-            SquadreSempliciTA.Fill(DBARF_DataSet.GetTableEleven())
+            SquadreSempliciTA.Fill(DBARF_DataSet.GetSquadreValtatroTable())
             gbDatiSq.Enabled = False
             DatiModificati = False
             Return True
@@ -494,8 +494,8 @@ Public Class OccasionalTeamsForm
         If DatiModificati Then
             ' The same name is refused for any other team, and the selected team is excluded by
             ' its code. With no selection, CInt of the value gives 0.
-            Dim righeEsistenti As DataRow() = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName & " = " & DateFormatHelper.QuoteText(tbNomeSq.Text) & " and " & _
-                                                                       DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1.ColumnName & " <> " & CStr(CInt(lbSquadre.SelectedValue)))
+            Dim righeEsistenti As DataRow() = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName & " = " & DateFormatHelper.QuoteText(tbNomeSq.Text) & " and " & _
+                                                                       DataAccess.GetSquadreValtatroTable().CodSquadraColumn.ColumnName & " <> " & CStr(CInt(lbSquadre.SelectedValue)))
 
             If righeEsistenti.Length > 0 Then
                 MsgBox(My.Settings.fSquadraValtatroSqEsistente, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
@@ -545,7 +545,7 @@ Public Class OccasionalTeamsForm
                 key = CInt(e.Cells(ColCodSquadra.Name).Value)
                 key2 = CInt(e.Cells(ColCodOpOccasionale.Name).Value)
 
-                RowsOperatore = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn.ColumnName & " = " & CStr(key2))
+                RowsOperatore = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn.ColumnName & " = " & CStr(key2))
                 If RowsOperatore.Length > 0 And Not My.Settings.CancOperatori Then
                     MsgBox(My.Settings.fSquadraValtatroOperInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                     Return False
@@ -567,7 +567,7 @@ Public Class OccasionalTeamsForm
                         With CType(myFormEsaminato, OperationsForm)
                             For Iy As Integer = 1 To .GetTabContainer.TabCount - 1 Step 1
 
-                                If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsOperatore(Iy)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName)) Then
+                                If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsOperatore(Iy)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName)) Then
                                     MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                     Return False
                                 End If
@@ -648,25 +648,25 @@ Public Class OccasionalTeamsForm
                     ' False until the user ticks them. Stored operators of the team being edited
                     ' load already ticked.
                     If Nuova Then
-                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().FirstColumn.ColumnName).ToString & " con " & NomeSquadra
+                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().NomeColumn.ColumnName).ToString & " con " & NomeSquadra
                         ' Provisional codes continue from tmpIdMax and are never reset while the
                         ' form is open. For example, with tmpIdMax at 120 and three operators
                         ' picked, the rows get 121, 122 and 123, and re-ticking the team gives
                         ' fresh codes.
                         tmpIdMax = tmpIdMax + 1
                         .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = tmpIdMax
-                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName).ToString
+                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName).ToString
                     Else
                         .Item(ColSelezionaOp.Index, .RowCount - 1).Value = True
-                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().FirstColumn.ColumnName).ToString
-                        .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().IdColumn.ColumnName).ToString
-                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().ThirdColumn.ColumnName).ToString
+                        .Item(ColNomeOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().NomeColumn.ColumnName).ToString
+                        .Item(ColCodOpOccasionale.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName).ToString
+                        .Item(ColCodOpValtatro.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetOperatoriValtatroTable().CodOperatoreValtatroColumn.ColumnName).ToString
                     End If
 
                     ' For picked rows this is the source team's code, which unticking that team
                     ' relies on to remove them. For loaded rows it is the occasional team's code.
                     .Item(ColCodSquadra.Index, .RowCount - 1).Value = CodSquadra
-                    .Item(ColCodCaschetto.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetCodiciCaschettiTable().GetCodeColumn.ColumnName).ToString
+                    .Item(ColCodCaschetto.Index, .RowCount - 1).Value = rowsTeam(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn.ColumnName).ToString
                 End With
             Next
         Catch ex As Exception

@@ -128,12 +128,12 @@ Public NotInheritable Class OperationEditForm
             ' Load, so the values set below do not trigger them.
             _InLoadForm = False
             'Carica combo province
-            a = DataAccess.GetProvinceTable().Select(String.Empty, DataAccess.GetProvinceTable().GetCodeColumn().ColumnName & StringResources.ResolveString(803219531))
+            a = DataAccess.GetProvinceTable().Select(String.Empty, DataAccess.GetProvinceTable().GetDenominazioneColumn().ColumnName & StringResources.ResolveString(803219531))
             cbProvince.Items.Add(String.Format("{0}{1}{2}", "[", SettingsAccessor.GetSettings().fConfigOperazioneSelezionare, "]"))
             ' The loop starts at 1, so a(0) is not added. Index 0 of the combo is the bracketed
             ' prompt, for example "[Select]" for a setting of "Select".
             For C = 1 To a.Length - 1
-                cbProvince.Items.Add(a(C).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName))
+                cbProvince.Items.Add(a(C).Item(DataAccess.GetProvinceTable().GetDenominazioneColumn().ColumnName))
             Next
             ' This guard keeps cbProvince_SelectedIndexChanged from loading comuni, frazioni and
             ' streets for the prompt item.
@@ -167,31 +167,31 @@ Public NotInheritable Class OperationEditForm
                 cbDisAutArma.Checked = LiOp.DisattAutomaticaArma
 
                 RwProv = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(LiOp.IDProvincia)))
-                RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
-                RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetKeyColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
-                RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
+                RwComu = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IDComuneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDComune)))
+                RwFraz = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetIDFrazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDFrazione)))
+                RwIndirizzo = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIDViaColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(DateFormatHelper.ToSafeInteger(LiOp.IDVia)))
 
                 ' Order matters here. Each selection fires its SelectedIndexChanged handler (the
                 ' guard is clear), and that handler fills the next combo. So the province must be
                 ' set before the comune, and the comune before the frazione and the street.
-                Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetCodeColumn().ColumnName)
-                Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().CodeColumn().ColumnName)
-                Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetNameColumn().ColumnName)
+                Me.cbProvince.SelectedItem = RwProv(0).Item(DataAccess.GetProvinceTable().GetDenominazioneColumn().ColumnName)
+                Me.cbComuni.SelectedItem = RwComu(0).Item(DataAccess.GetComuniTable().DenominazioneColumn().ColumnName)
+                Me.cbFrazioni.SelectedItem = RwFraz(0).Item(DataAccess.GetFrazioniPaesiTable().GetDenominazioneColumn().ColumnName)
                 ' Street items read "<TipoVia> <NomeVia>" with one space between them, for example
                 ' "Via Roma". The text must match an item exactly to be selected.
-                Me.cbVie.SelectedItem = RwIndirizzo(0).Item(DataAccess.GetVieTable().GetTypeColumn().ColumnName).ToString & " " & RwIndirizzo(0).Item(DataAccess.GetVieTable().GetNameColumn().ColumnName).ToString
+                Me.cbVie.SelectedItem = RwIndirizzo(0).Item(DataAccess.GetVieTable().GetToponimoColumn().ColumnName).ToString & " " & RwIndirizzo(0).Item(DataAccess.GetVieTable().GetDescrizioneColumn().ColumnName).ToString
                 Me.NumericUpDownPuntOp.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiOperColpito
                 Me.NumericUpDownPuntRicon.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiRicon
                 Me.NumericUpDownAltroPunt.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).AltroPunteggio
                 Me.NumericUpDownPuntPenalty.Value = DataAccess.GetOperazioniTable().FindById(_IDOperazione).PuntiPenalty
 
-                RwOpe = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504), _
-                                    DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803219531))
-                RwSq = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(RwOpe(0).Item(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName))))
+                RwOpe = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione) & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219504), _
+                                    DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803219531))
+                RwSq = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(RwOpe(0).Item(DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName))))
                 ' This is set before any squad row is added. Its handler refills the squad list
                 ' with occasional squads and sets the squad count to 0, which clears the grid.
                 ' Doing this after the loop would wipe the loaded rows.
-                If ApplicationUtilities.SquadSource.SquadreOccasionali.ToString = RwSq(0).Item(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn10().ColumnName).ToString Then
+                If ApplicationUtilities.SquadSource.SquadreOccasionali.ToString = RwSq(0).Item(DataAccess.GetSquadreValtatroTable().NomeRefColumn().ColumnName).ToString Then
                     Me.cbSqOccasionali.Checked = True
                 End If
 
@@ -203,9 +203,9 @@ Public NotInheritable Class OperationEditForm
                         End If
                         .Rows.Add()
                         .Item(ColSquadra.Name, .Rows.Count - 1).Value = .Rows.Count.ToString(ApplicationUtilities.BuildZeroPadding(RwOpe.Length))
-                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))).Length
-                        .Item(ColNome.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName)
-                        .Item(ColIDSquadra.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)
+                        .Item(ColNumOperatori.Name, .Rows.Count - 1).Value = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(CInt(Rw.Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)))).Length
+                        .Item(ColNome.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName)
+                        .Item(ColIDSquadra.Name, .Rows.Count - 1).Value = Rw.Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)
                     End With
                     ' _InLoadForm is still False, so the ValueChanged handler adds no rows of its
                     ' own here. It only advances _NRigheAnte, keeping it equal to the rows added
@@ -221,7 +221,7 @@ Public NotInheritable Class OperationEditForm
                     Me.cbSqCecchini.SelectedValue = _IndiceSqLast
                     AggSqCec()
                     _AggSqIDobSq = New GridCheckFilter(dgvObiettivi, ColNumCecchini.Name, True, Nothing, _IDOperazione, _IndiceSqLast)
-                    RwSqFl = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+                    RwSqFl = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione), DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219531))
                     'aggiunge obiettivi da tabella obiettivi
                     For Each RwOb In RwSqFl
                         With Me.dgvObiettivi
@@ -231,14 +231,14 @@ Public NotInheritable Class OperationEditForm
                             End If
                             .Rows.Add()
                             .Item(ColObiettivo.Name, .Rows.Count - 1).Value = .Rows.Count.ToString(ApplicationUtilities.BuildZeroPadding(.Rows.Count))
-                            .Item(ColPuntiObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetSequenceColumn().ColumnName)
+                            .Item(ColPuntiObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPuntiObiettivoColumn().ColumnName)
                             ' One query runs per objective, and the first row's column gives the
                             ' sniper count in ColNumCecchini. An empty result throws here and ends
                             ' the load.
-                            DataAccess.OperazioneQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString)
+                            DataAccess.OperazioneQuery(StringResources.ResolveString(803219489) & RwOb.Item(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString)
                             .Item(ColNumCecchini.Name, .Rows.Count - 1).Value = DataAccess.GetQueryResult().AsEnumerable().ElementAtOrDefault(0)(StringResources.ResolveString(803219826)).ToString
-                            .Item(ColPuntiCecchino.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPointsColumn().ColumnName)
-                            .Item(ColIDObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName)
+                            .Item(ColPuntiCecchino.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetPuntiCecchinoColumn().ColumnName)
+                            .Item(ColIDObiettivo.Name, .Rows.Count - 1).Value = RwOb.Item(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName)
                         End With
                     Next
                     Me.NumericUpDownNumObiet.Value = RwSqFl.Length
@@ -272,20 +272,20 @@ Public NotInheritable Class OperationEditForm
             End If
             ' This seeds the temporary IDs given to new squad rows, which start at _IDsq + 1. It
             ' is 0 when the filter matches nothing.
-            _RigheSq = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & ")")
+            _RigheSq = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName & ")")
             If _RigheSq.Length = 0 Then
                 _IDsq = 0
             Else
-                _IDsq = CInt(_RigheSq(0).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                _IDsq = CInt(_RigheSq(0).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
             End If
 
             ' This seeds the temporary IDs given to new objective rows in the same way. It is 0
             ' when no objective row matches.
-            _RigheObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & ")")
+            _RigheObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219808) & DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & ")")
             If _RigheObiet.Length = 0 Then
                 _IDObi = 0
             Else
-                _IDObi = CInt(_RigheObiet(0).Item(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName))
+                _IDObi = CInt(_RigheObiet(0).Item(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName))
             End If
             ' This is set last. An exception above skips it, and every handler guarded by it then
             ' stays inactive for the rest of the form's life.
@@ -389,7 +389,7 @@ Public NotInheritable Class OperationEditForm
             If IDsq.Length = 0 Then
                 Righe = DataAccess.GetSquadreValtatroTable().Select()
             Else
-                Righe = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & " NOT IN (" & IDsq.Substring(0, IDsq.Length - 1) & ")")
+                Righe = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName & " NOT IN (" & IDsq.Substring(0, IDsq.Length - 1) & ")")
             End If
 
             ' Replacing DataSource raises SelectedValueChanged, and _InLoadcbComuni stops that
@@ -518,8 +518,8 @@ Public NotInheritable Class OperationEditForm
                     If Not _InLoadDgvSquadre Then
                         'cerca se nel primo inserimento
                         _IDSQLast = CInt(dgvObj.Item(ColNome.Name, e.RowIndex).Value)
-                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
-                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
+                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
+                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
                         ' The replaced squad is not saved with this operation. Instead of
                         ' recording a removal, the first pending entry whose ColNome holds it is
                         ' dropped.
@@ -557,8 +557,8 @@ Public NotInheritable Class OperationEditForm
                 If dggv.Columns(e.ColumnIndex).Name = ColNome.Name Then
                     If Not _InLoadDgvSquadre Then
                         'cerca se nel primo inserimento
-                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
-                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
+                        RowsO = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDSQLast) _
+                                                       & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(_IDOperazione))
                         ' The replaced squad is saved with this operation. Its removal is recorded
                         ' as code 2 through a detached row, and the new choice as code 0.
                         If RowsO.Length > 0 Then
@@ -568,7 +568,7 @@ Public NotInheritable Class OperationEditForm
                             ' carries the replaced squad in ColNome and its saved row ID in
                             ' ColIDSquadra. Reordering the columns in the designer shifts these
                             ' values.
-                            rw.CreateCells(dgvSqOp, 0, 0, _IDSQLast, CInt(RowsO(0).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)))
+                            rw.CreateCells(dgvSqOp, 0, 0, _IDSQLast, CInt(RowsO(0).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)))
                             _ListRowObietDel.Add(New RankedRow(rw, 2))
                         End If
                         _ListRowObietDel.Add(New RankedRow(dggv.Rows(e.RowIndex), 0))
@@ -627,7 +627,7 @@ Public NotInheritable Class OperationEditForm
             Handles cbTipoOperazione.SelectedIndexChanged
         Try
             If Me.cbTipoOperazione.SelectedItem.ToString = ApplicationUtilities.SquadType.Combat.ToString Then
-                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
                 ' Lowering Maximum to 0 also drags Minimum (5 after a Pattuglia choice) down to 0
                 ' and clamps Value. Switching to Combat therefore does not throw.
                 Me.NumericUpDownNumObiet.Maximum = 0
@@ -639,7 +639,7 @@ Public NotInheritable Class OperationEditForm
                 Me.bOK.Enabled = True
             ElseIf Me.cbTipoOperazione.SelectedItem.ToString = ApplicationUtilities.SquadType.Pattuglia.ToString Then
 
-                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
                 Me.lObietBand.Text = StringResources.ResolveString(803219449)
                 If _IsDemoVersionOrOldDB Then
                     Me.NumericUpDownNumObiet.Maximum = 2
@@ -1009,12 +1009,12 @@ Public NotInheritable Class OperationEditForm
                                     If .Name = ApplicationUtilities.LookupKey.ObjectId.ToString & CStr(idObiett) Then
                                         For Each nome In .CheckedItems
                                             db = nome.ToString
-                                            rwOperlet = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(db) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(idsqcech))
+                                            rwOperlet = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(db) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(idsqcech))
                                             ' The checked name must match an operator of the
                                             ' sniper squad. An empty result throws here and ends
                                             ' the save in the Catch below, and rows inserted
                                             ' before that point stay written.
-                                            idOper = CInt(rwOperlet(0).Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                                            idOper = CInt(rwOperlet(0).Item(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                                             DataAccess.ckSOperatoreVALTATROSq(idOper, idSqOp, Date.MinValue, Date.MinValue, 0, String.Empty)
                                         Next
                                     End If
@@ -1175,9 +1175,9 @@ Public NotInheritable Class OperationEditForm
         Dim rw As DataGridViewRow
         Try
             If Me.cbSqOccasionali.Checked = True Then
-                Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetSquadreValtatroTable())
             Else
-                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+                Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
             End If
             For Each rw In dgvSqOp.Rows
                 iSq = CInt(rw.Cells(Me.ColNome.Name).Value)
@@ -1196,13 +1196,13 @@ Public NotInheritable Class OperationEditForm
     Private Sub cbSqOccasionali_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles cbSqOccasionali.CheckedChanged
         If (Me.cbSqOccasionali.Checked = True) Then
-            Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTableAdapter.FillByOccasionali(Me.DBARF_DataSet.GetSquadreValtatroTable())
             ' Changing the squad source sets the count to 0, which clears the grid, so no row
             ' keeps a squad from the other list.
             Me.NumericUpDown_NSq.Value = 0
 
         Else
-            Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTableAdapter.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
             Me.NumericUpDown_NSq.Value = 0
         End If
     End Sub

@@ -58,18 +58,18 @@ Partial Public NotInheritable Class OperationsForm
                     If list Is Nothing Then
                         'Senza lista tutti i partecipanti nella Squadra devono essere evidenziati
                         Dim operSquadraRows() As DataRow
-                        operSquadraRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                        operSquadraRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
                         operSquadraKeys = New Integer(operSquadraRows.Length - 1) {}
 
                         For idxSquadra As Integer = 0 To operSquadraRows.Length - 1
-                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(idxSquadra)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(idxSquadra)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                         Next
                     Else
                         operSquadraKeys = New Integer(list.CheckedItems.Count - 1) {}
                         For idxSquadra As Integer = 0 To list.CheckedItems.Count - 1
                             Dim nomeGiocatore As String = list.CheckedItems(idxSquadra).ToString()
-                            Dim operSquadraRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            Dim operSquadraRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            operSquadraKeys(idxSquadra) = CInt(operSquadraRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                         Next
                     End If
 
@@ -116,9 +116,9 @@ Partial Public NotInheritable Class OperationsForm
                         ' name refreshed, and stored but unchecked is removed.
                         For idxSquadra As Integer = 0 To list.Items.Count - 1
                             nomeGiocatore = list.Items(idxSquadra).ToString()
-                            operatoreRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            operSquadraKKeys = CInt(operatoreRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
-                            schierOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & StringResources.ResolveString(803221099) & operSquadraKKeys & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
+                            operatoreRows = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            operSquadraKKeys = CInt(operatoreRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
+                            schierOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & StringResources.ResolveString(803221099) & operSquadraKKeys & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
 
                             If list.GetItemChecked(idxSquadra) Then
                                 If schierOperazioni.Length = 0 Then
@@ -134,7 +134,7 @@ Partial Public NotInheritable Class OperationsForm
                                         ' written into this column when the row was inserted, not
                                         ' by position.
                                         gridKey = CInt(targetDataGridView.Item(StringResources.ResolveString(803244974), physicalGridKey).Value)
-                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                             targetDataGridView.Item(StringResources.ResolveString(803256638), physicalGridKey).Value = nomeGiocatore
                                             Exit For
                                         End If
@@ -146,7 +146,7 @@ Partial Public NotInheritable Class OperationsForm
                                 targetDataGridView = GetOperatorGrids()(newgiocDataGridView)
                                 For physicalGridKey As Integer = 0 To targetDataGridView.RowCount - 1
                                     gridKey = CInt(targetDataGridView.Item(StringResources.ResolveString(803244974), physicalGridKey).Value)
-                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                         ' The stored assignment is deleted before its grid row,
                                         ' while gridKey still holds its id.
                                         DataAccess.ckDOperatoreVALTATROSq(gridKey)
@@ -172,10 +172,10 @@ Partial Public NotInheritable Class OperationsForm
                 Case 5
                     'Rimuove la Pattuglia selezionata
                     If _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString() Then
-                        Dim schierRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803221099) & sessionKPlayer)
+                        Dim schierRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803221099) & sessionKPlayer)
                         ' The tab key is read from this row before the delete call, so it is still
                         ' at hand for removing the tab controls and the TabPage.
-                        playerDBKey = CInt(schierRows(0)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                        playerDBKey = CInt(schierRows(0)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
 
                         'Cancelliamo la vecchia Pattuglia
                         DataAccess.ckDObiettivo(sessionKPlayer)
@@ -186,11 +186,11 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetResultsGrid().Columns.Remove(StringResources.ResolveString(803216104) & sessionKPlayer.ToString())
 
                         Dim giocScudetto As Integer = 1
-                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+                        Dim allpattRows() As DataRow = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId(), DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219531))
                         'Aggiorniamo le intestazioni delle colonne
                         For Each rigaObiettivo As DataRow In allpattRows
-                            GetResultsGrid().Columns(rigaObiettivo(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237474) & giocScudetto
-                            GetResultsGrid().Columns(StringResources.ResolveString(803216104) & rigaObiettivo(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237464) & giocScudetto
+                            GetResultsGrid().Columns(rigaObiettivo(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237474) & giocScudetto
+                            GetResultsGrid().Columns(StringResources.ResolveString(803216104) & rigaObiettivo(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString()).HeaderText = StringResources.ResolveString(803237464) & giocScudetto
                             giocScudetto += 1
                         Next
 
@@ -198,7 +198,7 @@ Partial Public NotInheritable Class OperationsForm
                         Call GetTabContainer().TabPages.RemoveByKey(playerDBKey.ToString())
 
                         'Leggo le Pattuglie rimaste
-                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803219504))
+                        allpattRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & GetOperationId() & StringResources.ResolveString(803255872) & DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219504))
 
                         'Loop per rinumerare i tabs
                         Dim newNumTab As Integer = 1 + allpattRows.Length
@@ -214,7 +214,7 @@ Partial Public NotInheritable Class OperationsForm
                     'new Partita inserted
                     DataAccess.ckSObiettivo(GetOperationId(), sessionKeySquadra, kGiornataOperazione)
 
-                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId()).Length
+                    Dim lastNumColDgvGioc As Integer = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId()).Length
                     _objectiveColumn = New DataGridViewCheckBoxColumn
                     With _objectiveColumn
                         .Name = sessionKPlayer.ToString()
@@ -252,8 +252,8 @@ Partial Public NotInheritable Class OperationsForm
 
                         For idxSquadra As Integer = 0 To list.CheckedItems.Count - 1
                             Dim nomeGiocatore As String = list.CheckedItems(idxSquadra).ToString()
-                            Dim squadraGiocatoreRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            guestplKeySquadra(idxSquadra) = CInt(squadraGiocatoreRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            Dim squadraGiocatoreRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            guestplKeySquadra(idxSquadra) = CInt(squadraGiocatoreRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
                         Next
 
                         lngth = GetOperatorGrids().Count - 1
@@ -272,9 +272,9 @@ Partial Public NotInheritable Class OperationsForm
 
                     'PlayerEdit
                 Case 4
-                    Dim squadraDataRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803215647) & sessionKPlayer)
-                    plKeySquadra = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName))
-                    playerDBKey = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                    Dim squadraDataRows() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803215647) & sessionKPlayer)
+                    plKeySquadra = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName))
+                    playerDBKey = CInt(squadraDataRows(0)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
                     Dim lngth As Integer = FindTabIndex(playerDBKey)
 
                     Dim nomeGiocatore As String
@@ -284,10 +284,10 @@ Partial Public NotInheritable Class OperationsForm
                     If Not list Is Nothing Then
                         For idxSquadra As Integer = 0 To list.Items.Count - 1
                             nomeGiocatore = list.Items(idxSquadra).ToString()
-                            Dim giocatoreDizionarioRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().SecondColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
-                            Dim giocPartavaDBKey As Integer = CInt(giocatoreDizionarioRows(0)(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName))
+                            Dim giocatoreDizionarioRows() As DataRow = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(nomeGiocatore) & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & plKeySquadra)
+                            Dim giocPartavaDBKey As Integer = CInt(giocatoreDizionarioRows(0)(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName))
 
-                            Dim schierOperazioni() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & StringResources.ResolveString(803221099) & giocPartavaDBKey & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
+                            Dim schierOperazioni() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & StringResources.ResolveString(803221099) & giocPartavaDBKey & StringResources.ResolveString(803255872) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & playerDBKey)
 
                             If list.GetItemChecked(idxSquadra) Then
                                 If schierOperazioni.Length = 0 Then
@@ -299,7 +299,7 @@ Partial Public NotInheritable Class OperationsForm
                                     ' in case 1.
                                     For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
                                         gridKey = CInt(targetgiocatoreRows.Item(StringResources.ResolveString(803244974), fisicalgiocIdx).Value)
-                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                        If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                             targetgiocatoreRows.Item(StringResources.ResolveString(803256638), fisicalgiocIdx).Value = nomeGiocatore
                                             Exit For
                                         End If
@@ -311,7 +311,7 @@ Partial Public NotInheritable Class OperationsForm
                                 targetgiocatoreRows = GetOperatorGrids()(lngth)
                                 For fisicalgiocIdx As Integer = 0 To targetgiocatoreRows.RowCount - 1
                                     gridKey = CInt(targetgiocatoreRows.Item(StringResources.ResolveString(803244974), fisicalgiocIdx).Value)
-                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IdColumn().ColumnName)) = gridKey Then
+                                    If CInt(schierOperazioni(0)(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn().ColumnName)) = gridKey Then
                                         DataAccess.ckDOperatoreVALTATROSq(gridKey)
                                         targetgiocatoreRows.Rows.RemoveAt(fisicalgiocIdx)
                                         Exit For
@@ -364,7 +364,7 @@ Partial Public NotInheritable Class OperationsForm
 
             ' The objective rows are stored for RecalculateRowScore, which walks them in
             ' ObiettivoId sort order.
-            _objectiveRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId(), DataAccess.GetObiettiviTable().GetIdColumn().ColumnName & StringResources.ResolveString(803219531))
+            _objectiveRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803215647) & GetOperationId(), DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803219531))
 
             ' A row index scores one row, and any negative value scores every row.
             If e > -1 Then
@@ -394,9 +394,9 @@ Partial Public NotInheritable Class OperationsForm
             ' set there.
             If _currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString() Then
                 'Cicla su tutti gli obiettivi della pattuglia
-                If CType(targetPattugliagiocatoreRows(playerOper(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString(), e).Value, Boolean) Then
-                    playerScore = playerScore + CInt(playerOper(DataAccess.GetObiettiviTable().GetSequenceColumn().ColumnName))
-                    playerScore = playerScore + DateFormatHelper.ToSafeInteger(targetPattugliagiocatoreRows(StringResources.ResolveString(803216104) & playerOper(DataAccess.GetObiettiviTable().GetIdColumn().ColumnName).ToString(), e).Value) * CInt(playerOper(DataAccess.GetObiettiviTable().GetPointsColumn().ColumnName))
+                If CType(targetPattugliagiocatoreRows(playerOper(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString(), e).Value, Boolean) Then
+                    playerScore = playerScore + CInt(playerOper(DataAccess.GetObiettiviTable().GetPuntiObiettivoColumn().ColumnName))
+                    playerScore = playerScore + DateFormatHelper.ToSafeInteger(targetPattugliagiocatoreRows(StringResources.ResolveString(803216104) & playerOper(DataAccess.GetObiettiviTable().GetIDObiettivoColumn().ColumnName).ToString(), e).Value) * CInt(playerOper(DataAccess.GetObiettiviTable().GetPuntiCecchinoColumn().ColumnName))
                 End If
 
             ElseIf _currentMode = ApplicationUtilities.SquadType.Combat.ToString() Then

@@ -23,10 +23,10 @@ Partial Public NotInheritable Class OperationsForm
                     Dim code As Integer = CType(.Item(StringResources.ResolveString(803244974), rowIndex).Value, Integer)
                     Dim sName As String = .Columns(colIndex).Name
                     If sName = StringResources.ResolveString(803256638) Then
-                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.IdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
+                        Dim row() As System.Data.DataRow = DataAccess.GetOperatoriOperazioneTable.Select(DataAccess.GetOperatoriOperazioneTable.IDOperatoreColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(code))
                         ' Uses the first matching operator row, so the row's id is expected to
                         ' exist in the table; its operator code is the one renamed.
-                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.OperatoriValtatroIdColumn.ColumnName), Integer)
+                        Dim iCodSquadraSocieta As Integer = CType(row(0).Item(DataAccess.GetOperatoriOperazioneTable.CodOperatoreColumn.ColumnName), Integer)
                         DataAccess.ckUOperatoreValtatro(iCodSquadraSocieta, newValue)
                     ElseIf sName = StringResources.ResolveString(803255505) Then
                         DataAccess.ckUOperatoreVALTATROSq(code, .Columns(colIndex).Name, newValue)
@@ -70,7 +70,7 @@ Partial Public NotInheritable Class OperationsForm
                     If .Columns(colIndex).Name = GetTeamNameColumn().Name Then
                         ' Any matching row in the teams table means the typed name is already
                         ' taken.
-                        Dim row() As System.Data.DataRow = DataAccess.GetSquadreValtatroTable.Select(DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803255872) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803213314) & DateFormatHelper.QuoteText(.Item(colIndex, rowIndex).Value.ToString))
+                        Dim row() As System.Data.DataRow = DataAccess.GetSquadreValtatroTable.Select(DataAccess.GetSquadreValtatroTable.NomeColumn.ColumnName & StringResources.ResolveString(803221099) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803255872) & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(FormattedValue)) & StringResources.ResolveString(803213314) & DateFormatHelper.QuoteText(.Item(colIndex, rowIndex).Value.ToString))
                         If row.Length > 0 Then
                             MsgBox(SettingsAccessor.GetSettings.fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings.msgAttenzione)
                             ' Cancelling the validation keeps the focus in the cell, so the user
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class OperationsForm
                     Dim cod As Integer = .Item(GetTeamIdColumn().Name, rowIndex).Value
                     Dim cellValue = .Item(colIndex, rowIndex).Value
                     If .Columns(colIndex).Name = GetTeamNameColumn().Name And Not DateFormatHelper.ToSafeString(cellValue) = String.Empty Then
-                        DataAccess.ckUSquadraRef(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.SquadraValtatroColumn2.ColumnName, DateFormatHelper.ToSafeString(cellValue))
+                        DataAccess.ckUSquadraRef(DataAccess.GetSquadreOperazioneTable.FindByKey(cod).CodSquadra, DataAccess.GetSquadreValtatroTable.NomeColumn.ColumnName, DateFormatHelper.ToSafeString(cellValue))
                         ' Tab pages are named by the team code. Renaming the team also updates
                         ' that tab's input box and caption so they stay in step with the grid.
                         Dim num As Integer = FindTabIndex(cod)
@@ -168,13 +168,13 @@ Partial Public NotInheritable Class OperationsForm
                                 ' grid shows exactly the stored value.
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249018) Then
-                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetThirdColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetNumRiconColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803249003) Then
-                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetFourthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetNumAltroPunteggioColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             ElseIf .Columns(colIndex).Name = StringResources.ResolveString(803248979) Then
-                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetFifthColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
+                                DataAccess.ckUSquadraOperazioniValtatro(cod, DataAccess.GetSquadreOperazioneTable.GetNumPenaltyColumn.ColumnName, DateFormatHelper.ToSafeInteger(cellValue).ToString)
                                 .Item(colIndex, rowIndex).Value = DateFormatHelper.ToSafeInteger(cellValue)
                             End If
                         End If
@@ -213,7 +213,7 @@ Partial Public NotInheritable Class OperationsForm
             Try
                 ' The name is written to the database on every text change, but only once the form
                 ' has loaded.
-                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, GetTeamNameTextBox().Text)
+                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable.NomeOperazioneColumn.ColumnName, GetTeamNameTextBox().Text)
             Catch eX As Exception
                 MsgBox(eX.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803237534) & eX.Message & StringResources.ResolveString(803253873) & CStr(New StackTrace(eX, True).GetFrame(New StackTrace(eX, True).FrameCount - 1).GetFileLineNumber))

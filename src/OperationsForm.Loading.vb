@@ -101,7 +101,7 @@ Partial Public NotInheritable Class OperationsForm
 
 
             'creazione colonna datagrid degli obiettivi
-            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()), DataAccess.GetObiettiviTable().GetIdColumn.ColumnName & StringResources.ResolveString(803219531))
+            objRows = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()), DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName & StringResources.ResolveString(803219531))
             ' Each objective adds a check column named by its Id and a read-only sniper column
             ' named with a prefix plus the same Id. The row fill below finds both cells by these
             ' names, so the two naming schemes must stay in step.
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class OperationsForm
                 'verifica se stai lavorando su operazione pattuglia
                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                     'aggiungi colonna obiettivo per operazione pattuglia
-                    _objectiveColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
+                    _objectiveColumn.Name = objRows(i)(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString()
                     _objectiveColumn.HeaderText = SettingsAccessor.GetSettings().fOperazioneColObiet & CStr(i + 1)
 
                     ' Inserting at ColumnCount - 2 keeps the last two designer columns at the
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class OperationsForm
                     _sniperColumn = New DataGridViewTextBoxColumn()
                     With _sniperColumn
                         .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
-                        .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString()
+                        .Name = StringResources.ResolveString(803216104) & objRows(i)(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString()
                         .HeaderText = SettingsAccessor.GetSettings().fOperazioneColCecch & CStr(i + 1)
                         .DefaultCellStyle.Format = StringResources.ResolveString(803220322)
                         .ReadOnly = True
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class OperationsForm
 
             For Each listSquadr In DataAccess.GetQueryResult().Rows
 
-                fSqId = CInt(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName))
+                fSqId = CInt(listSquadr(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName))
 
                 With GetResultsGrid()
                     'se è in stato demo verifica che il numero di righe sia uguale a 1
@@ -206,32 +206,32 @@ Partial Public NotInheritable Class OperationsForm
                     'inserimento posizione in classifica
                     .Item(GetTeamRankColumn().Name, _currentRowIndex).Value = (_currentRowIndex + 1).ToString(numForm)
                     'inserimento nome squadra
-                    .Item(GetTeamNameColumn().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName)
+                    .Item(GetTeamNameColumn().Name, _currentRowIndex).Value = listSquadr(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName)
                     'inserimento colpi da squadra
                     .Item(GetTeamHitsConcededColumn().Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(StringResources.ResolveString(803216183)))
 
                     'selezione righe con obiettivi specifici da operaz
-                    StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().OperationIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName & StringResources.ResolveString(803219531))
+                    StartObiettSqs = DataAccess.GetObietSquadraTable().Select(DataAccess.GetObietSquadraTable().IDSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fSqId), DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName & StringResources.ResolveString(803219531))
 
                     'scorrimento obiettivi inseriti a bilancio
                     For Each objRow In objRows
                         'inserimento info obiettivi da db nella colonne obiettivi
-                        .Item(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString(), _currentRowIndex).Value = False
+                        .Item(objRow(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString(), _currentRowIndex).Value = False
                         'cella cecchino in sola lettura
-                        .Item(StringResources.ResolveString(803216104) & objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = True
+                        .Item(StringResources.ResolveString(803216104) & objRow(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = True
                         ' Each objective is matched against every recorded objective of the team
                         ' by comparing Ids as integers.
                         For Each StartObiettSq In StartObiettSqs
                             'verifica se l'obiettivo di questo giro da database è gia stato registrato
-                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().GetIdColumn.ColumnName)) Then
+                            If CInt(StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName)) = CInt(objRow(DataAccess.GetObiettiviTable().GetIDObiettivoColumn.ColumnName)) Then
                                 'verifica se stai lavorando su operazione pattuglia
                                 If (_currentMode = ApplicationUtilities.SquadType.Pattuglia.ToString()) Then
                                     'inserimento dati obiettivo già registrati
                                     'dati obiettivo
-                                    .Item(StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).Value = True
-                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = False
+                                    .Item(StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName).ToString(), _currentRowIndex).Value = True
+                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName).ToString(), _currentRowIndex).ReadOnly = False
                                     'dati cecchino
-                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().ObjectiveIdColumn.ColumnName).ToString(), _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(StartObiettSq(DataAccess.GetObietSquadraTable().TeamIdColumn.ColumnName))
+                                    .Item(StringResources.ResolveString(803216104) & StartObiettSq(DataAccess.GetObietSquadraTable().IDObiettivoPresoColumn.ColumnName).ToString(), _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(StartObiettSq(DataAccess.GetObietSquadraTable().NumCecColpitiColumn.ColumnName))
                                 ElseIf (_currentMode = ApplicationUtilities.SquadType.Combat.ToString()) Then
 
                                 End If
@@ -242,19 +242,19 @@ Partial Public NotInheritable Class OperationsForm
 
                     'scrittura punteggi aggiuntivi
                     If _puntiRicon <> Nothing Then
-                        .Item(_puntiRiconColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetThirdColumn.ColumnName))
+                        .Item(_puntiRiconColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetNumRiconColumn.ColumnName))
                     End If
                     If _altroPunteggio <> Nothing Then
-                        .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFourthColumn.ColumnName))
+                        .Item(_altroPunteggioColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetNumAltroPunteggioColumn.ColumnName))
                     End If
                     If _puntiPenalty <> Nothing Then
-                        .Item(_puntiPenaltyColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetFifthColumn.ColumnName))
+                        .Item(_puntiPenaltyColumn.Name, _currentRowIndex).Value = DateFormatHelper.ToSafeInteger(listSquadr(DataAccess.GetSquadreOperazioneTable().GetNumPenaltyColumn.ColumnName))
                     End If
                     'inserimento identificativo riga
                     .Item(GetTeamIdColumn().Name, _currentRowIndex).Value = fSqId
 
                     ' Teams whose flag is set get a red row.
-                    If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
+                    If CBool(listSquadr(DataAccess.GetSquadreOperazioneTable().GetRitirataColumn.ColumnName)) Then .Rows(_currentRowIndex).DefaultCellStyle.BackColor = Color.Red
                 End With
 
                 ' Totals are recalculated once all of the row's cells are filled, and before the
@@ -372,11 +372,11 @@ Partial Public NotInheritable Class OperationsForm
                     tabText = SettingsAccessor.GetSettings().fOperazioneTabObiet & StringResources.ResolveString(803253032) & CStr(_currentRowIndex + 1)
                 Else
                     'se è combat la chiave è il nome della squadra
-                    tabText = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
+                    tabText = StartRow(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName).ToString()
                 End If
 
                 'id squadra
-                fkStartObiettStartParte = CInt(StartRow(DataAccess.GetSquadreOperazioneTable().GetFirstColumn.ColumnName))
+                fkStartObiettStartParte = CInt(StartRow(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName))
 
                 ' The tab key is the team Id as text.
                 GetTabContainer().TabPages.Add(fkStartObiettStartParte.ToString(), tabText)
@@ -385,10 +385,10 @@ Partial Public NotInheritable Class OperationsForm
                 CreateTabPageControls(_builtTabCount, fkStartObiettStartParte.ToString(), False)
 
                 'orario di inizio del primo operatore
-                objRows = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803215689) & DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fkStartObiettStartParte), DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName & StringResources.ResolveString(803219531))
+                objRows = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName & StringResources.ResolveString(803215689) & DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn.ColumnName & StringResources.ResolveString(803221099) & CStr(fkStartObiettStartParte), DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName & StringResources.ResolveString(803219531))
                 ' The header label shows the StartDate of the first row in ascending start order,
                 ' and stays unchanged when no rows match.
-                If objRows.Length > 0 Then _startDateLabels(_builtTabCount).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName).ToString()
+                If objRows.Length > 0 Then _startDateLabels(_builtTabCount).Text = objRows(0)(DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName).ToString()
                 _endDateLabels(_builtTabCount).Text = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(StartRow(StringResources.ResolveString(803215657))))
                 ' Duration is computed only when both labels have text. CDate parses the label
                 ' text back, so FormatDate output must be readable by CDate in the current
@@ -400,14 +400,14 @@ Partial Public NotInheritable Class OperationsForm
                 End If
 
                 'inserimento nome squadra
-                GetTeamNameBoxes()(_builtTabCount).Text = StartRow(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2.ColumnName).ToString()
+                GetTeamNameBoxes()(_builtTabCount).Text = StartRow(DataAccess.GetSquadreValtatroTable().NomeColumn.ColumnName).ToString()
 
-                _notesBoxes(_builtTabCount).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetSixthColumn.ColumnName).ToString()
-                _withdrawnCheckBoxes(_builtTabCount).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetSeventhColumn.ColumnName))
+                _notesBoxes(_builtTabCount).Text = StartRow(DataAccess.GetSquadreOperazioneTable().GetNoteColumn.ColumnName).ToString()
+                _withdrawnCheckBoxes(_builtTabCount).Checked = CBool(StartRow(DataAccess.GetSquadreOperazioneTable().GetRitirataColumn.ColumnName))
 
 
                 'selezione operatori della squadra
-                objRows2 = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().SquadraIdColumn.ColumnName & StringResources.ResolveString(803215647) & CStr(fkStartObiettStartParte))
+                objRows2 = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn.ColumnName & StringResources.ResolveString(803215647) & CStr(fkStartObiettStartParte))
                 RowIndex = 0
                 isCellJustCompleted = False
                 ' The padding width comes from how many operators the team has.
@@ -421,16 +421,16 @@ Partial Public NotInheritable Class OperationsForm
                         End If
                         .Rows.Add()
                         'nome operatore
-                        .Item(StringResources.ResolveString(803256638), RowIndex).Value = DataAccess.GetOperatoriValtatroTable().FindById(DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn.ColumnName))).Nome
+                        .Item(StringResources.ResolveString(803256638), RowIndex).Value = DataAccess.GetOperatoriValtatroTable().FindById(DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn.ColumnName))).Nome
                         'ora inizio
-                        .Item(StringResources.ResolveString(803256078), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().StartDateColumn.ColumnName)))
+                        .Item(StringResources.ResolveString(803256078), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().DataInizioColumn.ColumnName)))
                         'ora fine
-                        .Item(StringResources.ResolveString(803255549), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().EndDateColumn.ColumnName)))
+                        .Item(StringResources.ResolveString(803255549), RowIndex).Value = DateFormatHelper.FormatDate(DateFormatHelper.ToSafeDate(objRow2(DataAccess.GetOperatoriOperazioneTable().DataFineColumn.ColumnName)))
                         'colpi
-                        .Item(StringResources.ResolveString(803244956), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName))
+                        .Item(StringResources.ResolveString(803244956), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().NumColpiColumn.ColumnName))
 
                         'punti
-                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().CountColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetOperationId()).PuntiOperColpito
+                        .Item(StringResources.ResolveString(803215639), RowIndex).Value = DateFormatHelper.ToSafeInteger(objRow2(DataAccess.GetOperatoriOperazioneTable().NumColpiColumn.ColumnName)) * DataAccess.GetOperazioniTable().FindById(GetOperationId()).PuntiOperColpito
 
                         'calcolo differenza tra data fine e data inizio
                         HighlightTimeViolation(_builtTabCount, RowIndex, timeDurStartObj)
@@ -439,7 +439,7 @@ Partial Public NotInheritable Class OperationsForm
                         .Item(StringResources.ResolveString(803255505), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().NoteColumn.ColumnName)
 
                         'inserimento id riga
-                        .Item(StringResources.ResolveString(803244974), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().IdColumn.ColumnName)
+                        .Item(StringResources.ResolveString(803244974), RowIndex).Value = objRow2(DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName)
 
                         RowIndex += 1
                     Next

@@ -18,7 +18,7 @@ Partial Public NotInheritable Class OperationsForm
             ' on the first entry and never overwritten. Only then are the title and main-menu
             ' items updated.
             If DateFormatHelper.ToSafeDate(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) = DateFormatHelper.GetDefaultDate() Then
-                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable().EndDateColumn().ColumnName, dataAtt.ToString)
+                DataAccess.ckUOperazione(GetOperationId(), DataAccess.GetOperazioniTable().DataInizioColumn().ColumnName, dataAtt.ToString)
 
                 Me.Text = SettingsAccessor.GetSettings().fOperazioneNomeOperaz + StringResources.ResolveString(803253080) + DataAccess.GetOperazioniTable().FindById(GetOperationId()).NomeOperazione + StringResources.ResolveString(803254071) + SettingsAccessor.GetSettings().fOperazioneDataInizio + StringResources.ResolveString(803253080) + CStr(DataAccess.GetOperazioniTable().FindById(GetOperationId()).DataInizio) + StringResources.ResolveString(803253032) + SettingsAccessor.GetSettings().fOperazioneDataFine + StringResources.ResolveString(803253080)
 
@@ -218,7 +218,7 @@ Partial Public NotInheritable Class OperationsForm
                     Next objI
                 End With
                 HasChanges = False
-                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName + StringResources.ResolveString(803219504))
+                foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName + StringResources.ResolveString(803219504))
                 ' The insert position is the number of rows the filter matches, counted after the
                 ' new row was stored. Tab 0 holds the results grid.
                 GetTabContainer().TabPages.Insert(foundRows.Length, objCodSqOp.ToString(), prNome)
@@ -227,7 +227,7 @@ Partial Public NotInheritable Class OperationsForm
                 ' after the If relies on that.
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), False)
             Else
-                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetOperazioniIdColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId())).Length
+                objNumObiet = DataAccess.GetObiettiviTable().Select(DataAccess.GetObiettiviTable().GetIDOperazioneColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId())).Length
                 GetTabContainer().TabPages.Add(objCodSqOp.ToString(), SettingsAccessor.GetSettings().fOperazioneTabObiet + CStr(objNumObiet))
                 CreateTabPageControls(objCount, objCodSqOp.ToString(), True)
             End If
@@ -250,9 +250,9 @@ Partial Public NotInheritable Class OperationsForm
                 Exit Sub
             End If
 
-            AllRows2 = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetNinthColumn().ColumnName & StringResources.ResolveString(803214207) & _
-                                                                      DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName & StringResources.ResolveString(803221099) & GetTabContainer().SelectedTab.Name & StringResources.ResolveString(803255872) & _
-                                                                      DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()))
+            AllRows2 = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803214207) & _
+                                                                      DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName & StringResources.ResolveString(803221099) & GetTabContainer().SelectedTab.Name & StringResources.ResolveString(803255872) & _
+                                                                      DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(GetOperationId()))
             ' If exactly one row matches this filter, deletion is blocked with a warning.
             If AllRows2.Length = 1 Then
                 MsgBox(SettingsAccessor.GetSettings().fOperazioneCancSqCecch, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -341,7 +341,7 @@ Partial Public NotInheritable Class OperationsForm
                 objCodSquad = DataAccess.GetSquadreOperazioneTable().FindByKey(objCodSqOp).CodSquadra
                 objIndex = FindTabIndex(objCodSqOp)
                 nomeSq = GetTeamNameBoxes()(objIndex).Text
-                foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
+                foundRows = DataAccess.GetSquadreValtatroTable().Select(DataAccess.GetSquadreValtatroTable().NomeColumn().ColumnName + StringResources.ResolveString(803221099) + DateFormatHelper.QuoteText(nomeSq))
 
                 ' Option Compare Text makes this comparison ignore case. _lastAcceptedTeamName holds
                 ' the last accepted name, which may match its own record. On a clash the box
@@ -350,8 +350,8 @@ Partial Public NotInheritable Class OperationsForm
                     MsgBox(SettingsAccessor.GetSettings().fOperazioneNomeSqEsist, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
                     GetTeamNameBoxes()(objIndex).Text = _lastAcceptedTeamName
                 Else
-                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetEighthColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + _
-                                                 DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
+                    foundRows = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(GetOperationId()) + StringResources.ResolveString(803255872) + _
+                                                 DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName + StringResources.ResolveString(803221099) + CStr(objCodSquad))
                     ' Raised so the text changes below do not re-enter this handler.
                     HasChanges = True
                     ' One row means the team is on only this tab of the operation. More rows mean
@@ -362,7 +362,7 @@ Partial Public NotInheritable Class OperationsForm
                         GetResultsGrid()(GetTeamNameColumn().Name, FindRowIndex(objCodSqOp)).Value = nomeSq
                     Else
                         For Each riga In foundRows
-                            objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName))
+                            objCodSqOp = CInt(riga.Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName))
                             objIndex = FindTabIndex(objCodSqOp)
                             GetTeamNameBoxes()(objIndex).Text = nomeSq
                             If FindRowIndex(objCodSqOp) > -1 Then
@@ -375,7 +375,7 @@ Partial Public NotInheritable Class OperationsForm
 
                     ' The master team record is renamed after the tabs are updated. The name then
                     ' becomes the accepted one for the next clash check.
-                    DataAccess.ckUSquadraRef(objCodSquad, DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName, nomeSq)
+                    DataAccess.ckUSquadraRef(objCodSquad, DataAccess.GetSquadreValtatroTable().NomeColumn().ColumnName, nomeSq)
 
                     _lastAcceptedTeamName = nomeSq
                 End If
@@ -395,7 +395,7 @@ Partial Public NotInheritable Class OperationsForm
         If _isLoaded Then
             Dim objIndice As Integer = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
             Try
-                DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSixthColumn().ColumnName, _notesBoxes(objIndice).Text)
+                DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetNoteColumn().ColumnName, _notesBoxes(objIndice).Text)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, _messageTitle)
                 ApplicationUtilities.AppendLog(StringResources.ResolveString(803213521) & ex.Message & StringResources.ResolveString(803253873) & New System.Diagnostics.StackTrace(ex, True).GetFrame(New System.Diagnostics.StackTrace(ex, True).FrameCount - 1).GetFileLineNumber())
@@ -413,14 +413,14 @@ Partial Public NotInheritable Class OperationsForm
                 objIndice = FindTabIndex(CInt(GetTabContainer().SelectedTab.Name))
 
                 If _withdrawnCheckBoxes(objIndice).Checked Then
-                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213472))
+                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetRitirataColumn().ColumnName, StringResources.ResolveString(803213472))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     ' Tabs with no results row get the flag stored but no colour.
                     If objIndice > -1 Then
                         GetResultsGrid().Rows.Item(objIndice).DefaultCellStyle.BackColor = Color.Red
                     End If
                 Else
-                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetSeventhColumn().ColumnName, StringResources.ResolveString(803213469))
+                    DataAccess.ckUSquadraOperazioniValtatro(CInt(GetTabContainer().SelectedTab.Name), DataAccess.GetSquadreOperazioneTable().GetRitirataColumn().ColumnName, StringResources.ResolveString(803213469))
                     objIndice = FindRowIndex(CInt(GetTabContainer().SelectedTab.Name))
                     If objIndice > -1 Then
                         GetResultsGrid().Rows.Item(objIndice).DefaultCellStyle.BackColor = Color.White

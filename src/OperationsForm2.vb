@@ -28,11 +28,11 @@ Public NotInheritable Class OperationsForm2
             ' A positive number is a championship: it loads only that championship's operations and
             ' shows the standings button. The default of 0 lists every operation.
             If NumOperazione > 0 Then
-                Me.OperazioniTA.FillBySingleOperazione(Me.DBARF_DataSet.GetTableNine(), NumOperazione)
+                Me.OperazioniTA.FillBySingleOperazione(Me.DBARF_DataSet.GetOperazioniTable(), NumOperazione)
 
                 Me.bClassifica.Visible = True
             Else
-                Me.OperazioniTA.Fill(Me.DBARF_DataSet.GetTableNine())
+                Me.OperazioniTA.Fill(Me.DBARF_DataSet.GetOperazioniTable())
             End If
 
             AsttaNumeriRighe()
@@ -229,7 +229,7 @@ Public NotInheritable Class OperationsForm2
                 Dim nc = dgv.Columns(e.ColumnIndex).Name
                 Select Case nc
                     Case Me.ColNomeOperazione.Name
-                        DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.DescriptionColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
+                        DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.NomeOperazioneColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                     Case Me.ColNote.Name
                         DataAccess.ckUOperazione(np, DataAccess.GetOperazioniTable.NoteColumn.ColumnName, DateFormatHelper.ToSafeString(vc).ToString)
                 End Select

@@ -113,10 +113,10 @@ Public NotInheritable Class TeamsForm
             'imposta i testi del form
             LoadFormText()
 
-            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
 
             If SquadraDemo Then
-                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetTableEleven()
+                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetSquadreValtatroTable()
                 ' In demo mode with more than one team, only the first row is bound. AcceptChanges
                 ' leaves the imported row Unchanged in the separate table.
                 If dt.Rows.Count > 1 Then
@@ -129,7 +129,7 @@ Public NotInheritable Class TeamsForm
                 dt = Nothing
             End If
             'popola il comboBox delle province
-            drProvince = ag_Province.Select(String.Empty, ag_Province.GetCodeColumn().ColumnName & " ASC")
+            drProvince = ag_Province.Select(String.Empty, ag_Province.GetDenominazioneColumn().ColumnName & " ASC")
             ' Index 0 is the prompt item and means no province. SvuotaModificaSq returns to it.
             cbProvinceRef.Items.Add("<" & My.Settings.fConfigOperazioneSelezionare & ">")
             ' Province names are added in the ascending order of the Select sort column. Sorted =
@@ -262,9 +262,9 @@ Public NotInheritable Class TeamsForm
 
                 'seleziona la riga corrispondente alla provincia della squadra selezionata
                 drProvince = DataAccess.GetProvinceTable().Select(DataAccess.GetProvinceTable().GetNameColumn().ColumnName & "=" & DateFormatHelper.QuoteText(DateFormatHelper.ToSafeString(drSquadra.IDProvinciaRef)))
-                drComuni = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IdColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDComuneRef))) 'seleziona la riga corrispondente al comune della squadra selezionata
-                drFrazioni = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetKeyColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDFrazioneRef))) 'seleziona la riga corrispondente alla frazione della squadra selezionata
-                drVie = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIdColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDViaRef))) 'seleziona la riga corrispondente alla via della squadra selezionata
+                drComuni = DataAccess.GetComuniTable().Select(DataAccess.GetComuniTable().IDComuneColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDComuneRef))) 'seleziona la riga corrispondente al comune della squadra selezionata
+                drFrazioni = DataAccess.GetFrazioniPaesiTable().Select(DataAccess.GetFrazioniPaesiTable().GetIDFrazioneColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDFrazioneRef))) 'seleziona la riga corrispondente alla frazione della squadra selezionata
+                drVie = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetIDViaColumn().ColumnName & "=" & CStr(DateFormatHelper.ToSafeInteger(drSquadra.IDViaRef))) 'seleziona la riga corrispondente alla via della squadra selezionata
                 ' The order matters. Selecting a province runs its handler, which fills the comuni
                 ' list. Selecting the comune fills frazioni and vie, so each item exists before it
                 ' is selected.
@@ -283,24 +283,24 @@ Public NotInheritable Class TeamsForm
                 ' The query can return several rows for one operator. Only rows next to each other
                 ' with the same name are merged, so rows for one operator must come grouped.
                 For Each row As System.Data.DataRow In DataAccess.GetQueryResult().Rows
-                    If tempNome <> row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString Then
+                    If tempNome <> row.Item(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName).ToString Then
                         'se il nome non è lo stesso di quello precedentemente trovato
                         If SquadraDemo AndAlso dgvOperatori.Rows.Count = 2 Then
                             MsgBox(My.Settings.fSquadreValtatroDemoOperatori, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                             Exit For
                         Else
                             dgvOperatori.Rows.Add()
-                            dgvOperatori.Item(ColNome.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
-                            If row.Item(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName).ToString <> String.Empty Then
+                            dgvOperatori.Item(ColNome.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName).ToString
+                            If row.Item(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName).ToString <> String.Empty Then
                                 'se c'è il cod caschetto allora c'è la presenza Si
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascSi
                             Else
                                 dgvOperatori.Item(ColPresenzaCod.Name, dgvOperatori.RowCount - 1).Value = My.Settings.fSquadreValtatroCodCascNo
                             End If
-                            dgvOperatori.Item(ColCodCaschetto.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName).ToString
-                            dgvOperatori.Item(ColCodOperatore.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName).ToString
+                            dgvOperatori.Item(ColCodCaschetto.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName).ToString
+                            dgvOperatori.Item(ColCodOperatore.Name, dgvOperatori.RowCount - 1).Value = row.Item(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName).ToString
                             'inserisce in tempNome il nome trovato così da evitare ripetizioni nella visualizzazione
-                            tempNome = row.Item(DataAccess.GetOperatoriValtatroTable().FirstColumn().ColumnName).ToString
+                            tempNome = row.Item(DataAccess.GetOperatoriValtatroTable().NomeColumn().ColumnName).ToString
                         End If
                     End If
                 Next
@@ -310,7 +310,7 @@ Public NotInheritable Class TeamsForm
                 ValTemp = dgvOperatori.RowCount
 
                 'seleziona il cod operatore max
-                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & ")")
+                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & ")")
                 CodOperatoreTemp = drOperatori(0).CodOperatore
                 bClickSqAgg = False
                 bClickStatoSq = True
@@ -355,7 +355,7 @@ Public NotInheritable Class TeamsForm
             Me.lbSquadreValtatro.SelectedIndex = -1
             Call Me.SvuotaModificaSq()
 
-            drOperatore = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & ")")
+            drOperatore = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & " = MAX(" & DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & ")")
 
             'calcola il codice operatore da inserire nella datagridview
             If drOperatore.Length > 0 Then
@@ -444,7 +444,7 @@ Public NotInheritable Class TeamsForm
             'chiede all'utente se vuole effettivamente cancellare la squadra
             If ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
                 Dim idSq As Integer = CInt(Me.lbSquadreValtatro.SelectedValue)
-                Dim drAbbinamenti() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
+                Dim drAbbinamenti() As DataRow = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & "=" & CStr(idSq))
 
                 ' A team linked to operations is kept unless the CancSquadre setting allows the
                 ' deletion.
@@ -476,7 +476,7 @@ Public NotInheritable Class TeamsForm
                         ssop = CType(f, OperationsForm)
                         ' Tab page 0 is skipped. The other page names hold numeric ids.
                         For i = 1 To ssop.GetTabContainer().TabCount - 1
-                            If CInt(ssop.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)) Then
+                            If CInt(ssop.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)) Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 bcancella = True
                                 Exit For
@@ -488,7 +488,7 @@ Public NotInheritable Class TeamsForm
                 If bcancella = False Then
                     DataAccess.ckDSquadraRef(idSq) 'comando che cancella la squadra dal database
                     'aggiorna l'elenco delle squadre e svuota il form
-                    Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetTableEleven())
+                    Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
                     Me.lbSquadreValtatro.SelectedIndex = -1
                     Call Me.SvuotaModificaSq()
                     Me.gbDatiSq.Enabled = False
@@ -593,7 +593,7 @@ Public NotInheritable Class TeamsForm
                             DataAccess.OperazioneQuery("SELECT CodOperatore FROM OperatoriVALTATRO WHERE CodOperatoreValtatro = ?", codOper) 'carica gli abbinamenti
                             If DataAccess.GetQueryResult().Rows.Count > 0 Then
                                 For Each row As DataRow In DataAccess.GetQueryResult().Rows
-                                    DataAccess.ckSCodiceCaschetto(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName)), codCasch, True)
+                                    DataAccess.ckSCodiceCaschetto(CInt(row.Item(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName)), codCasch, True)
                                 Next
                             End If
                         Case 11
@@ -671,9 +671,9 @@ Public NotInheritable Class TeamsForm
             End If
             ' The list is refilled after every save. In demo mode only the first team is bound
             ' again.
-            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetTableEleven())
+            Me.SquadreValtatroTA.Fill(Me.DBARF_DataSet.GetSquadreValtatroTable())
             If SquadraDemo Then
-                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetTableEleven()
+                Dim dt As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = Me.DBARF_DataSet.GetSquadreValtatroTable()
                 Dim dtEstrazione As New ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable
                 dtEstrazione.ImportRow(dt.Rows(0))
                 dtEstrazione.AcceptChanges()
@@ -786,7 +786,7 @@ Public NotInheritable Class TeamsForm
         ' selected.
         If bMemorizzato Then
             Dim dtSquadre As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreValtatroDataTable = DataAccess.GetSquadreValtatroTable()
-            Dim drSquadre() As DataRow = dtSquadre.Select(DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn2().ColumnName & "=" & DateFormatHelper.QuoteText(tbNomeSq.Text) & " AND " & DataAccess.GetSquadreValtatroTable().SquadraValtatroColumn1().ColumnName & StringResources.ResolveString(803213314) & CStr(CInt(Me.lbSquadreValtatro.SelectedValue)))
+            Dim drSquadre() As DataRow = dtSquadre.Select(DataAccess.GetSquadreValtatroTable().NomeColumn().ColumnName & "=" & DateFormatHelper.QuoteText(tbNomeSq.Text) & " AND " & DataAccess.GetSquadreValtatroTable().CodSquadraColumn().ColumnName & StringResources.ResolveString(803213314) & CStr(CInt(Me.lbSquadreValtatro.SelectedValue)))
             If drSquadre.Length > 0 Then
                 MsgBox(My.Settings.fSquadraValtatroSqEsistente, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                 e.Cancel = True
@@ -858,7 +858,7 @@ Public NotInheritable Class TeamsForm
                         End If
                     Next
                     'controlla se il codice è già presente nel database
-                    drCodici = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetCodeColumn().ColumnName & "=" & DateFormatHelper.QuoteText(fAcq.CodCaschetto))
+                    drCodici = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetCodCaschettoColumn().ColumnName & "=" & DateFormatHelper.QuoteText(fAcq.CodCaschetto))
                     If drCodici.Length > 0 Then
                         bPresente = True
                     End If
@@ -872,7 +872,7 @@ Public NotInheritable Class TeamsForm
                         ' queued here.
                         If Not bClickSqAgg Then
                             codOper = CInt(.Cells(Me.ColCodOperatore.Name).Value)
-                            drAbbinati = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetValueColumn().ColumnName & "=" & CStr(codOper) & " AND " & DataAccess.GetCodiciCaschettiTable().GetActiveColumn().ColumnName & StringResources.ResolveString(803240472))
+                            drAbbinati = DataAccess.GetCodiciCaschettiTable().Select(DataAccess.GetCodiciCaschettiTable().GetCodOperatoreColumn().ColumnName & "=" & CStr(codOper) & " AND " & DataAccess.GetCodiciCaschettiTable().GetPredefinitoColumn().ColumnName & StringResources.ResolveString(803240472))
                             If drAbbinati.Length > 0 Then
                                 Listasquadre.Add(New RankedRow(riga, 11))
                             Else
@@ -954,9 +954,9 @@ Public NotInheritable Class TeamsForm
             If Not bClickSqAgg AndAlso ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
                 idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                 codOper = CInt(riga.Cells(Me.ColCodOperatore.Name).Value)
-                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().IdColumn().ColumnName & "=" & CStr(codOper))
-                drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetSecondColumn().ColumnName & "=" & CStr(idSq))
-                drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & "=" & CStr(codOper))
+                drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
+                drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & "=" & CStr(idSq))
+                drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                 ' Stored operators are checked against operations and open windows. A row added in
                 ' this session is queued and removed without those checks.
                 If drOperatori.Length > 0 Then
@@ -979,7 +979,7 @@ Public NotInheritable Class TeamsForm
                         ElseIf TypeOf f Is OperationsForm Then
                             Dim fOper As OperationsForm = CType(f, OperationsForm)
                             For i = 1 To fOper.GetTabContainer().TabCount - 1
-                                If CInt(fOper.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetFirstColumn().ColumnName)) Then
+                                If CInt(fOper.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)) Then
                                     MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                     Return False
                                 End If
@@ -1015,7 +1015,7 @@ Public NotInheritable Class TeamsForm
                         If .Item(Me.ColCodCaschetto.Name, .CurrentRow.Index).Value.ToString <> String.Empty Then
                             idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                             codOper = CInt(.Item(Me.ColCodOperatore.Name, .CurrentRow.Index).Value)
-                            drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().OperatoriValtatroIdColumn().ColumnName & "=" & CStr(codOper))
+                            drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                             If drOperazioni.Length > 0 And Not My.Settings.CancCaschetti Then
                                 MsgBox(My.Settings.fSquadraValtatroCodInOperazione, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 Exit Sub

@@ -72,7 +72,7 @@ Public Class fSelezionaCampionato
             ' IsLoaded is False here because binding raises CellValueChanged while the grid fills.
             ' Without it, every loaded value would be written back. ClearBeforeFill makes a reload
             ' replace the rows rather than append to them.
-            Me.CampionatiTA.Fill(Me.DBARF_DataSet.GetTableOne())
+            Me.CampionatiTA.Fill(Me.DBARF_DataSet.GetCampionatiTable())
 
             'Aggiorna il contatore dei campionati
             If DataAccess.GetCampionatiTable().Rows.Count > 0 Then
@@ -246,7 +246,7 @@ Public Class fSelezionaCampionato
                         Select Case fsNomeColonna
 
                             Case ColDataInizio.Name
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().EndDateColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DataInizioColumn.ColumnName, fsNuovoValore)
 
                             Case ColDataFine.Name
 
@@ -256,13 +256,13 @@ Public Class fSelezionaCampionato
                                     fsNuovoValore = DateFormatHelper.GetDefaultDate().ToString
                                 End If
 
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().RegistrationDateColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DataFineColumn.ColumnName, fsNuovoValore)
 
                             Case ColNomeCampionato.Name
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NameColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NomeCampionatoColumn.ColumnName, fsNuovoValore)
 
                             Case ColNote.Name
-                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().DescriptionColumn.ColumnName, fsNuovoValore)
+                                DataAccess.ckUCampionato(fiIDCampionato, DataAccess.GetCampionatiTable().NoteColumn.ColumnName, fsNuovoValore)
 
                         End Select
 

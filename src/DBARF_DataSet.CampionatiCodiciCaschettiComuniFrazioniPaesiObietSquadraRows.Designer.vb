@@ -8,10 +8,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDCampionato() As Integer
             Get
-                Return CType(Me(Me._campionatiTable.IdColumn),Integer)
+                Return CType(Me(Me._campionatiTable.IDCampionatoColumn),Integer)
             End Get
             Set
-                Me(Me._campionatiTable.IdColumn) = value
+                Me(Me._campionatiTable.IDCampionatoColumn) = value
             End Set
         End Property
         
@@ -20,13 +20,13 @@ Partial Public Class DBARF_DataSet
         Public Property DataCreazione() As Date
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.StartDateColumn),Date)
+                    Return CType(Me(Me._campionatiTable.DataCreazioneColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'DataCreazione' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.StartDateColumn) = value
+                Me(Me._campionatiTable.DataCreazioneColumn) = value
             End Set
         End Property
         
@@ -35,13 +35,13 @@ Partial Public Class DBARF_DataSet
         Public Property DataInizio() As Date
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.EndDateColumn),Date)
+                    Return CType(Me(Me._campionatiTable.DataInizioColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'DataInizio' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.EndDateColumn) = value
+                Me(Me._campionatiTable.DataInizioColumn) = value
             End Set
         End Property
         
@@ -50,13 +50,13 @@ Partial Public Class DBARF_DataSet
         Public Property DataFine() As Date
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.RegistrationDateColumn),Date)
+                    Return CType(Me(Me._campionatiTable.DataFineColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'DataFine' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.RegistrationDateColumn) = value
+                Me(Me._campionatiTable.DataFineColumn) = value
             End Set
         End Property
         
@@ -65,13 +65,13 @@ Partial Public Class DBARF_DataSet
         Public Property NomeCampionato() As String
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.NameColumn),String)
+                    Return CType(Me(Me._campionatiTable.NomeCampionatoColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'NomeCampionato' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.NameColumn) = value
+                Me(Me._campionatiTable.NomeCampionatoColumn) = value
             End Set
         End Property
         
@@ -80,74 +80,74 @@ Partial Public Class DBARF_DataSet
         Public Property Note() As String
             Get
                 Try 
-                    Return CType(Me(Me._campionatiTable.DescriptionColumn),String)
+                    Return CType(Me(Me._campionatiTable.NoteColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Note' nella tabella 'Campionati' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._campionatiTable.DescriptionColumn) = value
+                Me(Me._campionatiTable.NoteColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataCreazioneNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.StartDateColumn)
+            Return Me.IsNull(Me._campionatiTable.DataCreazioneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataCreazioneNull()
-            Me(Me._campionatiTable.StartDateColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.DataCreazioneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataInizioNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.EndDateColumn)
+            Return Me.IsNull(Me._campionatiTable.DataInizioColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataInizioNull()
-            Me(Me._campionatiTable.EndDateColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.DataInizioColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataFineNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.RegistrationDateColumn)
+            Return Me.IsNull(Me._campionatiTable.DataFineColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataFineNull()
-            Me(Me._campionatiTable.RegistrationDateColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.DataFineColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeCampionatoNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.NameColumn)
+            Return Me.IsNull(Me._campionatiTable.NomeCampionatoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeCampionatoNull()
-            Me(Me._campionatiTable.NameColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.NomeCampionatoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNoteNull() As Boolean
-            Return Me.IsNull(Me._campionatiTable.DescriptionColumn)
+            Return Me.IsNull(Me._campionatiTable.NoteColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNoteNull()
-            Me(Me._campionatiTable.DescriptionColumn) = Global.System.Convert.DBNull
+            Me(Me._campionatiTable.NoteColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -192,13 +192,13 @@ Partial Public Class DBARF_DataSet
         Public Property CodOperatore() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._codiciCaschettiTable.GetValueColumn()),Integer)
+                    Return CType(Me(Me._codiciCaschettiTable.GetCodOperatoreColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'CodOperatore' nella tabella 'CodiciCaschetti' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._codiciCaschettiTable.GetValueColumn()) = value
+                Me(Me._codiciCaschettiTable.GetCodOperatoreColumn()) = value
             End Set
         End Property
         
@@ -207,13 +207,13 @@ Partial Public Class DBARF_DataSet
         Public Property CodCaschetto() As String
             Get
                 Try 
-                    Return CType(Me(Me._codiciCaschettiTable.GetCodeColumn()),String)
+                    Return CType(Me(Me._codiciCaschettiTable.GetCodCaschettoColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'CodCaschetto' nella tabella 'CodiciCaschetti' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._codiciCaschettiTable.GetCodeColumn()) = value
+                Me(Me._codiciCaschettiTable.GetCodCaschettoColumn()) = value
             End Set
         End Property
         
@@ -222,13 +222,13 @@ Partial Public Class DBARF_DataSet
         Public Property Predefinito() As Boolean
             Get
                 Try 
-                    Return CType(Me(Me._codiciCaschettiTable.GetActiveColumn()),Boolean)
+                    Return CType(Me(Me._codiciCaschettiTable.GetPredefinitoColumn()),Boolean)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Predefinito' nella tabella 'CodiciCaschetti' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._codiciCaschettiTable.GetActiveColumn()) = value
+                Me(Me._codiciCaschettiTable.GetPredefinitoColumn()) = value
             End Set
         End Property
         
@@ -246,37 +246,37 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodOperatoreNull() As Boolean
-            Return Me.IsNull(Me._codiciCaschettiTable.GetValueColumn())
+            Return Me.IsNull(Me._codiciCaschettiTable.GetCodOperatoreColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodOperatoreNull()
-            Me(Me._codiciCaschettiTable.GetValueColumn()) = Global.System.Convert.DBNull
+            Me(Me._codiciCaschettiTable.GetCodOperatoreColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodCaschettoNull() As Boolean
-            Return Me.IsNull(Me._codiciCaschettiTable.GetCodeColumn())
+            Return Me.IsNull(Me._codiciCaschettiTable.GetCodCaschettoColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodCaschettoNull()
-            Me(Me._codiciCaschettiTable.GetCodeColumn()) = Global.System.Convert.DBNull
+            Me(Me._codiciCaschettiTable.GetCodCaschettoColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsPredefinitoNull() As Boolean
-            Return Me.IsNull(Me._codiciCaschettiTable.GetActiveColumn())
+            Return Me.IsNull(Me._codiciCaschettiTable.GetPredefinitoColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetPredefinitoNull()
-            Me(Me._codiciCaschettiTable.GetActiveColumn()) = Global.System.Convert.DBNull
+            Me(Me._codiciCaschettiTable.GetPredefinitoColumn()) = Global.System.Convert.DBNull
         End Sub
     End Class
     
@@ -299,10 +299,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDComune() As Integer
             Get
-                Return CType(Me(Me._comuniTable.IdColumn),Integer)
+                Return CType(Me(Me._comuniTable.IDComuneColumn),Integer)
             End Get
             Set
-                Me(Me._comuniTable.IdColumn) = value
+                Me(Me._comuniTable.IDComuneColumn) = value
             End Set
         End Property
         
@@ -311,13 +311,13 @@ Partial Public Class DBARF_DataSet
         Public Property codComune() As String
             Get
                 Try 
-                    Return CType(Me(Me._comuniTable.NameColumn),String)
+                    Return CType(Me(Me._comuniTable.codComuneColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'codComune' nella tabella 'Comuni' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._comuniTable.NameColumn) = value
+                Me(Me._comuniTable.codComuneColumn) = value
             End Set
         End Property
         
@@ -328,11 +328,11 @@ Partial Public Class DBARF_DataSet
                 If Me.IsDenominazioneNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me._comuniTable.CodeColumn),String)
+                    Return CType(Me(Me._comuniTable.DenominazioneColumn),String)
                 End If
             End Get
             Set
-                Me(Me._comuniTable.CodeColumn) = value
+                Me(Me._comuniTable.DenominazioneColumn) = value
             End Set
         End Property
         
@@ -341,13 +341,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDProvincia() As String
             Get
                 Try 
-                    Return CType(Me(Me._comuniTable.ProvinceIdColumn),String)
+                    Return CType(Me(Me._comuniTable.IDProvinciaColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDProvincia' nella tabella 'Comuni' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._comuniTable.ProvinceIdColumn) = value
+                Me(Me._comuniTable.IDProvinciaColumn) = value
             End Set
         End Property
         
@@ -365,37 +365,37 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IscodComuneNull() As Boolean
-            Return Me.IsNull(Me._comuniTable.NameColumn)
+            Return Me.IsNull(Me._comuniTable.codComuneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetcodComuneNull()
-            Me(Me._comuniTable.NameColumn) = Global.System.Convert.DBNull
+            Me(Me._comuniTable.codComuneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDenominazioneNull() As Boolean
-            Return Me.IsNull(Me._comuniTable.CodeColumn)
+            Return Me.IsNull(Me._comuniTable.DenominazioneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDenominazioneNull()
-            Me(Me._comuniTable.CodeColumn) = Global.System.Convert.DBNull
+            Me(Me._comuniTable.DenominazioneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDProvinciaNull() As Boolean
-            Return Me.IsNull(Me._comuniTable.ProvinceIdColumn)
+            Return Me.IsNull(Me._comuniTable.IDProvinciaColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDProvinciaNull()
-            Me(Me._comuniTable.ProvinceIdColumn) = Global.System.Convert.DBNull
+            Me(Me._comuniTable.IDProvinciaColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -468,10 +468,10 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDFrazione() As Integer
             Get
-                Return CType(Me(Me._frazioniPaesiTable.GetKeyColumn()),Integer)
+                Return CType(Me(Me._frazioniPaesiTable.GetIDFrazioneColumn()),Integer)
             End Get
             Set
-                Me(Me._frazioniPaesiTable.GetKeyColumn()) = value
+                Me(Me._frazioniPaesiTable.GetIDFrazioneColumn()) = value
             End Set
         End Property
         
@@ -482,11 +482,11 @@ Partial Public Class DBARF_DataSet
                 If Me.IsDenominazioneNull Then
                     Return String.Empty
                 Else
-                    Return CType(Me(Me._frazioniPaesiTable.GetNameColumn()),String)
+                    Return CType(Me(Me._frazioniPaesiTable.GetDenominazioneColumn()),String)
                 End If
             End Get
             Set
-                Me(Me._frazioniPaesiTable.GetNameColumn()) = value
+                Me(Me._frazioniPaesiTable.GetDenominazioneColumn()) = value
             End Set
         End Property
         
@@ -495,13 +495,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDComune() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._frazioniPaesiTable.GetSequenceColumn()),Integer)
+                    Return CType(Me(Me._frazioniPaesiTable.GetIDComuneColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDComune' nella tabella 'FrazioniPaesi' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._frazioniPaesiTable.GetSequenceColumn()) = value
+                Me(Me._frazioniPaesiTable.GetIDComuneColumn()) = value
             End Set
         End Property
         
@@ -519,25 +519,25 @@ Partial Public Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDenominazioneNull() As Boolean
-            Return Me.IsNull(Me._frazioniPaesiTable.GetNameColumn())
+            Return Me.IsNull(Me._frazioniPaesiTable.GetDenominazioneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDenominazioneNull()
-            Me(Me._frazioniPaesiTable.GetNameColumn()) = Global.System.Convert.DBNull
+            Me(Me._frazioniPaesiTable.GetDenominazioneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDComuneNull() As Boolean
-            Return Me.IsNull(Me._frazioniPaesiTable.GetSequenceColumn())
+            Return Me.IsNull(Me._frazioniPaesiTable.GetIDComuneColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDComuneNull()
-            Me(Me._frazioniPaesiTable.GetSequenceColumn()) = Global.System.Convert.DBNull
+            Me(Me._frazioniPaesiTable.GetIDComuneColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -612,13 +612,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDObiettivoPreso() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obietSquadraTable.ObjectiveIdColumn),Integer)
+                    Return CType(Me(Me._obietSquadraTable.IDObiettivoPresoColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDObiettivoPreso' nella tabella 'ObietSquadra' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._obietSquadraTable.ObjectiveIdColumn) = value
+                Me(Me._obietSquadraTable.IDObiettivoPresoColumn) = value
             End Set
         End Property
         
@@ -627,13 +627,13 @@ Partial Public Class DBARF_DataSet
         Public Property NumCecColpiti() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obietSquadraTable.TeamIdColumn),Integer)
+                    Return CType(Me(Me._obietSquadraTable.NumCecColpitiColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'NumCecColpiti' nella tabella 'ObietSquadra' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._obietSquadraTable.TeamIdColumn) = value
+                Me(Me._obietSquadraTable.NumCecColpitiColumn) = value
             End Set
         End Property
         
@@ -642,13 +642,13 @@ Partial Public Class DBARF_DataSet
         Public Property IDSquadra() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obietSquadraTable.OperationIdColumn),Integer)
+                    Return CType(Me(Me._obietSquadraTable.IDSquadraColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'IDSquadra' nella tabella 'ObietSquadra' è DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._obietSquadraTable.OperationIdColumn) = value
+                Me(Me._obietSquadraTable.IDSquadraColumn) = value
             End Set
         End Property
         

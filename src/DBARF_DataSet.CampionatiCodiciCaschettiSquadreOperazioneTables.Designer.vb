@@ -16,11 +16,11 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(Global.StringResources.ResolveString(803252050))
-            Me._dateOneColumn = MyBase.Columns(Global.StringResources.ResolveString(803256090))
-            Me._dateTwoColumn = MyBase.Columns(Global.StringResources.ResolveString(803256078))
-            Me._dateThreeColumn = MyBase.Columns(Global.StringResources.ResolveString(803255549))
+            Me._dataCreazioneColumn = MyBase.Columns(Global.StringResources.ResolveString(803256090))
+            Me._dataInizioColumn = MyBase.Columns(Global.StringResources.ResolveString(803256078))
+            Me._dataFineColumn = MyBase.Columns(Global.StringResources.ResolveString(803255549))
             Me._nameColumn = MyBase.Columns(Global.StringResources.ResolveString(803255534))
-            Me._descriptionColumn = MyBase.Columns(Global.StringResources.ResolveString(803255505))
+            Me._noteColumn = MyBase.Columns(Global.StringResources.ResolveString(803255505))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -28,21 +28,21 @@ Partial Public Class DBARF_DataSet
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803252050), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._dateOneColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256090), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._dateOneColumn)
-            Me._dateTwoColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256078), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._dateTwoColumn)
-            Me._dateThreeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._dateThreeColumn)
+            Me._dataCreazioneColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256090), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataCreazioneColumn)
+            Me._dataInizioColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803256078), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataInizioColumn)
+            Me._dataFineColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataFineColumn)
             Me._nameColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255534), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._nameColumn)
-            Me._descriptionColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._descriptionColumn)
+            Me._noteColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._noteColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
             Me._nameColumn.MaxLength = 255
-            Me._descriptionColumn.MaxLength = 536870910
+            Me._noteColumn.MaxLength = 536870910
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -171,11 +171,11 @@ Partial Public Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _valueColumn As Global.System.Data.DataColumn
+        Private _codOperatoreColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
+        Private _codCaschettoColumn As Global.System.Data.DataColumn
         
-        Private _activeColumn As Global.System.Data.DataColumn
+        Private _predefinitoColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -216,16 +216,16 @@ Partial Public Class DBARF_DataSet
             Return Me._idColumn
         End Function
         
-        Public Function GetValueColumn() As Global.System.Data.DataColumn
-            Return Me._valueColumn
+        Public Function GetCodOperatoreColumn() As Global.System.Data.DataColumn
+            Return Me._codOperatoreColumn
         End Function
         
-        Public Function GetCodeColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn
+        Public Function GetCodCaschettoColumn() As Global.System.Data.DataColumn
+            Return Me._codCaschettoColumn
         End Function
         
-        Public Function GetActiveColumn() As Global.System.Data.DataColumn
-            Return Me._activeColumn
+        Public Function GetPredefinitoColumn() As Global.System.Data.DataColumn
+            Return Me._predefinitoColumn
         End Function
         
         Public Function GetRowCount() As Integer
@@ -291,9 +291,9 @@ Partial Public Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(Global.StringResources.ResolveString(803254887))
-            Me._valueColumn = MyBase.Columns(Global.StringResources.ResolveString(803250818))
-            Me._codeColumn = MyBase.Columns(Global.StringResources.ResolveString(803254878))
-            Me._activeColumn = MyBase.Columns(Global.StringResources.ResolveString(803254851))
+            Me._codOperatoreColumn = MyBase.Columns(Global.StringResources.ResolveString(803250818))
+            Me._codCaschettoColumn = MyBase.Columns(Global.StringResources.ResolveString(803254878))
+            Me._predefinitoColumn = MyBase.Columns(Global.StringResources.ResolveString(803254851))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -301,17 +301,17 @@ Partial Public Class DBARF_DataSet
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254887), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._valueColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803250818), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._valueColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254878), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
-            Me._activeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254851), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._activeColumn)
+            Me._codOperatoreColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803250818), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codOperatoreColumn)
+            Me._codCaschettoColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254878), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._codCaschettoColumn)
+            Me._predefinitoColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254851), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._predefinitoColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AutoIncrement = true
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
-            Me._codeColumn.MaxLength = 50
+            Me._codCaschettoColumn.MaxLength = 50
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -463,23 +463,23 @@ Partial Public Class DBARF_DataSet
     Partial Public Class SquadreOperazioneDataTable
         Inherits Global.System.Data.TypedTableBase(Of SquadreOperazioneRow)
         
-        Private _firstColumn As Global.System.Data.DataColumn
+        Private _idSquadraColumn As Global.System.Data.DataColumn
         
-        Private _secondColumn As Global.System.Data.DataColumn
+        Private _codSquadraColumn As Global.System.Data.DataColumn
         
-        Private _firstIdColumn As Global.System.Data.DataColumn
+        Private _numRiconColumn As Global.System.Data.DataColumn
         
-        Private _fourthColumn As Global.System.Data.DataColumn
+        Private _numAltroPunteggioColumn As Global.System.Data.DataColumn
         
-        Private _fifthColumn As Global.System.Data.DataColumn
+        Private _numPenaltyColumn As Global.System.Data.DataColumn
         
         Private _noteColumn As Global.System.Data.DataColumn
         
-        Private _flagColumn As Global.System.Data.DataColumn
+        Private _ritirataColumn As Global.System.Data.DataColumn
         
-        Private _eighthColumn As Global.System.Data.DataColumn
+        Private _idOperazioneColumn As Global.System.Data.DataColumn
         
-        Private _fifthIdColumn As Global.System.Data.DataColumn
+        Private _idObiettivoColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -516,40 +516,40 @@ Partial Public Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function GetFirstColumn() As Global.System.Data.DataColumn
-            Return Me._firstColumn
+        Public Function GetIDSquadraColumn() As Global.System.Data.DataColumn
+            Return Me._idSquadraColumn
         End Function
         
-        Public Function GetSecondColumn() As Global.System.Data.DataColumn
-            Return Me._secondColumn
+        Public Function GetCodSquadraColumn() As Global.System.Data.DataColumn
+            Return Me._codSquadraColumn
         End Function
         
-        Public Function GetThirdColumn() As Global.System.Data.DataColumn
-            Return Me._firstIdColumn
+        Public Function GetNumRiconColumn() As Global.System.Data.DataColumn
+            Return Me._numRiconColumn
         End Function
         
-        Public Function GetFourthColumn() As Global.System.Data.DataColumn
-            Return Me._fourthColumn
+        Public Function GetNumAltroPunteggioColumn() As Global.System.Data.DataColumn
+            Return Me._numAltroPunteggioColumn
         End Function
         
-        Public Function GetFifthColumn() As Global.System.Data.DataColumn
-            Return Me._fifthColumn
+        Public Function GetNumPenaltyColumn() As Global.System.Data.DataColumn
+            Return Me._numPenaltyColumn
         End Function
         
-        Public Function GetSixthColumn() As Global.System.Data.DataColumn
+        Public Function GetNoteColumn() As Global.System.Data.DataColumn
             Return Me._noteColumn
         End Function
         
-        Public Function GetSeventhColumn() As Global.System.Data.DataColumn
-            Return Me._flagColumn
+        Public Function GetRitirataColumn() As Global.System.Data.DataColumn
+            Return Me._ritirataColumn
         End Function
         
-        Public Function GetEighthColumn() As Global.System.Data.DataColumn
-            Return Me._eighthColumn
+        Public Function GetIDOperazioneColumn() As Global.System.Data.DataColumn
+            Return Me._idOperazioneColumn
         End Function
         
-        Public Function GetNinthColumn() As Global.System.Data.DataColumn
-            Return Me._fifthIdColumn
+        Public Function GetIDObiettivoColumn() As Global.System.Data.DataColumn
+            Return Me._idObiettivoColumn
         End Function
         
         Public Function GetRowCount() As Integer

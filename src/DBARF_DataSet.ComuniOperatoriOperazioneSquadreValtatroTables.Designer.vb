@@ -14,8 +14,8 @@ Partial Public Class DBARF_DataSet
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns(Global.StringResources.ResolveString(803254503))
             Me._codeColumn = MyBase.Columns(Global.StringResources.ResolveString(803254480))
-            Me._codeColumn2 = MyBase.Columns(Global.StringResources.ResolveString(803254464))
-            Me._abbreviationColumn = MyBase.Columns(Global.StringResources.ResolveString(803254452))
+            Me._denominazioneColumn = MyBase.Columns(Global.StringResources.ResolveString(803254464))
+            Me._idProvinciaColumn = MyBase.Columns(Global.StringResources.ResolveString(803254452))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -25,16 +25,16 @@ Partial Public Class DBARF_DataSet
             MyBase.Columns.Add(Me._idColumn)
             Me._codeColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254480), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._codeColumn)
-            Me._codeColumn2 = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254464), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn2)
-            Me._abbreviationColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._abbreviationColumn)
+            Me._denominazioneColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254464), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._denominazioneColumn)
+            Me._idProvinciaColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idProvinciaColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(Global.StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
             Me._codeColumn.MaxLength = 8
-            Me._codeColumn2.MaxLength = 40
-            Me._abbreviationColumn.MaxLength = 8
+            Me._denominazioneColumn.MaxLength = 40
+            Me._idProvinciaColumn.MaxLength = 8
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -180,7 +180,7 @@ Partial Public Class DBARF_DataSet
         
         Private _endDateColumn As Global.System.Data.DataColumn
         
-        Private _countColumn As Global.System.Data.DataColumn
+        Private _numColpiColumn As Global.System.Data.DataColumn
         
         Private _noteColumn As Global.System.Data.DataColumn
         
@@ -221,31 +221,31 @@ Partial Public Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function IDOperatoreColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function OperatoriValtatroIdColumn() As Global.System.Data.DataColumn
+        Public Function CodOperatoreColumn() As Global.System.Data.DataColumn
             Return Me._operatoriValtatroIdColumn
         End Function
         
-        Public Function StartDateColumn() As Global.System.Data.DataColumn
+        Public Function DataInizioColumn() As Global.System.Data.DataColumn
             Return Me._startDateColumn
         End Function
         
-        Public Function EndDateColumn() As Global.System.Data.DataColumn
+        Public Function DataFineColumn() As Global.System.Data.DataColumn
             Return Me._endDateColumn
         End Function
         
-        Public Function CountColumn() As Global.System.Data.DataColumn
-            Return Me._countColumn
+        Public Function NumColpiColumn() As Global.System.Data.DataColumn
+            Return Me._numColpiColumn
         End Function
         
         Public Function NoteColumn() As Global.System.Data.DataColumn
             Return Me._noteColumn
         End Function
         
-        Public Function SquadraIdColumn() As Global.System.Data.DataColumn
+        Public Function IDSquadraColumn() As Global.System.Data.DataColumn
             Return Me._squadraIdColumn
         End Function
         
@@ -318,7 +318,7 @@ Partial Public Class DBARF_DataSet
             Me._operatoriValtatroIdColumn = MyBase.Columns(Global.StringResources.ResolveString(803250818))
             Me._startDateColumn = MyBase.Columns(Global.StringResources.ResolveString(803256078))
             Me._endDateColumn = MyBase.Columns(Global.StringResources.ResolveString(803255549))
-            Me._countColumn = MyBase.Columns(Global.StringResources.ResolveString(803244956))
+            Me._numColpiColumn = MyBase.Columns(Global.StringResources.ResolveString(803244956))
             Me._noteColumn = MyBase.Columns(Global.StringResources.ResolveString(803255505))
             Me._squadraIdColumn = MyBase.Columns(Global.StringResources.ResolveString(803251053))
         End Sub
@@ -334,8 +334,8 @@ Partial Public Class DBARF_DataSet
             MyBase.Columns.Add(Me._startDateColumn)
             Me._endDateColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._endDateColumn)
-            Me._countColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803244956), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._countColumn)
+            Me._numColpiColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803244956), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numColpiColumn)
             Me._noteColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._noteColumn)
             Me._squadraIdColumn = New Global.System.Data.DataColumn(Global.StringResources.ResolveString(803251053), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
@@ -513,37 +513,37 @@ Partial Public Class DBARF_DataSet
         
         Private _nameColumn As Global.System.Data.DataColumn
         
-        Private _shortNameColumn As Global.System.Data.DataColumn
+        Private _idProvinciaColumn As Global.System.Data.DataColumn
         
-        Private _rankColumn As Global.System.Data.DataColumn
+        Private _idComuneColumn As Global.System.Data.DataColumn
         
-        Private _pointsColumn As Global.System.Data.DataColumn
+        Private _idFrazioneColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn6 As Global.System.Data.DataColumn
+        Private _idViaColumn As Global.System.Data.DataColumn
         
-        Private _firstCityColumn As Global.System.Data.DataColumn
+        Private _telefonoColumn As Global.System.Data.DataColumn
         
-        Private _secondCityColumn As Global.System.Data.DataColumn
+        Private _cellulareColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn9 As Global.System.Data.DataColumn
+        Private _emailColumn As Global.System.Data.DataColumn
         
-        Private _fourthCityColumn As Global.System.Data.DataColumn
+        Private _nomeRefColumn As Global.System.Data.DataColumn
         
-        Private _fifthCityColumn As Global.System.Data.DataColumn
+        Private _idProvinciaRefColumn As Global.System.Data.DataColumn
         
-        Private _drawsColumn As Global.System.Data.DataColumn
+        Private _idComuneRefColumn As Global.System.Data.DataColumn
         
-        Private _lossesColumn As Global.System.Data.DataColumn
+        Private _idFrazioneRefColumn As Global.System.Data.DataColumn
         
-        Private _goalsColumn As Global.System.Data.DataColumn
+        Private _idViaRefColumn As Global.System.Data.DataColumn
         
-        Private _coachColumn As Global.System.Data.DataColumn
+        Private _telRefColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn16 As Global.System.Data.DataColumn
+        Private _cellRefColumn As Global.System.Data.DataColumn
         
-        Private _squadraValtatroColumn17 As Global.System.Data.DataColumn
+        Private _emailRefColumn As Global.System.Data.DataColumn
         
-        Private _descriptionColumn As Global.System.Data.DataColumn
+        Private _noteColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -580,72 +580,72 @@ Partial Public Class DBARF_DataSet
             Me.InitializeColumns
         End Sub
         
-        Public Function SquadraValtatroColumn1() As Global.System.Data.DataColumn
+        Public Function CodSquadraColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function SquadraValtatroColumn2() As Global.System.Data.DataColumn
+        Public Function NomeColumn() As Global.System.Data.DataColumn
             Return Me._nameColumn
         End Function
         
-        Public Function SquadraValtatroColumn3() As Global.System.Data.DataColumn
-            Return Me._shortNameColumn
+        Public Function IDProvinciaColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaColumn
         End Function
         
-        Public Function SquadraValtatroColumn4() As Global.System.Data.DataColumn
-            Return Me._rankColumn
+        Public Function IDComuneColumn() As Global.System.Data.DataColumn
+            Return Me._idComuneColumn
         End Function
         
-        Public Function SquadraValtatroColumn5() As Global.System.Data.DataColumn
-            Return Me._pointsColumn
+        Public Function IDFrazioneColumn() As Global.System.Data.DataColumn
+            Return Me._idFrazioneColumn
         End Function
         
-        Public Function SquadraValtatroColumn6() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn6
+        Public Function IDViaColumn() As Global.System.Data.DataColumn
+            Return Me._idViaColumn
         End Function
         
-        Public Function SquadraValtatroColumn7() As Global.System.Data.DataColumn
-            Return Me._firstCityColumn
+        Public Function TelefonoColumn() As Global.System.Data.DataColumn
+            Return Me._telefonoColumn
         End Function
         
-        Public Function SquadraValtatroColumn8() As Global.System.Data.DataColumn
-            Return Me._secondCityColumn
+        Public Function CellulareColumn() As Global.System.Data.DataColumn
+            Return Me._cellulareColumn
         End Function
         
-        Public Function SquadraValtatroColumn9() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn9
+        Public Function EmailColumn() As Global.System.Data.DataColumn
+            Return Me._emailColumn
         End Function
         
-        Public Function SquadraValtatroColumn10() As Global.System.Data.DataColumn
-            Return Me._fourthCityColumn
+        Public Function NomeRefColumn() As Global.System.Data.DataColumn
+            Return Me._nomeRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn11() As Global.System.Data.DataColumn
-            Return Me._fifthCityColumn
+        Public Function IDProvinciaRefColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn12() As Global.System.Data.DataColumn
-            Return Me._drawsColumn
+        Public Function IDComuneRefColumn() As Global.System.Data.DataColumn
+            Return Me._idComuneRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn13() As Global.System.Data.DataColumn
-            Return Me._lossesColumn
+        Public Function IDFrazioneRefColumn() As Global.System.Data.DataColumn
+            Return Me._idFrazioneRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn14() As Global.System.Data.DataColumn
-            Return Me._goalsColumn
+        Public Function IDViaRefColumn() As Global.System.Data.DataColumn
+            Return Me._idViaRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn15() As Global.System.Data.DataColumn
-            Return Me._coachColumn
+        Public Function TelRefColumn() As Global.System.Data.DataColumn
+            Return Me._telRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn16() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn16
+        Public Function CellRefColumn() As Global.System.Data.DataColumn
+            Return Me._cellRefColumn
         End Function
         
-        Public Function SquadraValtatroColumn17() As Global.System.Data.DataColumn
-            Return Me._squadraValtatroColumn17
+        Public Function EmailRefColumn() As Global.System.Data.DataColumn
+            Return Me._emailRefColumn
         End Function
         
     End Class

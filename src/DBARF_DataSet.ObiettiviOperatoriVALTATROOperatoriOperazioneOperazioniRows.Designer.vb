@@ -21,37 +21,37 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDObiettivoPresoNull() As Boolean
-            Return Me.IsNull(Me._obietSquadraTable.ObjectiveIdColumn)
+            Return Me.IsNull(Me._obietSquadraTable.IDObiettivoPresoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDObiettivoPresoNull()
-            Me(Me._obietSquadraTable.ObjectiveIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obietSquadraTable.IDObiettivoPresoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNumCecColpitiNull() As Boolean
-            Return Me.IsNull(Me._obietSquadraTable.TeamIdColumn)
+            Return Me.IsNull(Me._obietSquadraTable.NumCecColpitiColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNumCecColpitiNull()
-            Me(Me._obietSquadraTable.TeamIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obietSquadraTable.NumCecColpitiColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDSquadraNull() As Boolean
-            Return Me.IsNull(Me._obietSquadraTable.OperationIdColumn)
+            Return Me.IsNull(Me._obietSquadraTable.IDSquadraColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDSquadraNull()
-            Me(Me._obietSquadraTable.OperationIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obietSquadraTable.IDSquadraColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     
@@ -74,10 +74,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDObiettivo() As Integer
             Get
-                Return CType(Me(Me._obiettiviTable.GetIdColumn),Integer)
+                Return CType(Me(Me._obiettiviTable.GetIDObiettivoColumn),Integer)
             End Get
             Set
-                Me(Me._obiettiviTable.GetIdColumn) = value
+                Me(Me._obiettiviTable.GetIDObiettivoColumn) = value
             End Set
         End Property
         
@@ -86,13 +86,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property PuntiObiettivo() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obiettiviTable.GetSequenceColumn),Integer)
+                    Return CType(Me(Me._obiettiviTable.GetPuntiObiettivoColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803245183), e)
                 End Try
             End Get
             Set
-                Me(Me._obiettiviTable.GetSequenceColumn) = value
+                Me(Me._obiettiviTable.GetPuntiObiettivoColumn) = value
             End Set
         End Property
         
@@ -101,13 +101,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property PuntiCecchino() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obiettiviTable.GetPointsColumn),Integer)
+                    Return CType(Me(Me._obiettiviTable.GetPuntiCecchinoColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803245100), e)
                 End Try
             End Get
             Set
-                Me(Me._obiettiviTable.GetPointsColumn) = value
+                Me(Me._obiettiviTable.GetPuntiCecchinoColumn) = value
             End Set
         End Property
         
@@ -116,13 +116,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property IDOperazione() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._obiettiviTable.GetOperazioniIdColumn),Integer)
+                    Return CType(Me(Me._obiettiviTable.GetIDOperazioneColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803245522), e)
                 End Try
             End Get
             Set
-                Me(Me._obiettiviTable.GetOperazioniIdColumn) = value
+                Me(Me._obiettiviTable.GetIDOperazioneColumn) = value
             End Set
         End Property
         
@@ -140,37 +140,37 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsPuntiObiettivoNull() As Boolean
-            Return Me.IsNull(Me._obiettiviTable.GetSequenceColumn)
+            Return Me.IsNull(Me._obiettiviTable.GetPuntiObiettivoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetPuntiObiettivoNull()
-            Me(Me._obiettiviTable.GetSequenceColumn) = Global.System.Convert.DBNull
+            Me(Me._obiettiviTable.GetPuntiObiettivoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsPuntiCecchinoNull() As Boolean
-            Return Me.IsNull(Me._obiettiviTable.GetPointsColumn)
+            Return Me.IsNull(Me._obiettiviTable.GetPuntiCecchinoColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetPuntiCecchinoNull()
-            Me(Me._obiettiviTable.GetPointsColumn) = Global.System.Convert.DBNull
+            Me(Me._obiettiviTable.GetPuntiCecchinoColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDOperazioneNull() As Boolean
-            Return Me.IsNull(Me._obiettiviTable.GetOperazioniIdColumn)
+            Return Me.IsNull(Me._obiettiviTable.GetIDOperazioneColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDOperazioneNull()
-            Me(Me._obiettiviTable.GetOperazioniIdColumn) = Global.System.Convert.DBNull
+            Me(Me._obiettiviTable.GetIDOperazioneColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -213,10 +213,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property CodOperatore() As Integer
             Get
-                Return CType(Me(Me.tableOperatoriVALTATRO.IdColumn),Integer)
+                Return CType(Me(Me.tableOperatoriVALTATRO.CodOperatoreColumn),Integer)
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.IdColumn) = value
+                Me(Me.tableOperatoriVALTATRO.CodOperatoreColumn) = value
             End Set
         End Property
         
@@ -225,13 +225,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property Nome() As String
             Get
                 Try 
-                    Return CType(Me(Me.tableOperatoriVALTATRO.FirstColumn),String)
+                    Return CType(Me(Me.tableOperatoriVALTATRO.NomeColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244792), e)
                 End Try
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.FirstColumn) = value
+                Me(Me.tableOperatoriVALTATRO.NomeColumn) = value
             End Set
         End Property
         
@@ -240,13 +240,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property CodSquadra() As Integer
             Get
                 Try 
-                    Return CType(Me(Me.tableOperatoriVALTATRO.SecondColumn),Integer)
+                    Return CType(Me(Me.tableOperatoriVALTATRO.CodSquadraColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244724), e)
                 End Try
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.SecondColumn) = value
+                Me(Me.tableOperatoriVALTATRO.CodSquadraColumn) = value
             End Set
         End Property
         
@@ -255,13 +255,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property CodOperatoreValtatro() As Integer
             Get
                 Try 
-                    Return CType(Me(Me.tableOperatoriVALTATRO.ThirdColumn),Integer)
+                    Return CType(Me(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244634), e)
                 End Try
             End Get
             Set
-                Me(Me.tableOperatoriVALTATRO.ThirdColumn) = value
+                Me(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn) = value
             End Set
         End Property
         
@@ -279,37 +279,37 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNomeNull() As Boolean
-            Return Me.IsNull(Me.tableOperatoriVALTATRO.FirstColumn)
+            Return Me.IsNull(Me.tableOperatoriVALTATRO.NomeColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNomeNull()
-            Me(Me.tableOperatoriVALTATRO.FirstColumn) = Global.System.Convert.DBNull
+            Me(Me.tableOperatoriVALTATRO.NomeColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodSquadraNull() As Boolean
-            Return Me.IsNull(Me.tableOperatoriVALTATRO.SecondColumn)
+            Return Me.IsNull(Me.tableOperatoriVALTATRO.CodSquadraColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodSquadraNull()
-            Me(Me.tableOperatoriVALTATRO.SecondColumn) = Global.System.Convert.DBNull
+            Me(Me.tableOperatoriVALTATRO.CodSquadraColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodOperatoreValtatroNull() As Boolean
-            Return Me.IsNull(Me.tableOperatoriVALTATRO.ThirdColumn)
+            Return Me.IsNull(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodOperatoreValtatroNull()
-            Me(Me.tableOperatoriVALTATRO.ThirdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableOperatoriVALTATRO.CodOperatoreValtatroColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -352,10 +352,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDOperatore() As Integer
             Get
-                Return CType(Me(Me._operatoriOperazioneTable.IdColumn),Integer)
+                Return CType(Me(Me._operatoriOperazioneTable.IDOperatoreColumn),Integer)
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.IdColumn) = value
+                Me(Me._operatoriOperazioneTable.IDOperatoreColumn) = value
             End Set
         End Property
         
@@ -364,13 +364,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property CodOperatore() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn),Integer)
+                    Return CType(Me(Me._operatoriOperazioneTable.CodOperatoreColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244898), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn) = value
+                Me(Me._operatoriOperazioneTable.CodOperatoreColumn) = value
             End Set
         End Property
         
@@ -379,13 +379,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataInizio() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.StartDateColumn),Date)
+                    Return CType(Me(Me._operatoriOperazioneTable.DataInizioColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244815), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.StartDateColumn) = value
+                Me(Me._operatoriOperazioneTable.DataInizioColumn) = value
             End Set
         End Property
         
@@ -394,13 +394,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataFine() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.EndDateColumn),Date)
+                    Return CType(Me(Me._operatoriOperazioneTable.DataFineColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244214), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.EndDateColumn) = value
+                Me(Me._operatoriOperazioneTable.DataFineColumn) = value
             End Set
         End Property
         
@@ -409,13 +409,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property NumColpi() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.CountColumn),Integer)
+                    Return CType(Me(Me._operatoriOperazioneTable.NumColpiColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244127), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.CountColumn) = value
+                Me(Me._operatoriOperazioneTable.NumColpiColumn) = value
             End Set
         End Property
         
@@ -439,13 +439,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property IDSquadra() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._operatoriOperazioneTable.SquadraIdColumn),Integer)
+                    Return CType(Me(Me._operatoriOperazioneTable.IDSquadraColumn),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244469), e)
                 End Try
             End Get
             Set
-                Me(Me._operatoriOperazioneTable.SquadraIdColumn) = value
+                Me(Me._operatoriOperazioneTable.IDSquadraColumn) = value
             End Set
         End Property
         
@@ -474,49 +474,49 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsCodOperatoreNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.CodOperatoreColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetCodOperatoreNull()
-            Me(Me._operatoriOperazioneTable.OperatoriValtatroIdColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.CodOperatoreColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataInizioNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.StartDateColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.DataInizioColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataInizioNull()
-            Me(Me._operatoriOperazioneTable.StartDateColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.DataInizioColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsDataFineNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.EndDateColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.DataFineColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetDataFineNull()
-            Me(Me._operatoriOperazioneTable.EndDateColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.DataFineColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsNumColpiNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.CountColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.NumColpiColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetNumColpiNull()
-            Me(Me._operatoriOperazioneTable.CountColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.NumColpiColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -534,13 +534,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsIDSquadraNull() As Boolean
-            Return Me.IsNull(Me._operatoriOperazioneTable.SquadraIdColumn)
+            Return Me.IsNull(Me._operatoriOperazioneTable.IDSquadraColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetIDSquadraNull()
-            Me(Me._operatoriOperazioneTable.SquadraIdColumn) = Global.System.Convert.DBNull
+            Me(Me._operatoriOperazioneTable.IDSquadraColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     
@@ -563,10 +563,10 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property IDOperazione() As Integer
             Get
-                Return CType(Me(Me._operazioniTable.IdColumn),Integer)
+                Return CType(Me(Me._operazioniTable.IDOperazioneColumn),Integer)
             End Get
             Set
-                Me(Me._operazioniTable.IdColumn) = value
+                Me(Me._operazioniTable.IDOperazioneColumn) = value
             End Set
         End Property
         
@@ -575,13 +575,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataCreazione() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.StartDateColumn),Date)
+                    Return CType(Me(Me._operazioniTable.DataCreazioneColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243591), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.StartDateColumn) = value
+                Me(Me._operazioniTable.DataCreazioneColumn) = value
             End Set
         End Property
         
@@ -590,13 +590,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataInizio() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.EndDateColumn),Date)
+                    Return CType(Me(Me._operazioniTable.DataInizioColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803244020), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.EndDateColumn) = value
+                Me(Me._operazioniTable.DataInizioColumn) = value
             End Set
         End Property
         
@@ -605,13 +605,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property DataFine() As Date
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.DeadlineColumn),Date)
+                    Return CType(Me(Me._operazioniTable.DataFineColumn),Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243940), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.DeadlineColumn) = value
+                Me(Me._operazioniTable.DataFineColumn) = value
             End Set
         End Property
         
@@ -620,13 +620,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property TipoOperazione() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.TitleColumn),String)
+                    Return CType(Me(Me._operazioniTable.TipoOperazioneColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243862), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.TitleColumn) = value
+                Me(Me._operazioniTable.TipoOperazioneColumn) = value
             End Set
         End Property
         
@@ -635,13 +635,13 @@ Partial Public NotInheritable Class DBARF_DataSet
         Public Property NomeOperazione() As String
             Get
                 Try 
-                    Return CType(Me(Me._operazioniTable.DescriptionColumn),String)
+                    Return CType(Me(Me._operazioniTable.NomeOperazioneColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.ResolveString(803243258), e)
                 End Try
             End Get
             Set
-                Me(Me._operazioniTable.DescriptionColumn) = value
+                Me(Me._operazioniTable.NomeOperazioneColumn) = value
             End Set
         End Property
         

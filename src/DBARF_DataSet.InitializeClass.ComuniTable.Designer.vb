@@ -13,138 +13,138 @@ Partial Public NotInheritable Class DBARF_DataSet
         Me.Namespace = StringResources.ResolveString(803247346)
         Me.EnforceConstraints = true
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
-        Me._tableOne = New CampionatiDataTable()
-        MyBase.Tables.Add(Me._tableOne)
-        Me._tableTwo = New CodiciCaschettiDataTable()
-        MyBase.Tables.Add(Me._tableTwo)
+        Me._campionatiTable = New CampionatiDataTable()
+        MyBase.Tables.Add(Me._campionatiTable)
+        Me._codiciCaschettiTable = New CodiciCaschettiDataTable()
+        MyBase.Tables.Add(Me._codiciCaschettiTable)
         Me._comuniTable = New ComuniDataTable()
         MyBase.Tables.Add(Me._comuniTable)
-        Me._tableFour = New FrazioniPaesiDataTable()
-        MyBase.Tables.Add(Me._tableFour)
-        Me._tableFive = New ObietSquadraDataTable()
-        MyBase.Tables.Add(Me._tableFive)
-        Me._tableSix = New ObiettiviDataTable()
-        MyBase.Tables.Add(Me._tableSix)
-        Me._tableSeven = New OperatoriVALTATRODataTable()
-        MyBase.Tables.Add(Me._tableSeven)
-        Me._tableEight = New OperatoriOperazioneDataTable()
-        MyBase.Tables.Add(Me._tableEight)
-        Me._tableNine = New OperazioniDataTable()
-        MyBase.Tables.Add(Me._tableNine)
-        Me._tableTen = New ProvinceDataTable()
-        MyBase.Tables.Add(Me._tableTen)
-        Me._tableEleven = New SquadreValtatroDataTable()
-        MyBase.Tables.Add(Me._tableEleven)
-        Me._tableTwelve = New SquadreOperazioneDataTable()
-        MyBase.Tables.Add(Me._tableTwelve)
-        Me._tableThirteen = New TableThirteen()
-        MyBase.Tables.Add(Me._tableThirteen)
-        Me._tableFourteen = New TableFourteen()
-        MyBase.Tables.Add(Me._tableFourteen)
+        Me._frazioniPaesiTable = New FrazioniPaesiDataTable()
+        MyBase.Tables.Add(Me._frazioniPaesiTable)
+        Me._obietSquadraTable = New ObietSquadraDataTable()
+        MyBase.Tables.Add(Me._obietSquadraTable)
+        Me._obiettiviTable = New ObiettiviDataTable()
+        MyBase.Tables.Add(Me._obiettiviTable)
+        Me._operatoriVALTATROTable = New OperatoriVALTATRODataTable()
+        MyBase.Tables.Add(Me._operatoriVALTATROTable)
+        Me._operatoriOperazioneTable = New OperatoriOperazioneDataTable()
+        MyBase.Tables.Add(Me._operatoriOperazioneTable)
+        Me._operazioniTable = New OperazioniDataTable()
+        MyBase.Tables.Add(Me._operazioniTable)
+        Me._provinceTable = New ProvinceDataTable()
+        MyBase.Tables.Add(Me._provinceTable)
+        Me._squadreValtatroTable = New SquadreValtatroDataTable()
+        MyBase.Tables.Add(Me._squadreValtatroTable)
+        Me._squadreOperazioneTable = New SquadreOperazioneDataTable()
+        MyBase.Tables.Add(Me._squadreOperazioneTable)
+        Me._toponimiTable = New TableThirteen()
+        MyBase.Tables.Add(Me._toponimiTable)
+        Me._vieTable = New TableFourteen()
+        MyBase.Tables.Add(Me._vieTable)
         Dim fkc As Global.System.Data.ForeignKeyConstraint
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._tableSeven.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableTwo.GetValueColumn()})
-        Me._tableTwo.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()})
+        Me._codiciCaschettiTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._tableSix.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._tableFive.ObjectiveIdColumn()})
-        Me._tableFive.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()})
+        Me._obietSquadraTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._tableTwelve.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._tableFive.OperationIdColumn()})
-        Me._tableFive.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()})
+        Me._obietSquadraTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._tableNine.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableSix.GetOperazioniIdColumn()})
-        Me._tableSix.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()})
+        Me._obiettiviTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._tableSeven.SecondColumn()})
-        Me._tableSeven.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()})
+        Me._operatoriVALTATROTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._tableSeven.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableEight.OperatoriValtatroIdColumn()})
-        Me._tableEight.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()})
+        Me._operatoriOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._tableTwelve.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._tableEight.SquadraIdColumn()})
-        Me._tableEight.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()})
+        Me._operatoriOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._tableNine.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableTwelve.GetEighthColumn()})
-        Me._tableTwelve.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDOperazioneColumn()})
+        Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._tableSix.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._tableTwelve.GetNinthColumn()})
-        Me._tableTwelve.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDObiettivoColumn()})
+        Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._tableTwelve.GetSecondColumn()})
-        Me._tableTwelve.Constraints.Add(fkc)
+        fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()})
+        Me._squadreOperazioneTable.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.Cascade
         fkc.DeleteRule = Global.System.Data.Rule.Cascade
         fkc.UpdateRule = Global.System.Data.Rule.Cascade
-        Me._relationOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._tableNine.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableTwelve.GetEighthColumn()}, False)
+        Me._relationOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242076), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationOne)
-        Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._tableSix.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._tableTwelve.GetNinthColumn()}, False)
+        Me._relationTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803245414), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDObiettivoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwo)
-        Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._tableTwelve.GetSecondColumn()}, False)
+        Me._relationThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249084), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetCodSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThree)
-        Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._tableSeven.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableTwo.GetValueColumn()}, False)
+        Me._relationFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFour)
-        Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._tableSix.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._tableFive.ObjectiveIdColumn()}, False)
+        Me._relationFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803245851), New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDObiettivoColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDObiettivoPresoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFive)
-        Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._tableTwelve.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._tableFive.OperationIdColumn()}, False)
+        Me._relationSix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245831), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._obietSquadraTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSix)
-        Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._tableNine.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableSix.GetOperazioniIdColumn()}, False)
+        Me._relationSeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803245441), New Global.System.Data.DataColumn() {Me._operazioniTable.IDOperazioneColumn()}, New Global.System.Data.DataColumn() {Me._obiettiviTable.GetIDOperazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeven)
-        Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn1()}, New Global.System.Data.DataColumn() {Me._tableSeven.SecondColumn()}, False)
+        Me._relationEight = New Global.System.Data.DataRelation(StringResources.ResolveString(803244547), New Global.System.Data.DataColumn() {Me._squadreValtatroTable.CodSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEight)
-        Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._tableSeven.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableEight.OperatoriValtatroIdColumn()}, False)
+        Me._relationNine = New Global.System.Data.DataRelation(StringResources.ResolveString(803245038), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.CodOperatoreColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationNine)
-        Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._tableTwelve.GetFirstColumn()}, New Global.System.Data.DataColumn() {Me._tableEight.SquadraIdColumn()}, False)
+        Me._relationTen = New Global.System.Data.DataRelation(StringResources.ResolveString(803244381), New Global.System.Data.DataColumn() {Me._squadreOperazioneTable.GetIDSquadraColumn()}, New Global.System.Data.DataColumn() {Me._operatoriOperazioneTable.IDSquadraColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTen)
-        Me._relationEleven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254772), New Global.System.Data.DataColumn() {Me._tableTen.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._comuniTable.ProvinceIdColumn()}, False)
+        Me._relationEleven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254772), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._comuniTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEleven)
-        Me._relationTwelve = New Global.System.Data.DataRelation(StringResources.ResolveString(803254751), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableFour.GetSequenceColumn()}, False)
+        Me._relationTwelve = New Global.System.Data.DataRelation(StringResources.ResolveString(803254751), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDComuneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwelve)
-        Me._relationThirteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254725), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableNine.ComuniIdColumn()}, False)
+        Me._relationThirteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254725), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDComuneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationThirteen)
-        Me._relationFourteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245805), New Global.System.Data.DataColumn() {Me._tableFour.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._tableNine.FrazioniPaesiIdColumn()}, False)
+        Me._relationFourteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245805), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDFrazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFourteen)
-        Me._relationFifteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242113), New Global.System.Data.DataColumn() {Me._tableTen.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._tableNine.ProvinceIdColumn()}, False)
+        Me._relationFifteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242113), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationFifteen)
-        Me._relationSixteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242088), New Global.System.Data.DataColumn() {Me._tableFourteen.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._tableNine.VieIdColumn()}, False)
+        Me._relationSixteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803242088), New Global.System.Data.DataColumn() {Me._vieTable.GetIDViaColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDViaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSixteen)
-        Me._relationSeventeen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254702), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn4()}, False)
+        Me._relationSeventeen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254702), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDComuneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationSeventeen)
-        Me._relationEighteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254679), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn12()}, False)
+        Me._relationEighteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803254679), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDComuneRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationEighteen)
-        Me._relationNineteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245775), New Global.System.Data.DataColumn() {Me._tableFour.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn5()}, False)
+        Me._relationNineteen = New Global.System.Data.DataRelation(StringResources.ResolveString(803245775), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDFrazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationNineteen)
-        Me._relationTwenty = New Global.System.Data.DataRelation(StringResources.ResolveString(803245737), New Global.System.Data.DataColumn() {Me._tableFour.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn13()}, False)
+        Me._relationTwenty = New Global.System.Data.DataRelation(StringResources.ResolveString(803245737), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDFrazioneRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwenty)
-        Me._relationTwentyOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242008), New Global.System.Data.DataColumn() {Me._tableTen.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn3()}, False)
+        Me._relationTwentyOne = New Global.System.Data.DataRelation(StringResources.ResolveString(803242008), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDProvinciaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyOne)
-        Me._relationTwentyTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803241991), New Global.System.Data.DataColumn() {Me._tableTen.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn11()}, False)
+        Me._relationTwentyTwo = New Global.System.Data.DataRelation(StringResources.ResolveString(803241991), New Global.System.Data.DataColumn() {Me._provinceTable.GetNameColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDProvinciaRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyTwo)
-        Me._relationTwentyThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249125), New Global.System.Data.DataColumn() {Me._tableFourteen.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn6()}, False)
+        Me._relationTwentyThree = New Global.System.Data.DataRelation(StringResources.ResolveString(803249125), New Global.System.Data.DataColumn() {Me._vieTable.GetIDViaColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDViaColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyThree)
-        Me._relationTwentyFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803249097), New Global.System.Data.DataColumn() {Me._tableFourteen.GetIdColumn()}, New Global.System.Data.DataColumn() {Me._tableEleven.SquadraValtatroColumn14()}, False)
+        Me._relationTwentyFour = New Global.System.Data.DataRelation(StringResources.ResolveString(803249097), New Global.System.Data.DataColumn() {Me._vieTable.GetIDViaColumn()}, New Global.System.Data.DataColumn() {Me._squadreValtatroTable.IDViaRefColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyFour)
-        Me._relationTwentyFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803254655), New Global.System.Data.DataColumn() {Me._comuniTable.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableFourteen.GetCodeColumn()}, False)
+        Me._relationTwentyFive = New Global.System.Data.DataRelation(StringResources.ResolveString(803254655), New Global.System.Data.DataColumn() {Me._comuniTable.IDComuneColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetIDComuneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentyFive)
-        Me._relationTwentySix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245706), New Global.System.Data.DataColumn() {Me._tableFour.GetKeyColumn()}, New Global.System.Data.DataColumn() {Me._tableFourteen.GetRankColumn()}, False)
+        Me._relationTwentySix = New Global.System.Data.DataRelation(StringResources.ResolveString(803245706), New Global.System.Data.DataColumn() {Me._frazioniPaesiTable.GetIDFrazioneColumn()}, New Global.System.Data.DataColumn() {Me._vieTable.GetIDFrazioneColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentySix)
-        Me._relationTwentySeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254928), New Global.System.Data.DataColumn() {Me._tableOne.IdColumn()}, New Global.System.Data.DataColumn() {Me._tableNine.CampionatiIdColumn()}, False)
+        Me._relationTwentySeven = New Global.System.Data.DataRelation(StringResources.ResolveString(803254928), New Global.System.Data.DataColumn() {Me._campionatiTable.IDCampionatoColumn()}, New Global.System.Data.DataColumn() {Me._operazioniTable.IDCampionatoColumn()}, False)
         Me.GetRelationCollection().Add(Me._relationTwentySeven)
     End Sub
     
@@ -298,9 +298,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         
         Private _codeColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn2 As Global.System.Data.DataColumn
+        Private _denominazioneColumn As Global.System.Data.DataColumn
         
-        Private _abbreviationColumn As Global.System.Data.DataColumn
+        Private _idProvinciaColumn As Global.System.Data.DataColumn
         
         Private _comuniRowChangingHandler As ComuniRowChangeEventHandler
         
@@ -345,20 +345,20 @@ Partial Public NotInheritable Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function IDComuneColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function NameColumn() As Global.System.Data.DataColumn
+        Public Function codComuneColumn() As Global.System.Data.DataColumn
             Return Me._codeColumn
         End Function
         
-        Public Function CodeColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn2
+        Public Function DenominazioneColumn() As Global.System.Data.DataColumn
+            Return Me._denominazioneColumn
         End Function
         
-        Public Function ProvinceIdColumn() As Global.System.Data.DataColumn
-            Return Me._abbreviationColumn
+        Public Function IDProvinciaColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaColumn
         End Function
         
         Public Function GetRowCount() As Integer

@@ -16,8 +16,8 @@ Partial Public Class DBARF_DataSet
         
         Private _rowDeletedHandler As SquadreValtatroRowChangeEventHandler
         
-        Public Function DescriptionColumn() As Global.System.Data.DataColumn
-            Return Me._descriptionColumn
+        Public Function NoteColumn() As Global.System.Data.DataColumn
+            Return Me._noteColumn
         End Function
         
         Public Function RowCount() As Integer
@@ -159,22 +159,22 @@ Partial Public Class DBARF_DataSet
         Friend Sub InitializeColumns()
             Me._idColumn = MyBase.Columns(StringResources.ResolveString(803257600))
             Me._nameColumn = MyBase.Columns(StringResources.ResolveString(803256638))
-            Me._shortNameColumn = MyBase.Columns(StringResources.ResolveString(803254452))
-            Me._rankColumn = MyBase.Columns(StringResources.ResolveString(803254503))
-            Me._pointsColumn = MyBase.Columns(StringResources.ResolveString(803257695))
-            Me._squadraValtatroColumn6 = MyBase.Columns(StringResources.ResolveString(803257626))
-            Me._firstCityColumn = MyBase.Columns(StringResources.ResolveString(803242460))
-            Me._secondCityColumn = MyBase.Columns(StringResources.ResolveString(803242445))
-            Me._squadraValtatroColumn9 = MyBase.Columns(StringResources.ResolveString(803242429))
-            Me._fourthCityColumn = MyBase.Columns(StringResources.ResolveString(803242409))
-            Me._fifthCityColumn = MyBase.Columns(StringResources.ResolveString(803242395))
-            Me._drawsColumn = MyBase.Columns(StringResources.ResolveString(803242382))
-            Me._lossesColumn = MyBase.Columns(StringResources.ResolveString(803242364))
-            Me._goalsColumn = MyBase.Columns(StringResources.ResolveString(803242336))
-            Me._coachColumn = MyBase.Columns(StringResources.ResolveString(803242321))
-            Me._squadraValtatroColumn16 = MyBase.Columns(StringResources.ResolveString(803242316))
-            Me._squadraValtatroColumn17 = MyBase.Columns(StringResources.ResolveString(803242302))
-            Me._descriptionColumn = MyBase.Columns(StringResources.ResolveString(803255505))
+            Me._idProvinciaColumn = MyBase.Columns(StringResources.ResolveString(803254452))
+            Me._idComuneColumn = MyBase.Columns(StringResources.ResolveString(803254503))
+            Me._idFrazioneColumn = MyBase.Columns(StringResources.ResolveString(803257695))
+            Me._idViaColumn = MyBase.Columns(StringResources.ResolveString(803257626))
+            Me._telefonoColumn = MyBase.Columns(StringResources.ResolveString(803242460))
+            Me._cellulareColumn = MyBase.Columns(StringResources.ResolveString(803242445))
+            Me._emailColumn = MyBase.Columns(StringResources.ResolveString(803242429))
+            Me._nomeRefColumn = MyBase.Columns(StringResources.ResolveString(803242409))
+            Me._idProvinciaRefColumn = MyBase.Columns(StringResources.ResolveString(803242395))
+            Me._idComuneRefColumn = MyBase.Columns(StringResources.ResolveString(803242382))
+            Me._idFrazioneRefColumn = MyBase.Columns(StringResources.ResolveString(803242364))
+            Me._idViaRefColumn = MyBase.Columns(StringResources.ResolveString(803242336))
+            Me._telRefColumn = MyBase.Columns(StringResources.ResolveString(803242321))
+            Me._cellRefColumn = MyBase.Columns(StringResources.ResolveString(803242316))
+            Me._emailRefColumn = MyBase.Columns(StringResources.ResolveString(803242302))
+            Me._noteColumn = MyBase.Columns(StringResources.ResolveString(803255505))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -184,52 +184,52 @@ Partial Public Class DBARF_DataSet
             MyBase.Columns.Add(Me._idColumn)
             Me._nameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256638), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._nameColumn)
-            Me._shortNameColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._shortNameColumn)
-            Me._rankColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._rankColumn)
-            Me._pointsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._pointsColumn)
-            Me._squadraValtatroColumn6 = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn6)
-            Me._firstCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242460), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstCityColumn)
-            Me._secondCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242445), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._secondCityColumn)
-            Me._squadraValtatroColumn9 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242429), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn9)
-            Me._fourthCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242409), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fourthCityColumn)
-            Me._fifthCityColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242395), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fifthCityColumn)
-            Me._drawsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242382), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._drawsColumn)
-            Me._lossesColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242364), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._lossesColumn)
-            Me._goalsColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242336), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._goalsColumn)
-            Me._coachColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242321), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._coachColumn)
-            Me._squadraValtatroColumn16 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242316), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn16)
-            Me._squadraValtatroColumn17 = New Global.System.Data.DataColumn(StringResources.ResolveString(803242302), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._squadraValtatroColumn17)
-            Me._descriptionColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._descriptionColumn)
+            Me._idProvinciaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idProvinciaColumn)
+            Me._idComuneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idComuneColumn)
+            Me._idFrazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idFrazioneColumn)
+            Me._idViaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idViaColumn)
+            Me._telefonoColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242460), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._telefonoColumn)
+            Me._cellulareColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242445), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._cellulareColumn)
+            Me._emailColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242429), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._emailColumn)
+            Me._nomeRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242409), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._nomeRefColumn)
+            Me._idProvinciaRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242395), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idProvinciaRefColumn)
+            Me._idComuneRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242382), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idComuneRefColumn)
+            Me._idFrazioneRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242364), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idFrazioneRefColumn)
+            Me._idViaRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242336), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idViaRefColumn)
+            Me._telRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242321), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._telRefColumn)
+            Me._cellRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242316), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._cellRefColumn)
+            Me._emailRefColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803242302), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._emailRefColumn)
+            Me._noteColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._noteColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
             Me._nameColumn.MaxLength = 50
-            Me._shortNameColumn.MaxLength = 50
-            Me._firstCityColumn.MaxLength = 50
-            Me._secondCityColumn.MaxLength = 50
-            Me._squadraValtatroColumn9.MaxLength = 50
-            Me._fourthCityColumn.MaxLength = 50
-            Me._fifthCityColumn.MaxLength = 50
-            Me._coachColumn.MaxLength = 50
-            Me._squadraValtatroColumn16.MaxLength = 50
-            Me._squadraValtatroColumn17.MaxLength = 50
-            Me._descriptionColumn.MaxLength = 536870910
+            Me._idProvinciaColumn.MaxLength = 50
+            Me._telefonoColumn.MaxLength = 50
+            Me._cellulareColumn.MaxLength = 50
+            Me._emailColumn.MaxLength = 50
+            Me._nomeRefColumn.MaxLength = 50
+            Me._idProvinciaRefColumn.MaxLength = 50
+            Me._telRefColumn.MaxLength = 50
+            Me._cellRefColumn.MaxLength = 50
+            Me._emailRefColumn.MaxLength = 50
+            Me._noteColumn.MaxLength = 536870910
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -425,39 +425,39 @@ Partial Public Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _startDateColumn As Global.System.Data.DataColumn
+        Private _dataCreazioneColumn As Global.System.Data.DataColumn
         
-        Private _endDateColumn As Global.System.Data.DataColumn
+        Private _dataInizioColumn As Global.System.Data.DataColumn
         
-        Private _deadlineColumn As Global.System.Data.DataColumn
+        Private _dataFineColumn As Global.System.Data.DataColumn
         
-        Private _firstTextColumn As Global.System.Data.DataColumn
+        Private _tipoOperazioneColumn As Global.System.Data.DataColumn
         
-        Private _descriptionColumn As Global.System.Data.DataColumn
+        Private _nomeOperazioneColumn As Global.System.Data.DataColumn
         
-        Private _thirdTextColumn As Global.System.Data.DataColumn
+        Private _durataTeoricaColumn As Global.System.Data.DataColumn
         
-        Private _firstIntColumn As Global.System.Data.DataColumn
+        Private _disattAutomaticaColumn As Global.System.Data.DataColumn
         
-        Private _enabledColumn As Global.System.Data.DataColumn
+        Private _disattAutomaticaArmaColumn As Global.System.Data.DataColumn
         
-        Private _scoreColumn As Global.System.Data.DataColumn
+        Private _puntiOperColpitoColumn As Global.System.Data.DataColumn
         
-        Private _firstValueColumn As Global.System.Data.DataColumn
+        Private _puntiRiconColumn As Global.System.Data.DataColumn
         
-        Private _fourthIntColumn As Global.System.Data.DataColumn
+        Private _altroPunteggioColumn As Global.System.Data.DataColumn
         
-        Private _fifthIntColumn As Global.System.Data.DataColumn
+        Private _puntiPenaltyColumn As Global.System.Data.DataColumn
         
         Private _noteColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
+        Private _idProvinciaColumn As Global.System.Data.DataColumn
         
         Private _comuniIdColumn As Global.System.Data.DataColumn
         
         Private _frazioniPaesiIdColumn As Global.System.Data.DataColumn
         
-        Private _eighthIntColumn As Global.System.Data.DataColumn
+        Private _idViaColumn As Global.System.Data.DataColumn
         
         Private _campionatiIdColumn As Global.System.Data.DataColumn
         
@@ -504,79 +504,79 @@ Partial Public Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function IDOperazioneColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function StartDateColumn() As Global.System.Data.DataColumn
-            Return Me._startDateColumn
+        Public Function DataCreazioneColumn() As Global.System.Data.DataColumn
+            Return Me._dataCreazioneColumn
         End Function
         
-        Public Function EndDateColumn() As Global.System.Data.DataColumn
-            Return Me._endDateColumn
+        Public Function DataInizioColumn() As Global.System.Data.DataColumn
+            Return Me._dataInizioColumn
         End Function
         
-        Public Function DeadlineColumn() As Global.System.Data.DataColumn
-            Return Me._deadlineColumn
+        Public Function DataFineColumn() As Global.System.Data.DataColumn
+            Return Me._dataFineColumn
         End Function
         
-        Public Function TitleColumn() As Global.System.Data.DataColumn
-            Return Me._firstTextColumn
+        Public Function TipoOperazioneColumn() As Global.System.Data.DataColumn
+            Return Me._tipoOperazioneColumn
         End Function
         
-        Public Function DescriptionColumn() As Global.System.Data.DataColumn
-            Return Me._descriptionColumn
+        Public Function NomeOperazioneColumn() As Global.System.Data.DataColumn
+            Return Me._nomeOperazioneColumn
         End Function
         
-        Public Function TypeColumn() As Global.System.Data.DataColumn
-            Return Me._thirdTextColumn
+        Public Function DurataTeoricaColumn() As Global.System.Data.DataColumn
+            Return Me._durataTeoricaColumn
         End Function
         
-        Public Function NumberColumn() As Global.System.Data.DataColumn
-            Return Me._firstIntColumn
+        Public Function DisattAutomaticaColumn() As Global.System.Data.DataColumn
+            Return Me._disattAutomaticaColumn
         End Function
         
-        Public Function EnabledColumn() As Global.System.Data.DataColumn
-            Return Me._enabledColumn
+        Public Function DisattAutomaticaArmaColumn() As Global.System.Data.DataColumn
+            Return Me._disattAutomaticaArmaColumn
         End Function
         
-        Public Function ScoreColumn() As Global.System.Data.DataColumn
-            Return Me._scoreColumn
+        Public Function PuntiOperColpitoColumn() As Global.System.Data.DataColumn
+            Return Me._puntiOperColpitoColumn
         End Function
         
-        Public Function FirstValueColumn() As Global.System.Data.DataColumn
-            Return Me._firstValueColumn
+        Public Function PuntiRiconColumn() As Global.System.Data.DataColumn
+            Return Me._puntiRiconColumn
         End Function
         
-        Public Function SecondValueColumn() As Global.System.Data.DataColumn
-            Return Me._fourthIntColumn
+        Public Function AltroPunteggioColumn() As Global.System.Data.DataColumn
+            Return Me._altroPunteggioColumn
         End Function
         
-        Public Function ThirdValueColumn() As Global.System.Data.DataColumn
-            Return Me._fifthIntColumn
+        Public Function PuntiPenaltyColumn() As Global.System.Data.DataColumn
+            Return Me._puntiPenaltyColumn
         End Function
         
         Public Function NoteColumn() As Global.System.Data.DataColumn
             Return Me._noteColumn
         End Function
         
-        Public Function ProvinceIdColumn() As Global.System.Data.DataColumn
-            Return Me._codeColumn
+        Public Function IDProvinciaColumn() As Global.System.Data.DataColumn
+            Return Me._idProvinciaColumn
         End Function
         
-        Public Function ComuniIdColumn() As Global.System.Data.DataColumn
+        Public Function IDComuneColumn() As Global.System.Data.DataColumn
             Return Me._comuniIdColumn
         End Function
         
-        Public Function FrazioniPaesiIdColumn() As Global.System.Data.DataColumn
+        Public Function IDFrazioneColumn() As Global.System.Data.DataColumn
             Return Me._frazioniPaesiIdColumn
         End Function
         
-        Public Function VieIdColumn() As Global.System.Data.DataColumn
-            Return Me._eighthIntColumn
+        Public Function IDViaColumn() As Global.System.Data.DataColumn
+            Return Me._idViaColumn
         End Function
         
-        Public Function CampionatiIdColumn() As Global.System.Data.DataColumn
+        Public Function IDCampionatoColumn() As Global.System.Data.DataColumn
             Return Me._campionatiIdColumn
         End Function
         

@@ -12,23 +12,23 @@ Partial Public NotInheritable Class DBARF_DataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = CType(Me.Columns(StringResources.ResolveString(803252395)),Global.System.Data.DataColumn)
-            Me._startDateColumn = CType(Me.Columns(StringResources.ResolveString(803256090)),Global.System.Data.DataColumn)
-            Me._endDateColumn = CType(Me.Columns(StringResources.ResolveString(803256078)),Global.System.Data.DataColumn)
-            Me._deadlineColumn = CType(Me.Columns(StringResources.ResolveString(803255549)),Global.System.Data.DataColumn)
-            Me._firstTextColumn = CType(Me.Columns(StringResources.ResolveString(803244313)),Global.System.Data.DataColumn)
-            Me._descriptionColumn = CType(Me.Columns(StringResources.ResolveString(803244300)),Global.System.Data.DataColumn)
-            Me._thirdTextColumn = CType(Me.Columns(StringResources.ResolveString(803243767)),Global.System.Data.DataColumn)
-            Me._firstIntColumn = CType(Me.Columns(StringResources.ResolveString(803243739)),Global.System.Data.DataColumn)
-            Me._enabledColumn = CType(Me.Columns(StringResources.ResolveString(803243724)),Global.System.Data.DataColumn)
-            Me._scoreColumn = CType(Me.Columns(StringResources.ResolveString(803243689)),Global.System.Data.DataColumn)
-            Me._firstValueColumn = CType(Me.Columns(StringResources.ResolveString(803243666)),Global.System.Data.DataColumn)
-            Me._fourthIntColumn = CType(Me.Columns(StringResources.ResolveString(803243649)),Global.System.Data.DataColumn)
-            Me._fifthIntColumn = CType(Me.Columns(StringResources.ResolveString(803243636)),Global.System.Data.DataColumn)
+            Me._dataCreazioneColumn = CType(Me.Columns(StringResources.ResolveString(803256090)),Global.System.Data.DataColumn)
+            Me._dataInizioColumn = CType(Me.Columns(StringResources.ResolveString(803256078)),Global.System.Data.DataColumn)
+            Me._dataFineColumn = CType(Me.Columns(StringResources.ResolveString(803255549)),Global.System.Data.DataColumn)
+            Me._tipoOperazioneColumn = CType(Me.Columns(StringResources.ResolveString(803244313)),Global.System.Data.DataColumn)
+            Me._nomeOperazioneColumn = CType(Me.Columns(StringResources.ResolveString(803244300)),Global.System.Data.DataColumn)
+            Me._durataTeoricaColumn = CType(Me.Columns(StringResources.ResolveString(803243767)),Global.System.Data.DataColumn)
+            Me._disattAutomaticaColumn = CType(Me.Columns(StringResources.ResolveString(803243739)),Global.System.Data.DataColumn)
+            Me._disattAutomaticaArmaColumn = CType(Me.Columns(StringResources.ResolveString(803243724)),Global.System.Data.DataColumn)
+            Me._puntiOperColpitoColumn = CType(Me.Columns(StringResources.ResolveString(803243689)),Global.System.Data.DataColumn)
+            Me._puntiRiconColumn = CType(Me.Columns(StringResources.ResolveString(803243666)),Global.System.Data.DataColumn)
+            Me._altroPunteggioColumn = CType(Me.Columns(StringResources.ResolveString(803243649)),Global.System.Data.DataColumn)
+            Me._puntiPenaltyColumn = CType(Me.Columns(StringResources.ResolveString(803243636)),Global.System.Data.DataColumn)
             Me._noteColumn = CType(Me.Columns(StringResources.ResolveString(803255505)),Global.System.Data.DataColumn)
-            Me._codeColumn = CType(Me.Columns(StringResources.ResolveString(803254452)),Global.System.Data.DataColumn)
+            Me._idProvinciaColumn = CType(Me.Columns(StringResources.ResolveString(803254452)),Global.System.Data.DataColumn)
             Me._comuniIdColumn = CType(Me.Columns(StringResources.ResolveString(803254503)),Global.System.Data.DataColumn)
             Me._frazioniPaesiIdColumn = CType(Me.Columns(StringResources.ResolveString(803257695)),Global.System.Data.DataColumn)
-            Me._eighthIntColumn = CType(Me.Columns(StringResources.ResolveString(803257626)),Global.System.Data.DataColumn)
+            Me._idViaColumn = CType(Me.Columns(StringResources.ResolveString(803257626)),Global.System.Data.DataColumn)
             Me._campionatiIdColumn = CType(Me.Columns(StringResources.ResolveString(803252050)),Global.System.Data.DataColumn)
         End Sub
         
@@ -37,53 +37,53 @@ Partial Public NotInheritable Class DBARF_DataSet
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803252395), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._startDateColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256090), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._startDateColumn)
-            Me._endDateColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256078), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._endDateColumn)
-            Me._deadlineColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._deadlineColumn)
-            Me._firstTextColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803244313), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstTextColumn)
-            Me._descriptionColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803244300), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._descriptionColumn)
-            Me._thirdTextColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243767), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._thirdTextColumn)
-            Me._firstIntColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243739), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstIntColumn)
-            Me._enabledColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243724), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._enabledColumn)
-            Me._scoreColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243689), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._scoreColumn)
-            Me._firstValueColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243666), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._firstValueColumn)
-            Me._fourthIntColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243649), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fourthIntColumn)
-            Me._fifthIntColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243636), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._fifthIntColumn)
+            Me._dataCreazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256090), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataCreazioneColumn)
+            Me._dataInizioColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803256078), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataInizioColumn)
+            Me._dataFineColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255549), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._dataFineColumn)
+            Me._tipoOperazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803244313), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._tipoOperazioneColumn)
+            Me._nomeOperazioneColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803244300), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._nomeOperazioneColumn)
+            Me._durataTeoricaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243767), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._durataTeoricaColumn)
+            Me._disattAutomaticaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243739), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._disattAutomaticaColumn)
+            Me._disattAutomaticaArmaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243724), GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._disattAutomaticaArmaColumn)
+            Me._puntiOperColpitoColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243689), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._puntiOperColpitoColumn)
+            Me._puntiRiconColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243666), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._puntiRiconColumn)
+            Me._altroPunteggioColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243649), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._altroPunteggioColumn)
+            Me._puntiPenaltyColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803243636), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._puntiPenaltyColumn)
             Me._noteColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803255505), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._noteColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
+            Me._idProvinciaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254452), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idProvinciaColumn)
             Me._comuniIdColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803254503), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._comuniIdColumn)
             Me._frazioniPaesiIdColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257695), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._frazioniPaesiIdColumn)
-            Me._eighthIntColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._eighthIntColumn)
+            Me._idViaColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803257626), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._idViaColumn)
             Me._campionatiIdColumn = New Global.System.Data.DataColumn(StringResources.ResolveString(803252050), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._campionatiIdColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint(StringResources.ResolveString(803255502), New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AllowDBNull = false
             Me._idColumn.Unique = true
-            Me._firstTextColumn.MaxLength = 255
-            Me._descriptionColumn.MaxLength = 255
-            Me._thirdTextColumn.MaxLength = 255
+            Me._tipoOperazioneColumn.MaxLength = 255
+            Me._nomeOperazioneColumn.MaxLength = 255
+            Me._durataTeoricaColumn.MaxLength = 255
             Me._noteColumn.MaxLength = 536870910
-            Me._codeColumn.MaxLength = 50
+            Me._idProvinciaColumn.MaxLength = 50
             Me._comuniIdColumn.DefaultValue = CType(0,Integer)
             Me._frazioniPaesiIdColumn.DefaultValue = CType(0,Integer)
-            Me._eighthIntColumn.DefaultValue = CType(0,Integer)
+            Me._idViaColumn.DefaultValue = CType(0,Integer)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -526,11 +526,11 @@ Partial Public NotInheritable Class DBARF_DataSet
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _firstColumn As Global.System.Data.DataColumn
+        Private _nomeColumn As Global.System.Data.DataColumn
         
-        Private _secondColumn As Global.System.Data.DataColumn
+        Private _codSquadraColumn As Global.System.Data.DataColumn
         
-        Private _rankColumn As Global.System.Data.DataColumn
+        Private _codOperatoreValtatroColumn As Global.System.Data.DataColumn
         
         Private _rowChangingHandler As OperatoriVALTATRORowChangeEventHandler
         
@@ -575,20 +575,20 @@ Partial Public NotInheritable Class DBARF_DataSet
             Me.InitVars
         End Sub
         
-        Public Function IdColumn() As Global.System.Data.DataColumn
+        Public Function CodOperatoreColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function FirstColumn() As Global.System.Data.DataColumn
-            Return Me._firstColumn
+        Public Function NomeColumn() As Global.System.Data.DataColumn
+            Return Me._nomeColumn
         End Function
         
-        Public Function SecondColumn() As Global.System.Data.DataColumn
-            Return Me._secondColumn
+        Public Function CodSquadraColumn() As Global.System.Data.DataColumn
+            Return Me._codSquadraColumn
         End Function
         
-        Public Function ThirdColumn() As Global.System.Data.DataColumn
-            Return Me._rankColumn
+        Public Function CodOperatoreValtatroColumn() As Global.System.Data.DataColumn
+            Return Me._codOperatoreValtatroColumn
         End Function
         
         Public Function Count() As Integer
