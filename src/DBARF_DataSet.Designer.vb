@@ -37,9 +37,9 @@ Partial Public NotInheritable Class DBARF_DataSet
     
     Private _squadreOperazioneTable As SquadreOperazioneDataTable
     
-    Private _toponimiTable As TableThirteen
+    Private _toponimiTable As ToponimiDataTable
     
-    Private _vieTable As TableFourteen
+    Private _vieTable As VieDataTable
     
     Private _relationOne As Global.System.Data.DataRelation
     
@@ -163,10 +163,10 @@ Partial Public NotInheritable Class DBARF_DataSet
                 MyBase.Tables.Add(New SquadreOperazioneDataTable(ds.Tables(StringResources.ResolveString(803249042))))
             End If
             If (Not (ds.Tables(StringResources.ResolveString(803247706))) Is Nothing) Then
-                MyBase.Tables.Add(New TableThirteen(ds.Tables(StringResources.ResolveString(803247706))))
+                MyBase.Tables.Add(New ToponimiDataTable(ds.Tables(StringResources.ResolveString(803247706))))
             End If
             If (Not (ds.Tables(StringResources.ResolveString(803248082))) Is Nothing) Then
-                MyBase.Tables.Add(New TableFourteen(ds.Tables(StringResources.ResolveString(803248082))))
+                MyBase.Tables.Add(New VieDataTable(ds.Tables(StringResources.ResolveString(803248082))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -235,11 +235,11 @@ Partial Public NotInheritable Class DBARF_DataSet
         Return Me._squadreOperazioneTable
     End Function
     
-    Public Function GetToponimiTable() As TableThirteen
+    Public Function GetToponimiTable() As ToponimiDataTable
         Return Me._toponimiTable
     End Function
     
-    Public Function GetVieTable() As TableFourteen
+    Public Function GetVieTable() As VieDataTable
         Return Me._vieTable
     End Function
     
@@ -337,10 +337,10 @@ Partial Public NotInheritable Class DBARF_DataSet
                 MyBase.Tables.Add(New SquadreOperazioneDataTable(ds.Tables(StringResources.ResolveString(803249042))))
             End If
             If (Not (ds.Tables(StringResources.ResolveString(803247706))) Is Nothing) Then
-                MyBase.Tables.Add(New TableThirteen(ds.Tables(StringResources.ResolveString(803247706))))
+                MyBase.Tables.Add(New ToponimiDataTable(ds.Tables(StringResources.ResolveString(803247706))))
             End If
             If (Not (ds.Tables(StringResources.ResolveString(803248082))) Is Nothing) Then
-                MyBase.Tables.Add(New TableFourteen(ds.Tables(StringResources.ResolveString(803248082))))
+                MyBase.Tables.Add(New VieDataTable(ds.Tables(StringResources.ResolveString(803248082))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -446,13 +446,13 @@ Partial Public NotInheritable Class DBARF_DataSet
                 Me._squadreOperazioneTable.InitVars
             End If
         End If
-        Me._toponimiTable = CType(MyBase.Tables(StringResources.ResolveString(803247706)),TableThirteen)
+        Me._toponimiTable = CType(MyBase.Tables(StringResources.ResolveString(803247706)),ToponimiDataTable)
         If (initTable = true) Then
             If (Not (Me._toponimiTable) Is Nothing) Then
                 Me._toponimiTable.InitColumns
             End If
         End If
-        Me._vieTable = CType(MyBase.Tables(StringResources.ResolveString(803248082)),TableFourteen)
+        Me._vieTable = CType(MyBase.Tables(StringResources.ResolveString(803248082)),VieDataTable)
         If (initTable = true) Then
             If (Not (Me._vieTable) Is Nothing) Then
                 Me._vieTable.InitVieColumns

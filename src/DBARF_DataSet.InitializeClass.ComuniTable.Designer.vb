@@ -37,9 +37,9 @@ Partial Public NotInheritable Class DBARF_DataSet
         MyBase.Tables.Add(Me._squadreValtatroTable)
         Me._squadreOperazioneTable = New SquadreOperazioneDataTable()
         MyBase.Tables.Add(Me._squadreOperazioneTable)
-        Me._toponimiTable = New TableThirteen()
+        Me._toponimiTable = New ToponimiDataTable()
         MyBase.Tables.Add(Me._toponimiTable)
-        Me._vieTable = New TableFourteen()
+        Me._vieTable = New VieDataTable()
         MyBase.Tables.Add(Me._vieTable)
         Dim fkc As Global.System.Data.ForeignKeyConstraint
         fkc = New Global.System.Data.ForeignKeyConstraint(StringResources.ResolveString(803255062), New Global.System.Data.DataColumn() {Me._operatoriVALTATROTable.CodOperatoreColumn()}, New Global.System.Data.DataColumn() {Me._codiciCaschettiTable.GetCodOperatoreColumn()})

@@ -218,7 +218,7 @@ Partial Public NotInheritable Class DBARF_DataSet
     '''</summary>
     <Global.System.Serializable(), _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")> _
-    Public NotInheritable Class TableThirteen
+    Public NotInheritable Class ToponimiDataTable
         Inherits Global.System.Data.TypedTableBase(Of ToponimiRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -357,7 +357,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As TableThirteen = CType(MyBase.Clone,TableThirteen)
+            Dim cln As ToponimiDataTable = CType(MyBase.Clone,ToponimiDataTable)
             cln.InitColumns
             Return cln
         End Function
@@ -365,7 +365,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New TableThirteen()
+            Return New ToponimiDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

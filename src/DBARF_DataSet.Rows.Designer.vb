@@ -513,13 +513,13 @@ Partial Public Class DBARF_DataSet
     Public Class ToponimiRow
         Inherits Global.System.Data.DataRow
         
-        Private _toponimiTable As TableThirteen
+        Private _toponimiTable As ToponimiDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._toponimiTable = CType(Me.Table,TableThirteen)
+            Me._toponimiTable = CType(Me.Table,ToponimiDataTable)
         End Sub
     End Class
     
@@ -529,13 +529,13 @@ Partial Public Class DBARF_DataSet
     Public Class VieRow
         Inherits Global.System.Data.DataRow
         
-        Private _vieTable As TableFourteen
+        Private _vieTable As VieDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me._vieTable = CType(Me.Table,TableFourteen)
+            Me._vieTable = CType(Me.Table,VieDataTable)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

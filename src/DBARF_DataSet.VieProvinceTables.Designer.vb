@@ -5,7 +5,7 @@ Partial Public NotInheritable Class DBARF_DataSet
     
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public NotInheritable Class TableFourteen
+    Public NotInheritable Class VieDataTable
         Inherits Global.System.Data.TypedTableBase(Of VieRow)
         
         Private _idColumn As Global.System.Data.DataColumn
@@ -168,7 +168,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As TableFourteen = CType(MyBase.Clone,TableFourteen)
+            Dim cln As VieDataTable = CType(MyBase.Clone,VieDataTable)
             cln.InitVieColumns
             Return cln
         End Function
@@ -176,7 +176,7 @@ Partial Public NotInheritable Class DBARF_DataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New TableFourteen()
+            Return New VieDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

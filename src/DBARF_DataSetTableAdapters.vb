@@ -328,13 +328,13 @@ Public Class FrazioniPaesiTableAdapter
 End Class
 
 Public Class VieTableAdapter
-    Inherits DBARF_TableAdapterBase(Of DBARF_DataSet.TableFourteen)
+    Inherits DBARF_TableAdapterBase(Of DBARF_DataSet.VieDataTable)
 
     Public Sub New()
         MyBase.New("Vie", False, "IDVia", "Toponimo", "Descrizione", "IDFrazione", "IDComune")
     End Sub
 
-    Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.TableFourteen) As DataColumn()
+    Protected Overrides Function GetColonne(ByVal t As DBARF_DataSet.VieDataTable) As DataColumn()
         Return New DataColumn() {t.GetIDViaColumn(), t.GetToponimoColumn(), t.GetDescrizioneColumn(), t.GetIDFrazioneColumn(), t.GetIDComuneColumn()}
     End Function
 End Class

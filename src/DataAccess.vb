@@ -41,7 +41,7 @@ Module DataAccess
     Dim _FrazioniPaesi As New FrazioniPaesiTableAdapter
     Dim _FrazioniPaesiDataset As New DBARF_DataSet.FrazioniPaesiDataTable
     Dim _Vie As New VieTableAdapter
-    Dim _VieDataset As New DBARF_DataSet.TableFourteen
+    Dim _VieDataset As New DBARF_DataSet.VieDataTable
     Dim _CodiciCaschetto As New CodiciCaschettiTableAdapter
     Dim _CodiciCaschettoDataset As New DBARF_DataSet.CodiciCaschettiDataTable
 
@@ -273,11 +273,11 @@ Module DataAccess
         _FrazioniPaesi = value
     End Sub
 
-    Public Function GetVieTable() As DBARF_DataSet.TableFourteen
+    Public Function GetVieTable() As DBARF_DataSet.VieDataTable
         Return _VieDataset
     End Function
 
-    Public Sub SetVieTable(ByVal value As DBARF_DataSet.TableFourteen)
+    Public Sub SetVieTable(ByVal value As DBARF_DataSet.VieDataTable)
         _VieDataset = value
     End Sub
 
