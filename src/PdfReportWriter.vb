@@ -16,7 +16,6 @@ Public NotInheritable Class PdfReportWriter
     Public Sub New()
         fontTitolo = New Font(Font.TIMES_ROMAN, 12, 1)
         fontDati = New Font(Font.TIMES_ROMAN, 11)
-        doc = New Document(PageSize.A4.Rotate)
     End Sub
 
     Public Sub CreaPdf(dgw As DataGridView, aTitolo As String, aNomeOperaz As String)
