@@ -196,7 +196,6 @@ Public NotInheritable Class DatabaseBackupExporter
                 Using mSW As New IO.StreamWriter(filedlg.FileName, False)
                     ' The closing stored text follows all sections.
                     mSW.Write(nStringa & ApplicationUtilities.GetBackupEndMarker)
-                    mSW.Close()
                 End Using
                 ' The summary is built only after the file has been closed.
                 Dim mMsg As String = StringResources.ResolveString(803251940) & ExportInfoExport()
