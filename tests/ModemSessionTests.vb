@@ -18,7 +18,7 @@ Public Class ModemSessionTests
         End Try
     End Sub
 
-    ' An antenna plugged in after start is opened with the configured name and speed.
+    ' An antenna plugged in after start is opened with the configured name and parity.
     <Fact>
     Public Sub ThePortIsSetUpFromTheSettingsWhileTheAntennaIsStillUnplugged()
         Dim settings = SettingsAccessor.GetSettings()
