@@ -396,7 +396,7 @@ Partial Public NotInheritable Class OperationsForm
                 If _endDateLabels(_builtTabCount).Text <> String.Empty And _startDateLabels(_builtTabCount).Text <> String.Empty Then
                     'calcolo differenza tra data fine e data inizio
                     _durationLabels(_builtTabCount).Text = DateFormatHelper.FormatDuration(CDate(_endDateLabels(_builtTabCount).Text) - CDate(_startDateLabels(_builtTabCount).Text))
-                    DisableWithdrawnChecks(0)
+                    DisableWithdrawnChecks(-1)
                 End If
 
                 'inserimento nome squadra

@@ -333,13 +333,13 @@ Partial Public NotInheritable Class OperationsForm
         GetShowNotesMenuItem().Enabled = False
         GetHideNotesMenuItem().Enabled = False
 
-        ' Passing 0 disables the withdrawal checkbox on every tab.
-        Me.DisableWithdrawnChecks(0)
+        ' Passing -1 disables the withdrawal checkbox on every tab.
+        Me.DisableWithdrawnChecks(-1)
     End Sub
 
     Private Sub DisableWithdrawnChecks(gridIndex As Integer)
-        ' Index 0 means every tab, so the first tab's checkbox is never disabled on its own.
-        If gridIndex > 0 Then
+        ' Index -1 means every tab; any other index disables that tab's checkbox alone.
+        If gridIndex >= 0 Then
             _withdrawnCheckBoxes(gridIndex).Enabled = False
         Else
             ' The flag and button lists grow together in CreateTabPageControls, so their counts
@@ -424,8 +424,9 @@ Partial Public NotInheritable Class OperationsForm
     Private Function LoadTabRows(tabId As Integer, ByVal gridIndex As Integer, ByVal mode As SaveMode) As Integer
         Try
 
-            ' The team's operator rows come newest Id first.
-            Dim rows() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn.ColumnName & " = " & tabId, DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName & " DESC")
+            ' The team's operator rows come lowest Id first, the order of the grid's CodiceQuadruplo
+            ' sort below, which holds the same Id.
+            Dim rows() As DataRow = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().IDSquadraColumn.ColumnName & " = " & tabId, DataAccess.GetOperatoriOperazioneTable().IDOperatoreColumn.ColumnName & " ASC")
             Dim parts() As String = DataAccess.GetOperazioniTable().FindById(Me.GetOperationId()).DurataTeorica.Split(";")
             ' DurataTeorica is read as "days;hours;minutes" and flattened to minutes. For example,
             ' "1;2;30" gives 1*1440 + 2*60 + 30 = 1590. Fewer than three fields, or a non-numeric
