@@ -167,7 +167,7 @@ Public NotInheritable Class OperationsForm2
                 If dgr.SelectedRows.Count > 0 Then
 
                     If ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
-                        Dim s1 = dgr(Me.ColDataFine.Name, dgr.SelectedRows(0).Index).Value.ToString
+                        Dim s1 = dgr(Me.ColDataFine.Name, e.Row.Index).Value.ToString
                         If s1 <> String.Empty And Not SettingsAccessor.GetSettings.CancOperazioni Then
                             MsgBox(SettingsAccessor.GetSettings.fSelezionaOperazioneCancellare, MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings.msgAttenzione)
                             ' Setting Cancel keeps the row in the grid. It must be set on every
@@ -175,7 +175,7 @@ Public NotInheritable Class OperationsForm2
                             e.Cancel = True
                             Exit Sub
                         End If
-                        DataAccess.ckDOperazione(CInt(dgr(Me.ColIDOperazione.Name, dgr.CurrentRow.Index).Value))
+                        DataAccess.ckDOperazione(CInt(dgr(Me.ColIDOperazione.Name, e.Row.Index).Value))
                         AsttaNumeriRighe()
                     Else
                         e.Cancel = True

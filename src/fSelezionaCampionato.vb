@@ -297,14 +297,14 @@ Public Class fSelezionaCampionato
                     'Chiedo conferma della cancellazione
                     If ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
 
-                        If .Item(ColDataFine.Name, .SelectedRows(0).Index).Value.ToString <> String.Empty And _
+                        If .Item(ColDataFine.Name, e.Row.Index).Value.ToString <> String.Empty And _
                             Not My.Settings.CancCampionati Then
                             MsgBox(My.Settings.fSelezionaCampionatoCancellare, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                             ' Cancelling keeps the row in the grid, matching the database.
                             e.Cancel = True
                         Else
                             'Cancella il record selezionato
-                            DataAccess.ckDCampionato(CInt(.Item(ColIDCampionato.Name, .CurrentRow.Index).Value))
+                            DataAccess.ckDCampionato(CInt(.Item(ColIDCampionato.Name, e.Row.Index).Value))
 
                             'Aggiorna il contatore dei campionati
                             AggiornaContatoreCampionato()
