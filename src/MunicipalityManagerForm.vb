@@ -30,6 +30,11 @@ Public NotInheritable Class MunicipalityManagerForm
     Private _toponimo As String
     Private _descrizione As String
     Private _frazioneVia As String
+    ''' <summary>
+    ''' The municipality whose hamlets and streets the grids show, set when its row header is
+    ''' double-clicked. New hamlets and streets are saved under it.
+    ''' </summary>
+    Private _idcomuneVisualizzato As Integer
 #End Region
 
 #Region "Gestione Frm"
@@ -96,6 +101,7 @@ Public NotInheritable Class MunicipalityManagerForm
             StreetsGrid.Rows.Clear()
 
             Dim _idcom As Integer = MunicipalitiesGrid(MunicipalityIdColumn.Name, e.RowIndex).Value
+            _idcomuneVisualizzato = _idcom
 
             Dim _dr As DataRow()
 
@@ -257,6 +263,7 @@ Public NotInheritable Class MunicipalityManagerForm
                                 ' the row just typed is removed.
                                 If .Rows.Count = 3 Then
                                     MsgBox("Impossibile aggiungere altre frazioni", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
+                                    _updatenew = False
                                     .Rows.RemoveAt(e.RowIndex)
                                     Exit Sub
                                 End If
@@ -271,7 +278,7 @@ Public NotInheritable Class MunicipalityManagerForm
                                 _frazione = _frazionevalue
                                 ' ckSFrazioni returns the new id, which is kept in the hidden
                                 ' column so later renames and deletes can find the row.
-                                .Item(HamletIdColumn.Name, e.RowIndex).Value = DataAccess.ckSFrazioni(_frazionevalue, MunicipalitiesGrid(MunicipalityIdColumn.Name, MunicipalitiesGrid.CurrentRow.Index).Value)
+                                .Item(HamletIdColumn.Name, e.RowIndex).Value = DataAccess.ckSFrazioni(_frazionevalue, _idcomuneVisualizzato)
                                 HamletColumn.Items.Add(_frazionevalue)
                             Else
                                 MsgBox("Frazione già presente", MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
@@ -279,6 +286,9 @@ Public NotInheritable Class MunicipalityManagerForm
 
                             _updatenew = False
 
+                        ElseIf _frazionevalue = String.Empty Then
+                            MsgBox("La denominazione della frazione non può essere vuota", MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
+                            .Item(HamletNameColumn.Name, e.RowIndex).Value = _frazione
                         Else
                             If MsgBox("Modificare la denominazione della frazione?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
                                 Dim _id As Integer = .Item(HamletIdColumn.Name, e.RowIndex).Value
@@ -290,6 +300,13 @@ Public NotInheritable Class MunicipalityManagerForm
                                 ' shown.
                                 HamletColumn.Items.Remove(_frazione)
                                 HamletColumn.Items.Add(_frazionevalue)
+                                ' The streets listed under the old name take the new one, with the
+                                ' edit handlers off, as when a hamlet is deleted.
+                                _initdgvProvider = False
+                                For i = 0 To StreetsGrid.Rows.Count - 1
+                                    If DateFormatHelper.ToSafeString(StreetsGrid.Item(HamletColumn.Name, i).Value) = _frazione Then StreetsGrid.Item(HamletColumn.Name, i).Value = _frazionevalue
+                                Next
+                                _initdgvProvider = True
                             Else
                                 ' Writing the old name back raises CellValueChanged again. The
                                 ' value then equals _frazione, so it falls through to the Else
@@ -318,9 +335,9 @@ Public NotInheritable Class MunicipalityManagerForm
             If ApplicationUtilities.ShowQuestion(String.Empty, False) = MsgBoxResult.Yes Then
                 With HamletsGrid
 
-                    ' The row is taken from CurrentRow, not from e.Row.
-                    Dim _strcomune As String = .Item(HamletNameColumn.Name, .CurrentRow.Index).Value.ToString
-                    Dim _idcomune As Integer = .Item(HamletIdColumn.Name, .CurrentRow.Index).Value
+                    ' The row is the one being deleted, e.Row, which is not always the current one.
+                    Dim _strcomune As String = .Item(HamletNameColumn.Name, e.Row.Index).Value.ToString
+                    Dim _idcomune As Integer = .Item(HamletIdColumn.Name, e.Row.Index).Value
 
                     With StreetsGrid
                         For i = 0 To .Rows.Count - 1
@@ -371,13 +388,14 @@ Public NotInheritable Class MunicipalityManagerForm
                             If _readonly Then
                                 If .Rows.Count = 3 Then
                                     MsgBox("Impossibile aggiungere altre vie", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
+                                    _updatenew = False
                                     .Rows.RemoveAt(e.RowIndex)
                                     Exit Sub
                                 End If
                             End If
 
                             Dim _dr As DataRow()
-                            _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetDescrizioneColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_viastr))
+                            _dr = DataAccess.GetVieTable().Select(DataAccess.GetVieTable().GetDescrizioneColumn.ColumnName & " = " & DateFormatHelper.QuoteText(_viastr) & " AND " & DataAccess.GetVieTable().GetIDComuneColumn.ColumnName & " = " & _idcomuneVisualizzato)
 
                             If _dr.Length = 0 Then
                                 _descrizione = _viastr
@@ -399,15 +417,19 @@ Public NotInheritable Class MunicipalityManagerForm
                                     Next
                                 End If
 
-                                ' The municipality is taken from the current row of the
-                                ' municipalities grid, so one must have been chosen.
-                                .Item(StreetIdColumn.Name, e.RowIndex).Value = DataAccess.ckSVie(_provinciastr, _viastr, MunicipalitiesGrid(MunicipalityIdColumn.Name, MunicipalitiesGrid.CurrentRow.Index).Value, _comune)
+                                ' The municipality is the one whose streets are shown, so one
+                                ' must have been chosen.
+                                .Item(StreetIdColumn.Name, e.RowIndex).Value = DataAccess.ckSVie(_provinciastr, _viastr, _idcomuneVisualizzato, _comune)
 
                                 _updatenew = False
                             Else
                                 MsgBox("Via già presente", MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
+                                _updatenew = False
                             End If
 
+                        ElseIf _viastr = String.Empty Then
+                            MsgBox("La descrizione della via non può essere vuota", MsgBoxStyle.Exclamation, SettingsAccessor.GetSettings().msgAttenzione)
+                            .Item(DescriptionColumn.Name, e.RowIndex).Value = _descrizione
                         Else
                             If MsgBox("Modificare la descrizione della via?", MsgBoxStyle.YesNo, SettingsAccessor.GetSettings().msgAttenzione) = MsgBoxResult.Yes Then
                                 DataAccess.ckUVie(_idvia, DataAccess.GetVieTable().GetDescrizioneColumn.ColumnName, _viastr)
@@ -468,7 +490,7 @@ Public NotInheritable Class MunicipalityManagerForm
                 With StreetsGrid
                     Dim _idstr As Integer
                     Try
-                        _idstr = .Item(StreetIdColumn.Name, .CurrentRow.Index).Value
+                        _idstr = .Item(StreetIdColumn.Name, e.Row.Index).Value
 
                         ' The procedure runs before ckDVie removes the street itself.
                         DataAccess.OperazioneQuery("delVieCOMP " & _idstr)
