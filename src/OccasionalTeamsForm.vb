@@ -273,7 +273,7 @@ Public Class OccasionalTeamsForm
                 ElseIf TypeOf Finestra Is OperationsForm Then
                     With CType(Finestra, OperationsForm)
                         For Iy As Integer = 1 To .GetTabContainer.TabCount - 1 Step 1
-                            If CInt(.GetTabContainer.TabPages(Iy).Name) = CInt(RowsLetti(Iy)(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn.ColumnName)) Then
+                            If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(.GetTabContainer.TabPages(Iy).Name)).CodSquadra = CodSq Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 OpInOperazione = True
                                 Exit For
@@ -385,7 +385,7 @@ Public Class OccasionalTeamsForm
                     rowsEsistenti = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn.ColumnName & " = " & CStr(CInt(dgvOperatoriValtatro.Item(ColCodOpOccasionale.Index, I).Value)))
                     If CBool(dgvOperatoriValtatro.Item(Me.ColSelezionaOp.Name, I).Value) = True Then
                         If rowsEsistenti.Length = 0 Then
-                            keyAss = DataAccess.ckSOperatoreValtatro(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, CodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
+                            keyAss = DataAccess.ckSOperatoreValtatro(dgvOperatoriValtatro.Item(ColNomeOpOccasionale.Name, I).Value.ToString, tmpCodSq, 0, CInt(dgvOperatoriValtatro.Item(ColCodOpValtatro.Index, I).Value))
                             DataAccess.ckSCodiceCaschetto(keyAss, dgvOperatoriValtatro.Item(ColCodCaschetto.Name, I).Value.ToString, True)
                         End If
                     Else
@@ -419,7 +419,7 @@ Public Class OccasionalTeamsForm
                                 End With
                             Next 'row
 
-                            If Not ApplicationUtilities.RecordExists(CodSq, .GetOperationId) Then
+                            If Not ApplicationUtilities.RecordExists(tmpCodSq, .GetOperationId) Then
                                 ' Tab 0 is skipped, and the other tab names hold operation-team
                                 ' codes.
                                 For Ix As Integer = 1 To .GetTabContainer.TabCount - 1 'operazione

@@ -476,7 +476,7 @@ Public NotInheritable Class TeamsForm
                         ssop = CType(f, OperationsForm)
                         ' Tab page 0 is skipped. The other page names hold numeric ids.
                         For i = 1 To ssop.GetTabContainer().TabCount - 1
-                            If CInt(ssop.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)) Then
+                            If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(ssop.GetTabContainer().TabPages(i).Name)).CodSquadra = idSq Then
                                 MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                 bcancella = True
                                 Exit For
@@ -979,7 +979,7 @@ Public NotInheritable Class TeamsForm
                         ElseIf TypeOf f Is OperationsForm Then
                             Dim fOper As OperationsForm = CType(f, OperationsForm)
                             For i = 1 To fOper.GetTabContainer().TabCount - 1
-                                If CInt(fOper.GetTabContainer().TabPages(i).Name) = CInt(drAbbinamenti(i).Item(DataAccess.GetSquadreOperazioneTable().GetIDSquadraColumn().ColumnName)) Then
+                                If DataAccess.GetSquadreOperazioneTable().FindByKey(CInt(fOper.GetTabContainer().TabPages(i).Name)).CodSquadra = idSq Then
                                     MsgBox(My.Settings.fSquadraValtatroChiudereFinestraOperaz, MsgBoxStyle.Exclamation, My.Settings.msgAttenzione)
                                     Return False
                                 End If
