@@ -759,6 +759,8 @@ Public Class fMDIARF
 
     Private Sub ApriCampionatoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApriCampionatoToolStripMenuItem.Click
         Try
+            ' A new selector each time, as in the other handlers, which dispose theirs.
+            fSelezionaCampionatoToDelete = New fSelezionaCampionato
             With fSelezionaCampionatoToDelete
                 .ShowDialog()
                 ' NuovaOperazione takes precedence over ApriCampionato, as in the new-championship
@@ -768,6 +770,7 @@ Public Class fMDIARF
                 ElseIf .ApriCampionato Then
                     AddCampAperto(CInt(.GetCampionatiGrid.Item(.GetIdColumn.Name, .GetCampionatiGrid.CurrentRow.Index).Value))
                 End If
+                .Dispose()
             End With
         Catch ex As Exception
             Me.Cursor = Cursors.Default
