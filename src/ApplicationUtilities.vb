@@ -192,7 +192,7 @@ Friend Module ApplicationUtilities
     Public Function BuildZeroPadding(ByVal value As Integer) As String
         Dim padding As String = StringResources.ResolveString(803252934)
         Dim exponent As Integer
-        For exponent = 1 To exponent + 1
+        For exponent = 1 To CStr(value).Length
             If value < Math.Pow(10, exponent) Then
                 Exit For
             End If
@@ -236,11 +236,33 @@ Friend Module ApplicationUtilities
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Encrypts a secret for the settings file with the current user's data protection key and
+    ''' returns it as Base64 text.
+    ''' </summary>
+    Public Function ProtectSecret(ByVal secret As String) As String
+        Return Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(Encoding.UTF8.GetBytes(secret), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>
+    ''' Reads back a secret stored by ProtectSecret. A value saved before secrets were protected is
+    ''' plain text, and is returned as it is.
+    ''' </summary>
+    Public Function UnprotectSecret(ByVal stored As String) As String
+        Try
+            Return Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(stored), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As FormatException
+            Return stored
+        Catch ex As System.Security.Cryptography.CryptographicException
+            Return stored
+        End Try
+    End Function
+
     Public Function FindRecordId(ByVal value As Integer) As Integer
         Dim table As ApplicationVALTATROChampionsLeague.DBARF_DataSet.SquadreOperazioneDataTable = DataAccess.GetSquadreOperazioneTable()
         Dim rows As DataRow()
         rows = table.Select(DataAccess.GetSquadreOperazioneTable().GetIDObiettivoColumn().ColumnName & StringResources.ResolveString(803214207) & DataAccess.GetSquadreOperazioneTable().GetIDOperazioneColumn().ColumnName & StringResources.ResolveString(803221099) & CStr(value))
-        If rows.Length > 4 Then
+        If rows.Length > 0 Then
             Return CInt(rows(0)(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName))
         End If
         Return -1

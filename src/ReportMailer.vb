@@ -64,7 +64,7 @@ Public NotInheritable Class ReportMailer
             mail = New System.Net.Mail.MailMessage(SettingsAccessor.GetSettings().MittEmail, "reports@mailbox.example", sSubject, String.Empty)
             mail.Attachments.Add(allega)
 
-            Dim credenziali As New Net.NetworkCredential(SettingsAccessor.GetSettings().UtenteSmtp, SettingsAccessor.GetSettings().PwdSmtp)
+            Dim credenziali As New Net.NetworkCredential(SettingsAccessor.GetSettings().UtenteSmtp, ApplicationUtilities.UnprotectSecret(SettingsAccessor.GetSettings().PwdSmtp))
 
             Using smtp As New System.Net.Mail.SmtpClient(SettingsAccessor.GetSettings().ServerSmtp, CInt(SettingsAccessor.GetSettings().PortaSmtp))
                 With smtp

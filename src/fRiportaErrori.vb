@@ -27,7 +27,7 @@ Public Class fRiportaErrori
             Else
                 My.Settings.MittEmail = Me.tbMittEmail.Text.Trim
                 My.Settings.ServerSmtp = Me.tbServerSmtp.Text.Trim
-                My.Settings.PwdSmtp = Me.tbPwdSmtp.Text.Trim
+                My.Settings.PwdSmtp = ApplicationUtilities.ProtectSecret(Me.tbPwdSmtp.Text.Trim)
                 My.Settings.UtenteSmtp = Me.tbUtenteSmtp.Text.Trim
                 My.Settings.PortaSmtp = Me.tbPortaSmtp.Text.Trim
                 My.Settings.Save()
@@ -66,7 +66,7 @@ Public Class fRiportaErrori
         With My.Settings
             Me.tbMittEmail.Text = .MittEmail
             Me.tbServerSmtp.Text = .ServerSmtp
-            Me.tbPwdSmtp.Text = .PwdSmtp
+            Me.tbPwdSmtp.Text = ApplicationUtilities.UnprotectSecret(.PwdSmtp)
             Me.tbUtenteSmtp.Text = .UtenteSmtp
             Me.tbPortaSmtp.Text = .PortaSmtp
         End With

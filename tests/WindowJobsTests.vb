@@ -128,10 +128,13 @@ Public Class WindowJobsTests
                                Assert.Equal("smtp.posta.example", s.ServerSmtp)
                                Assert.Equal("utente@posta.example", s.UtenteSmtp)
                                Assert.Equal("587", s.PortaSmtp)
+                               Assert.NotEqual("segreta", s.PwdSmtp)
                            End Using
                            ' A two-letter country domain, and no user for a server that needs none.
                            Using f As New fRiportaErrori
                                f.Show()
+                               ' The stored password is encrypted, and reads back as typed.
+                               Assert.Equal("segreta", f.tbPwdSmtp.Text)
                                f.tbMittEmail.Text = "mario.rossi@posta.it"
                                f.tbUtenteSmtp.Text = String.Empty
                                f.bOk.PerformClick()
