@@ -941,7 +941,6 @@ Public NotInheritable Class TeamsForm
         Dim codOper As Integer
         Dim idSq As Integer
         Dim drOperatori() As DataRow
-        Dim drAbbinamenti() As DataRow
         Dim drOperazioni() As DataRow
         Dim i As Integer
 
@@ -955,7 +954,6 @@ Public NotInheritable Class TeamsForm
                 idSq = CInt(Me.lbSquadreValtatro.SelectedValue)
                 codOper = CInt(riga.Cells(Me.ColCodOperatore.Name).Value)
                 drOperatori = DataAccess.GetOperatoriValtatroTable().Select(DataAccess.GetOperatoriValtatroTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
-                drAbbinamenti = DataAccess.GetSquadreOperazioneTable().Select(DataAccess.GetSquadreOperazioneTable().GetCodSquadraColumn().ColumnName & "=" & CStr(idSq))
                 drOperazioni = DataAccess.GetOperatoriOperazioneTable().Select(DataAccess.GetOperatoriOperazioneTable().CodOperatoreColumn().ColumnName & "=" & CStr(codOper))
                 ' Stored operators are checked against operations and open windows. A row added in
                 ' this session is queued and removed without those checks.

@@ -11,7 +11,7 @@ Public Class fMDIARF
     Private fCampionato As OperationsForm2
     Private fConfigurazionePorta As fConfigPorta = New fConfigPorta
     Private fRegistrazioneProdotto As fRegistrazione = New fRegistrazione
-    Private fSelezionaCampionatoToDelete As fSelezionaCampionato = New fSelezionaCampionato
+    Private fSelezionaCampionatoToDelete As fSelezionaCampionato
     Private fBackup As BackupWorker = New BackupWorker
     Private fTrasferimentoDati As DataTransferManager = New DataTransferManager
     ''' <summary>
